@@ -1,0 +1,21 @@
+namespace Infragistics.Portable.Runtime
+{
+	using System;
+    using System.ComponentModel;
+
+	/// <summary>
+	/// Use this attribute to suppress the widget member for ios.
+	/// would always be good to have a JAVAClientName and JSClientName attribute for any property that uses this.
+	/// </summary>
+	[AttributeUsage(AttributeTargets.All)]
+    [EditorBrowsable(EditorBrowsableState.Never)]
+    public class XamiOSSuppressWidgetMemberAttribute : Attribute
+	{
+        /// <summary>
+        /// A marker hidden from the editor and valid on any target.
+        /// </summary>
+        public XamiOSSuppressWidgetMemberAttribute()
+		{
+		}
+	}
+}

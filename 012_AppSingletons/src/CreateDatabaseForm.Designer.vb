@@ -1,0 +1,27 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class CreateDatabaseForm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents OkButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ExitButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents TitleLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents DatabaseNameLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents DatabaseNameEditor As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents DataFolderEditor As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents DataFolderLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ServerLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ProgressBar As Infragistics.Win.UltraWinProgressBar.UltraProgressBar
+    Friend WithEvents ServerComboBox As System.Windows.Forms.ComboBox
+End Class

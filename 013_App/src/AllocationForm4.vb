@@ -1,0 +1,23 @@
+Public NotInheritable Class AllocationForm4
+    Dim cmd As System.Data.SqlClient.SqlCommand
+    Dim db As System.Data.SqlClient.SqlConnection
+    Dim adp As System.Data.SqlClient.SqlDataAdapter
+    Dim dt As DataTable, dt_Ex As DataTable, dt_Cp As DataTable, dt_ngqt As DataTable
+    Dim dbNameKT, ServerName, Pws, User As String
+    Dim BaoCao, Thang, TuNgay, DenNgay As String
+    Dim TuNgay_NQT As DateTime, DenNgay_NQT As DateTime
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        InitializeComponent()
+        ' Handlers are attached here rather than by Handles clauses; adding a Handles clause as
+        ' well would run a handler twice.
+        AddHandler Me.FormClosed, AddressOf AllocationForm4_FormClosed
+        AddHandler Me.Load, AddressOf AllocationForm4_Load
+        ' Control events can only be hooked after InitializeComponent creates the controls.
+        AddHandler MonthCombo.SelectedIndexChanged, AddressOf MonthCombo_SelectedIndexChanged
+        AddHandler ExitButton.Click, AddressOf ExitButton_Click
+        AddHandler OkButton.Click, AddressOf OkButton_Click
+        AddHandler ProgressBar.Enter, AddressOf ProgressBar_Enter
+    End Sub
+End Class

@@ -1,0 +1,118 @@
+Imports Microsoft.Office.Interop
+Imports System.Data.SqlClient
+Imports TORTEZADatabase.Module_ADO
+Imports TORTEZALib
+
+''' <summary>
+''' Print dialog for spare-parts issue reports. The Excel application and workbook stay in fields
+''' for the form's lifetime and are handed to Save_Room_For_ModuleName when the form closes.
+''' </summary>
+Public NotInheritable Class BalancePrintForm
+#Region " Declare "
+    ' Khai bao bien ket noi CSDL
+    Dim cnAdodb As SqlConnection
+    Dim cmd As SqlCommand
+    Dim tu_ngay, den_ngay, NGAY_IN_SO As DateTime
+    Dim MA_CT As String
+    Dim So_hopdong As String
+    Dim Matk As String
+    Dim Madtpn As String
+    Dim Soct As String
+    Dim Ma_kho As String
+    Dim Ma_vt As String
+    Dim Ma_sp As String
+    Private ReadOnly SOCT_LOC As String
+    Private ReadOnly MA_HD_LOC As String
+    Private ReadOnly MATK_LOC As String
+    Private ReadOnly MA_SP_LOC As String
+    Private ReadOnly DVT_LOC As String
+    Private ReadOnly MA_KHO_LOC As String
+    ' Khai bao bien su dung cho Excel
+    Dim appExcel As Excel.Application
+    Dim bookExcel As Excel.Workbook
+    ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+    Dim SQL, Ten_File_Save, File_Temp, Path_Report As String
+
+    Dim MoneyDotSeparator As List(Of String)
+    Dim MoneyDotSeparatorLength As List(Of Integer)
+#End Region
+    Public Sub New()
+        ' ReadOnly fields can only be assigned in the constructor or their declarations. All six
+        ' filter prompts share the same text.
+        SOCT_LOC = "Making a selection list of data..."
+        ' Loc theo Ma HD 
+        MA_HD_LOC = "Making a selection list of data..."
+        ' Loc theo Matk 
+        MATK_LOC = "Making a selection list of data..."
+        ' Loc theo Ma SP 
+        MA_SP_LOC = "Making a selection list of data..."
+        ' Loc theo DVT 
+        DVT_LOC = "Making a selection list of data..."
+        ' Loc theo Ma kho 
+        MA_KHO_LOC = "Making a selection list of data..."
+
+        ' Khong xoa dong nay
+        InitializeComponent()
+    End Sub
+
+#Region " Xu ly su kien tren form "
+    Private Sub NgayInSo_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_ngay_in_so.KeyDown
+
+    End Sub
+
+    Private Sub TuNgay_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_tu_ngay.KeyDown
+        ' Enter jumps straight to the document code lookup and highlights it.
+        If e.KeyCode = Keys.Enter Then
+            Txt_MA_CT.Focus()
+            Txt_MA_CT.BackColor = Color.OldLace
+        End If
+
+    End Sub
+
+    Private Sub DenNgay_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_den_ngay.KeyDown
+
+    End Sub
+    ''' <summary>
+    ''' The highlight is set on every key press, not only Enter. Enter moves on to the contract-hide
+    ''' checkbox.
+    ''' </summary>
+    Private Sub Ma_ct_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Txt_MA_CT.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            Opt_Hide_So_hopdong.Focus()
+        End If
+        Txt_MA_CT.BackColor = Color.OldLace
+    End Sub
+
+    Private Sub In_Bao_Cao_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdOK.Click
+        Process_Bao_Cao()
+    End Sub
+    Private Sub CmdThoat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_Thoat.Click
+        Me.Close()
+    End Sub
+#End Region
+
+#Region " Form Events "
+
+    Private Sub BalancePrintForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The Excel references start cleared before LoadData runs.
+        appExcel = Nothing
+        bookExcel = Nothing
+
+        LoadData()
+    End Sub
+#End Region
+
+    Private Sub BalancePrintForm_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        Key_F(Me, e)
+    End Sub
+
+    Private Sub BalancePrintForm_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        ' This runs whether or not a report was printed, so the Excel references may still be
+        ' Nothing here.
+        Save_Room_For_ModuleName(appExcel, bookExcel)
+    End Sub
+
+    Private Sub Cmd_XuLy_Sodu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_XuLy_Sodu.Click
+
+    End Sub
+End Class

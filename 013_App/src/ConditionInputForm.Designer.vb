@@ -1,0 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ConditionInputForm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents ConditionLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LocateButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ConditionEdit As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents ConditionCaption As Infragistics.Win.Misc.UltraLabel
+End Class

@@ -1,0 +1,5 @@
+''' <summary>
+''' Sealed with no members; only the default constructor exists, so instances carry no state.
+''' </summary>
+Public NotInheritable Class ControlStateMapper
+End Class

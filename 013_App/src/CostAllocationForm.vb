@@ -1,0 +1,41 @@
+Imports System.Data.SqlClient
+
+
+''' <summary>
+''' Allocates material, labour and overhead costs for one month using the chosen allocation options.
+''' </summary>
+Public NotInheritable Class CostAllocationForm
+
+    Dim My_Sqlcomm As SqlCommand
+    Dim My_Sqlconnec As SqlConnection
+    Dim My_Dataapter As SqlDataAdapter
+    Dim My_Table As DataTable
+    Dim My_Dtsotonkho, My_Dt_Ps As DataTable
+    Private My_dt_Nhapsl_622 As DataTable
+
+    Dim sKHOA As String
+    Dim sNAM As String
+    Dim NamLamViec As String
+    Dim sQuy As String
+    Dim sTenCongTy As String
+    Dim csdl As String
+    Dim xuserid As String
+    Dim sThang As String
+    Dim My_D_Dauthang As Date
+    Dim My_D_Dauthangtruoc As Date
+
+
+    Private Sub CostAllocationForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+
+        txt_thang.Focus()
+
+    End Sub
+    ''' <summary>
+    ''' Load_Theo_Thang runs when the form closes, not when it opens.
+    ''' </summary>
+    Private Sub CostAllocationForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+
+        Call Load_Theo_Thang()
+
+    End Sub
+End Class

@@ -1,0 +1,23 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FontStyleForm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents FontStyleOptions As Infragistics.Win.UltraWinEditors.UltraOptionSet
+
+    Friend WithEvents ProgressBar As Infragistics.Win.UltraWinProgressBar.UltraProgressBar
+    Friend WithEvents StatusLabel As Infragistics.Win.Misc.UltraLabel
+    Friend Shadows WithEvents CancelButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents OkButton As Infragistics.Win.Misc.UltraButton
+End Class

@@ -1,0 +1,216 @@
+Imports System.Data.SqlClient
+Imports System.Security.Cryptography
+Imports System.IO
+Imports DevExpress.XtraEditors.Controls
+
+''' <summary>
+''' Imports an outside data file into a table and builds a coded answer list, one row per Ma_BN with
+''' one column per selected question, for export to a spreadsheet.
+''' </summary>
+Public NotInheritable Class ImportForm
+    Dim strDATAFILE As String
+    Dim strDataFile_new As String
+    Dim Mahoa1 As String
+    Dim Mahoa As String
+    Dim MathamSo As String
+
+    Dim strBangCheDo3 As String
+    Dim Con As SqlConnection
+
+    Public Sub New()
+        InitializeComponent()
+        ' Handlers for these controls are attached here, after InitializeComponent has created
+        ' them, because they have no Handles clause.
+        AddHandler BrowsePathButton.Click, AddressOf BrowsePathButton_Click
+        AddHandler AppendTypeOption.SelectedIndexChanged, AddressOf AppendTypeOption_SelectedIndexChanged
+        AddHandler TargetListBox.KeyDown, AddressOf TargetListBox_KeyDown
+        AddHandler ProgressBar.Enter, AddressOf ProgressBar_Enter
+    End Sub
+
+#Region "Pjc"
+
+#Region " Section_Form "
+#Region " -------------------------------------------------------------- Sub Create_Form "
+
+    Private Sub Create_Form()
+
+    End Sub
+#End Region
+
+#Region " -------------------------------------------------------------- Sub Add_RowFirstGrid "
+
+#End Region
+
+#Region " -------------------------------------------------------------- Sub Init_Frm_Grid "
+
+#End Region
+#End Region
+
+#Region " Section_Event_Form "
+#Region " -------------------------------------------------------------- Sub Form_SizeChanged "
+
+    Private Sub Form_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+#End Region
+
+#Region " -------------------------------------------------------------- Sub Form_PreviewKeyDown "
+
+#End Region
+
+#Region " -------------------------------------------------------------- Sub Form_FormClosing "
+
+    Private Sub Form_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+
+    End Sub
+#End Region
+
+#Region " -------------------------------------------------------------- Sub Form_Load "
+
+    Private Sub Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        strLastDirectory = System.IO.Directory.GetCurrentDirectory
+
+    End Sub
+#End Region
+
+#Region " -------------------------------------------------------------- Opt_Typedata_Selected_Changed  "
+
+    Private Sub Opt1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileTypeOption.SelectedIndexChanged
+
+    End Sub
+
+#End Region
+
+#End Region
+
+#Region " Section_Process_Work "
+
+#Region " ------------------------------------------------------------------------Press_PreviewKey_Grid1----------------------------------------------------------------------- "
+    Private Sub Press_PreviewKey_Grid1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListBox1.KeyDown
+
+    End Sub
+
+#End Region
+
+#Region " --------------------------------------------------------------------------Process_Data------------------------------------------------------------------------ "
+
+#Region " ---------------------------------------------------------------------Subcreate_Table_tempo_Insert--------------------------------------------------------- "
+    Private Sub Subcreate_Table_tempo_Insert(ByVal STR As String)
+
+    End Sub
+#End Region
+
+#Region " ----------------------------------------------------------------------------------SubXuatBangExcel------------------------------------------------------- "
+    Private Function Subupdate_to_SQL() As String
+    End Function
+#End Region
+#Region " ------------------------------------------------------------------------------SUb cmd THUC HIEN MA HOA LAI TOAN BO LENH------------------------------------------------------------------------------ "
+    ''' <summary>
+    ''' The steps run in a fixed order. The temporary list is created and filled before
+    ''' [_lenhlaymabn] numbers it, and that table must exist before the join that reads it.
+    ''' </summary>
+    Private Sub CmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
+        ConnectData()
+        Dim lenh As String = ""
+        Dim bangcandoi As String = ""
+        Dim lenhcrt As String = ""
+        Dim answer As Integer
+        Dim Strxoa As String = ""
+        Dim I As Integer
+        strXacdinhbangcanxuatdenexcel()
+        ' Servername fills the database part of this three-part name, and the two dots leave the
+        ' schema to the default.
+        Strxoa = Servername & ".." & "[_lenhlaymabn]"
+
+        CreateTabletemp()
+        Call INSERTwwwwwwww()
+        ' ROW_NUMBER, ordered by Ma_BN, is padded to six digits, so row 42 becomes 000042. Past
+        ' 999999 rows RIGHT keeps only the last six digits, so row 1000000 gives 000000 again.
+        ' SELECT INTO creates the table and fails if it already exists.
+        lenh = "SELECT Ma_BN , " _
+             & " RIGHT('000000' + CAST(ROW_NUMBER() " _
+             & " OVER (ORDER BY Ma_BN) AS VARCHAR(64)), 6) as MaBN into " & "[_lenhlaymabn]" _
+             & " FROM [_OTHER_LIST]"
+        Call AccessSQLReport(lenh, "", 0, Me.Name)
+        lenh = ""
+        lenh = " Select [_lenhlaymabn].MaBN, x1.*"
+        ' When TargetListBox is empty, every question in ListBox1 becomes one output column.
+        If TargetListBox.Items.Count = 0 Then
+            For i = 0 To ListBox1.Items.Count - 1
+                If i = 0 Then
+                    ' Item i is joined under the alias b0, b1 and so on, and its column is named
+                    ' after the item itself. A question listed twice therefore gives a duplicate
+                    ' column name, and SELECT INTO fails.
+                    lenh = lenh & ", b" & i & "." & QuoteSqlName(ListBox1.Items.Item(i).Value) & " as " & QuoteSqlName(ListBox1.Items.Item(i).Value)
+                Else
+                    lenh = lenh & ", b" & i & "." & QuoteSqlName(ListBox1.Items.Item(i).Value) & " as " & QuoteSqlName(ListBox1.Items.Item(i).Value)
+                End If
+            Next
+            ' The inner join keeps only the Ma_BN values that also appear in [_OTHER_CATEGORIES].
+            lenh = lenh & " into [_MAHOA_LIST] FROM [" & Strxoa & "]" & " as x1 inner join [_OTHER_CATEGORIES]" & " as x2 on x1.Ma_BN = x2.Ma_BN"
+            For i = 0 To ListBox1.Items.Count - 1
+                lenh = lenh & " left join [_OTHER_CATEGORIES]" & " as b" & i & " on [x1].[Ma_BN] = b" & i & ".[Ma_BN]"
+            Next
+            For i = 0 To ListBox1.Items.Count - 1
+                lenh = lenh & " and b" & i & ".[MA_CAUHOI] =" & QuoteSqlText(ListBox1.Items.Item(i).Value)
+            Next
+            AccessSQLReport(lenh, "", 0, Me.Name)
+            bangcandoi = "_MAHOA_LIST"
+        Else
+
+            If TargetListBox.Items.Count > 0 Then
+            End If
+        End If
+        Call ExportGridTOExcel_Version2003(CopyDatafromSQLtoGRID, "[" & bangcandoi & "]", "73", "1", "1", "1", "1", "1", "", "")
+
+
+    End Sub
+
+#End Region
+
+#End Region
+
+#Region " ----------------------------------------------------------------------------------SUB CMDTHOAT------------------------------------------------------- "
+    Private Sub CmdThoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Brackets a name and doubles any closing bracket inside it, so a]b becomes [a]]b] and stays
+    ''' one identifier.
+    ''' </summary>
+    Private Shared Function QuoteSqlName(ByVal value As Object) As String
+        Return "[" & Convert.ToString(value).Replace("]", "]]") & "]"
+    End Function
+
+    ''' <summary>
+    ''' Quotes a text value and doubles any embedded apostrophes, so O'Hara becomes 'O''Hara'.
+    ''' </summary>
+    Private Shared Function QuoteSqlText(ByVal value As Object) As String
+        Return "'" & Convert.ToString(value).Replace("'", "''") & "'"
+    End Function
+
+#End Region
+#End Region
+
+
+#Region "*Section_Private_Function"
+
+
+#Region "-------------------------Function Creare_Database  --------------------------"
+
+
+#End Region
+#Region " Sub CreateJoinDatabase "
+
+#End Region
+
+#End Region
+
+#Region " ----------------------------------------------------------------------------------SUBISCHECKED------------------------------------------------------- "
+    Private Sub Checkbox_Checkedchange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UseExistingTableCheck.CheckedChanged
+
+    End Sub
+#End Region
+#End Region
+End Class

@@ -1,0 +1,3 @@
+Partial Public NotInheritable Class LayoutExportForm
+
+End Class

@@ -1,0 +1,41 @@
+Imports System
+Imports System.Data
+Imports System.Data.SqlClient
+Imports DevExpress
+Imports DevExpress.XtraEditors
+Imports Microsoft.Office.Interop
+
+Public Class LedgerExportForm
+    Dim Cnn As SqlConnection
+    Dim cmd As SqlCommand
+    ''' <summary>
+    ''' Typed Date here, while VoucherPrintForm keeps the same names as strings.
+    ''' </summary>
+    Dim From_Date As Date
+    Dim To_Date As Date
+    Dim Ngay_Ky_Bao_Cao As Date
+    Dim m_Thang As String
+    Dim M_Ma_Phong_Ban As String
+    Dim m_Ma_Ket_Qua As String
+    Dim m_Ma_Muc_Than As String
+    Dim m_Ma_Tinh_Chat As String
+    Dim m_Group_ID As String
+    Dim m_Ma_Tai_Khoan As String
+    Dim m_Ma_Don_Vi As String
+    ''' <summary>
+    ''' One As clause types all three names, so each is a SqlDataAdapter, not only the last.
+    ''' </summary>
+    Dim Da_Adapter, Da_Adapter1, Da_Adapter2 As SqlDataAdapter
+    Dim Dt_Mau_Bao_Cao As DataTable
+    Dim Dt_QLHMTC As DataTable
+    Dim Dt_Phong_Ban As DataTable
+    Dim Dt_Muc_Than As DataTable
+    Dim Sheet1 As Excel.Worksheet
+    Dim Sheet2 As Excel.Worksheet
+    Dim Sheet3 As Excel.Worksheet
+    Dim Sheet4 As Excel.Worksheet
+    Dim Sheet As Excel.Worksheet
+    Dim Sheet_Chung As Excel.Worksheet
+    Dim Sheet_Taofilemau As Excel.Worksheet
+    Dim Sheet_Taofilemau_Chung As Excel.Worksheet
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Holds no code; the designer half supplies the XtraForm base and Dispose.
+''' </summary>
+Public NotInheritable Class PlaceholderForm
+
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class ProgressForm2
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class RibbonForm
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RibbonButton01 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton02 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton03 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton04 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton05 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonSubMenu01 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonSubMenu02 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonSubMenu03 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonSubMenu04 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonSubMenu05 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonSubMenu06 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonLinkContainer As DevExpress.XtraBars.BarLinkContainerItem
+    Friend WithEvents RibbonButton06 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton07 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton08 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton09 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton10 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton11 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton12 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton13 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton14 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton15 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton16 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton17 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonSubMenu07 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonButton18 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton19 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton20 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton21 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton22 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton23 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton24 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton25 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonSubMenu08 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonButton26 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton27 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton28 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton29 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton30 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton31 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton32 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonSubMenu09 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonButton33 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton34 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton35 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton36 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton37 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton38 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton39 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonButton40 As DevExpress.XtraBars.BarButtonItem
+End Class

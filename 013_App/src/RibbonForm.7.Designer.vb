@@ -1,0 +1,50 @@
+Partial NotInheritable Class RibbonForm
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents ToolbarButton01 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton02 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton03 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton04 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton05 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton06 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton07 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarsList08 As DevExpress.XtraBars.BarToolbarsListItem
+    Friend WithEvents ToolbarList09 As DevExpress.XtraBars.BarListItem
+    Friend WithEvents ToolbarSubMenu10 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents ToolbarButton11 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton12 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton13 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton14 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton15 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton16 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarSubMenu17 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents ToolbarButton18 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton19 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton20 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton21 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton22 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton23 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton24 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton25 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton26 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton27 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton28 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton29 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton30 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton31 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton32 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton33 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarSubMenu34 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents ToolbarSubMenu35 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents ToolGroupBox36 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ToolbarSubMenu37 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents ToolbarButton38 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton39 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton40 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolbarButton41 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents LargeToolbarButton42 As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents LargeToolbarButton43 As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents LargeToolbarButton44 As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents LargeToolbarButton45 As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents LargeToolbarButton46 As DevExpress.XtraBars.BarLargeButtonItem
+End Class

@@ -1,0 +1,30 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SupplementDialog
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents ListDatabaseLabel As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents MonthComboBox As DevExpress.XtraEditors.ComboBoxEdit
+    Friend Shadows WithEvents CancelButton As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents OkButton As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Prg As DevExpress.XtraEditors.ProgressBarControl
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents SupplementTypeGroup As DevExpress.XtraEditors.RadioGroup
+    Friend WithEvents DocumentDateLabel As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents ToDateEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents FromDateEdit As DevExpress.XtraEditors.TextEdit
+End Class

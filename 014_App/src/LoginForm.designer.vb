@@ -1,0 +1,34 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class LoginForm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents MainGroupBox As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents OkButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ExitButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Label4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Label3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents NewPasswordBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserNameBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserGroupBox As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ListButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ServerNameBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UserList As System.Windows.Forms.ListBox
+    Friend WithEvents Label2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents EncryptionBox As System.Windows.Forms.ComboBox
+    Friend WithEvents txt_Database As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents DatabaseListButton As Infragistics.Win.Misc.UltraButton
+End Class
