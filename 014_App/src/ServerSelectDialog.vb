@@ -49,8 +49,8 @@ Public NotInheritable Class ServerSelectDialog
         ConnectionStrings.ServerName = Txt_Ten_Server.Text
         ConnectionStrings.DatabaseName = Lst_database.Text
         s = Amkn(19) & ConnectionStrings.ServerName & ";" & Amkn(13) & ConnectionStrings.DatabaseName & ";" & Amkn(10)
-        myConnection = New SqlConnection(s)
         Try
+            myConnection = New SqlConnection(s)
             myConnection.Open()
             myConnection.Close()
         Catch MyError As Exception
