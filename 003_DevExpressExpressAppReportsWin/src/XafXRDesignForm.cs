@@ -177,9 +177,9 @@ namespace DevExpress.ExpressApp.Reports.Win {
         }
         /// <summary>
         /// Registry.CurrentUser.Name is "HKEY_CURRENT_USER" with no trailing backslash, so the
-        /// subkey is joined directly onto it. Saving and restoring both use this same string.
+        /// subkey is joined with one. Saving and restoring both use this same string.
         /// </summary>
-        static string registryKey = Registry.CurrentUser.Name + "Software\\Developer Express\\XtraReports";
+        static string registryKey = Registry.CurrentUser.Name + "\\Software\\Developer Express\\XtraReports";
         public ReportState ReportState {
             get { return DesignPanel.ReportState; }
             set { DesignPanel.ReportState = value; }
