@@ -124,6 +124,7 @@ CREATE TEMP VIEW INFORMATION_SCHEMA_COLUMNS AS SELECT {dbl} AS TABLE_CATALOG, 'd
     {
         F(c, "_filesize", a => a[0] is string f && File.Exists(f) ? new FileInfo(f).Length : null);
         F(c, "_getdate", a => Values.Date(Values.Tick(DateTime.Now)));
+        F(c, "_dt", a => a[0] is string && Values.TryDate(a[0], out var d) ? Values.Date(Values.Tick(d)) : a[0]);
         F(c, "_len", a => a[0] == null ? null : S(a[0]).TrimEnd(' ').Length);
         F(c, "_left", a => a[0] == null ? null : new string(S(a[0]).Take((int)Math.Max(0, L(a[1]))).ToArray()));
         F(c, "_right", a => { if (a[0] == null) return null; var s = S(a[0]); int n = (int)Math.Clamp(L(a[1]), 0, s.Length); return s[^n..]; });

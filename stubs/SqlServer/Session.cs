@@ -247,7 +247,7 @@ sealed class Session
         r.AddRange(t.Skip(e)); return r;
     }
 
-    /// <summary>Rounds decimal and money columns to their scale as they are stored, as SQL Server does.</summary>
+    /// <summary>Stores decimal and money columns at their scale and datetime columns in one text form, as SQL Server keeps them.</summary>
     void Rounding(string table)
     {
         var set = new List<string>();
@@ -256,13 +256,16 @@ sealed class Session
             cmd.CommandText = "SELECT name, type FROM pragma_table_info(@0, 'main')"; cmd.Parameters.AddWithValue("@0", table);
             using var r = cmd.ExecuteReader();
             while (r.Read())
+            {
+                var q = new Tok(K.Q, r.GetString(0));
                 if (Values.FromDecl(r.GetString(1)) is { Ty: Ty.Decimal or Ty.Money } col)
-                {
-                    var q = new Tok(K.Q, r.GetString(0)); set.Add($"{q} = CASE typeof({q}) WHEN 'real' THEN round({q}, {(col.Ty == Ty.Money ? 4 : col.Scale)}) ELSE {q} END");
-                }
+                    set.Add($"{q} = CASE typeof({q}) WHEN 'real' THEN round({q}, {(col.Ty == Ty.Money ? 4 : col.Scale)}) ELSE {q} END");
+                else if (Values.FromDecl(r.GetString(1))?.Ty == Ty.DateTime) set.Add($"{q} = _dt({q})");
+            }
         }
-        if (set.Count == 0) return;
-        var tb = new Tok(K.Q, table); var body = $"BEGIN UPDATE {tb} SET {string.Join(", ", set)} WHERE rowid = NEW.rowid; END";
+        var tb = new Tok(K.Q, table);
+        Server.Exec(c, $"DROP TRIGGER IF EXISTS {new Tok(K.Q, table + "_round_i")}; DROP TRIGGER IF EXISTS {new Tok(K.Q, table + "_round_u")}");
+        if (set.Count == 0) return; var body = $"BEGIN UPDATE {tb} SET {string.Join(", ", set)} WHERE rowid = NEW.rowid; END";
         Server.Exec(c, $"CREATE TRIGGER {new Tok(K.Q, table + "_round_i")} AFTER INSERT ON {tb} {body}; CREATE TRIGGER {new Tok(K.Q, table + "_round_u")} AFTER UPDATE ON {tb} {body}");
     }
 
@@ -647,10 +650,15 @@ sealed class Session
                 if (Arg(t, "DEFAULT_DATABASE") is string d) DefaultDb(name, d);
                 break;
             case "TABLE":
-                if (t[3].Is("ADD") && !t[4].Is("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK"))
-                    foreach (var (a, b) in Parse.Split(t, 4, t.Count))
-                        NonQuery(t.Take(4).Append(new Tok(K.W, "COLUMN")).Concat(Schema.Column(t.Skip(a).Take(b - a).ToList(), out _)).ToList());
-                else if (t[3].Is("DROP") && t[4].Is("COLUMN")) NonQuery(t);
+                int n = 2; while (t[n + 1].Op(".")) n += 2;
+                var tb = new Tok(K.Q, t[n].S); int ad = n + 1;
+                if (t[ad].Is("ADD") && !t[ad + 1].Is("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK"))
+                {
+                    foreach (var (a, b) in Parse.Split(t, ad + 1, t.Count))
+                        NonQuery(new List<Tok> { t[0], t[1], tb, t[ad], new(K.W, "COLUMN") }.Concat(Schema.Column(t.Skip(a).Take(b - a).ToList(), out _)).ToList());
+                    Rounding(tb.S);
+                }
+                else if (t[ad].Is("DROP") && t[ad + 1].Is("COLUMN")) NonQuery(t);
                 else throw new SqlErr(50000, "This ALTER TABLE form is not supported by the stand-in.");
                 break;
             case "PROC": case "PROCEDURE": SaveProc(t, 1, true); break;
