@@ -91,7 +91,8 @@ CREATE TEMP VIEW sys_sql_logins AS SELECT name, sid, 'S' AS type, 'SQL_LOGIN' AS
 CREATE TEMP VIEW sys_server_principals AS SELECT * FROM sys_sql_logins;
 CREATE TEMP VIEW sysobjects AS SELECT name, rowid AS id, CASE type WHEN 'table' THEN 'U' ELSE 'V' END AS xtype, CASE type WHEN 'table' THEN 'U' ELSE 'V' END AS type, 1 AS uid, NULL AS crdate
   FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name NOT IN ('sysprocs','sysdbs','sysxlogins')
-  UNION ALL SELECT name, 1000000 + rowid, 'P', 'P', 1, crdate FROM main.sysprocs;
+  UNION ALL SELECT name, 1000000 + rowid, 'P', 'P', 1, crdate FROM main.sysprocs
+  UNION ALL SELECT name, 2000000 + rowid, 'U', 'U', 1, NULL FROM temp.sqlite_master WHERE type = 'table';
 CREATE TEMP VIEW sys_objects AS SELECT name, id AS object_id, xtype AS type, CASE xtype WHEN 'U' THEN 'USER_TABLE' WHEN 'V' THEN 'VIEW' ELSE 'SQL_STORED_PROCEDURE' END AS type_desc, 1 AS schema_id, crdate AS create_date FROM sysobjects;
 CREATE TEMP VIEW sys_tables AS SELECT * FROM sys_objects WHERE type = 'U';
 CREATE TEMP VIEW sys_views AS SELECT * FROM sys_objects WHERE type = 'V';
@@ -117,7 +118,11 @@ CREATE TEMP VIEW INFORMATION_SCHEMA_COLUMNS AS SELECT {dbl} AS TABLE_CATALOG, 'd
     static DateTime D(object v) => Values.TryDate(v, out var d) ? d : throw new SqlErr(241, "Conversion failed when converting date and/or time from character string.");
 
     static void F(SqliteConnection c, string name, Func<object[], object> f) =>
-        c.CreateFunction<object>(name, a => { var x = a.Select(N).ToArray(); return f(x) ?? DBNull.Value; }, false);
+        c.CreateFunction<object>(name, a =>
+        {
+            try { return f(a.Select(N).ToArray()) ?? DBNull.Value; }
+            catch (SqlErr e) { throw new SqlErr(e.Num, $"#{e.Num}#{e.Message}"); }
+        }, false);
 
     /// <summary>T-SQL built-ins that SQLite lacks, under the names the translator gives them.</summary>
     static void Functions(SqliteConnection c)

@@ -105,6 +105,8 @@ sealed class Session
             (@"FOREIGN KEY constraint failed", g => new SqlErr(547, "The statement conflicted with a FOREIGN KEY constraint.")),
             (@"^Must add values for the following parameters: (@[^,. ]+)", g => new SqlErr(137, $"Must declare the scalar variable \"{g.Groups[1]}\".", 15)),
         };
+        var num = Regex.Match(m, @"^#(\d+)#(.*)$", RegexOptions.Singleline);
+        if (num.Success) return new SqlErr(int.Parse(num.Groups[1].Value), num.Groups[2].Value);
         foreach (var (re, f) in map) { var g = Regex.Match(m, re); if (g.Success) return f(g); }
         return new SqlErr(50000, m);
     }
@@ -154,7 +156,9 @@ sealed class Session
             case "RAISERROR":
                 var a = Parse.Split(t, 2, Parse.Match(t, 1));
                 int sev = (int)(Values.Num(Eval(t, a[1].a, a[1].b)) ?? 16);
-                w.Message(sev > 10, 50000, sev, Values.Text(Eval(t, a[0].a, a[0].b)));
+                var msg = Values.Text(Eval(t, a[0].a, a[0].b));
+                foreach (var (x, y) in a.Skip(3)) msg = new Regex("%[sdi]").Replace(msg, Values.Text(Eval(t, x, y)) ?? "(null)", 1);
+                w.Message(sev > 10, 50000, sev, msg);
                 break;
             default: throw new SqlErr(102, $"Incorrect syntax near '{t[0].S}'.");
         }

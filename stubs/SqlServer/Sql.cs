@@ -278,7 +278,7 @@ sealed class Tr
             var (db, sch) = (parts[0].S, parts[1].S);
             if (parts[0].Is("dbo")) E(Q(parts[1]) + "." + Q(last));
             else if (parts[1].Is("sys") && parts[0].Is("master")) E(Q(new Tok(K.Q, "sys_" + last.S)));
-            else if (s.IsCurrent(db) || (parts[0].Is("master") && SysViews.Contains(last.S))) E(Q(last));
+            else if (s.IsCurrent(db) || parts[0].Is("tempdb") || (parts[0].Is("master") && SysViews.Contains(last.S))) E(Q(last));
             else { s.Attach(db); E(Q(new Tok(K.Q, db)) + "." + Q(last)); }
         }
         else if (parts.Count == 2)
