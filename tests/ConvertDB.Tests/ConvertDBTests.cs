@@ -10,6 +10,9 @@ using ConvertDB.VietFontConverter;
 using ConvertDB.vnConvert;
 using Xunit;
 
+// frmMain, the clipboard and ReportInfo's statics are shared: the tests run one at a time.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 namespace ConvertDB.Tests
 {
     /// <summary>
