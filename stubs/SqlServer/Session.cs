@@ -308,7 +308,7 @@ sealed class Session
         for (int i = 0; i < cols.Count; i++)
         {
             var row = st.Rows[i]; var c = cols[i];
-            c.Nullable = row["AllowDBNull"] is not false;
+            c.Nullable = row["AllowDBNull"] is not false && row["IsKey"] is not true; // a PRIMARY KEY column is NOT NULL in SQL Server
             if (row["BaseTableName"] is not string tb || tb == "") continue;
             if (!tables.Contains(tb)) tables.Add(tb);
             c.Table = tables.IndexOf(tb) + 1; c.Expr = false; c.Base = row["BaseColumnName"] as string;
