@@ -46,4 +46,53 @@ Public NotInheritable Class Ket_Chuyen
         AddHandler Cmd_In.Click, AddressOf Cmd_In_Click
     End Sub
 
+
+    Private Sub Ket_Chuyen_Load(ByVal sender As Object, ByVal e As EventArgs)
+        txt_ngay_in.EditValue = Today
+        txt_thang.SelectedIndex = G.Von_bang_ngay.Month - 1
+    End Sub
+
+    Private Sub Ket_Chuyen_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If Sql_0 IsNot Nothing Then Sql_0.Dispose()
+    End Sub
+
+    ''' <summary>A month of the working year gives its first and last day.</summary>
+    Private Sub txt_thang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If txt_thang.SelectedIndex < 0 Then Exit Sub
+        txt_tu_ngay.EditValue = Dau_thang(txt_thang.SelectedIndex + 1)
+        txt_den_ngay.EditValue = Cuoi_thang(txt_thang.SelectedIndex + 1)
+    End Sub
+
+    Private Sub txt_thang_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub txt_tu_ngay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub txt_den_ngay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub txt_ngay_in_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Me.Close()
+    End Sub
+
+    ''' <summary>Takes the period, print date and options; a date that is not one, or a period that ends before it starts, is refused.</summary>
+    Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Not (IsDate(txt_tu_ngay.Text) AndAlso IsDate(txt_den_ngay.Text) AndAlso IsDate(txt_ngay_in.Text)) OrElse CDate(txt_tu_ngay.Text) > CDate(txt_den_ngay.Text) Then
+            MessageBox.Show("Ngày không hợp lệ, xin nhập lại.", "Kết chuyển", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        NgayNX_TU = CDate(txt_tu_ngay.Text) : ngayNX_DEN = CDate(txt_den_ngay.Text) : NgayIn = CDate(txt_ngay_in.Text)
+        Ngan_Ngu = CStr(OptNgonNgu.EditValue) : Loai_Ct = CStr(OptLoaiTien.EditValue) : Ky_Hieu = CStr(OptMau_In.EditValue)
+        TonG = OptInTatCT.Checked
+        Me.DialogResult = DialogResult.OK
+        Me.Close()
+    End Sub
 End Class

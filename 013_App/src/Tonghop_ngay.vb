@@ -46,4 +46,55 @@ Public NotInheritable Class Tonghop_ngay
         AddHandler Txt_DenSo.KeyDown, AddressOf Txt_DenSo_KeyDown
     End Sub
 
+
+    Private Sub Tonghop_ngay_Load(ByVal sender As Object, ByVal e As EventArgs)
+        txt_thang.SelectedIndex = G.Von_bang_ngay.Month - 1
+    End Sub
+
+    Private Sub Tonghop_ngay_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If Sql_0 IsNot Nothing Then Sql_0.Dispose()
+    End Sub
+
+    ''' <summary>A month of the working year gives its first and last day.</summary>
+    Private Sub txt_thang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If txt_thang.SelectedIndex < 0 Then Exit Sub
+        txt_tu_ngay.EditValue = Dau_thang(txt_thang.SelectedIndex + 1)
+        txt_den_ngay.EditValue = Cuoi_thang(txt_thang.SelectedIndex + 1)
+    End Sub
+
+    Private Sub txt_thang_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub txt_tu_ngay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub txt_den_ngay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub Txt_DenSo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub Prg_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Me.Close()
+    End Sub
+
+    ''' <summary>Takes the period and the voucher numbers; a date that is not one, or a period that ends before it starts, is refused.</summary>
+    Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Not (IsDate(txt_tu_ngay.Text) AndAlso IsDate(txt_den_ngay.Text)) OrElse CDate(txt_tu_ngay.Text) > CDate(txt_den_ngay.Text) Then
+            MessageBox.Show("Ngày không hợp lệ, xin nhập lại.", "Tổng hợp theo ngày", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        NgayNX_TU = CDate(txt_tu_ngay.Text) : ngayNX_DEN = CDate(txt_den_ngay.Text)
+        Sql_SoCT1 = Txt_TuSo.Text.Trim() : Sql_SoCT2 = Txt_DenSo.Text.Trim()
+        Me.DialogResult = DialogResult.OK
+        Me.Close()
+    End Sub
 End Class

@@ -57,4 +57,114 @@ Public NotInheritable Class frmLapSoKeToan
     End Sub
 #End Region
 
+
+#Region "Handlers"
+    Private Sub frm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        Dim cn As New ketnoi : cn.moketnoi()
+        cn.fill_to_Combo("Select ma_tk, ten_tk from tb_tai_khoan order by ma_tk", "ma_tk", "ma_tk", Txt_Matk)
+        cn.fill_to_Combo("Select ma_nh_thuong_mai, ten_nh_thuong_mai from tb_nh_thuong_mai where hang_muc = 'CO_QUAN' order by ma_nh_thuong_mai", "ma_nh_thuong_mai", "ma_nh_thuong_mai", txt_Madmco)
+        cn.fill_to_Combo("Select ma_nh_thuong_mai, ten_nh_thuong_mai from tb_nh_thuong_mai where hang_muc = 'MAY_NH' order by ma_nh_thuong_mai", "ma_nh_thuong_mai", "ma_nh_thuong_mai", Txt_Maytcp)
+        cn.fill_to_Combo("Select ma_ct, ten_ct from dmct order by ma_ct", "ma_ct", "ma_ct", txt_Ma_ct)
+        cn.dongketnoi()
+        ' The choices' captions come from the hidden string table (README), so they read "".
+        Dim captions = {My_lua_chon_1_Chung_tu, My_lua_chon_2_Bao_cao_cong_no, My_lua_chon_3_So_Chi_Tiet_Theo_Tai_Khoan_Cap_1, My_lua_chon_4_So_Chu_Tai_Khoan, My_lua_chon_5_Bang_tong_hop_phat_sinh_tk, My_lua_chon_6_So_tk_theo_doi_chiphi, My_lua_chon_8_Tk}
+        For i = 0 To captions.Length - 1
+            Opt_chon_mau_in.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(If(i = 6, 8, i + 1), captions(i)))
+        Next
+        Opt_chon_mau_in.SelectedIndex = 0
+        CheckEdit_Matk.Checked = True : CheckEdit_Madmco.Checked = True : CheckEdit_Maytcp.Checked = True : CheckEdit_Ma_ct.Checked = True
+        txt_ngay_in_so.EditValue = Today
+        CboThang.SelectedIndex = G.Von_bang_ngay.Month - 1
+    End Sub
+
+    Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Escape Then Me.Close()
+    End Sub
+
+    Private Sub frm_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If mv_Connection IsNot Nothing Then mv_Connection.Dispose()
+    End Sub
+
+    Private Sub CboThang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If CboThang.SelectedIndex < 0 Then Exit Sub
+        txt_tu_ngay.EditValue = Dau_thang(CboThang.SelectedIndex + 1)
+        txt_den_ngay.EditValue = Cuoi_thang(CboThang.SelectedIndex + 1)
+    End Sub
+
+    Private Sub Field_KeyDown(ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub txt_ngay_in_so_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Field_KeyDown(e)
+    End Sub
+
+    Private Sub txt_tu_ngay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Field_KeyDown(e)
+    End Sub
+
+    Private Sub txt_den_ngay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Field_KeyDown(e)
+    End Sub
+
+    Private Sub txt_Ma_ct_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Field_KeyDown(e)
+    End Sub
+
+    Private Sub txt_dsCot_gop_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Field_KeyDown(e)
+    End Sub
+
+    Private Sub txt_dsCot_In_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Field_KeyDown(e)
+    End Sub
+
+    Private Sub Prg_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        SendKeys.Send("{TAB}")
+    End Sub
+
+    ''' <summary>"All" leaves the code's editor closed.</summary>
+    Private Sub CheckEdit_Matk_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Txt_Matk.Enabled = Not CheckEdit_Matk.Checked
+    End Sub
+
+    Private Sub CheckEdit_Madmco_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        txt_Madmco.Enabled = Not CheckEdit_Madmco.Checked
+    End Sub
+
+    Private Sub CheckEdit_Maytcp_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Txt_Maytcp.Enabled = Not CheckEdit_Maytcp.Checked
+    End Sub
+
+    Private Sub CheckEdit_Ma_ct_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        txt_Ma_ct.Enabled = Not CheckEdit_Ma_ct.Checked
+    End Sub
+
+    ''' <summary>Lists every account of the account editor as the cost accounts, each followed by ";".</summary>
+    Private Sub Cmd_ListAllCombo_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim t As DataTable = Txt_Matk.Properties.DataSource
+        txt_dstk_chiphi.Text = String.Concat(t.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ma_tk")) & ";"))
+    End Sub
+
+    ''' <summary>Takes the period, print date, codes ("" for all), columns and the ledger chosen; a wrong period is refused.</summary>
+    Private Sub CmdOK_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Not (IsDate(txt_tu_ngay.Text) AndAlso IsDate(txt_den_ngay.Text) AndAlso IsDate(txt_ngay_in_so.Text)) OrElse CDate(txt_tu_ngay.Text) > CDate(txt_den_ngay.Text) Then
+            MessageBox.Show("Ngày không hợp lệ, xin nhập lại.", "Lập sổ kế toán", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        ngay_tu_so = CDate(txt_tu_ngay.Text) : ngay_den_so = CDate(txt_den_ngay.Text) : ngay_in_so = CDate(txt_ngay_in_so.Text)
+        Matk = If(CheckEdit_Matk.Checked, "", CStr(Txt_Matk.EditValue))
+        madmco = If(CheckEdit_Madmco.Checked, "", CStr(txt_Madmco.EditValue))
+        Maytcp = If(CheckEdit_Maytcp.Checked, "", CStr(Txt_Maytcp.EditValue))
+        Thang = CboThang.Text : dstk_chiphi = txt_dstk_chiphi.Text : dscot_gop = txt_dsCot_gop.Text
+        lua_chon_kieu_BC = CStr(Opt_chon_mau_in.EditValue)
+        Me.DialogResult = DialogResult.OK
+        Me.Close()
+    End Sub
+
+    Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Me.DialogResult = DialogResult.Cancel
+        Me.Close()
+    End Sub
+#End Region
 End Class

@@ -13,7 +13,7 @@ Module DataSession
     Public TenSoTongHop As String = "Sổ tổng hợp"
     Public l_tk As String = "", gbChiNhanh As String = "", strKeToanTemp_Luong As String = ""
     Public strActiveServerTable As String = "", strActiveServerField As String = ""
-    Public strServerTable As String, strBanggoc As String, strCotgoc As String
+    Public strServerTable As String, strBanggoc As String, strCotgoc As String, strLastDirectory As String
     ''' <summary>Accounts the user may see; Nothing or empty means all.</summary>
     Public user_tk_truy_cap As List(Of String)
 
@@ -66,6 +66,15 @@ Module DataSession
     ''' <summary>The working year, that of the working date.</summary>
     Public Function N() As Integer
         Return G.Von_bang_ngay.Year
+    End Function
+
+    ''' <summary>First and last day of month m of the working year.</summary>
+    Public Function Dau_thang(ByVal m As Integer) As Date
+        Return New Date(N(), m, 1)
+    End Function
+
+    Public Function Cuoi_thang(ByVal m As Integer) As Date
+        Return Dau_thang(m).AddMonths(1).AddDays(-1)
     End Function
 
     ''' <summary>Opens cn on the session's database (or the one named) unless it is open; 0 when it is, else the error's number.</summary>
@@ -236,6 +245,43 @@ End Class
 Public Class clsKetnoiCSDL
     Public Function KetNoiCSDL(Optional ByVal kind As String = "") As SqlConnection
         Return NewConnection()
+    End Function
+    Public Function ExecuteSqlStoredProcedure_DataTable(ByVal cmd As SqlCommand) As DataTable
+        Dim t As New DataTable
+        Call New SqlDataAdapter(cmd).Fill(t)
+        Return t
+    End Function
+
+    ''' <summary>The rows of the stored procedure of that name, on a connection of its own.</summary>
+    Friend Shared Function Procedure(ByVal name As String) As DataTable
+        Using cn = NewConnection(), cmd As New SqlCommand(name, cn) With {.CommandType = CommandType.StoredProcedure}
+            Return New clsKetnoiCSDL().ExecuteSqlStoredProcedure_DataTable(cmd)
+        End Using
+    End Function
+End Class
+
+''' <summary>The catalogs of CostSummaryForm, each read by the stored procedure of its name.</summary>
+Public NotInheritable Class blTaikhoan
+    Public Shared Function Taikhoan_All() As DataTable
+        Return clsKetnoiCSDL.Procedure("Taikhoan_All")
+    End Function
+End Class
+
+Public NotInheritable Class blDmdonvi
+    Public Shared Function DmDonVi_ALLNewCreat() As DataTable
+        Return clsKetnoiCSDL.Procedure("DmDonVi_ALLNewCreat")
+    End Function
+End Class
+
+Public NotInheritable Class blDmDDCP
+    Public Shared Function DmDDCP_Dodang_Getdata_cbo() As DataTable
+        Return clsKetnoiCSDL.Procedure("DmDDCP_Dodang_Getdata_cbo")
+    End Function
+End Class
+
+Public NotInheritable Class blDmChiphi
+    Public Shared Function DmChiPhi_SXC_Getdata() As DataTable
+        Return clsKetnoiCSDL.Procedure("dmChiPhi_SXC_Getdata")
     End Function
 End Class
 

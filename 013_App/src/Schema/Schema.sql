@@ -46,3 +46,120 @@ SELECT t.Ten_Thang + CASE WHEN EXISTS (SELECT 1 FROM BrariTor_ThangDaoDong_Cho_S
   t.Ten_Thang_KD + CASE WHEN EXISTS (SELECT 1 FROM BrariTor_ThangDaoDong_Cho_Sua k WHERE k.Thang = t.Thang AND k.Nam_So = YEAR(GETDATE()) AND k.ACTIVE = 1) THEN N' - Cho suwar' ELSE N'' END AS Ten_Thang_KD
 FROM BrariTor_Thang t ORDER BY t.Thang
 GO
+-- Catalogs: Load_Combo (ReportPrintForm9), ChargeReportForm, frmLapSoKeToan.
+CREATE TABLE dmkh (Ma_kh nvarchar(20) NOT NULL PRIMARY KEY, ten_kh nvarchar(255) NULL, ten_kh_viet_tat nvarchar(100) NULL,
+  Nhom_Kh_char01 nvarchar(50) NULL, ma_so_thue nvarchar(30) NULL, dia_chi nvarchar(255) NULL)
+GO
+CREATE TABLE dmbp (Ma_tt nvarchar(20) NOT NULL PRIMARY KEY, Ma_tt_Ten nvarchar(255) NULL)
+GO
+CREATE TABLE Dmco (Madmco nvarchar(20) NOT NULL PRIMARY KEY, Ten_Dmco nvarchar(255) NULL)
+GO
+CREATE TABLE dmnv (Ma_nv nvarchar(20) NOT NULL PRIMARY KEY, Ho_va_Ten nvarchar(255) NULL)
+GO
+CREATE TABLE Vc_hop_dong (So_hop_dong nvarchar(30) NOT NULL PRIMARY KEY, Ma_kh nvarchar(20) NULL, Ngay_hop_dong datetime NULL, Gia_tri decimal(18, 2) NULL)
+GO
+CREATE TABLE dmct (ma_ct nvarchar(10) NOT NULL PRIMARY KEY, ten_ct nvarchar(255) NULL)
+GO
+CREATE TABLE tb_tai_khoan (ma_tk nvarchar(20) NOT NULL PRIMARY KEY, ten_tk nvarchar(255) NULL)
+GO
+CREATE TABLE tb_nh_thuong_mai (ma_nh_thuong_mai nvarchar(20) NOT NULL, ten_nh_thuong_mai nvarchar(255) NULL, hang_muc nvarchar(20) NOT NULL,
+  PRIMARY KEY (hang_muc, ma_nh_thuong_mai))
+GO
+-- Companies and working databases (ReportSelectionForm2).
+CREATE TABLE HT_CongTy (TenDVCS nvarchar(255) NULL, DBKeToan nvarchar(128) NULL)
+GO
+CREATE TABLE HT_CauHinh (DBNam nvarchar(128) NULL)
+GO
+-- VoucherReversalForm: vouchers, their related vouchers and the lines of those; Mo_nguoc_* rebuild a period's links.
+CREATE TABLE BP_CHUNG_TU (SC nvarchar(30) NOT NULL PRIMARY KEY, ma_ct nvarchar(10) NOT NULL, so_ct nvarchar(30) NULL, ngay_ct datetime NOT NULL,
+  gio_ct nvarchar(10) NULL, mau_in nvarchar(20) NULL, kieu_in nvarchar(20) NULL, so_ct_goc nvarchar(30) NULL, ma_kho nvarchar(20) NULL,
+  ma_qs nvarchar(20) NULL, ma_dt nvarchar(20) NULL)
+GO
+CREATE TABLE BP_CHUNG_TU_LQ (SC nvarchar(30) NOT NULL, ma_ct_lq nvarchar(10) NOT NULL, So_trang nvarchar(30) NOT NULL, Md_lq nvarchar(20) NULL)
+GO
+CREATE TABLE BP_BH_CHI_TIET (ID int IDENTITY(1,1) PRIMARY KEY, SC nvarchar(30) NOT NULL, Ma_ct_lq nvarchar(10) NOT NULL, So_trang_lq nvarchar(30) NOT NULL,
+  Md_lq nvarchar(20) NULL, ma_vt nvarchar(30) NULL, ten_vt nvarchar(255) NULL, so_luong decimal(18, 3) NULL, don_gia decimal(18, 2) NULL, thanh_tien decimal(18, 2) NULL)
+GO
+CREATE PROCEDURE Lay_Danh_Muc_Nguoc @t_ngay datetime, @d_ngay datetime AS
+SELECT ma_ct, ngay_ct, gio_ct, mau_in, kieu_in, so_ct, so_ct_goc, ma_kho, ma_qs, SC, ma_dt FROM BP_CHUNG_TU
+WHERE ngay_ct >= @t_ngay AND ngay_ct < DATEADD(day, 1, @d_ngay) ORDER BY ngay_ct, so_ct
+GO
+CREATE PROCEDURE Lay_Chi_tiet_Table @Ma_ct nvarchar(10), @SC nvarchar(30) AS
+SELECT l.So_trang, l.ma_ct_lq, l.Md_lq FROM BP_CHUNG_TU_LQ l INNER JOIN BP_CHUNG_TU c ON c.SC = l.SC
+WHERE l.SC = @SC AND c.ma_ct = @Ma_ct ORDER BY l.ma_ct_lq, l.So_trang
+GO
+CREATE PROCEDURE Lay_Chi_Tiet_Lien_Quan @SC nvarchar(30), @Ma_ct_lq nvarchar(10), @So_trang_lq nvarchar(30), @MD_lq nvarchar(20) AS
+SELECT So_trang_lq, Ma_ct_lq, Md_lq, ma_vt, ten_vt, so_luong, don_gia, thanh_tien FROM BP_BH_CHI_TIET
+WHERE SC = @SC AND Ma_ct_lq = @Ma_ct_lq AND So_trang_lq = @So_trang_lq AND ISNULL(Md_lq, '') = ISNULL(@MD_lq, '') ORDER BY ID
+GO
+CREATE PROCEDURE Lay_CHITIET_Replace_BAN_HANG_BP_BH_BAN_HANG @SC nvarchar(30), @Ma_ct_lq nvarchar(10), @So_trang_lq nvarchar(30), @MD_lq nvarchar(20), @Ma_ct nvarchar(10) AS
+EXEC Lay_Chi_Tiet_Lien_Quan @SC = @SC, @Ma_ct_lq = @Ma_ct_lq, @So_trang_lq = @So_trang_lq, @MD_lq = @MD_lq
+GO
+CREATE PROCEDURE Lay_CHITIET_Replace_HOA_DON_BP_BH_HDBH @SC nvarchar(30), @Ma_ct_lq nvarchar(10), @So_trang_lq nvarchar(30), @MD_lq nvarchar(20), @Ma_ct nvarchar(10) AS
+EXEC Lay_Chi_Tiet_Lien_Quan @SC = @SC, @Ma_ct_lq = @Ma_ct_lq, @So_trang_lq = @So_trang_lq, @MD_lq = @MD_lq
+GO
+CREATE PROCEDURE Lay_CHITIET_Replace_BAN_HANG_BP_BH_THANH_TOAN @SC nvarchar(30), @Ma_ct_lq nvarchar(10), @So_trang_lq nvarchar(30), @MD_lq nvarchar(20), @Ma_ct nvarchar(10) AS
+EXEC Lay_Chi_Tiet_Lien_Quan @SC = @SC, @Ma_ct_lq = @Ma_ct_lq, @So_trang_lq = @So_trang_lq, @MD_lq = @MD_lq
+GO
+CREATE PROCEDURE Lay_CHITIET_Replace_MUA_HANG_BP_BH_DA_HANG @SC nvarchar(30), @Ma_ct_lq nvarchar(10), @So_trang_lq nvarchar(30), @MD_lq nvarchar(20), @Ma_ct nvarchar(10) AS
+EXEC Lay_Chi_Tiet_Lien_Quan @SC = @SC, @Ma_ct_lq = @Ma_ct_lq, @So_trang_lq = @So_trang_lq, @MD_lq = @MD_lq
+GO
+CREATE PROCEDURE Lay_CHITIET_Replace_MUA_HANG_tra_hang_BP_BH_TRA_NCC @SC nvarchar(30), @Ma_ct_lq nvarchar(10), @So_trang_lq nvarchar(30), @MD_lq nvarchar(20), @Ma_ct nvarchar(10) AS
+EXEC Lay_Chi_Tiet_Lien_Quan @SC = @SC, @Ma_ct_lq = @Ma_ct_lq, @So_trang_lq = @So_trang_lq, @MD_lq = @MD_lq
+GO
+-- Rebuilds, for the vouchers of the period, their links to related vouchers of the two kinds from the lines.
+CREATE PROCEDURE Mo_nguoc_Lien_Quan @t_ngay datetime, @d_ngay datetime, @loai1 nvarchar(10), @loai2 nvarchar(10) AS
+DELETE FROM BP_CHUNG_TU_LQ WHERE ma_ct_lq IN (@loai1, @loai2)
+  AND SC IN (SELECT SC FROM BP_CHUNG_TU WHERE ngay_ct >= @t_ngay AND ngay_ct < DATEADD(day, 1, @d_ngay))
+INSERT INTO BP_CHUNG_TU_LQ (SC, ma_ct_lq, So_trang, Md_lq)
+SELECT DISTINCT d.SC, d.Ma_ct_lq, d.So_trang_lq, d.Md_lq FROM BP_BH_CHI_TIET d INNER JOIN BP_CHUNG_TU c ON c.SC = d.SC
+WHERE d.Ma_ct_lq IN (@loai1, @loai2) AND c.ngay_ct >= @t_ngay AND c.ngay_ct < DATEADD(day, 1, @d_ngay)
+GO
+CREATE PROCEDURE Mo_nguoc_Ban_Hang_thanh_toan @t_ngay datetime, @d_ngay datetime AS
+EXEC Mo_nguoc_Lien_Quan @t_ngay = @t_ngay, @d_ngay = @d_ngay, @loai1 = 'HG', @loai2 = 'HT'
+GO
+CREATE PROCEDURE Mo_nguoc_Da_Hang_tra_hang @t_ngay datetime, @d_ngay datetime AS
+EXEC Mo_nguoc_Lien_Quan @t_ngay = @t_ngay, @d_ngay = @d_ngay, @loai1 = 'DH', @loai2 = 'TN'
+GO
+CREATE PROCEDURE Mo_nguoc_HDBH @t_ngay datetime, @d_ngay datetime AS
+EXEC Mo_nguoc_Lien_Quan @t_ngay = @t_ngay, @d_ngay = @d_ngay, @loai1 = 'HD', @loai2 = 'HD'
+GO
+-- One name (the server ignores case) for two jobs: with @SC the lines of a related voucher, else the period's rebuild.
+CREATE PROCEDURE Mo_nguoc_Phieu_Nhap @t_ngay datetime = NULL, @d_ngay datetime = NULL, @SC nvarchar(30) = NULL, @Ma_ct_lq nvarchar(10) = NULL,
+  @So_trang_lq nvarchar(30) = NULL, @MD_lq nvarchar(20) = NULL, @Ma_ct nvarchar(10) = NULL AS
+IF @SC IS NULL
+  EXEC Mo_nguoc_Lien_Quan @t_ngay = @t_ngay, @d_ngay = @d_ngay, @loai1 = 'PN', @loai2 = 'PN'
+ELSE
+  EXEC Lay_Chi_Tiet_Lien_Quan @SC = @SC, @Ma_ct_lq = @Ma_ct_lq, @So_trang_lq = @So_trang_lq, @MD_lq = @MD_lq
+GO
+-- One name (the server ignores case) for two jobs: with @SC the lines of a related voucher, else the period's rebuild.
+CREATE PROCEDURE Mo_nguoc_Phieu_Xuat @t_ngay datetime = NULL, @d_ngay datetime = NULL, @SC nvarchar(30) = NULL, @Ma_ct_lq nvarchar(10) = NULL,
+  @So_trang_lq nvarchar(30) = NULL, @MD_lq nvarchar(20) = NULL, @Ma_ct nvarchar(10) = NULL AS
+IF @SC IS NULL
+  EXEC Mo_nguoc_Lien_Quan @t_ngay = @t_ngay, @d_ngay = @d_ngay, @loai1 = 'PX', @loai2 = 'PX'
+ELSE
+  EXEC Lay_Chi_Tiet_Lien_Quan @SC = @SC, @Ma_ct_lq = @Ma_ct_lq, @So_trang_lq = @So_trang_lq, @MD_lq = @MD_lq
+GO
+-- WarehouseTransferForm: accounts and warehouses. Tmp_tkTonKho is made by the opening-stock job; until then the form says so.
+CREATE TABLE bDanhMucTaiKhoanKhoan (Matkhoan nvarchar(20) NOT NULL PRIMARY KEY, Tenkhoan nvarchar(255) NULL)
+GO
+CREATE TABLE bDanhMucMaKhoHang (MK_Kho nvarchar(20) NOT NULL PRIMARY KEY, Ten_Kho nvarchar(255) NULL, Ren_Dong nvarchar(255) NULL)
+GO
+-- MonthlyLedgerForm: the month's borrowed/returned postings per branch (Ma_Nx) and their transfers.
+CREATE TABLE CT7180 (Ma_Nx nvarchar(20) NOT NULL, Ma_tk nvarchar(20) NULL, Dk7180_154 decimal(18, 2) NULL, Du7180_154 decimal(18, 2) NULL,
+  Cps_NhapNgoai decimal(18, 2) NULL, Cps_vat_NhapNgoai decimal(18, 2) NULL, CuoiK7180_154 decimal(18, 2) NULL, Dn7180_154 decimal(18, 2) NULL,
+  Dx7180_154 decimal(18, 2) NULL, Ns7180_154 decimal(18, 2) NULL, Xs7180_154 decimal(18, 2) NULL)
+GO
+CREATE TABLE CTKC7180 (ID int IDENTITY(1,1) PRIMARY KEY, Ma_nx nvarchar(20) NOT NULL, Ngay datetime NULL, So_tien decimal(18, 2) NULL)
+GO
+-- ProductNormForm3: finished-product receipts, materials and the material norm per product.
+CREATE TABLE dsthanhpham (ID int IDENTITY(1,1) PRIMARY KEY, sophat nvarchar(20) NOT NULL, mahang nvarchar(30) NOT NULL, tenhang nvarchar(255) NULL,
+  ngayNK datetime NOT NULL, soluong decimal(18, 3) NULL)
+GO
+CREATE VIEW v_dsthanhpham1 AS SELECT sophat, mahang, tenhang, ngayNK, soluong FROM dsthanhpham
+GO
+CREATE TABLE timnguyenlieu (Ma_vt nvarchar(30) NOT NULL PRIMARY KEY, ma1 nvarchar(30) NULL, mahang nvarchar(30) NULL, ten_nguyenlieu nvarchar(255) NULL, dvt nvarchar(20) NULL)
+GO
+CREATE TABLE ktmuahangck (ID int IDENTITY(1,1) PRIMARY KEY, giaidoan nvarchar(10) NOT NULL, ngay nvarchar(10) NULL, ma_tp nvarchar(30) NOT NULL,
+  ma_nl nvarchar(30) NOT NULL, dinhmuc_1_sp decimal(18, 6) NULL)
+GO
