@@ -163,3 +163,17 @@ GO
 CREATE TABLE ktmuahangck (ID int IDENTITY(1,1) PRIMARY KEY, giaidoan nvarchar(10) NOT NULL, ngay nvarchar(10) NULL, ma_tp nvarchar(30) NOT NULL,
   ma_nl nvarchar(30) NOT NULL, dinhmuc_1_sp decimal(18, 6) NULL)
 GO
+-- MonthlySalesReportForm: the departments a user may look up, and the contract list with its revenue in a period.
+CREATE TABLE HT_PhongBan_NSD (nguoi_su_dung nvarchar(50) NOT NULL, ma_phong_ban nvarchar(20) NOT NULL, ten_phong_ban nvarchar(255) NULL,
+  PRIMARY KEY (nguoi_su_dung, ma_phong_ban))
+GO
+CREATE PROCEDURE Sp_get_phong_ban_man_kh_tra_cuu @nguoi_su_dung nvarchar(50) AS
+SELECT ma_phong_ban, ten_phong_ban FROM HT_PhongBan_NSD WHERE nguoi_su_dung = @nguoi_su_dung ORDER BY ma_phong_ban
+GO
+CREATE PROCEDURE sp_baocao_bangke_hop_dong @bang nvarchar(128), @tk_doanhthu nvarchar(20), @tat_ca_nhomhh nvarchar(10), @tat_ca_matiepthi nvarchar(10),
+  @tat_ca_mavung nvarchar(10), @tat_ca_madmco nvarchar(10), @tat_ca_makh nvarchar(10), @tu_ngay datetime, @den_ngay datetime, @sap_xep nvarchar(100) AS
+SELECT h.So_hop_dong, h.Ma_kh, k.ten_kh, h.Ngay_hop_dong, h.Gia_tri, ISNULL(SUM(c.so_tien), 0) AS Doanh_thu
+FROM Vc_hop_dong h LEFT JOIN dmkh k ON k.Ma_kh = h.Ma_kh
+  LEFT JOIN Ct c ON c.so_hop_dong = h.So_hop_dong AND c.tk_co LIKE @tk_doanhthu + '%' AND c.ngay_ct >= @tu_ngay AND c.ngay_ct < DATEADD(day, 1, @den_ngay)
+GROUP BY h.So_hop_dong, h.Ma_kh, k.ten_kh, h.Ngay_hop_dong, h.Gia_tri ORDER BY h.So_hop_dong
+GO
