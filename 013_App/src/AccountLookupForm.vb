@@ -14,4 +14,46 @@ Partial Public NotInheritable Class AccountLookupForm
         AddHandler ExitButton.Click, AddressOf ExitButton_Click
         AddHandler PrintButton.Click, AddressOf PrintButton_Click
     End Sub
+
+    Private Sub AccountLookupForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        AccFill(AccountCodeLookup, SqlAccounts)
+        AccInitPeriod(MonthCombo, FromDateEdit, ToDateEdit, PrintDateEdit)
+        MonthCombo_SelectedIndexChanged(sender, e)
+    End Sub
+
+    Private Sub AccountLookupForm_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If cnn IsNot Nothing Then cnn.Close()
+    End Sub
+
+    Private Sub AccountLookupForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Key_F(Me, e)
+    End Sub
+
+    ''' <summary>The accounts that have rows in the month chosen.</summary>
+    Private Sub MonthCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthCombo, FromDateEdit, ToDateEdit)
+        If FromDateEdit.Text = "" Then Return
+        Dim t = AccQuery("SELECT DISTINCT s.Tk, k.Ten_tk FROM v_so_cai s LEFT JOIN dmtk k ON k.Tk = s.Tk WHERE s.ngay_ct >= @p0 AND s.ngay_ct <= @p1 ORDER BY s.Tk", {AccDate(FromDateEdit), AccDate(ToDateEdit)})
+        ResultAccountLookup.Properties.ValueMember = "Tk" : ResultAccountLookup.Properties.DisplayMember = "Tk"
+        ResultAccountLookup.Properties.DataSource = t
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        PrintButton.Focus()
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        DialogResult = DialogResult.Cancel
+        Close()
+    End Sub
+
+    ''' <summary>Hands the account chosen (among those with rows, else in the chart) back to the caller in Tag.</summary>
+    Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim tk = AccValue(ResultAccountLookup)
+        If tk = "" Then tk = AccValue(AccountCodeLookup)
+        If tk = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
+        Tag = tk
+        DialogResult = DialogResult.OK
+        Close()
+    End Sub
 End Class

@@ -38,6 +38,9 @@ Public Class AccountPostingForm
     Private Sub load_cbo_ptc_dc_sp()
         Dim dbName As String
         dbName = G.NameDtbHienHanh
+        AccFill(txt_tkno, SqlAccounts)
+        AccFill(CreditLookUp, SqlAccounts)
+        RateTextBox.Text = "100"
     End Sub
 #End Region
     ''' <summary>
@@ -80,6 +83,7 @@ Public Class AccountPostingForm
         Me.ProgressBar.Properties.Maximum = 10
 
         If Me.InvoiceNumberCheck.Checked = True Then Call Create_LNTP_From_PT_DCVSP()
+        Call Ket_chuyen()
 
         Me.ProgressBar.EditValue = Me.ProgressBar.Properties.Minimum
         Me.Cursor = Cursors.Default
@@ -128,6 +132,27 @@ Public Class AccountPostingForm
         End If
 
 
+    End Sub
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The period's closing entry (voucher KC): the balance that the debit account's rows of the month
+    ''' leave on its credit side, times the rate in %, goes to the credit account on the month's last day
+    ''' (a debit balance the other way). Run again, it replaces its entry.
+    ''' </summary>
+    Private Sub Ket_chuyen()
+        Dim tkNo = AccValue(txt_tkno), tkCo = AccValue(CreditLookUp)
+        If tkNo = "" OrElse tkCo = "" Then Return
+        Dim obj As New mayxuat, giaidoan = CInt(Me.StageTextBox.Text) * 100 + 1
+        Dim d1 = Date.ParseExact(obj.timngaydauthang(giaidoan), "dd/MM/yyyy", Nothing), d2 = Date.ParseExact(obj.timngaycuoithang(giaidoan), "dd/MM/yyyy", Nothing)
+        Dim soCt = "KC" & Me.StageTextBox.Text & "-" & tkNo & "-" & tkCo
+        AccExec("DELETE FROM Ct WHERE ma_ct = 'KC' AND so_ct = @p0", soCt)
+        Dim du = CDec(AccQuery("SELECT ISNULL(SUM(Ps_co - Ps_no), 0) FROM v_so_cai WHERE Tk LIKE @p0 AND ngay_ct >= @p1 AND ngay_ct <= @p2", {tkNo & "%", d1, d2}).Rows(0)(0)) * CDec(Val(RateTextBox.Text)) / 100
+        If du = 0 Then Return
+        AccExec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, so_tien, nguoi_lap) VALUES ('KC', @p0, @p1, @p2, @p3, @p4, @p5, @p6)",
+                soCt, d2, "Kết chuyển " & tkNo & " sang " & tkCo, If(du > 0, tkNo, tkCo), If(du > 0, tkCo, tkNo), Math.Abs(du), giaidieu.Ten_Nhan_Vien)
     End Sub
 #End Region
 End Class

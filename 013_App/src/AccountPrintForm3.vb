@@ -70,4 +70,103 @@ Public Class AccountPrintForm3
         AddHandler TxtMadtpn.KeyDown, AddressOf TxtMadtpn_KeyDown
     End Sub
 
+    Private Sub AccountPrintForm3_Load(ByVal sender As Object, ByVal e As EventArgs)
+        AccFill(TxtMatk, SqlAccounts) : AccFill(TxtMadtpn, SqlPartners) : AccFill(TxtManhom, SqlPartnerGroups)
+        AccFill(TxtManhom1, SqlPartnerGroups1) : AccFill(TxtMaTiepThi, SqlMarketing)
+        OptLoaiTien.SelectedIndex = 0 : OptNgonNgu.SelectedIndex = 0 : OptMauIn.SelectedIndex = 0
+        OptInCatkCon.Checked = True
+        OptIntheoDstk_CheckedChanged(sender, e)
+        AccInitPeriod(TxtThang, TxtTuNgay, TxtDenNgay, TxtNgayIn)
+    End Sub
+
+    Private Sub AccountPrintForm3_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If Mdl_Con_sql IsNot Nothing Then Mdl_Con_sql.Dispose()
+    End Sub
+
+    Private Sub TxtThang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(TxtThang, TxtTuNgay, TxtDenNgay)
+    End Sub
+
+    Private Sub TxtNgayIn_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtDenNgay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtThang_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtTuNgay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtMatk_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtManhom_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtMadtpn_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub Prg_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CmdIn.Focus()
+    End Sub
+
+    Private Sub CmdThoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub CmdChonTkIn_Click(ByVal sender As Object, ByVal e As EventArgs)
+        AccChoose(TxtDsTaiKhoanIn)
+        OptIntheoDstk.Checked = TxtDsTaiKhoanIn.Text <> ""
+    End Sub
+
+    Private Sub CmdListTk_Click(ByVal sender As Object, ByVal e As EventArgs)
+        TxtDsTaiKhoanIn.Text = AccAll(True)
+        OptIntheoDstk.Checked = True
+    End Sub
+
+    Private Sub OptIntheoDstk_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        TxtMatk.Enabled = Not OptIntheoDstk.Checked AndAlso Not OptIntatcatkcn.Checked
+        TxtDsTaiKhoanIn.Enabled = OptIntheoDstk.Checked AndAlso Not OptIntatcatkcn.Checked
+    End Sub
+
+    Private Sub OptIntatcatkcn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        OptIntheoDstk.Enabled = Not OptIntatcatkcn.Checked
+        OptIntheoDstk_CheckedChanged(sender, e)
+    End Sub
+
+    Private Sub OptInCatkCon_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        LblDstkIn.Text = If(OptInCatkCon.Checked, "TK in (cả TK con)", "Tài khoản in")
+    End Sub
+
+    ''' <summary>Print: partners' balances (per account, or offset across accounts), or their ledger rows.</summary>
+    Private Sub CmdIn_Click(ByVal sender As Object, ByVal e As EventArgs)
+        vFromDate = AccDate(TxtTuNgay) : vToDate = AccDate(TxtDenNgay)
+        Dim a As New List(Of Object), w = ""
+        If Not OptIntatcatkcn.Checked Then
+            w = AccCondition("s.Tk", AccValue(TxtMatk), TxtDsTaiKhoanIn.Text, OptIntheoDstk.Checked, OptInCatkCon.Checked, a)
+            If w = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
+        End If
+        w &= AccPartnerCondition(a, AccValue(TxtManhom), AccValue(TxtMadtpn), TxtNhomMadtpn.Text.Trim(), AccValue(TxtManhom1), AccValue(TxtMaTiepThi))
+        Dim nt = OptLoaiTien.SelectedIndex = 1, title = If(OptNgonNgu.SelectedIndex = 1, "SUMMARY OF RECEIVABLES AND PAYABLES", "BẢNG TỔNG HỢP CÔNG NỢ")
+        If OptMauIn.SelectedIndex = 1 Then
+            AccReport(title, AccPeriod(vFromDate, vToDate, AccDate(TxtNgayIn)), AccLedger(vFromDate, vToDate, w, a, nt, False, "s.Ma_dtpn, s.ngay_ct, s.so_ct"),
+                      "Ma_dtpn|Đối tượng|70", "ngay_ct|Ngày|70", "so_ct|Số CT|60", "dien_giai|Diễn giải|200", "Tk|TK|50", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90")
+            Return
+        End If
+        Dim t = AccBalances(vFromDate, vToDate, If(OptXuLyButruKh.Checked, "s.Ma_dtpn", "s.Ma_dtpn + ' / ' + s.Tk"), "d.Ten_dtpn", " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, nt, OptTruCkVaoPsNo.Checked)
+        If OptIndongCongButru.Checked Then
+            Dim last = t.Rows(t.Rows.Count - 1), net = CDec(last("Dn_cuoi")) - CDec(last("Dc_cuoi")), r = t.Rows.Add()
+            r("Ten") = "Cộng bù trừ" : r("Dn_cuoi") = Math.Max(net, 0) : r("Dc_cuoi") = Math.Max(-net, 0)
+        End If
+        AccReport(title, AccPeriod(vFromDate, vToDate, AccDate(TxtNgayIn)), t, BalanceColumns)
+    End Sub
 End Class

@@ -163,6 +163,54 @@ GO
 CREATE TABLE ktmuahangck (ID int IDENTITY(1,1) PRIMARY KEY, giaidoan nvarchar(10) NOT NULL, ngay nvarchar(10) NULL, ma_tp nvarchar(30) NOT NULL,
   ma_nl nvarchar(30) NOT NULL, dinhmuc_1_sp decimal(18, 6) NULL)
 GO
+-- Account forms (issue 13): AccountEntryForm, AccountLookupForm, AccountListPrintForm, AccountPostingForm,
+-- AccountPrintForm..AccountPrintForm8, AccountReportForm..AccountReportForm3, AccountingClosingForm,
+-- AccountingVoucherForm. Chart of accounts, partners, materials, the voucher lines (Ct) and the ledger
+-- view over them (one row per account side), period closings and their balances, and the tables that
+-- AccountPostingForm's month-end SQL names.
+CREATE TABLE dmtk (Tk nvarchar(20) NOT NULL PRIMARY KEY, Ten_tk nvarchar(200) NOT NULL, Tk_me nvarchar(20) NULL)
+GO
+CREATE TABLE dmdtpn (Ma_dtpn nvarchar(20) NOT NULL PRIMARY KEY, Ten_dtpn nvarchar(200) NULL, Ma_nhom nvarchar(20) NULL,
+  Ma_nhom1 nvarchar(20) NULL, Ma_tiep_thi nvarchar(20) NULL)
+GO
+CREATE TABLE dmvt (Ma_vt nvarchar(30) NOT NULL PRIMARY KEY, Ten_vt nvarchar(200) NULL, Dvt nvarchar(20) NULL)
+GO
+CREATE TABLE Ct (Id int IDENTITY(1,1) PRIMARY KEY, ma_ct nvarchar(10) NOT NULL, so_ct nvarchar(20) NOT NULL,
+  ngay_ct datetime NOT NULL, kieu_ct nvarchar(50) NULL, dien_giai nvarchar(255) NULL, tk_no nvarchar(20) NOT NULL,
+  tk_co nvarchar(20) NOT NULL, ma_dtpn_no nvarchar(20) NULL, ma_dtpn_co nvarchar(20) NULL, ma_kh nvarchar(20) NULL,
+  ma_dtgt nvarchar(20) NULL, so_hop_dong nvarchar(30) NULL, ngay_hop_dong datetime NULL, so_hoadon nvarchar(20) NULL,
+  serial_hd nvarchar(20) NULL, nguoigiao nvarchar(100) NULL, lenhsx nvarchar(30) NULL, ma_vt nvarchar(30) NULL,
+  ma_kho nvarchar(20) NULL, ma_vv nvarchar(20) NULL, so_luong decimal(18,3) NOT NULL DEFAULT 0,
+  so_tien decimal(18,2) NOT NULL DEFAULT 0, tien_thue decimal(18,2) NOT NULL DEFAULT 0, chiet_khau decimal(18,2) NOT NULL DEFAULT 0,
+  ty_gia decimal(18,2) NOT NULL DEFAULT 0, tien_nt decimal(18,2) NOT NULL DEFAULT 0, thue_nt decimal(18,2) NOT NULL DEFAULT 0,
+  chiet_khau_nt decimal(18,2) NOT NULL DEFAULT 0, nguoi_lap nvarchar(50) NULL)
+GO
+CREATE VIEW v_so_cai AS
+SELECT Id, ma_ct, so_ct, ngay_ct, dien_giai, tk_no AS Tk, tk_co AS Tk_du, ma_dtpn_no AS Ma_dtpn, ma_kh, so_hop_dong,
+  so_hoadon, nguoigiao, ma_vt, ma_kho, ma_vv, so_luong AS Sl_no, 0 AS Sl_co, so_tien AS Ps_no, 0 AS Ps_co,
+  tien_nt AS Ps_no_nt, 0 AS Ps_co_nt, chiet_khau, nguoi_lap FROM Ct
+UNION ALL
+SELECT Id, ma_ct, so_ct, ngay_ct, dien_giai, tk_co, tk_no, ma_dtpn_co, ma_kh, so_hop_dong, so_hoadon, nguoigiao, ma_vt,
+  ma_kho, ma_vv, 0, so_luong, 0, so_tien, 0, tien_nt, 0, nguoi_lap FROM Ct
+GO
+CREATE TABLE Khoa_so (Ngay_khoa datetime NOT NULL PRIMARY KEY, Nguoi_khoa nvarchar(50) NULL, Ngay_thuc_hien datetime NOT NULL DEFAULT (GETDATE()))
+GO
+CREATE TABLE So_du_tk (Ngay datetime NOT NULL, Tk nvarchar(20) NOT NULL, Du_no decimal(18,2) NOT NULL DEFAULT 0,
+  Du_co decimal(18,2) NOT NULL DEFAULT 0, PRIMARY KEY (Ngay, Tk))
+GO
+CREATE TABLE BP_DATABASE (TenTatDvsd nvarchar(50) NOT NULL PRIMARY KEY, DBName nvarchar(128) NULL)
+GO
+CREATE TABLE v_caytrong1 (giaidoan bigint NULL, solo nvarchar(30) NULL, ma_kho nvarchar(20) NULL, ma_nx nvarchar(30) NULL)
+GO
+CREATE TABLE v_GMnewT (ma_vt nvarchar(30) NULL, ma_vv nvarchar(20) NULL, ngay datetime NULL, mahang nvarchar(30) NULL)
+GO
+CREATE TABLE tq_vat_tu1vv_dm_tt155 (ma_vt nvarchar(30) NOT NULL PRIMARY KEY)
+GO
+CREATE TABLE nx (sophat bigint NOT NULL, ma_kh nvarchar(20) NOT NULL, ngay datetime NULL, dien_giai nvarchar(255) NULL)
+GO
+CREATE TABLE ma_nx (phat bigint NOT NULL, ma_kh nvarchar(20) NOT NULL, ma_vt nvarchar(30) NULL, solo nvarchar(30) NULL,
+  ma_vv nvarchar(20) NULL, ma_kho nvarchar(20) NULL)
+GO
 -- MonthlySalesReportForm: the departments a user may look up, and the contract list with its revenue in a period.
 CREATE TABLE HT_PhongBan_NSD (nguoi_su_dung nvarchar(50) NOT NULL, ma_phong_ban nvarchar(20) NOT NULL, ten_phong_ban nvarchar(255) NULL,
   PRIMARY KEY (nguoi_su_dung, ma_phong_ban))
