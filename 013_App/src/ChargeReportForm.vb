@@ -236,4 +236,28 @@ Public NotInheritable Class ChargeReportForm
     Private Sub Cmd_Thoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Thoat.Click
         Me.Dispose()
     End Sub
+
+    ''' <summary>The month's first and last day, in the fiscal year.</summary>
+    Private Sub CboThang_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        If CboThang.SelectedItem Is Nothing Then Return
+        Dim first As New Date(CInt(f.cmvNIENDO), CInt(CboThang.SelectedItem), 1)
+        Me._txt_tu_ngay.Text = first
+        Me._txt_den_ngay.Text = first.AddMonths(1).AddDays(-1)
+    End Sub
+
+    Private Sub Prg_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+        SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub CheckEdit_Madmco_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        ChargeReportForm_test()
+    End Sub
+
+    Private Sub CheckEdit_Maytcp_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        ChargeReportForm_test()
+    End Sub
+
+    Private Sub CheckEdit_Matk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        ChargeReportForm_test()
+    End Sub
 End Class

@@ -273,8 +273,9 @@ Public NotInheritable Class LockPermissionForm
         Dim aA As String
         For J = 0 To LockListSecond.Items.Count - 1
             ' InStr is 1-based and returns 0 when "Khóa" is absent. Only items without that word
-            ' follow the year box, and items containing it keep their current selection.
-            aA = InStr(LockListSecond.Items(J).Value, "Khóa")
+            ' follow the year box, and items containing it keep their current selection. The items
+            ' are the captions' strings, so their text is read (a string has no Value).
+            aA = InStr(LockListSecond.Items(J).ToString, "Khóa")
 
 
             If aA = 0 Then
@@ -504,4 +505,18 @@ Public NotInheritable Class LockPermissionForm
         Data_BaoCao.mDataNow = "  "
         Me.Close()
     End Sub
+    ''' <summary>
+    ''' The month lists in the current language: kept attached to Language_Changed while the form is
+    ''' open (FormClosed detaches it), and run once as the form loads.
+    ''' </summary>
+    Private Sub Load_Language()
+        Call Load_THANGDAODONG_KHOA()
+        Call Load_ThangDaoDong_ChoSua()
+    End Sub
+
+    Private Sub LockPermissionForm_LoadLanguage(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        AddHandler Fensabex_Language.Language_Changed, AddressOf Load_Language
+        Load_Language()
+    End Sub
+
 End Class

@@ -285,4 +285,132 @@ Public Class MaterialNormForm2
 
 #End Region
 
+
+#Region "Nhập định mức"
+
+    ''' <summary>A month of the list: shown as MM/yyyy.</summary>
+    Private Class Month
+        Public ReadOnly Nam, Thang As Integer
+        Public Sub New(ByVal nam As Integer, ByVal thang As Integer)
+            Me.Nam = nam
+            Me.Thang = thang
+        End Sub
+        Public Overrides Function ToString() As String
+            Return Format(Thang, "00") & "/" & Nam
+        End Function
+    End Class
+
+    Private Sub NextOnEnter(ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub ResultGrid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        NextOnEnter(e)
+    End Sub
+
+    Private Sub MonthComboBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        NextOnEnter(e)
+    End Sub
+
+    Private Sub ProductNameEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        NextOnEnter(e)
+    End Sub
+
+    Private Sub MaterialNameEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        NextOnEnter(e)
+    End Sub
+
+    Private Sub ProductCodeLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        NextOnEnter(e)
+    End Sub
+
+    Private Sub MaterialCodeLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        NextOnEnter(e)
+    End Sub
+
+    ''' <summary>The chosen month's first and last day, and the products received in it.</summary>
+    Private Sub MonthComboBox_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Dim m = TryCast(MonthComboBox.SelectedItem, Month)
+        If m Is Nothing Then Return
+        TgDauThang = Format(New Date(m.Nam, m.Thang, 1), "dd/MM/yyyy")
+        TgCuoiThang = Format(New Date(m.Nam, m.Thang, 1).AddMonths(1).AddDays(-1), "dd/MM/yyyy")
+        StageLabel.Text = TgDauThang & " - " & TgCuoiThang
+        Dtama = Lookup("SELECT mahang AS Ma_hang_hoa, MAX(tenhang) AS Ten_hang_hoa FROM v_dsthanhpham1" &
+                       " WHERE YEAR(ngayNK) = @nam AND MONTH(ngayNK) = @thang GROUP BY mahang ORDER BY mahang", ProductCodeLookUp, "Ma_hang_hoa", m)
+    End Sub
+
+    Private Sub MonthComboBox_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        MonthComboBox.SelectAll()
+    End Sub
+
+    ''' <summary>The materials, read again each time their lookup is entered.</summary>
+    Private Sub MaterialCodeLookUp_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        If MaterialCodeLookUp.EditValue IsNot Nothing Then Return
+        Dtamu = Lookup("SELECT Ma_vt, ten_nguyenlieu AS Ten_nguyen_lieu, dvt AS Dvt FROM timnguyenlieu ORDER BY Ma_vt", MaterialCodeLookUp, "Ma_vt", Nothing)
+    End Sub
+
+    Private Function Lookup(ByVal sql As String, ByVal lookupEdit As DevExpress.XtraEditors.GridLookUpEdit, ByVal valueMember As String, ByVal m As Month) As DataTable
+        Dim t As New DataTable
+        Using da As New SqlDataAdapter(sql, SqlConn)
+            If m IsNot Nothing Then
+                da.SelectCommand.Parameters.AddWithValue("@nam", m.Nam)
+                da.SelectCommand.Parameters.AddWithValue("@thang", m.Thang)
+            End If
+            da.Fill(t)
+        End Using
+        lookupEdit.Properties.ValueMember = valueMember
+        lookupEdit.Properties.DisplayMember = valueMember
+        lookupEdit.Properties.DataSource = t
+        Return t
+    End Function
+
+    ''' <summary>A code cleared leaves no name behind.</summary>
+    Private Sub ProductCodeLookUp_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If ProductCodeLookUp.Text = "" Then ProductNameEdit.Text = ""
+    End Sub
+
+    Private Sub MaterialCodeLookUp_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If MaterialCodeLookUp.Text = "" Then MaterialNameEdit.Text = ""
+        MaterialUnitLabel.Text = MaterialUnit()
+    End Sub
+
+    Private Function MaterialUnit() As String
+        Dim r() As DataRow = If(Dtamu Is Nothing OrElse MaterialCodeLookUp.EditValue Is Nothing, {}, Dtamu.Select("Ma_vt = '" & MaterialCodeLookUp.EditValue.ToString().Replace("'", "''") & "'"))
+        Return If(r.Length > 0, r(0)("Dvt").ToString(), "")
+    End Function
+
+    ''' <summary>The norm reads as material units per product unit.</summary>
+    Private Sub NormPerProductEdit_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Caption9Label.Text = If(IsNumeric(NormPerProductEdit.Text), NormPerProductEdit.Text & " " & Dvt_nguyenlieu & " / 1 SP", "")
+    End Sub
+
+    ''' <summary>
+    ''' Enter writes the norm line (product, material, norm) into the list and the product line with
+    ''' the quantity entered, then goes back to the material for the next line.
+    ''' </summary>
+    Private Sub NormPerProductEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode <> Keys.Enter Then Return
+        If ProductCodeLookUp.EditValue Is Nothing OrElse MaterialCodeLookUp.EditValue Is Nothing OrElse Not IsNumeric(NormPerProductEdit.Text) Then Return
+        Dvt_nguyenlieu = MaterialUnit()
+        Dtamt.Rows.Add(ProductCodeLookUp.EditValue, MaterialCodeLookUp.EditValue, NormPerProductEdit.Text)
+        Dta.Rows.Add(ProductCodeLookUp.EditValue, ProductNameEdit.Text, MaterialCodeLookUp.EditValue, MaterialNameEdit.Text, Dvt_nguyenlieu, CInt(Val(TxtLuongNhap.Text)))
+        So_ma_nguyenlieu += 1
+        NormPerProductEdit.Text = ""
+        MaterialCodeLookUp.EditValue = Nothing
+        MaterialCodeLookUp.Focus()
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Me.Close()
+    End Sub
+
+    ''' <summary>Every norm line entered, to Excel.</summary>
+    Private Sub PrintAllButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim xl As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dta.TableName = "Dinh_muc_nguyen_lieu"
+        Sd_xls_with_format_through_datatable(xl, Dta, Dta.Rows.Count + 1, Dta.Columns.Count, 1)
+    End Sub
+
+#End Region
+
 End Class

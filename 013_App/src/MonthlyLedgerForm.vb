@@ -212,4 +212,65 @@ Public NotInheritable Class MonthlyLedgerForm
         End Select
     End Sub
 
+
+    Private Sub MonthlyLedgerForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        For m As Integer = 1 To 12
+            MonthCombo.Properties.Items.Add(N() & Format(m, "00"))
+            FromMonthCombo.Properties.Items.Add(m)
+            ToMonthCombo.Properties.Items.Add(m)
+        Next
+        MonthCombo.SelectedIndex = G.Von_bang_ngay.Month - 1
+        FromMonthCombo.SelectedIndex = 0
+        ToMonthCombo.SelectedIndex = 11
+        MonthProcessingGroup.EditValue = 1
+        CurrencyTypeRadio.EditValue = 0
+        LoanTypeGroup.EditValue = 0
+    End Sub
+
+    Private Sub MonthlyLedgerForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Escape Then Me.Close()
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub FromDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Call gbXuLyKeyDown_TextEdit(FromDateEdit, e)
+    End Sub
+
+    ''' <summary>The range of months never ends before it starts.</summary>
+    Private Sub FromMonthCombo_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If ToMonthCombo.SelectedIndex < FromMonthCombo.SelectedIndex Then ToMonthCombo.SelectedIndex = FromMonthCombo.SelectedIndex
+    End Sub
+
+    ''' <summary>
+    ''' J52: the branch's issued-borrowed / issued-returned postings of the chosen accounts start again
+    ''' from zero.
+    ''' </summary>
+    Private Sub Xoa_SPS_Xuat_Muon_Xuat_Tra()
+        Using cmd As New SqlClient.SqlCommand("UPDATE CT7180 SET Xs7180_154 = 0, Dx7180_154 = NULL WHERE Ma_Nx = @cn AND Ma_tk IN " & sTK, SqlConn)
+            cmd.Parameters.AddWithValue("@cn", gbChiNhanh)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The branch's postings of the chosen accounts for the period, from its transfers (CTKC7180):
+    ''' amounts in as received (Ns), amounts out as issued (Xs), and the closing balance from the opening.
+    ''' </summary>
+    Private Sub Xu_ly_SPS_TKK_Muon_Tra(ByVal accounts As String, ByVal fromDate As String, ByVal toDate As String)
+        Dim inPeriod As String = "FROM CTKC7180 k WHERE k.Ma_nx = CT7180.Ma_Nx AND k.Ngay >= @tu AND k.Ngay < @den AND k.So_tien "
+        For Each sql As String In {"UPDATE CT7180 SET Ns7180_154 = ISNULL((SELECT SUM(k.So_tien) " & inPeriod & "> 0), 0), Xs7180_154 = ISNULL((SELECT -SUM(k.So_tien) " & inPeriod & "< 0), 0)",
+                                   "UPDATE CT7180 SET CuoiK7180_154 = ISNULL(Dk7180_154, 0) + Ns7180_154 - Xs7180_154"}
+            Using cmd As New SqlClient.SqlCommand(sql & " WHERE Ma_Nx = @cn AND Ma_tk IN " & accounts, SqlConn)
+                cmd.Parameters.AddWithValue("@cn", gbChiNhanh)
+                cmd.Parameters.AddWithValue("@tu", CDate(fromDate))
+                cmd.Parameters.AddWithValue("@den", CDate(toDate).AddDays(1))
+                cmd.ExecuteNonQuery()
+            End Using
+            ProgressBar.Position += 50
+        Next
+    End Sub
+
 End Class

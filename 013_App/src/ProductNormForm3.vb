@@ -29,7 +29,7 @@ Public Class ProductNormForm3
     ''' <summary>
     ''' Escape acts as the Exit button and F4 as the Save button.
     ''' </summary>
-    Private Sub ProductNormForm3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ProductNormForm3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 ExitButton_Click(sender, e)

@@ -290,4 +290,99 @@ Public NotInheritable Class ReportPrintForm9
     Private Sub Txt_tu_ngay_ValueChanged(sender As Object, e As EventArgs)
         Call Load_Data_Grid()
     End Sub
+
+#Region "Bộ lọc"
+    Dim a As String, buffer As ADODB.Recordset
+    ''' <summary>The source grid's column types, as gom_nhom_script reads them; none are known here.</summary>
+    Dim us_column_data_type As String = ""
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub RegionCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub SalesRepCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub VoucherTypeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub ContractNoCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub CustomerCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub Cbo_nhom_hh_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub DmcoCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub MarketingCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    ''' <summary>The chosen month of the year shown: the period runs from its first to its last day.</summary>
+    Private Sub cboThang_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If cboThang.Value Is Nothing OrElse Not IsNumeric(cboThang.Value) Then Return
+        cls.tu_thang = CInt(cboThang.Value)
+        cls.den_thang = cls.tu_thang
+        FromDateEditor.Value = New Date(cls.tu_nam, cls.tu_thang, 1)
+        TxtDenNgay.Value = New Date(cls.tu_nam, cls.tu_thang, 1).AddMonths(1).AddDays(-1)
+        cls.tu_ngay = 1
+        cls.den_ngay = TxtDenNgay.Value.Day
+    End Sub
+
+    Private Sub Load_Months()
+        cboThang.Items.Clear()
+        cboThang.Items.AddRange(Enumerable.Range(1, 12).Select(Function(m) New Infragistics.Win.ValueListItem(m, CStr(m))).ToArray())
+    End Sub
+
+    ''' <summary>The units (BP_DATABASE) into the region combo.</summary>
+    Private Sub Load_Ma_dvcs(Optional ByVal combo As Infragistics.Win.UltraWinGrid.UltraCombo = Nothing)
+        Load_Combo(If(combo, RegionCombo), "TenTatDvsd", "TenTatDvsd", "BP_DATABASE")
+    End Sub
+
+    Private Function GetString(ByVal combo As Infragistics.Win.UltraWinGrid.UltraCombo) As String
+        Return If(combo.Value Is Nothing, "", combo.Value.ToString())
+    End Function
+
+    ''' <summary>The month a text names (its number), else the period's month.</summary>
+    Private Function GetThang(ByVal text As String) As Integer
+        Dim digits As String = New String(text.Where(Function(c) Char.IsDigit(c)).ToArray())
+        Return If(digits = "", cls.tu_thang, CInt(digits))
+    End Function
+
+    Private Sub Load_Autofit_Column()
+        If TypeOf our_grid Is DevExpress.XtraGrid.Views.Grid.GridView Then our_grid.BestFitColumns()
+    End Sub
+
+    ''' <summary>The customer's entries in the period, on the debit account when one is chosen.</summary>
+    Private Function _sao_ke_chi_tiet_khach_hang() As String
+        Return "SELECT Ngay_ct, So_ct, Ma_kh, TK_No, TK_Co, So_tien, Dien_giai FROM VIEW_CT WHERE " & Period() &
+            If(GetString(CustomerCombo) = "", "", " AND Ma_kh = " & gbDBQuote(GetString(CustomerCombo))) &
+            If(DebitAccountEditor.Text = "", "", " AND TK_No LIKE " & gbDBQuote(DebitAccountEditor.Text & "%")) & " ORDER BY Ngay_ct, So_ct"
+    End Function
+
+    ''' <summary>The revenue entries of the period, on the revenue account when one is chosen.</summary>
+    Private Function _so_cai_chi_tiet_doanh_thu() As String
+        Return "SELECT Ngay_ct, So_ct, Ma_kh, TK_DT, So_tien, Dien_giai FROM VIEW_CT WHERE TK_DT IS NOT NULL AND " & Period() &
+            If(RevenueAccountEditor.Text = "", "", " AND TK_DT LIKE " & gbDBQuote(RevenueAccountEditor.Text & "%")) & " ORDER BY Ngay_ct, So_ct"
+    End Function
+
+    Private Function Period() As String
+        Return "Ngay_ct >= " & gbDBQuote(Format(FromDateEditor.Value, "yyyy-MM-dd")) & " AND Ngay_ct < " & gbDBQuote(Format(TxtDenNgay.Value.AddDays(1), "yyyy-MM-dd"))
+    End Function
+#End Region
+
 End Class

@@ -108,7 +108,7 @@ Public NotInheritable Class VoucherReversalForm
 
     End Sub
 
-    Private Sub Grid_dm_View_FocusedRowChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs)
+    Private Sub Grid_dm_View_FocusedRowChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles DmGridView.FocusedRowChanged
 
         If DmGridControl.DataSource IsNot Nothing Then
 
@@ -335,7 +335,7 @@ Public NotInheritable Class VoucherReversalForm
         End Select
     End Sub
 
-    Private Sub Grid_1_ChungTu_View_FocusedRowChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs)
+    Private Sub Grid_1_ChungTu_View_FocusedRowChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles VoucherGridView.FocusedRowChanged
         DetailGridControl.DataSource = Nothing
         Dim dt As DataTable
         dt = New DataTable
@@ -595,5 +595,17 @@ Public NotInheritable Class VoucherReversalForm
         da.Fill(dt)
     End Sub
 #End Region
+
+
+    ''' <summary>F3 in the Bravalia grid reloads the voucher list, as in the list itself.</summary>
+    Private Sub Grid_Bravalia_Control_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+        If e.KeyCode = Keys.F3 Then Call Bo_loc()
+    End Sub
+
+    ''' <summary>The voucher list's adapter and command builder go with the form.</summary>
+    Private Sub frm_quantri_nguoc_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+        If scb_du_lieu IsNot Nothing Then scb_du_lieu.Dispose()
+        If Sqlda1_Du_lieu IsNot Nothing Then Sqlda1_Du_lieu.Dispose()
+    End Sub
 
 End Class

@@ -47,10 +47,10 @@ Public Class WarehouseTransferForm
         MonthComboBox.Properties.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
         MonthComboBox.SelectedText = Format(Now, "MM")
         ' The month is fixed to the current one and locked, and i_Thang is read from it right
-        ' after.
+        ' after (from its text: setting SelectedText leaves nothing selected).
         MonthComboBox.Enabled = False
         '--------------------------------------------------------------------------------------------------------
-        i_Thang = MonthComboBox.SelectedText
+        i_Thang = MonthComboBox.Text
         FromDateEdit.Text = d_Tu
         txt_Den_ngay.Text = d_Den
         nf_Tim_Tk()

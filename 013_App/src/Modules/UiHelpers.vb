@@ -83,6 +83,17 @@ Public Module UiHelpers
         view = CType(g.MainView, GridView)
     End Sub
 
+    ''' <summary>A field of every record of a recordset into a text box, joined by the separator (a comma when none is given); no records leave the box as it is.</summary>
+    Public Sub nf_Ren_Dong_Grid_Text_Edit(ByVal edit As DevExpress.XtraEditors.TextEdit, ByVal rs As ADODB.Recordset, ByVal field As String, ByVal separator As String)
+        Dim values As New List(Of String)
+        If rs.RecordCount > 0 Then rs.MoveFirst()
+        Do While Not rs.EOF
+            values.Add(Convert.ToString(rs.Fields(field).Value))
+            rs.MoveNext()
+        Loop
+        If values.Count > 0 Then edit.EditValue = String.Join(If(separator = "", ",", separator), values)
+    End Sub
+
     ''' <summary>The grids fill_to_Grid_vw filled last, by name (those on no form included).</summary>
     Friend ReadOnly FilledGrids As New Dictionary(Of String, GridControl)
 
@@ -103,12 +114,17 @@ End Module
 
 ''' <summary>Lookups and recordsets filled from a query.</summary>
 Public NotInheritable Class ft
-    ''' <summary>The query's rows in the combo: the first column is the value and what it shows.</summary>
+    ''' <summary>The query's rows in the combo: the first column is the value and what it shows; a query the server refuses leaves it empty.</summary>
     Public Shared Sub Lookup(ByVal combo As ComboBox, ByVal sql As String)
         Dim t As New DataTable
-        Using da As New SqlDataAdapter(sql, SqlConn)
-            da.Fill(t)
-        End Using
+        Try
+            Using da As New SqlDataAdapter(sql, SqlConn)
+                da.Fill(t)
+            End Using
+        Catch ex As SqlException
+            combo.DataSource = Nothing
+            Return
+        End Try
         combo.DataSource = Nothing
         combo.DisplayMember = t.Columns(0).ColumnName
         combo.ValueMember = t.Columns(0).ColumnName
@@ -198,3 +214,34 @@ Namespace DM
         End Sub
     End Class
 End Namespace
+
+''' <summary>Keys and dates of the month-processing forms.</summary>
+Public Module UiPeriod
+    ''' <summary>Enter in a list moves to the next field.</summary>
+    Public Sub gbXuLyKeyDown_CBoList(ByVal combo As ComboBox, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    ''' <summary>Enter in a text box moves to the next field.</summary>
+    Public Sub gbXuLyKeyDown_TextEdit(ByVal edit As TextBox, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
+    End Sub
+
+    ''' <summary>The first and last day of the month a combo shows as yyyyMM.</summary>
+    Public Sub capnhatdate(ByVal fromEdit As DevExpress.XtraEditors.TextEdit, ByVal toEdit As DevExpress.XtraEditors.TextEdit, ByVal monthCombo As ComboBox)
+        Dim first As New Date(CInt(monthCombo.Text.Substring(0, 4)), CInt(monthCombo.Text.Substring(4, 2)), 1)
+        fromEdit.EditValue = first
+        toEdit.EditValue = first.AddMonths(1).AddDays(-1)
+    End Sub
+
+    ''' <summary>Every account of the chart, comma-separated.</summary>
+    Public ReadOnly Property Chuoi_tat_ca_Tai_khoan As String
+        Get
+            Using da As New SqlDataAdapter("SELECT Tk FROM dmtk ORDER BY Tk", SqlConn)
+                Dim t As New DataTable
+                da.Fill(t)
+                Return String.Join(",", t.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+            End Using
+        End Get
+    End Property
+End Module
