@@ -211,6 +211,13 @@ GO
 CREATE TABLE ma_nx (phat bigint NOT NULL, ma_kh nvarchar(20) NOT NULL, ma_vt nvarchar(30) NULL, solo nvarchar(30) NULL,
   ma_vv nvarchar(20) NULL, ma_kho nvarchar(20) NULL)
 GO
+-- Over the account forms' chart of accounts and voucher lines: the account view and VIEW_CT (ReportPrintForm9, Load_Combo).
+ALTER TABLE dmtk ADD ma_tk nvarchar(20) NULL, ma_so_thue nvarchar(30) NULL, dia_chi nvarchar(255) NULL
+GO
+CREATE VIEW view_danh_muc_tai_khoan AS SELECT Tk, Ten_tk, Tk_me, ma_so_thue, dia_chi FROM dmtk
+GO
+CREATE VIEW VIEW_CT AS SELECT Id, ma_ct, so_ct, ngay_ct, ma_kh, tk_no AS ma_tk, tk_no AS TK_No, tk_co AS TK_Co, tk_co AS TK_DT, so_tien, dien_giai FROM Ct
+GO
 -- MonthlySalesReportForm: the departments a user may look up, and the contract list with its revenue in a period.
 CREATE TABLE HT_PhongBan_NSD (nguoi_su_dung nvarchar(50) NOT NULL, ma_phong_ban nvarchar(20) NOT NULL, ten_phong_ban nvarchar(255) NULL,
   PRIMARY KEY (nguoi_su_dung, ma_phong_ban))
