@@ -98,5 +98,223 @@ Partial Public NotInheritable Class MainForm2
     AddHandler B03Item17.ItemClick, AddressOf B03Item17_ItemClick
     AddHandler B05Item05.ItemClick, AddressOf B05Item05_ItemClick
     AddHandler B05Item06.ItemClick, AddressOf B05Item06_ItemClick
+    AddHandler B1MoBravalia.ItemClick, AddressOf B1MoBravalia_ItemClick
+    AddHandler TabBravalia.SelectedIndexChanged, AddressOf TabBravalia_SelectedIndexChanged
+  End Sub
+
+  Private ReadOnly _tables As New Dictionary(Of BarItem, String)
+
+  ''' <summary>
+  ''' The session in the header; each table item opens its catalog table of the session's
+  ''' database, and is enabled where the database has that table.
+  ''' </summary>
+  Private Sub MainForm2_Load(ByVal sender As Object, ByVal e As EventArgs)
+    LblTenCongTy.Text = MenuForms.CompanyName()
+    TxtDatabase.Text = ConnectionStrings.DatabaseName
+    TxtThang.Text = CStr(Month(G.Von_bang_ngay))
+    TxtNam.Text = CStr(N())
+    LblMayTinh.Text = Environment.MachineName
+    myConnect = NewConnection()
+    Dim have As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+    Using r = New SqlCommand("SELECT TABLE_NAME FROM INFORMATION_SCHEMA.TABLES", myConnect).ExecuteReader()
+      While r.Read()
+        have.Add(r.GetString(0))
+      End While
+    End Using
+    Dim table As String = Nothing
+    For Each m In {"dmtk", B1MoKttk, XemSoDuKttk, "dmdtpn", B1MoKtdtpn, "dmvt", B1MoKtdm, XemSoDuKtdm, "bDanhMucMaKhoHang", B1MoKtdmkho, XemSoDuKtdmkho,
+        "ktdmlo", B1MoKtdmlo, XemSoDuKtdmlo, "ktcn", B1MoKtcn, XemSoDuKtcn, "kthoadon", B1MoKthoadon, XemSoDuKthoadon, "Vc_hop_dong", B1MoKtHd, XemSoDuKtHd,
+        "ktcnct", B1MoKtcnCt, XemSoDuKtcnCt, "ktcnctu", B1MoKtcnCtu, XemSoDuKtcnCtu, "ktytcp", B1MoKtytcp, "ktcp", B1MoKtcp, "ktcpct", B1MoKtcpCt,
+        "ktgtct", B1MoKtgtct, XemSoDuKtgtct, "kttscd", B1MoKttscd, "ktcpcpb", B1MoKtcpcpb, "ktdinhmuc", B1MoKtdinhmuc, "dmct", B1MoKtlctg}
+      If TypeOf m Is String Then table = CStr(m) : Continue For
+      Dim item = CType(m, BarItem)
+      _tables(item) = table
+      item.Enabled = have.Contains(table)
+      AddHandler item.ItemClick, AddressOf OpenTable_ItemClick
+    Next
+    B1MoBravalia.Enabled = _tables.Keys.Any(Function(i) i.Enabled)
+    B1MoNhapps.Enabled = f_L_Menu.Bar_NhapPs_01.Enabled
+    ShowRows()
+  End Sub
+
+  Private Function Grid(ByVal i As Integer) As UltraGrid
+    Return TabBravalia.TabPages(i).Controls.OfType(Of UltraGrid)().First()
+  End Function
+
+  ''' <summary>
+  ''' The tab of the table, or -1.
+  ''' </summary>
+  Private Function TabOf(ByVal table As String) As Integer
+    Return Array.FindIndex(arrKT_TableName, Function(t) String.Equals(t, table, StringComparison.OrdinalIgnoreCase))
+  End Function
+
+  ''' <summary>
+  ''' The first tab that holds no table, -1 when all do.
+  ''' </summary>
+  Private Function FreeTab() As Integer
+    Dim i = Array.FindIndex(arrKT_TableName, Function(t) t Is Nothing)
+    If i < 0 Then i = arrKT_TableName.Length
+    Return If(i < TabBravalia.TabPages.Count, i, -1)
+  End Function
+
+  ''' <summary>
+  ''' Opens the table in the first free tab (or brings forward the tab that holds it), editable
+  ''' unless it is only viewed. The per-tab arrays grow as tabs are used.
+  ''' </summary>
+  Private Sub OpenTable(ByVal table As String, ByVal caption As String, ByVal edit As Boolean)
+    Dim i = TabOf(table)
+    If i < 0 Then
+      i = FreeTab()
+      If i < 0 Then MsgBox("Đã mở đủ " & TabBravalia.TabPages.Count & " bảng; hãy đóng bớt một bảng.", MsgBoxStyle.Exclamation) : Return
+      If i > UBound(arrKT_TableName) Then ReDim Preserve BRAVALIA_da(i), BRAVALIA_dt(i), arrKT_TableName(i), arrKT_Caption(i), arrKT_Edit(i)
+      BRAVALIA_da(i) = New SqlDataAdapter("SELECT * FROM [" & table & "]", myConnect)
+      CSB = New SqlCommandBuilder(BRAVALIA_da(i))
+      BRAVALIA_dt(i) = New DataTable(table)
+      BRAVALIA_da(i).Fill(BRAVALIA_dt(i))
+      arrKT_TableName(i) = table
+      arrKT_Caption(i) = caption
+      arrKT_Edit(i) = edit
+      Grid(i).DataSource = BRAVALIA_dt(i)
+      Grid(i).ReadOnly = Not edit
+      Grid(i).AllowUserToAddRows = edit
+      TabBravalia.TabPages(i).Text = caption
+    End If
+    TabBravalia.SelectedIndex = i
+    ShowRows()
+  End Sub
+
+  Private Sub OpenTable_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+    Dim viewOnly = XemSoDu.ItemLinks.Any(Function(l) l.Item Is e.Item)
+    OpenTable(_tables(e.Item), If(viewOnly, "Số dư: ", "") & e.Item.Caption, Not viewOnly)
+  End Sub
+
+  Private Sub B1MoBravalia_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+    For Each item In _tables.Keys.Where(Function(x) x.Enabled AndAlso B1.ItemLinks.Any(Function(l) l.Item Is x))
+      If TabOf(_tables(item)) < 0 AndAlso FreeTab() < 0 Then Exit For
+      OpenTable(_tables(item), item.Caption, True)
+    Next
+  End Sub
+
+  Private Sub B1MoNhapps_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+    f_L_Menu.Bar_NhapPs_01.PerformClick()
+  End Sub
+
+  ''' <summary>
+  ''' The tab on view, -1 when it holds no table.
+  ''' </summary>
+  Private Function Current() As Integer
+    Dim i = TabBravalia.SelectedIndex
+    Return If(i >= 0 AndAlso i <= UBound(arrKT_TableName) AndAlso arrKT_TableName(i) IsNot Nothing, i, -1)
+  End Function
+
+  ''' <summary>
+  ''' Writes the edits of the table on view to the database.
+  ''' </summary>
+  Private Function Save(ByVal i As Integer) As Boolean
+    If i < 0 OrElse Not arrKT_Edit(i) Then Return True
+    Grid(i).EndEdit()
+    Dim cm = CType(Grid(i).BindingContext(BRAVALIA_dt(i)), CurrencyManager)
+    Dim row = If(cm.Position >= 0 AndAlso cm.Position < cm.Count, TryCast(cm.Current, DataRowView), Nothing)
+    ' The grid's empty new row is not a row to write.
+    If row IsNot Nothing AndAlso row.IsNew AndAlso row.Row.ItemArray.All(Function(v) IsDBNull(v)) Then cm.CancelCurrentEdit() Else cm.EndCurrentEdit()
+    Try
+      Dim n = BRAVALIA_da(i).Update(BRAVALIA_dt(i))
+      BarStaticItem1.Caption = "Đã ghi " & n & " dòng của bảng " & arrKT_Caption(i)
+      Return True
+    Catch ex As Exception
+      MsgBox("Không ghi được bảng " & arrKT_Caption(i) & ": " & ex.Message, MsgBoxStyle.Exclamation)
+      Return False
+    End Try
+  End Function
+
+  Private Sub B03Item08_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+    Save(Current())
+    ShowRows()
+  End Sub
+
+  Private Sub B03Item09_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+    Dim i = Current()
+    If i < 0 Then Return
+    Grid(i).CancelEdit()
+    BRAVALIA_dt(i).RejectChanges()
+    ShowRows()
+  End Sub
+
+  Private Sub B03Item13_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+    Dim i = Current()
+    If i < 0 OrElse Not arrKT_Edit(i) Then Return
+    Grid(i).Focus()
+    Grid(i).CurrentCell = Grid(i).Rows(Grid(i).NewRowIndex).Cells(0)
+  End Sub
+
+  Private Sub B03Item16_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+    Dim i = Current()
+    If i < 0 OrElse Not arrKT_Edit(i) Then Return
+    Dim rows = Grid(i).SelectedRows.Cast(Of DataGridViewRow)().Concat(If(Grid(i).CurrentRow Is Nothing, {}, {Grid(i).CurrentRow})).Distinct().Where(Function(r) Not r.IsNewRow).ToList()
+    For Each r In rows
+      CType(r.DataBoundItem, DataRowView).Row.Delete()
+    Next
+    ShowRows()
+  End Sub
+
+  Private Sub B03Item17_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+    Dim i = Current()
+    If i < 0 Then Return
+    BRAVALIA_dt(i).Clear()
+    BRAVALIA_da(i).Fill(BRAVALIA_dt(i))
+    ShowRows()
+  End Sub
+
+  Private Sub CloseTable(ByVal i As Integer)
+    Grid(i).DataSource = Nothing
+    TabBravalia.TabPages(i).Text = "Bảng " & (i + 1)
+    BRAVALIA_da(i) = Nothing
+    BRAVALIA_dt(i) = Nothing
+    arrKT_TableName(i) = Nothing
+  End Sub
+
+  Private Sub B05Item05_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+    If Current() >= 0 Then CloseTable(Current())
+    ShowRows()
+  End Sub
+
+  Private Sub B05Item06_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+    For i = 0 To UBound(arrKT_TableName)
+      If arrKT_TableName(i) IsNot Nothing Then CloseTable(i)
+    Next
+    ShowRows()
+  End Sub
+
+  Private Sub TabBravalia_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    ShowRows()
+  End Sub
+
+  ''' <summary>
+  ''' The table on view and its rows: shown of all (rows deleted but not yet saved left out).
+  ''' </summary>
+  Private Sub ShowRows()
+    Dim i = Current()
+    LblCuaSoNhom.Text = If(i < 0, "", arrKT_Caption(i))
+    LblSodongLocTongSodong.Text = If(i < 0, "", "Số dòng: " & BRAVALIA_dt(i).DefaultView.Count & "/" & BRAVALIA_dt(i).Rows.Count)
+  End Sub
+
+  ''' <summary>
+  ''' Edits not yet saved are saved, dropped or keep the window open, as the user answers.
+  ''' </summary>
+  Private Sub MainForm2_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Kt_Edited = BRAVALIA_dt.Any(Function(t) t IsNot Nothing AndAlso t.GetChanges() IsNot Nothing)
+    If Not Kt_Edited Then Return
+    Select Case MsgBox("Ghi các thay đổi trước khi đóng?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
+      Case MsgBoxResult.Yes
+        For i = 0 To UBound(arrKT_TableName)
+          If arrKT_TableName(i) IsNot Nothing AndAlso Not Save(i) Then e.Cancel = True
+        Next
+      Case MsgBoxResult.Cancel
+        e.Cancel = True
+    End Select
+  End Sub
+
+  Private Sub MainForm2_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+    If myConnect IsNot Nothing Then myConnect.Dispose()
   End Sub
 End Class

@@ -1,3 +1,4 @@
+Imports DevExpress.XtraNavBar
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MainMenuForm
     Inherits System.Windows.Forms.Form
@@ -13,6 +14,97 @@ Partial Class MainMenuForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.NavBarControl = New NavBarControl()
+        Me.Group1 = New NavBarGroup()
+        Me.Group1Item1 = New NavBarItem()
+        Me.Group1Item2 = New NavBarItem()
+        Me.Group1Item3 = New NavBarItem()
+        Me.Group1Item4 = New NavBarItem()
+        Me.Group1Item5 = New NavBarItem()
+        Me.Group1Item6 = New NavBarItem()
+        Me.Group1Item7 = New NavBarItem()
+        Me.Group1Item8 = New NavBarItem()
+        Me.Group1Item9 = New NavBarItem()
+        Me.Group1Item10 = New NavBarItem()
+        Me.Group2 = New NavBarGroup()
+        Me.Group2Item1 = New NavBarItem()
+        Me.Group2Item2 = New NavBarItem()
+        Me.Group2Item3 = New NavBarItem()
+        Me.Group2Item4 = New NavBarItem()
+        Me.Group2Item5 = New NavBarItem()
+        Me.Group2Item6 = New NavBarItem()
+        Me.Group4 = New NavBarGroup()
+        Me.Group4Item1 = New NavBarItem()
+        Me.Group4Item2 = New NavBarItem()
+        Me.Group4Item3 = New NavBarItem()
+        Me.Group4Item4 = New NavBarItem()
+        Me.Group5 = New NavBarGroup()
+        Me.Group3Item1 = New NavBarItem()
+        Me.Group3Item2 = New NavBarItem()
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
+        Me.HelpButton = New DevExpress.XtraEditors.SimpleButton()
+        Me.SuspendLayout()
+        '
+        'LabelControl1
+        '
+        Me.LabelControl1.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.LabelControl1.Location = New System.Drawing.Point(12, 12)
+        Me.LabelControl1.Name = "LabelControl1"
+        Me.LabelControl1.Text = "Thực đơn chính"
+        '
+        'NavBarControl
+        '
+        Me.NavBarControl.Items.AddRange(New NavBarItem() {Me.Group1Item1, Me.Group1Item2, Me.Group1Item3, Me.Group1Item4, Me.Group1Item5, Me.Group1Item6, Me.Group1Item7, Me.Group1Item8, Me.Group1Item9, Me.Group1Item10, Me.Group2Item1, Me.Group2Item2, Me.Group2Item3, Me.Group2Item4, Me.Group2Item5, Me.Group2Item6, Me.Group4Item1, Me.Group4Item2, Me.Group4Item3, Me.Group4Item4, Me.Group3Item1, Me.Group3Item2})
+        Me.NavBarControl.Groups.AddRange(New NavBarGroup() {Me.Group1, Me.Group2, Me.Group4, Me.Group5})
+        Me.NavBarControl.Location = New System.Drawing.Point(12, 44)
+        Me.NavBarControl.Name = "NavBarControl"
+        Me.NavBarControl.Size = New System.Drawing.Size(360, 500)
+        Me.NavBarControl.TabIndex = 0
+        '
+        'Group1
+        '
+        Me.Group1.Caption = "Nhập liệu và danh mục"
+        Me.Group1.ItemLinks.AddRange(New NavBarItemLink() {New NavBarItemLink(Me.Group1Item1), New NavBarItemLink(Me.Group1Item2), New NavBarItemLink(Me.Group1Item3), New NavBarItemLink(Me.Group1Item4), New NavBarItemLink(Me.Group1Item5), New NavBarItemLink(Me.Group1Item6), New NavBarItemLink(Me.Group1Item7), New NavBarItemLink(Me.Group1Item8), New NavBarItemLink(Me.Group1Item9), New NavBarItemLink(Me.Group1Item10)})
+        '
+        'Group2
+        '
+        Me.Group2.Caption = "Sổ sách"
+        Me.Group2.ItemLinks.AddRange(New NavBarItemLink() {New NavBarItemLink(Me.Group2Item1), New NavBarItemLink(Me.Group2Item2), New NavBarItemLink(Me.Group2Item3), New NavBarItemLink(Me.Group2Item4), New NavBarItemLink(Me.Group2Item5), New NavBarItemLink(Me.Group2Item6)})
+        '
+        'Group4
+        '
+        Me.Group4.Caption = "Báo cáo"
+        Me.Group4.ItemLinks.AddRange(New NavBarItemLink() {New NavBarItemLink(Me.Group4Item1), New NavBarItemLink(Me.Group4Item2), New NavBarItemLink(Me.Group4Item3), New NavBarItemLink(Me.Group4Item4)})
+        '
+        'Group5
+        '
+        Me.Group5.Caption = "Hệ thống"
+        Me.Group5.ItemLinks.AddRange(New NavBarItemLink() {New NavBarItemLink(Me.Group3Item1), New NavBarItemLink(Me.Group3Item2)})
+        '
+        'HelpButton
+        '
+        Me.HelpButton.Location = New System.Drawing.Point(272, 552)
+        Me.HelpButton.Name = "HelpButton"
+        Me.HelpButton.Size = New System.Drawing.Size(100, 26)
+        Me.HelpButton.TabIndex = 1
+        Me.HelpButton.Text = "Trợ giúp"
+        '
+        'MainMenuForm
+        '
+        Me.ClientSize = New System.Drawing.Size(384, 590)
+        Me.Controls.Add(Me.NavBarControl)
+        Me.Controls.Add(Me.LabelControl1)
+        Me.Controls.Add(Me.HelpButton)
+        Me.Name = "MainMenuForm"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Thực đơn chính"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
+
 
     Friend WithEvents Group4 As DevExpress.XtraNavBar.NavBarGroup
     Friend WithEvents Group3Item1 As DevExpress.XtraNavBar.NavBarItem
