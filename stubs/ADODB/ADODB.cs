@@ -48,6 +48,7 @@ namespace ADODB
     {
         DataTable table = new DataTable();
         int pos;
+        bool open;
 
         public void Open(object source, object activeConnection)
         {
@@ -58,8 +59,11 @@ namespace ADODB
                 table = new DataTable();
                 table.Load(r);
             }
-            pos = 0;
+            pos = 0; open = table.Columns.Count > 0; // a statement that returns no rows leaves it closed
         }
+
+        /// <summary>0 (adStateClosed) until Open reads a result and after Close, else 1 (adStateOpen).</summary>
+        public int State => open ? 1 : 0;
 
         public bool EOF => pos >= table.Rows.Count;
         public bool BOF => pos < 0 || table.Rows.Count == 0;
@@ -68,7 +72,7 @@ namespace ADODB
         public Field this[object index] => Fields[index];
         public void MoveNext() => pos++;
         public void MoveFirst() => pos = 0;
-        public void Close() => table = new DataTable();
+        public void Close() { table = new DataTable(); open = false; }
 
         internal DataTable Table => table;
         internal DataRow Row => pos >= 0 && pos < table.Rows.Count ? table.Rows[pos] : throw new System.InvalidOperationException("Either BOF or EOF is True, or the current record has been deleted.");

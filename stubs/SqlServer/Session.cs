@@ -635,6 +635,7 @@ sealed class Session
             case "VIEW": NonQuery(t.Where((x, k) => !(x.Is("SCHEMABINDING") || (x.Is("WITH") && k + 1 < t.Count && t[k + 1].Is("SCHEMABINDING")))).ToList()); break;
             case "INDEX": NonQuery(Schema.Index(t, i, unique)); break;
             case "PROC": case "PROCEDURE": SaveProc(t, i, t[1].Is("OR")); break;
+            case "SCHEMA": break; // names take any schema: dbsys.x is x
             default: throw new SqlErr(343, $"Unknown object type '{t[i].S}' used in a CREATE, DROP, or ALTER statement.");
         }
     }
@@ -819,6 +820,9 @@ static class Schema
             if (k < d.Count && d[k].Op("(")) { int e = Parse.Match(d, k); type.AddRange(d.Skip(k).Take(e - k + 1)); k = e + 1; }
         }
         var rest = Clean(d.Skip(k).ToList());
+        int df = rest.FindIndex(x => x.Is("DEFAULT")); // DEFAULT f(...) without parentheses, as SQL Server takes it
+        if (df >= 0 && df + 2 < rest.Count && rest[df + 1].Name && rest[df + 2].Op("("))
+        { rest.Insert(Parse.Match(rest, df + 2) + 1, new Tok(K.O, ")")); rest.Insert(df + 1, new Tok(K.O, "(")); }
         ident = rest.Any(x => x.Is("IDENTITY"));
         if (ident)
         {

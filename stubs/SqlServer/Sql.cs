@@ -141,7 +141,7 @@ static class Parse
 
     static int End(List<Tok> t, int i, string first)
     {
-        int d = 0, cases = 0, start = i;
+        int d = 0, cases = 0, start = i; bool rows = false; // rows: the INSERT's VALUES, SELECT or EXEC has begun
         for (; i < t.Count; i++)
         {
             var x = t[i];
@@ -153,20 +153,21 @@ static class Parse
                 if (x.Is("CASE")) cases++;
                 else if (x.Is("END") && cases > 0) cases--;
                 else if (x.Is("ELSE") && cases > 0) { }
-                else if (x.K == K.W && Starts.Contains(x.S) && !Continues(first, t, i, start)) return i;
+                else if (x.K == K.W && Starts.Contains(x.S) && !Continues(first, t, i, start, rows)) return i;
+                rows |= x.Is("VALUES", "SELECT", "EXEC", "EXECUTE");
             }
         }
         return i;
     }
 
-    static bool Continues(string first, List<Tok> t, int i, int start)
+    static bool Continues(string first, List<Tok> t, int i, int start, bool rows)
     {
         var p = t[i - 1];
         return t[i].Up switch
         {
-            "SELECT" => first is "INSERT" or "WITH" || p.Is("UNION", "ALL", "EXCEPT", "INTERSECT", "AS"),
+            "SELECT" => (first is "INSERT" or "WITH" && !rows) || p.Is("UNION", "ALL", "EXCEPT", "INTERSECT", "AS"),
             "SET" => (first == "UPDATE" && !t.Skip(start).Take(i - start).Any(x => x.Is("SET"))) || first == "ALTER" || p.Is("DELETE", "UPDATE"),
-            "EXEC" or "EXECUTE" => first == "INSERT",
+            "EXEC" or "EXECUTE" => first == "INSERT" && !rows,
             "DELETE" or "UPDATE" => p.Is("ON"),
             "DROP" => first == "ALTER",
             "ROLLBACK" => p.Is("WITH"),

@@ -169,5 +169,56 @@ namespace SqlServer.Tests
             }
             using (var c = Open(db)) Assert.Equal(7, Scalar(c, "SELECT id FROM K"));
         }
+
+        [Fact]
+        public void CreateSchemaIsTakenAndItsNamesWork()
+        {
+            var db = NewDb("c");
+            using (var c = Open(db))
+            {
+                Scalar(c, "CREATE SCHEMA dbsys");
+                Scalar(c, "CREATE TABLE dbsys.limit_system (limit_code nvarchar(50) PRIMARY KEY, limit_value nvarchar(255))");
+                Scalar(c, "INSERT INTO dbsys.limit_system VALUES (N'TAILIEU', N'5')");
+                Assert.Equal("5", Scalar(c, "SELECT limit_value from dbsys.limit_system WHERE limit_code='TAILIEU'"));
+            }
+        }
+
+        [Fact]
+        public void StatementsAfterInsertValuesNeedNoSemicolon()
+        {
+            var db = NewDb("i", "CREATE TABLE K (id int)");
+            using (var c = Open(db))
+            {
+                Assert.Equal(1, Scalar(c, "INSERT INTO K VALUES (1)\nSELECT COUNT(*) FROM K"));
+                Assert.Equal(3, Scalar(c, "INSERT INTO K VALUES (2)\nINSERT K SELECT 3\nEXEC('SELECT COUNT(*) FROM K')"));
+            }
+        }
+
+        [Fact]
+        public void DefaultGetdateWithoutParenthesesFillsTheDate()
+        {
+            var db = NewDb("g", "CREATE TABLE K (id int, Ngay datetime NOT NULL DEFAULT GETDATE())");
+            using (var c = Open(db))
+            {
+                Scalar(c, "INSERT INTO K (id) VALUES (1)");
+                Assert.Equal(DateTime.Today, ((DateTime)Scalar(c, "SELECT Ngay FROM K")).Date);
+            }
+        }
+
+        [Fact]
+        public void AdoRecordsetStateIsOpenOnlyAfterARead()
+        {
+            var cn = new ADODB.Connection();
+            cn.Open("Provider=SQLOLEDB;Data Source=localhost;Initial Catalog=" + NewDb("r", "CREATE TABLE K (id int)"));
+            var rs = new ADODB.Recordset();
+            Assert.Equal(0, rs.State);
+            rs.Open("SELECT id FROM K", cn);
+            Assert.Equal(1, rs.State);
+            rs.Close();
+            Assert.Equal(0, rs.State);
+            Assert.Throws<SqlException>(() => rs.Open("SELECT Mk_Kho FROM Tmp_tkTonKho", cn));
+            Assert.Equal(0, rs.State);
+            cn.Close();
+        }
     }
 }
