@@ -213,10 +213,11 @@ Partial Public NotInheritable Class MainForm2
   Private Function Save(ByVal i As Integer) As Boolean
     If i < 0 OrElse Not arrKT_Edit(i) Then Return True
     Grid(i).EndEdit()
-    Dim cm = CType(Grid(i).BindingContext(BRAVALIA_dt(i)), CurrencyManager)
-    Dim row = If(cm.Position >= 0 AndAlso cm.Position < cm.Count, TryCast(cm.Current, DataRowView), Nothing)
-    ' The grid's empty new row is not a row to write.
-    If row IsNot Nothing AndAlso row.IsNew AndAlso row.Row.ItemArray.All(Function(v) IsDBNull(v)) Then cm.CancelCurrentEdit() Else cm.EndCurrentEdit()
+    Grid(i).BindingContext(BRAVALIA_dt(i)).EndCurrentEdit()
+    ' Empty rows that the grid's new row left are not rows to write.
+    For Each r In BRAVALIA_dt(i).Rows.Cast(Of DataRow)().Where(Function(x) x.RowState = DataRowState.Added AndAlso x.ItemArray.All(Function(v) IsDBNull(v))).ToList()
+      r.Delete()
+    Next
     Try
       Dim n = BRAVALIA_da(i).Update(BRAVALIA_dt(i))
       BarStaticItem1.Caption = "Đã ghi " & n & " dòng của bảng " & arrKT_Caption(i)
