@@ -14,5 +14,28 @@ Partial Public Class RichTextWindow
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ContentBox = New System.Windows.Forms.RichTextBox()
+        Me.SuspendLayout()
+        '
+        'ContentBox
+        '
+        Me.ContentBox.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ContentBox.Name = "ContentBox"
+        Me.ContentBox.ReadOnly = True
+        Me.ContentBox.TabIndex = 0
+        Me.ContentBox.Text = ""
+        '
+        'RichTextWindow
+        '
+        Me.ClientSize = New System.Drawing.Size(520, 360)
+        Me.Controls.Add(Me.ContentBox)
+        Me.Name = "RichTextWindow"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Kết quả"
+        Me.ResumeLayout(False)
+    End Sub
+
     Friend WithEvents ContentBox As System.Windows.Forms.RichTextBox
 End Class
