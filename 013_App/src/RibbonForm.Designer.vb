@@ -6,6 +6,8 @@ Partial Public NotInheritable Class RibbonForm
     Public Sub New()
         InitializeComponent()
         AddHandler Me.Load, AddressOf RibbonForm_Load
+        AddHandler Application.Idle, AddressOf Application_Idle
+        AddHandler Me.Disposed, AddressOf RibbonForm_Disposed
         AddHandler Me.FormClosed, AddressOf RibbonForm_FormClosed
         AddHandler BarLargeButtonItem1.ItemClick, AddressOf BarLargeButtonItem1_ItemClick
         AddHandler Bar_CongCu_MoTeamViewer.ItemClick, AddressOf Bar_CongCu_MoTeamViewer_ItemClick

@@ -364,6 +364,17 @@ Partial Public NotInheritable Class RibbonForm
     End Sub
 
     ''' <summary>
+    ''' A server or database chosen again at a login shows its session once the program is idle.
+    ''' </summary>
+    Private Sub Application_Idle(ByVal sender As Object, ByVal e As EventArgs)
+        If Visible AndAlso (LblTenServer.Text <> ConnectionStrings.ServerName OrElse LblTendata.Text <> ConnectionStrings.DatabaseName) Then ShowSession()
+    End Sub
+
+    Private Sub RibbonForm_Disposed(ByVal sender As Object, ByVal e As EventArgs)
+        RemoveHandler Application.Idle, AddressOf Application_Idle
+    End Sub
+
+    ''' <summary>
     ''' The server and database chosen at the login, the user signed in (else the server's login),
     ''' the company and the working month.
     ''' </summary>
@@ -479,6 +490,7 @@ Friend Module MenuForms
         Dim p = GetType(My.MyProject.MyForms).GetProperty(t.Name)
         Dim f = CType(If(p IsNot Nothing AndAlso p.PropertyType Is t, p.GetValue(My.Forms, Nothing), Activator.CreateInstance(t)), Form)
         f.Show()
+        f.BringToFront()
         f.Activate()
         Return f
     End Function

@@ -78,7 +78,16 @@ Public Class MainWindowTests
         WithMainWindow(
             Sub(m)
                 m.BarButtonItem210.PerformClick()
-                Assert.NotNull(Shown(Of ServerSelectDialog)())
+                Dim d = Shown(Of ServerSelectDialog)()
+                ' Another database chosen there shows when the main window comes back.
+                Using boxes As New MessageBoxes()
+                    d.Txt_Ten_Server.Text = "localhost"
+                    d.CmdList.PerformClick()
+                    d.Lst_database.SelectedItem = "master"
+                    d.CmdOK.PerformClick()
+                End Using
+                Application.RaiseIdle(EventArgs.Empty)
+                Assert.Equal("master", m.LblTendata.Text)
                 Assert.False(m.Bar_luong_vp_04.Enabled)
                 Assert.False(m.Bar_CongCu_ChonExcel.Enabled)
                 Assert.Null(MenuForms.Find("PlaceholderForm"))
