@@ -116,19 +116,17 @@ Partial Class LockPermissionForm
         '
         'TitleLabel
         '
-        Me.TitleLabel.Location = New System.Drawing.Point(12, 12)
+        Me.TitleLabel.Location = New Point(12, 12)
         Me.TitleLabel.Name = "TitleLabel"
-        Me.TitleLabel.Size = New System.Drawing.Size(400, 16)
-        Me.TitleLabel.TabIndex = 0
         Me.TitleLabel.Text = "Chọn năm dư liệu muốn mở/khóa để nhập thêm"
         '
         'MainTabs
         '
         Me.MainTabs.Controls.Add(Me.LockTab)
         Me.MainTabs.Controls.Add(Me.PendingTab)
-        Me.MainTabs.Location = New System.Drawing.Point(12, 36)
+        Me.MainTabs.Location = New Point(12, 36)
         Me.MainTabs.Name = "MainTabs"
-        Me.MainTabs.Size = New System.Drawing.Size(536, 386)
+        Me.MainTabs.Size = New Size(536, 386)
         Me.MainTabs.TabIndex = 1
         '
         'LockTab
@@ -158,129 +156,127 @@ Partial Class LockPermissionForm
         Me.LockGroup.Controls.Add(Me.LockMonth10Check)
         Me.LockGroup.Controls.Add(Me.LockMonth11Check)
         Me.LockGroup.Controls.Add(Me.LockMonth12Check)
-        Me.LockGroup.Location = New System.Drawing.Point(8, 8)
+        Me.LockGroup.Location = New Point(8, 8)
         Me.LockGroup.Name = "LockGroup"
-        Me.LockGroup.Size = New System.Drawing.Size(240, 220)
+        Me.LockGroup.Size = New Size(240, 220)
         Me.LockGroup.TabIndex = 0
         Me.LockGroup.Text = "Chọn tháng cần khóa"
         '
         'LockYearCheck
         '
-        Me.LockYearCheck.Location = New System.Drawing.Point(12, 26)
+        Me.LockYearCheck.Location = New Point(12, 26)
         Me.LockYearCheck.Name = "LockYearCheck"
-        Me.LockYearCheck.Size = New System.Drawing.Size(110, 19)
+        Me.LockYearCheck.Size = New Size(110, 19)
         Me.LockYearCheck.TabIndex = 0
         Me.LockYearCheck.Text = "Cả năm"
         '
         'LockMonth01Check
         '
-        Me.LockMonth01Check.Location = New System.Drawing.Point(12, 52)
+        Me.LockMonth01Check.Location = New Point(12, 52)
         Me.LockMonth01Check.Name = "LockMonth01Check"
-        Me.LockMonth01Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth01Check.Size = New Size(100, 19)
         Me.LockMonth01Check.TabIndex = 1
         Me.LockMonth01Check.Text = "Tháng 1"
         '
         'LockMonth02Check
         '
-        Me.LockMonth02Check.Location = New System.Drawing.Point(12, 78)
+        Me.LockMonth02Check.Location = New Point(12, 78)
         Me.LockMonth02Check.Name = "LockMonth02Check"
-        Me.LockMonth02Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth02Check.Size = New Size(100, 19)
         Me.LockMonth02Check.TabIndex = 2
         Me.LockMonth02Check.Text = "Tháng 2"
         '
         'LockMonth03Check
         '
-        Me.LockMonth03Check.Location = New System.Drawing.Point(12, 104)
+        Me.LockMonth03Check.Location = New Point(12, 104)
         Me.LockMonth03Check.Name = "LockMonth03Check"
-        Me.LockMonth03Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth03Check.Size = New Size(100, 19)
         Me.LockMonth03Check.TabIndex = 3
         Me.LockMonth03Check.Text = "Tháng 3"
         '
         'LockMonth04Check
         '
-        Me.LockMonth04Check.Location = New System.Drawing.Point(12, 130)
+        Me.LockMonth04Check.Location = New Point(12, 130)
         Me.LockMonth04Check.Name = "LockMonth04Check"
-        Me.LockMonth04Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth04Check.Size = New Size(100, 19)
         Me.LockMonth04Check.TabIndex = 4
         Me.LockMonth04Check.Text = "Tháng 4"
         '
         'LockMonth05Check
         '
-        Me.LockMonth05Check.Location = New System.Drawing.Point(12, 156)
+        Me.LockMonth05Check.Location = New Point(12, 156)
         Me.LockMonth05Check.Name = "LockMonth05Check"
-        Me.LockMonth05Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth05Check.Size = New Size(100, 19)
         Me.LockMonth05Check.TabIndex = 5
         Me.LockMonth05Check.Text = "Tháng 5"
         '
         'LockMonth06Check
         '
-        Me.LockMonth06Check.Location = New System.Drawing.Point(12, 182)
+        Me.LockMonth06Check.Location = New Point(12, 182)
         Me.LockMonth06Check.Name = "LockMonth06Check"
-        Me.LockMonth06Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth06Check.Size = New Size(100, 19)
         Me.LockMonth06Check.TabIndex = 6
         Me.LockMonth06Check.Text = "Tháng 6"
         '
         'LockMonth07Check
         '
-        Me.LockMonth07Check.Location = New System.Drawing.Point(122, 52)
+        Me.LockMonth07Check.Location = New Point(122, 52)
         Me.LockMonth07Check.Name = "LockMonth07Check"
-        Me.LockMonth07Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth07Check.Size = New Size(100, 19)
         Me.LockMonth07Check.TabIndex = 7
         Me.LockMonth07Check.Text = "Tháng 7"
         '
         'LockMonth08Check
         '
-        Me.LockMonth08Check.Location = New System.Drawing.Point(122, 78)
+        Me.LockMonth08Check.Location = New Point(122, 78)
         Me.LockMonth08Check.Name = "LockMonth08Check"
-        Me.LockMonth08Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth08Check.Size = New Size(100, 19)
         Me.LockMonth08Check.TabIndex = 8
         Me.LockMonth08Check.Text = "Tháng 8"
         '
         'LockMonth09Check
         '
-        Me.LockMonth09Check.Location = New System.Drawing.Point(122, 104)
+        Me.LockMonth09Check.Location = New Point(122, 104)
         Me.LockMonth09Check.Name = "LockMonth09Check"
-        Me.LockMonth09Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth09Check.Size = New Size(100, 19)
         Me.LockMonth09Check.TabIndex = 9
         Me.LockMonth09Check.Text = "Tháng 9"
         '
         'LockMonth10Check
         '
-        Me.LockMonth10Check.Location = New System.Drawing.Point(122, 130)
+        Me.LockMonth10Check.Location = New Point(122, 130)
         Me.LockMonth10Check.Name = "LockMonth10Check"
-        Me.LockMonth10Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth10Check.Size = New Size(100, 19)
         Me.LockMonth10Check.TabIndex = 10
         Me.LockMonth10Check.Text = "Tháng 10"
         '
         'LockMonth11Check
         '
-        Me.LockMonth11Check.Location = New System.Drawing.Point(122, 156)
+        Me.LockMonth11Check.Location = New Point(122, 156)
         Me.LockMonth11Check.Name = "LockMonth11Check"
-        Me.LockMonth11Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth11Check.Size = New Size(100, 19)
         Me.LockMonth11Check.TabIndex = 11
         Me.LockMonth11Check.Text = "Tháng 11"
         '
         'LockMonth12Check
         '
-        Me.LockMonth12Check.Location = New System.Drawing.Point(122, 182)
+        Me.LockMonth12Check.Location = New Point(122, 182)
         Me.LockMonth12Check.Name = "LockMonth12Check"
-        Me.LockMonth12Check.Size = New System.Drawing.Size(100, 19)
+        Me.LockMonth12Check.Size = New Size(100, 19)
         Me.LockMonth12Check.TabIndex = 12
         Me.LockMonth12Check.Text = "Tháng 12"
         '
         'LockNoteLabel
         '
-        Me.LockNoteLabel.Location = New System.Drawing.Point(8, 236)
+        Me.LockNoteLabel.Location = New Point(8, 236)
         Me.LockNoteLabel.Name = "LockNoteLabel"
-        Me.LockNoteLabel.Size = New System.Drawing.Size(240, 40)
-        Me.LockNoteLabel.TabIndex = 1
-        Me.LockNoteLabel.Text = "Chọn tháng trong danh sách bên phải rồi bấm Thực thi"
+        Me.LockNoteLabel.Text = "Chọn tháng ở danh sách bên phải"
         '
         'SelectAllUsersCheck
         '
-        Me.SelectAllUsersCheck.Location = New System.Drawing.Point(8, 282)
+        Me.SelectAllUsersCheck.Location = New Point(8, 282)
         Me.SelectAllUsersCheck.Name = "SelectAllUsersCheck"
-        Me.SelectAllUsersCheck.Size = New System.Drawing.Size(240, 19)
+        Me.SelectAllUsersCheck.Size = New Size(240, 19)
         Me.SelectAllUsersCheck.TabIndex = 2
         Me.SelectAllUsersCheck.Text = "Áp dụng cho mọi người dùng"
         '
@@ -289,48 +285,47 @@ Partial Class LockPermissionForm
         Me.LockActionGroup.Controls.Add(Me.ListHeaderLabel)
         Me.LockActionGroup.Controls.Add(Me.LockListSecond)
         Me.LockActionGroup.Controls.Add(Me.LockListFirst)
-        Me.LockActionGroup.Location = New System.Drawing.Point(256, 8)
+        Me.LockActionGroup.Location = New Point(256, 8)
         Me.LockActionGroup.Name = "LockActionGroup"
-        Me.LockActionGroup.Size = New System.Drawing.Size(266, 300)
+        Me.LockActionGroup.Size = New Size(266, 300)
         Me.LockActionGroup.TabIndex = 3
         Me.LockActionGroup.Text = "Lựa chọn tháng dữ liệu Mở/Khóa"
         '
         'ListHeaderLabel
         '
-        Me.ListHeaderLabel.Location = New System.Drawing.Point(10, 24)
+        Me.ListHeaderLabel.Location = New Point(10, 24)
         Me.ListHeaderLabel.Name = "ListHeaderLabel"
-        Me.ListHeaderLabel.Size = New System.Drawing.Size(240, 16)
-        Me.ListHeaderLabel.TabIndex = 0
         Me.ListHeaderLabel.Text = "Những tháng đã chọn (KHÓA)"
         '
         'LockListSecond
         '
-        Me.LockListSecond.Location = New System.Drawing.Point(10, 44)
+        Me.LockListSecond.Location = New Point(10, 44)
         Me.LockListSecond.Name = "LockListSecond"
-        Me.LockListSecond.Size = New System.Drawing.Size(246, 190)
+        Me.LockListSecond.Size = New Size(246, 190)
         Me.LockListSecond.TabIndex = 1
         Me.LockListSecond.SelectionMode = System.Windows.Forms.SelectionMode.MultiSimple
         '
         'LockListFirst
         '
-        Me.LockListFirst.Location = New System.Drawing.Point(10, 240)
+        Me.LockListFirst.Location = New Point(10, 240)
         Me.LockListFirst.Name = "LockListFirst"
-        Me.LockListFirst.Size = New System.Drawing.Size(246, 52)
+        Me.LockListFirst.Size = New Size(246, 52)
         Me.LockListFirst.TabIndex = 2
         '
         'LockButton
         '
-        Me.LockButton.Location = New System.Drawing.Point(256, 318)
+        Me.LockButton.Location = New Point(256, 318)
         Me.LockButton.Name = "LockButton"
-        Me.LockButton.Size = New System.Drawing.Size(120, 26)
+        Me.LockButton.Size = New Size(120, 26)
         Me.LockButton.TabIndex = 4
+        Me.LockButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.LockButton.Text = "Thực thi"
         '
         'CancelLockButton
         '
-        Me.CancelLockButton.Location = New System.Drawing.Point(392, 318)
+        Me.CancelLockButton.Location = New Point(392, 318)
         Me.CancelLockButton.Name = "CancelLockButton"
-        Me.CancelLockButton.Size = New System.Drawing.Size(130, 26)
+        Me.CancelLockButton.Size = New Size(130, 26)
         Me.CancelLockButton.TabIndex = 5
         Me.CancelLockButton.Text = "Không Mở Khóa"
         '
@@ -362,181 +357,179 @@ Partial Class LockPermissionForm
         Me.PendingGroup.Controls.Add(Me.PendingMonth10Check)
         Me.PendingGroup.Controls.Add(Me.PendingMonth11Check)
         Me.PendingGroup.Controls.Add(Me.PendingMonth12Check)
-        Me.PendingGroup.Location = New System.Drawing.Point(8, 8)
+        Me.PendingGroup.Location = New Point(8, 8)
         Me.PendingGroup.Name = "PendingGroup"
-        Me.PendingGroup.Size = New System.Drawing.Size(240, 220)
+        Me.PendingGroup.Size = New Size(240, 220)
         Me.PendingGroup.TabIndex = 0
         Me.PendingGroup.Text = "Chọn tháng cho sửa chữa"
         '
         'PendingYearCheck
         '
-        Me.PendingYearCheck.Location = New System.Drawing.Point(12, 26)
+        Me.PendingYearCheck.Location = New Point(12, 26)
         Me.PendingYearCheck.Name = "PendingYearCheck"
-        Me.PendingYearCheck.Size = New System.Drawing.Size(110, 19)
+        Me.PendingYearCheck.Size = New Size(110, 19)
         Me.PendingYearCheck.TabIndex = 0
         Me.PendingYearCheck.Text = "Cả năm"
         '
         'PendingMonth01Check
         '
-        Me.PendingMonth01Check.Location = New System.Drawing.Point(12, 52)
+        Me.PendingMonth01Check.Location = New Point(12, 52)
         Me.PendingMonth01Check.Name = "PendingMonth01Check"
-        Me.PendingMonth01Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth01Check.Size = New Size(100, 19)
         Me.PendingMonth01Check.TabIndex = 1
         Me.PendingMonth01Check.Text = "Tháng 1"
         '
         'PendingMonth02Check
         '
-        Me.PendingMonth02Check.Location = New System.Drawing.Point(12, 78)
+        Me.PendingMonth02Check.Location = New Point(12, 78)
         Me.PendingMonth02Check.Name = "PendingMonth02Check"
-        Me.PendingMonth02Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth02Check.Size = New Size(100, 19)
         Me.PendingMonth02Check.TabIndex = 2
         Me.PendingMonth02Check.Text = "Tháng 2"
         '
         'PendingMonth03Check
         '
-        Me.PendingMonth03Check.Location = New System.Drawing.Point(12, 104)
+        Me.PendingMonth03Check.Location = New Point(12, 104)
         Me.PendingMonth03Check.Name = "PendingMonth03Check"
-        Me.PendingMonth03Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth03Check.Size = New Size(100, 19)
         Me.PendingMonth03Check.TabIndex = 3
         Me.PendingMonth03Check.Text = "Tháng 3"
         '
         'PendingMonth04Check
         '
-        Me.PendingMonth04Check.Location = New System.Drawing.Point(12, 130)
+        Me.PendingMonth04Check.Location = New Point(12, 130)
         Me.PendingMonth04Check.Name = "PendingMonth04Check"
-        Me.PendingMonth04Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth04Check.Size = New Size(100, 19)
         Me.PendingMonth04Check.TabIndex = 4
         Me.PendingMonth04Check.Text = "Tháng 4"
         '
         'PendingMonth05Check
         '
-        Me.PendingMonth05Check.Location = New System.Drawing.Point(12, 156)
+        Me.PendingMonth05Check.Location = New Point(12, 156)
         Me.PendingMonth05Check.Name = "PendingMonth05Check"
-        Me.PendingMonth05Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth05Check.Size = New Size(100, 19)
         Me.PendingMonth05Check.TabIndex = 5
         Me.PendingMonth05Check.Text = "Tháng 5"
         '
         'PendingMonth06Check
         '
-        Me.PendingMonth06Check.Location = New System.Drawing.Point(12, 182)
+        Me.PendingMonth06Check.Location = New Point(12, 182)
         Me.PendingMonth06Check.Name = "PendingMonth06Check"
-        Me.PendingMonth06Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth06Check.Size = New Size(100, 19)
         Me.PendingMonth06Check.TabIndex = 6
         Me.PendingMonth06Check.Text = "Tháng 6"
         '
         'PendingMonth07Check
         '
-        Me.PendingMonth07Check.Location = New System.Drawing.Point(122, 52)
+        Me.PendingMonth07Check.Location = New Point(122, 52)
         Me.PendingMonth07Check.Name = "PendingMonth07Check"
-        Me.PendingMonth07Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth07Check.Size = New Size(100, 19)
         Me.PendingMonth07Check.TabIndex = 7
         Me.PendingMonth07Check.Text = "Tháng 7"
         '
         'PendingMonth08Check
         '
-        Me.PendingMonth08Check.Location = New System.Drawing.Point(122, 78)
+        Me.PendingMonth08Check.Location = New Point(122, 78)
         Me.PendingMonth08Check.Name = "PendingMonth08Check"
-        Me.PendingMonth08Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth08Check.Size = New Size(100, 19)
         Me.PendingMonth08Check.TabIndex = 8
         Me.PendingMonth08Check.Text = "Tháng 8"
         '
         'PendingMonth09Check
         '
-        Me.PendingMonth09Check.Location = New System.Drawing.Point(122, 104)
+        Me.PendingMonth09Check.Location = New Point(122, 104)
         Me.PendingMonth09Check.Name = "PendingMonth09Check"
-        Me.PendingMonth09Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth09Check.Size = New Size(100, 19)
         Me.PendingMonth09Check.TabIndex = 9
         Me.PendingMonth09Check.Text = "Tháng 9"
         '
         'PendingMonth10Check
         '
-        Me.PendingMonth10Check.Location = New System.Drawing.Point(122, 130)
+        Me.PendingMonth10Check.Location = New Point(122, 130)
         Me.PendingMonth10Check.Name = "PendingMonth10Check"
-        Me.PendingMonth10Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth10Check.Size = New Size(100, 19)
         Me.PendingMonth10Check.TabIndex = 10
         Me.PendingMonth10Check.Text = "Tháng 10"
         '
         'PendingMonth11Check
         '
-        Me.PendingMonth11Check.Location = New System.Drawing.Point(122, 156)
+        Me.PendingMonth11Check.Location = New Point(122, 156)
         Me.PendingMonth11Check.Name = "PendingMonth11Check"
-        Me.PendingMonth11Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth11Check.Size = New Size(100, 19)
         Me.PendingMonth11Check.TabIndex = 11
         Me.PendingMonth11Check.Text = "Tháng 11"
         '
         'PendingMonth12Check
         '
-        Me.PendingMonth12Check.Location = New System.Drawing.Point(122, 182)
+        Me.PendingMonth12Check.Location = New Point(122, 182)
         Me.PendingMonth12Check.Name = "PendingMonth12Check"
-        Me.PendingMonth12Check.Size = New System.Drawing.Size(100, 19)
+        Me.PendingMonth12Check.Size = New Size(100, 19)
         Me.PendingMonth12Check.TabIndex = 12
         Me.PendingMonth12Check.Text = "Tháng 12"
         '
         'SelectAllPendingCheck
         '
-        Me.SelectAllPendingCheck.Location = New System.Drawing.Point(8, 236)
+        Me.SelectAllPendingCheck.Location = New Point(8, 236)
         Me.SelectAllPendingCheck.Name = "SelectAllPendingCheck"
-        Me.SelectAllPendingCheck.Size = New System.Drawing.Size(240, 19)
+        Me.SelectAllPendingCheck.Size = New Size(240, 19)
         Me.SelectAllPendingCheck.TabIndex = 1
         Me.SelectAllPendingCheck.Text = "Chọn tất cả"
         '
         'PendingNoteLabel
         '
-        Me.PendingNoteLabel.Location = New System.Drawing.Point(256, 12)
+        Me.PendingNoteLabel.Location = New Point(256, 12)
         Me.PendingNoteLabel.Name = "PendingNoteLabel"
-        Me.PendingNoteLabel.Size = New System.Drawing.Size(266, 16)
-        Me.PendingNoteLabel.TabIndex = 2
         Me.PendingNoteLabel.Text = "Những tháng đã chọn (KHÔNG CHO SỬA)"
         '
         'PendingListSecond
         '
-        Me.PendingListSecond.Location = New System.Drawing.Point(256, 32)
+        Me.PendingListSecond.Location = New Point(256, 32)
         Me.PendingListSecond.Name = "PendingListSecond"
-        Me.PendingListSecond.Size = New System.Drawing.Size(266, 210)
+        Me.PendingListSecond.Size = New Size(266, 210)
         Me.PendingListSecond.TabIndex = 3
         Me.PendingListSecond.SelectionMode = System.Windows.Forms.SelectionMode.MultiSimple
         '
         'PendingListFirst
         '
-        Me.PendingListFirst.Location = New System.Drawing.Point(256, 248)
+        Me.PendingListFirst.Location = New Point(256, 248)
         Me.PendingListFirst.Name = "PendingListFirst"
-        Me.PendingListFirst.Size = New System.Drawing.Size(266, 52)
+        Me.PendingListFirst.Size = New Size(266, 52)
         Me.PendingListFirst.TabIndex = 4
         '
         'PendingButton
         '
-        Me.PendingButton.Location = New System.Drawing.Point(256, 318)
+        Me.PendingButton.Location = New Point(256, 318)
         Me.PendingButton.Name = "PendingButton"
-        Me.PendingButton.Size = New System.Drawing.Size(120, 26)
+        Me.PendingButton.Size = New Size(120, 26)
         Me.PendingButton.TabIndex = 5
+        Me.PendingButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.PendingButton.Text = "Thực thi"
         '
         'CancelPendingButton
         '
-        Me.CancelPendingButton.Location = New System.Drawing.Point(392, 318)
+        Me.CancelPendingButton.Location = New Point(392, 318)
         Me.CancelPendingButton.Name = "CancelPendingButton"
-        Me.CancelPendingButton.Size = New System.Drawing.Size(130, 26)
+        Me.CancelPendingButton.Size = New Size(130, 26)
         Me.CancelPendingButton.TabIndex = 6
         Me.CancelPendingButton.Text = "Không Cho Sửa"
         '
         'StatusLabel
         '
-        Me.StatusLabel.Location = New System.Drawing.Point(12, 436)
+        Me.StatusLabel.Location = New Point(12, 436)
         Me.StatusLabel.Name = "StatusLabel"
-        Me.StatusLabel.Size = New System.Drawing.Size(300, 16)
-        Me.StatusLabel.TabIndex = 2
         '
         'ExitButton
         '
-        Me.ExitButton.Location = New System.Drawing.Point(448, 430)
+        Me.ExitButton.Location = New Point(448, 430)
         Me.ExitButton.Name = "ExitButton"
-        Me.ExitButton.Size = New System.Drawing.Size(100, 28)
+        Me.ExitButton.Size = New Size(100, 28)
         Me.ExitButton.TabIndex = 3
+        Me.ExitButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.ExitButton.Text = "Thoát"
         '
         'LockPermissionForm
         '
-        Me.ClientSize = New System.Drawing.Size(560, 470)
+        Me.ClientSize = New Size(560, 470)
         Me.Controls.Add(Me.TitleLabel)
         Me.Controls.Add(Me.MainTabs)
         Me.Controls.Add(Me.StatusLabel)

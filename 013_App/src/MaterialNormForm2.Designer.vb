@@ -84,10 +84,8 @@ Partial Class MaterialNormForm2
         '
         'TitleLabel
         '
-        Me.TitleLabel.Location = New System.Drawing.Point(12, 10)
+        Me.TitleLabel.Location = New Point(12, 10)
         Me.TitleLabel.Name = "TitleLabel"
-        Me.TitleLabel.Size = New System.Drawing.Size(600, 18)
-        Me.TitleLabel.TabIndex = 0
         Me.TitleLabel.Text = "ĐỊNH MỨC NGUYÊN LIỆU CHO THÀNH PHẨM"
         '
         'InputGroup
@@ -110,47 +108,41 @@ Partial Class MaterialNormForm2
         Me.InputGroup.Controls.Add(Me.Caption6Label)
         Me.InputGroup.Controls.Add(Me.Caption8Label)
         Me.InputGroup.Controls.Add(Me.Caption9Label)
-        Me.InputGroup.Location = New System.Drawing.Point(12, 36)
+        Me.InputGroup.Location = New Point(12, 36)
         Me.InputGroup.Name = "InputGroup"
-        Me.InputGroup.Size = New System.Drawing.Size(480, 250)
+        Me.InputGroup.Size = New Size(480, 250)
         Me.InputGroup.TabIndex = 1
         Me.InputGroup.Text = "Nhập định mức"
         '
         'Caption3Label
         '
-        Me.Caption3Label.Location = New System.Drawing.Point(12, 30)
+        Me.Caption3Label.Location = New Point(12, 30)
         Me.Caption3Label.Name = "Caption3Label"
-        Me.Caption3Label.Size = New System.Drawing.Size(110, 16)
-        Me.Caption3Label.TabIndex = 0
         Me.Caption3Label.Text = "Tháng"
         '
         'MonthComboBox
         '
-        Me.MonthComboBox.Location = New System.Drawing.Point(130, 27)
+        Me.MonthComboBox.Location = New Point(130, 27)
         Me.MonthComboBox.Name = "MonthComboBox"
-        Me.MonthComboBox.Size = New System.Drawing.Size(120, 20)
+        Me.MonthComboBox.Size = New Size(120, 20)
         Me.MonthComboBox.TabIndex = 1
         '
         'StageLabel
         '
-        Me.StageLabel.Location = New System.Drawing.Point(262, 30)
+        Me.StageLabel.Location = New Point(262, 30)
         Me.StageLabel.Name = "StageLabel"
-        Me.StageLabel.Size = New System.Drawing.Size(200, 16)
-        Me.StageLabel.TabIndex = 2
         '
         'Caption4Label
         '
-        Me.Caption4Label.Location = New System.Drawing.Point(12, 60)
+        Me.Caption4Label.Location = New Point(12, 60)
         Me.Caption4Label.Name = "Caption4Label"
-        Me.Caption4Label.Size = New System.Drawing.Size(110, 16)
-        Me.Caption4Label.TabIndex = 3
         Me.Caption4Label.Text = "Mã thành phẩm"
         '
         'ProductCodeLookUp
         '
-        Me.ProductCodeLookUp.Location = New System.Drawing.Point(130, 57)
+        Me.ProductCodeLookUp.Location = New Point(130, 57)
         Me.ProductCodeLookUp.Name = "ProductCodeLookUp"
-        Me.ProductCodeLookUp.Size = New System.Drawing.Size(120, 20)
+        Me.ProductCodeLookUp.Size = New Size(120, 20)
         Me.ProductCodeLookUp.TabIndex = 4
         Me.ProductCodeLookUp.Properties.View = Me.ProductCodeLookUpView
         '
@@ -160,31 +152,27 @@ Partial Class MaterialNormForm2
         '
         'ProductNameEdit
         '
-        Me.ProductNameEdit.Location = New System.Drawing.Point(258, 57)
+        Me.ProductNameEdit.Location = New Point(258, 57)
         Me.ProductNameEdit.Name = "ProductNameEdit"
-        Me.ProductNameEdit.Size = New System.Drawing.Size(150, 20)
+        Me.ProductNameEdit.Size = New Size(150, 20)
         Me.ProductNameEdit.TabIndex = 5
         '
         'FinishedUnitLabel
         '
-        Me.FinishedUnitLabel.Location = New System.Drawing.Point(414, 60)
+        Me.FinishedUnitLabel.Location = New Point(414, 60)
         Me.FinishedUnitLabel.Name = "FinishedUnitLabel"
-        Me.FinishedUnitLabel.Size = New System.Drawing.Size(60, 16)
-        Me.FinishedUnitLabel.TabIndex = 6
         '
         'LabelControl2
         '
-        Me.LabelControl2.Location = New System.Drawing.Point(12, 90)
+        Me.LabelControl2.Location = New Point(12, 90)
         Me.LabelControl2.Name = "LabelControl2"
-        Me.LabelControl2.Size = New System.Drawing.Size(110, 16)
-        Me.LabelControl2.TabIndex = 7
         Me.LabelControl2.Text = "Mã nguyên liệu"
         '
         'MaterialCodeLookUp
         '
-        Me.MaterialCodeLookUp.Location = New System.Drawing.Point(130, 87)
+        Me.MaterialCodeLookUp.Location = New Point(130, 87)
         Me.MaterialCodeLookUp.Name = "MaterialCodeLookUp"
-        Me.MaterialCodeLookUp.Size = New System.Drawing.Size(120, 20)
+        Me.MaterialCodeLookUp.Size = New Size(120, 20)
         Me.MaterialCodeLookUp.TabIndex = 8
         Me.MaterialCodeLookUp.Properties.View = Me.MaterialCodeLookUpView
         '
@@ -194,140 +182,128 @@ Partial Class MaterialNormForm2
         '
         'MaterialNameEdit
         '
-        Me.MaterialNameEdit.Location = New System.Drawing.Point(258, 87)
+        Me.MaterialNameEdit.Location = New Point(258, 87)
         Me.MaterialNameEdit.Name = "MaterialNameEdit"
-        Me.MaterialNameEdit.Size = New System.Drawing.Size(150, 20)
+        Me.MaterialNameEdit.Size = New Size(150, 20)
         Me.MaterialNameEdit.TabIndex = 9
         '
         'MaterialUnitLabel
         '
-        Me.MaterialUnitLabel.Location = New System.Drawing.Point(414, 90)
+        Me.MaterialUnitLabel.Location = New Point(414, 90)
         Me.MaterialUnitLabel.Name = "MaterialUnitLabel"
-        Me.MaterialUnitLabel.Size = New System.Drawing.Size(60, 16)
-        Me.MaterialUnitLabel.TabIndex = 10
         '
         'LabelControl7
         '
-        Me.LabelControl7.Location = New System.Drawing.Point(12, 120)
+        Me.LabelControl7.Location = New Point(12, 120)
         Me.LabelControl7.Name = "LabelControl7"
-        Me.LabelControl7.Size = New System.Drawing.Size(110, 16)
-        Me.LabelControl7.TabIndex = 11
         Me.LabelControl7.Text = "Định mức / 1 SP"
         '
         'NormPerProductEdit
         '
-        Me.NormPerProductEdit.Location = New System.Drawing.Point(130, 117)
+        Me.NormPerProductEdit.Location = New Point(130, 117)
         Me.NormPerProductEdit.Name = "NormPerProductEdit"
-        Me.NormPerProductEdit.Size = New System.Drawing.Size(120, 20)
+        Me.NormPerProductEdit.Size = New Size(120, 20)
         Me.NormPerProductEdit.TabIndex = 12
         '
         'Caption5Label
         '
-        Me.Caption5Label.Location = New System.Drawing.Point(12, 150)
+        Me.Caption5Label.Location = New Point(12, 150)
         Me.Caption5Label.Name = "Caption5Label"
-        Me.Caption5Label.Size = New System.Drawing.Size(110, 16)
-        Me.Caption5Label.TabIndex = 13
         Me.Caption5Label.Text = "Lượng nhập"
         '
         'TxtLuongNhap
         '
-        Me.TxtLuongNhap.Location = New System.Drawing.Point(130, 147)
+        Me.TxtLuongNhap.Location = New Point(130, 147)
         Me.TxtLuongNhap.Name = "TxtLuongNhap"
-        Me.TxtLuongNhap.Size = New System.Drawing.Size(120, 20)
+        Me.TxtLuongNhap.Size = New Size(120, 20)
         Me.TxtLuongNhap.TabIndex = 14
         '
         'Caption6Label
         '
-        Me.Caption6Label.Location = New System.Drawing.Point(12, 180)
+        Me.Caption6Label.Location = New Point(12, 180)
         Me.Caption6Label.Name = "Caption6Label"
-        Me.Caption6Label.Size = New System.Drawing.Size(450, 16)
-        Me.Caption6Label.TabIndex = 15
         Me.Caption6Label.Text = "Enter ở ô định mức ghi dòng định mức vào danh sách"
         '
         'Caption8Label
         '
-        Me.Caption8Label.Location = New System.Drawing.Point(12, 200)
+        Me.Caption8Label.Location = New Point(12, 200)
         Me.Caption8Label.Name = "Caption8Label"
-        Me.Caption8Label.Size = New System.Drawing.Size(450, 16)
-        Me.Caption8Label.TabIndex = 16
         Me.Caption8Label.Text = "Chọn tháng, thành phẩm và nguyên liệu trước khi nhập"
         '
         'Caption9Label
         '
-        Me.Caption9Label.Location = New System.Drawing.Point(12, 220)
+        Me.Caption9Label.Location = New Point(12, 220)
         Me.Caption9Label.Name = "Caption9Label"
-        Me.Caption9Label.Size = New System.Drawing.Size(450, 16)
-        Me.Caption9Label.TabIndex = 17
         '
         'ViewOptionsGroup
         '
         Me.ViewOptionsGroup.Controls.Add(Me.ViewModeRadio)
-        Me.ViewOptionsGroup.Location = New System.Drawing.Point(500, 36)
+        Me.ViewOptionsGroup.Location = New Point(500, 36)
         Me.ViewOptionsGroup.Name = "ViewOptionsGroup"
-        Me.ViewOptionsGroup.Size = New System.Drawing.Size(248, 90)
+        Me.ViewOptionsGroup.Size = New Size(248, 90)
         Me.ViewOptionsGroup.TabIndex = 2
         Me.ViewOptionsGroup.Text = "Kiểu xem"
         '
         'ViewModeRadio
         '
-        Me.ViewModeRadio.Location = New System.Drawing.Point(8, 24)
+        Me.ViewModeRadio.Location = New Point(8, 24)
         Me.ViewModeRadio.Name = "ViewModeRadio"
-        Me.ViewModeRadio.Size = New System.Drawing.Size(232, 58)
+        Me.ViewModeRadio.Size = New Size(232, 58)
         Me.ViewModeRadio.TabIndex = 0
         Me.ViewModeRadio.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Theo thành phẩm"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Theo nguyên liệu")})
         '
         'PrintButton
         '
-        Me.PrintButton.Location = New System.Drawing.Point(500, 134)
+        Me.PrintButton.Location = New Point(500, 134)
         Me.PrintButton.Name = "PrintButton"
-        Me.PrintButton.Size = New System.Drawing.Size(120, 26)
+        Me.PrintButton.Size = New Size(120, 26)
         Me.PrintButton.TabIndex = 3
         Me.PrintButton.Text = "Nhập định mức"
         '
         'ViewButton
         '
-        Me.ViewButton.Location = New System.Drawing.Point(628, 134)
+        Me.ViewButton.Location = New Point(628, 134)
         Me.ViewButton.Name = "ViewButton"
-        Me.ViewButton.Size = New System.Drawing.Size(120, 26)
+        Me.ViewButton.Size = New Size(120, 26)
         Me.ViewButton.TabIndex = 4
         Me.ViewButton.Text = "Xem"
         '
         'Cmd_List_from_bravalia
         '
-        Me.Cmd_List_from_bravalia.Location = New System.Drawing.Point(500, 166)
+        Me.Cmd_List_from_bravalia.Location = New Point(500, 166)
         Me.Cmd_List_from_bravalia.Name = "Cmd_List_from_bravalia"
-        Me.Cmd_List_from_bravalia.Size = New System.Drawing.Size(120, 26)
+        Me.Cmd_List_from_bravalia.Size = New Size(120, 26)
         Me.Cmd_List_from_bravalia.TabIndex = 5
         Me.Cmd_List_from_bravalia.Text = "Danh sách"
         '
         'PrintAllButton
         '
-        Me.PrintAllButton.Location = New System.Drawing.Point(628, 166)
+        Me.PrintAllButton.Location = New Point(628, 166)
         Me.PrintAllButton.Name = "PrintAllButton"
-        Me.PrintAllButton.Size = New System.Drawing.Size(120, 26)
+        Me.PrintAllButton.Size = New Size(120, 26)
         Me.PrintAllButton.TabIndex = 6
         Me.PrintAllButton.Text = "In tất cả"
         '
         'ExitButton
         '
-        Me.ExitButton.Location = New System.Drawing.Point(628, 260)
+        Me.ExitButton.Location = New Point(628, 260)
         Me.ExitButton.Name = "ExitButton"
-        Me.ExitButton.Size = New System.Drawing.Size(120, 26)
+        Me.ExitButton.Size = New Size(120, 26)
         Me.ExitButton.TabIndex = 7
         Me.ExitButton.Text = "Thoát"
         '
         'ProgressBar
         '
-        Me.ProgressBar.Location = New System.Drawing.Point(500, 230)
+        Me.ProgressBar.Location = New Point(500, 230)
         Me.ProgressBar.Name = "ProgressBar"
-        Me.ProgressBar.Size = New System.Drawing.Size(248, 20)
+        Me.ProgressBar.Size = New Size(248, 20)
         Me.ProgressBar.TabIndex = 8
         '
         'ResultGrid
         '
-        Me.ResultGrid.Location = New System.Drawing.Point(12, 296)
+        Me.ResultGrid.Location = New Point(12, 296)
         Me.ResultGrid.Name = "ResultGrid"
-        Me.ResultGrid.Size = New System.Drawing.Size(736, 292)
+        Me.ResultGrid.Size = New Size(736, 292)
         Me.ResultGrid.TabIndex = 9
         Me.ResultGrid.MainView = Me.ResultGridView
         '
@@ -338,7 +314,7 @@ Partial Class MaterialNormForm2
         '
         'MaterialNormForm2
         '
-        Me.ClientSize = New System.Drawing.Size(760, 600)
+        Me.ClientSize = New Size(760, 600)
         Me.Controls.Add(Me.TitleLabel)
         Me.Controls.Add(Me.InputGroup)
         Me.Controls.Add(Me.ViewOptionsGroup)

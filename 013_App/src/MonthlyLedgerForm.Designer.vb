@@ -76,10 +76,8 @@ Partial Class MonthlyLedgerForm
         '
         'CaptionLabel
         '
-        Me.CaptionLabel.Location = New System.Drawing.Point(12, 10)
+        Me.CaptionLabel.Location = New Point(12, 10)
         Me.CaptionLabel.Name = "CaptionLabel"
-        Me.CaptionLabel.Size = New System.Drawing.Size(560, 18)
-        Me.CaptionLabel.TabIndex = 0
         Me.CaptionLabel.Text = "XỬ LÝ SỐ PHÁT SINH MƯỢN - TRẢ THEO THÁNG"
         '
         'GroupControl2
@@ -96,101 +94,89 @@ Partial Class MonthlyLedgerForm
         Me.GroupControl2.Controls.Add(Me.FromDateEdit)
         Me.GroupControl2.Controls.Add(Me.ToDateLabel)
         Me.GroupControl2.Controls.Add(Me.ToDateEdit)
-        Me.GroupControl2.Location = New System.Drawing.Point(12, 36)
+        Me.GroupControl2.Location = New Point(12, 36)
         Me.GroupControl2.Name = "GroupControl2"
-        Me.GroupControl2.Size = New System.Drawing.Size(576, 150)
+        Me.GroupControl2.Size = New Size(576, 150)
         Me.GroupControl2.TabIndex = 1
         Me.GroupControl2.Text = "Thời gian xử lý"
         '
         'MonthProcessingGroup
         '
-        Me.MonthProcessingGroup.Location = New System.Drawing.Point(12, 26)
+        Me.MonthProcessingGroup.Location = New Point(12, 26)
         Me.MonthProcessingGroup.Name = "MonthProcessingGroup"
-        Me.MonthProcessingGroup.Size = New System.Drawing.Size(330, 28)
+        Me.MonthProcessingGroup.Size = New Size(330, 28)
         Me.MonthProcessingGroup.TabIndex = 0
         Me.MonthProcessingGroup.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Theo tháng"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Theo khoảng thời gian")})
         '
         'MonthLabel
         '
-        Me.MonthLabel.Location = New System.Drawing.Point(12, 66)
+        Me.MonthLabel.Location = New Point(12, 66)
         Me.MonthLabel.Name = "MonthLabel"
-        Me.MonthLabel.Size = New System.Drawing.Size(60, 16)
-        Me.MonthLabel.TabIndex = 1
         Me.MonthLabel.Text = "Tháng"
         '
         'MonthCombo
         '
-        Me.MonthCombo.Location = New System.Drawing.Point(90, 63)
+        Me.MonthCombo.Location = New Point(90, 63)
         Me.MonthCombo.Name = "MonthCombo"
-        Me.MonthCombo.Size = New System.Drawing.Size(100, 20)
+        Me.MonthCombo.Size = New Size(100, 20)
         Me.MonthCombo.TabIndex = 2
         '
         'FromMonthLabel
         '
-        Me.FromMonthLabel.Location = New System.Drawing.Point(210, 66)
+        Me.FromMonthLabel.Location = New Point(210, 66)
         Me.FromMonthLabel.Name = "FromMonthLabel"
-        Me.FromMonthLabel.Size = New System.Drawing.Size(55, 16)
-        Me.FromMonthLabel.TabIndex = 3
         Me.FromMonthLabel.Text = "Từ tháng"
         '
         'FromMonthCombo
         '
-        Me.FromMonthCombo.Location = New System.Drawing.Point(270, 63)
+        Me.FromMonthCombo.Location = New Point(270, 63)
         Me.FromMonthCombo.Name = "FromMonthCombo"
-        Me.FromMonthCombo.Size = New System.Drawing.Size(60, 20)
+        Me.FromMonthCombo.Size = New Size(60, 20)
         Me.FromMonthCombo.TabIndex = 4
         '
         'ToMonthLabel
         '
-        Me.ToMonthLabel.Location = New System.Drawing.Point(350, 66)
+        Me.ToMonthLabel.Location = New Point(350, 66)
         Me.ToMonthLabel.Name = "ToMonthLabel"
-        Me.ToMonthLabel.Size = New System.Drawing.Size(60, 16)
-        Me.ToMonthLabel.TabIndex = 5
         Me.ToMonthLabel.Text = "Đến tháng"
         '
         'ToMonthCombo
         '
-        Me.ToMonthCombo.Location = New System.Drawing.Point(414, 63)
+        Me.ToMonthCombo.Location = New Point(414, 63)
         Me.ToMonthCombo.Name = "ToMonthCombo"
-        Me.ToMonthCombo.Size = New System.Drawing.Size(60, 20)
+        Me.ToMonthCombo.Size = New Size(60, 20)
         Me.ToMonthCombo.TabIndex = 6
         '
         'VoucherDateLabel
         '
-        Me.VoucherDateLabel.Location = New System.Drawing.Point(12, 98)
+        Me.VoucherDateLabel.Location = New Point(12, 98)
         Me.VoucherDateLabel.Name = "VoucherDateLabel"
-        Me.VoucherDateLabel.Size = New System.Drawing.Size(120, 16)
-        Me.VoucherDateLabel.TabIndex = 7
         Me.VoucherDateLabel.Text = "Ngày chứng từ:"
         '
         'FromDateLabel
         '
-        Me.FromDateLabel.Location = New System.Drawing.Point(12, 122)
+        Me.FromDateLabel.Location = New Point(12, 122)
         Me.FromDateLabel.Name = "FromDateLabel"
-        Me.FromDateLabel.Size = New System.Drawing.Size(60, 16)
-        Me.FromDateLabel.TabIndex = 8
         Me.FromDateLabel.Text = "Từ ngày"
         '
         'FromDateEdit
         '
-        Me.FromDateEdit.Location = New System.Drawing.Point(90, 119)
+        Me.FromDateEdit.Location = New Point(90, 119)
         Me.FromDateEdit.Name = "FromDateEdit"
-        Me.FromDateEdit.Size = New System.Drawing.Size(100, 20)
+        Me.FromDateEdit.Size = New Size(100, 20)
         Me.FromDateEdit.TabIndex = 9
         '
         'ToDateLabel
         '
-        Me.ToDateLabel.Location = New System.Drawing.Point(210, 122)
+        Me.ToDateLabel.Location = New Point(210, 122)
         Me.ToDateLabel.Name = "ToDateLabel"
-        Me.ToDateLabel.Size = New System.Drawing.Size(55, 16)
-        Me.ToDateLabel.TabIndex = 10
         Me.ToDateLabel.Text = "Đến ngày"
         '
         'ToDateEdit
         '
-        Me.ToDateEdit.Location = New System.Drawing.Point(270, 119)
+        Me.ToDateEdit.Location = New Point(270, 119)
         Me.ToDateEdit.Name = "ToDateEdit"
-        Me.ToDateEdit.Size = New System.Drawing.Size(100, 20)
+        Me.ToDateEdit.Size = New Size(100, 20)
         Me.ToDateEdit.TabIndex = 11
         '
         'FilterGroup
@@ -199,40 +185,40 @@ Partial Class MonthlyLedgerForm
         Me.FilterGroup.Controls.Add(Me.PickAccountButton)
         Me.FilterGroup.Controls.Add(Me.PickAllAccountsButton)
         Me.FilterGroup.Controls.Add(Me.CurrencyTypeRadio)
-        Me.FilterGroup.Location = New System.Drawing.Point(12, 192)
+        Me.FilterGroup.Location = New Point(12, 192)
         Me.FilterGroup.Name = "FilterGroup"
-        Me.FilterGroup.Size = New System.Drawing.Size(576, 96)
+        Me.FilterGroup.Size = New Size(576, 96)
         Me.FilterGroup.TabIndex = 2
         Me.FilterGroup.Text = "Tài khoản xử lý"
         '
         'AccountCodeEdit
         '
-        Me.AccountCodeEdit.Location = New System.Drawing.Point(12, 28)
+        Me.AccountCodeEdit.Location = New Point(12, 28)
         Me.AccountCodeEdit.Name = "AccountCodeEdit"
-        Me.AccountCodeEdit.Size = New System.Drawing.Size(330, 20)
+        Me.AccountCodeEdit.Size = New Size(330, 20)
         Me.AccountCodeEdit.TabIndex = 0
         '
         'PickAccountButton
         '
-        Me.PickAccountButton.Location = New System.Drawing.Point(350, 25)
+        Me.PickAccountButton.Location = New Point(350, 25)
         Me.PickAccountButton.Name = "PickAccountButton"
-        Me.PickAccountButton.Size = New System.Drawing.Size(100, 26)
+        Me.PickAccountButton.Size = New Size(100, 26)
         Me.PickAccountButton.TabIndex = 1
         Me.PickAccountButton.Text = "Chọn TK"
         '
         'PickAllAccountsButton
         '
-        Me.PickAllAccountsButton.Location = New System.Drawing.Point(458, 25)
+        Me.PickAllAccountsButton.Location = New Point(458, 25)
         Me.PickAllAccountsButton.Name = "PickAllAccountsButton"
-        Me.PickAllAccountsButton.Size = New System.Drawing.Size(106, 26)
+        Me.PickAllAccountsButton.Size = New Size(106, 26)
         Me.PickAllAccountsButton.TabIndex = 2
         Me.PickAllAccountsButton.Text = "Tất cả TK"
         '
         'CurrencyTypeRadio
         '
-        Me.CurrencyTypeRadio.Location = New System.Drawing.Point(12, 58)
+        Me.CurrencyTypeRadio.Location = New Point(12, 58)
         Me.CurrencyTypeRadio.Name = "CurrencyTypeRadio"
-        Me.CurrencyTypeRadio.Size = New System.Drawing.Size(330, 28)
+        Me.CurrencyTypeRadio.Size = New Size(330, 28)
         Me.CurrencyTypeRadio.TabIndex = 3
         Me.CurrencyTypeRadio.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Tiền VNĐ"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Ngoại tệ")})
         '
@@ -246,41 +232,41 @@ Partial Class MonthlyLedgerForm
         Me.OptionsGroup.Controls.Add(Me.CostValueCheck)
         Me.OptionsGroup.Controls.Add(Me.TransferCheck)
         Me.OptionsGroup.Controls.Add(Me.SoleProcessCheck)
-        Me.OptionsGroup.Location = New System.Drawing.Point(12, 294)
+        Me.OptionsGroup.Location = New Point(12, 294)
         Me.OptionsGroup.Name = "OptionsGroup"
-        Me.OptionsGroup.Size = New System.Drawing.Size(576, 92)
+        Me.OptionsGroup.Size = New Size(576, 92)
         Me.OptionsGroup.TabIndex = 3
         Me.OptionsGroup.Text = "Tùy chọn"
         '
         'LoanTypeGroup
         '
-        Me.LoanTypeGroup.Location = New System.Drawing.Point(12, 26)
+        Me.LoanTypeGroup.Location = New Point(12, 26)
         Me.LoanTypeGroup.Name = "LoanTypeGroup"
-        Me.LoanTypeGroup.Size = New System.Drawing.Size(552, 28)
+        Me.LoanTypeGroup.Size = New Size(552, 28)
         Me.LoanTypeGroup.TabIndex = 0
         Me.LoanTypeGroup.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Nhập mượn - nhập trả"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Xuất mượn - xuất trả")})
         '
         'CostValueCheck
         '
-        Me.CostValueCheck.Location = New System.Drawing.Point(12, 62)
+        Me.CostValueCheck.Location = New Point(12, 62)
         Me.CostValueCheck.Name = "CostValueCheck"
-        Me.CostValueCheck.Size = New System.Drawing.Size(170, 19)
+        Me.CostValueCheck.Size = New Size(170, 19)
         Me.CostValueCheck.TabIndex = 1
         Me.CostValueCheck.Text = "Tính giá trị vốn"
         '
         'TransferCheck
         '
-        Me.TransferCheck.Location = New System.Drawing.Point(190, 62)
+        Me.TransferCheck.Location = New Point(190, 62)
         Me.TransferCheck.Name = "TransferCheck"
-        Me.TransferCheck.Size = New System.Drawing.Size(170, 19)
+        Me.TransferCheck.Size = New Size(170, 19)
         Me.TransferCheck.TabIndex = 2
         Me.TransferCheck.Text = "Kết chuyển"
         '
         'SoleProcessCheck
         '
-        Me.SoleProcessCheck.Location = New System.Drawing.Point(368, 62)
+        Me.SoleProcessCheck.Location = New Point(368, 62)
         Me.SoleProcessCheck.Name = "SoleProcessCheck"
-        Me.SoleProcessCheck.Size = New System.Drawing.Size(190, 19)
+        Me.SoleProcessCheck.Size = New Size(190, 19)
         Me.SoleProcessCheck.TabIndex = 3
         Me.SoleProcessCheck.Text = "Xử lý riêng lẻ"
         '
@@ -289,37 +275,37 @@ Partial Class MonthlyLedgerForm
         Me.ActionGroup.Controls.Add(Me.ProgressBar)
         Me.ActionGroup.Controls.Add(Me.ProcessButton)
         Me.ActionGroup.Controls.Add(Me.CloseButton)
-        Me.ActionGroup.Location = New System.Drawing.Point(12, 392)
+        Me.ActionGroup.Location = New Point(12, 392)
         Me.ActionGroup.Name = "ActionGroup"
-        Me.ActionGroup.Size = New System.Drawing.Size(576, 66)
+        Me.ActionGroup.Size = New Size(576, 66)
         Me.ActionGroup.TabIndex = 4
         '
         'ProgressBar
         '
-        Me.ProgressBar.Location = New System.Drawing.Point(12, 28)
+        Me.ProgressBar.Location = New Point(12, 28)
         Me.ProgressBar.Name = "ProgressBar"
-        Me.ProgressBar.Size = New System.Drawing.Size(300, 20)
+        Me.ProgressBar.Size = New Size(300, 20)
         Me.ProgressBar.TabIndex = 0
         '
         'ProcessButton
         '
-        Me.ProcessButton.Location = New System.Drawing.Point(330, 24)
+        Me.ProcessButton.Location = New Point(330, 24)
         Me.ProcessButton.Name = "ProcessButton"
-        Me.ProcessButton.Size = New System.Drawing.Size(110, 28)
+        Me.ProcessButton.Size = New Size(110, 28)
         Me.ProcessButton.TabIndex = 1
         Me.ProcessButton.Text = "Xử lý"
         '
         'CloseButton
         '
-        Me.CloseButton.Location = New System.Drawing.Point(454, 24)
+        Me.CloseButton.Location = New Point(454, 24)
         Me.CloseButton.Name = "CloseButton"
-        Me.CloseButton.Size = New System.Drawing.Size(110, 28)
+        Me.CloseButton.Size = New Size(110, 28)
         Me.CloseButton.TabIndex = 2
         Me.CloseButton.Text = "Thoát"
         '
         'MonthlyLedgerForm
         '
-        Me.ClientSize = New System.Drawing.Size(600, 470)
+        Me.ClientSize = New Size(600, 470)
         Me.Controls.Add(Me.CaptionLabel)
         Me.Controls.Add(Me.GroupControl2)
         Me.Controls.Add(Me.FilterGroup)

@@ -342,4 +342,15 @@ Public NotInheritable Class MonthlySalesReportForm
             RegionLabel.Enabled = True
         End If
     End Sub
+
+    Private Sub MonthlySalesReportForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Key_F(Me, e)
+    End Sub
+
+    ''' <summary>Closing by the user hides the form, as Exit does, so it keeps its choices for next time.</summary>
+    Private Sub MonthlySalesReportForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        If e.CloseReason <> CloseReason.UserClosing Then Return
+        e.Cancel = True
+        Me.Visible = False
+    End Sub
 End Class

@@ -68,10 +68,8 @@ Partial Class ProductNormForm3
         '
         'HeaderLabel
         '
-        Me.HeaderLabel.Location = New System.Drawing.Point(12, 10)
+        Me.HeaderLabel.Location = New Point(12, 10)
         Me.HeaderLabel.Name = "HeaderLabel"
-        Me.HeaderLabel.Size = New System.Drawing.Size(600, 18)
-        Me.HeaderLabel.TabIndex = 0
         Me.HeaderLabel.Text = "ĐỊNH MỨC NGUYÊN LIỆU THEO THÀNH PHẨM"
         '
         'InputGroup
@@ -90,48 +88,42 @@ Partial Class ProductNormForm3
         Me.InputGroup.Controls.Add(Me.MaterialNameTextBox)
         Me.InputGroup.Controls.Add(Me.MaterialUnitLabel)
         Me.InputGroup.Controls.Add(Me.ProductNormTextBox)
-        Me.InputGroup.Location = New System.Drawing.Point(12, 36)
+        Me.InputGroup.Location = New Point(12, 36)
         Me.InputGroup.Name = "InputGroup"
-        Me.InputGroup.Size = New System.Drawing.Size(736, 150)
+        Me.InputGroup.Size = New Size(736, 150)
         Me.InputGroup.TabIndex = 1
         Me.InputGroup.Text = "Nhập định mức"
         '
         'QuantityLabel
         '
-        Me.QuantityLabel.Location = New System.Drawing.Point(12, 120)
+        Me.QuantityLabel.Location = New Point(12, 120)
         Me.QuantityLabel.Name = "QuantityLabel"
-        Me.QuantityLabel.Size = New System.Drawing.Size(90, 16)
-        Me.QuantityLabel.TabIndex = 0
         Me.QuantityLabel.Text = "Định mức"
         '
         'MonthComboBox
         '
-        Me.MonthComboBox.Location = New System.Drawing.Point(110, 27)
+        Me.MonthComboBox.Location = New Point(110, 27)
         Me.MonthComboBox.Name = "MonthComboBox"
-        Me.MonthComboBox.Size = New System.Drawing.Size(180, 20)
+        Me.MonthComboBox.Size = New Size(180, 20)
         Me.MonthComboBox.TabIndex = 1
         Me.MonthComboBox.Properties.Items.AddRange(New Object() {"Tháng 1", "Tháng 2", "Tháng 3", "Tháng 4", "Tháng 5", "Tháng 6", "Tháng 7", "Tháng 8", "Tháng 9", "Tháng 10", "Tháng 11", "Tháng 12"})
         '
         'StageLabel
         '
-        Me.StageLabel.Location = New System.Drawing.Point(310, 30)
+        Me.StageLabel.Location = New Point(310, 30)
         Me.StageLabel.Name = "StageLabel"
-        Me.StageLabel.Size = New System.Drawing.Size(300, 16)
-        Me.StageLabel.TabIndex = 2
         '
         'ProductCodeLabel
         '
-        Me.ProductCodeLabel.Location = New System.Drawing.Point(12, 60)
+        Me.ProductCodeLabel.Location = New Point(12, 60)
         Me.ProductCodeLabel.Name = "ProductCodeLabel"
-        Me.ProductCodeLabel.Size = New System.Drawing.Size(90, 16)
-        Me.ProductCodeLabel.TabIndex = 3
         Me.ProductCodeLabel.Text = "Mã thành phẩm"
         '
         'ProductCodeLookUp
         '
-        Me.ProductCodeLookUp.Location = New System.Drawing.Point(110, 57)
+        Me.ProductCodeLookUp.Location = New Point(110, 57)
         Me.ProductCodeLookUp.Name = "ProductCodeLookUp"
-        Me.ProductCodeLookUp.Size = New System.Drawing.Size(140, 20)
+        Me.ProductCodeLookUp.Size = New Size(140, 20)
         Me.ProductCodeLookUp.TabIndex = 4
         Me.ProductCodeLookUp.Properties.View = Me.ProductCodeView
         '
@@ -141,39 +133,33 @@ Partial Class ProductNormForm3
         '
         'ProductLabel
         '
-        Me.ProductLabel.Location = New System.Drawing.Point(262, 60)
+        Me.ProductLabel.Location = New Point(262, 60)
         Me.ProductLabel.Name = "ProductLabel"
-        Me.ProductLabel.Size = New System.Drawing.Size(60, 16)
-        Me.ProductLabel.TabIndex = 5
         Me.ProductLabel.Text = "Tên"
         '
         'Cbo_ten_thanhpham
         '
-        Me.Cbo_ten_thanhpham.Location = New System.Drawing.Point(326, 57)
+        Me.Cbo_ten_thanhpham.Location = New Point(326, 57)
         Me.Cbo_ten_thanhpham.Name = "Cbo_ten_thanhpham"
-        Me.Cbo_ten_thanhpham.Size = New System.Drawing.Size(260, 20)
+        Me.Cbo_ten_thanhpham.Size = New Size(260, 20)
         Me.Cbo_ten_thanhpham.TabIndex = 6
         '
         'lbl_dvt_thanhpham
         '
-        Me.lbl_dvt_thanhpham.Location = New System.Drawing.Point(596, 60)
+        Me.lbl_dvt_thanhpham.Location = New Point(596, 60)
         Me.lbl_dvt_thanhpham.Name = "lbl_dvt_thanhpham"
-        Me.lbl_dvt_thanhpham.Size = New System.Drawing.Size(100, 16)
-        Me.lbl_dvt_thanhpham.TabIndex = 7
         '
         'MaterialCodeLabel
         '
-        Me.MaterialCodeLabel.Location = New System.Drawing.Point(12, 90)
+        Me.MaterialCodeLabel.Location = New Point(12, 90)
         Me.MaterialCodeLabel.Name = "MaterialCodeLabel"
-        Me.MaterialCodeLabel.Size = New System.Drawing.Size(90, 16)
-        Me.MaterialCodeLabel.TabIndex = 8
         Me.MaterialCodeLabel.Text = "Mã nguyên liệu"
         '
         'MaterialCodeLookUp
         '
-        Me.MaterialCodeLookUp.Location = New System.Drawing.Point(110, 87)
+        Me.MaterialCodeLookUp.Location = New Point(110, 87)
         Me.MaterialCodeLookUp.Name = "MaterialCodeLookUp"
-        Me.MaterialCodeLookUp.Size = New System.Drawing.Size(140, 20)
+        Me.MaterialCodeLookUp.Size = New Size(140, 20)
         Me.MaterialCodeLookUp.TabIndex = 9
         Me.MaterialCodeLookUp.Properties.View = Me.MaterialCodeView
         '
@@ -183,31 +169,27 @@ Partial Class ProductNormForm3
         '
         'MaterialLabel
         '
-        Me.MaterialLabel.Location = New System.Drawing.Point(262, 90)
+        Me.MaterialLabel.Location = New Point(262, 90)
         Me.MaterialLabel.Name = "MaterialLabel"
-        Me.MaterialLabel.Size = New System.Drawing.Size(60, 16)
-        Me.MaterialLabel.TabIndex = 10
         Me.MaterialLabel.Text = "Tên"
         '
         'MaterialNameTextBox
         '
-        Me.MaterialNameTextBox.Location = New System.Drawing.Point(326, 87)
+        Me.MaterialNameTextBox.Location = New Point(326, 87)
         Me.MaterialNameTextBox.Name = "MaterialNameTextBox"
-        Me.MaterialNameTextBox.Size = New System.Drawing.Size(260, 20)
+        Me.MaterialNameTextBox.Size = New Size(260, 20)
         Me.MaterialNameTextBox.TabIndex = 11
         '
         'MaterialUnitLabel
         '
-        Me.MaterialUnitLabel.Location = New System.Drawing.Point(596, 90)
+        Me.MaterialUnitLabel.Location = New Point(596, 90)
         Me.MaterialUnitLabel.Name = "MaterialUnitLabel"
-        Me.MaterialUnitLabel.Size = New System.Drawing.Size(100, 16)
-        Me.MaterialUnitLabel.TabIndex = 12
         '
         'ProductNormTextBox
         '
-        Me.ProductNormTextBox.Location = New System.Drawing.Point(110, 117)
+        Me.ProductNormTextBox.Location = New Point(110, 117)
         Me.ProductNormTextBox.Name = "ProductNormTextBox"
-        Me.ProductNormTextBox.Size = New System.Drawing.Size(140, 20)
+        Me.ProductNormTextBox.Size = New Size(140, 20)
         Me.ProductNormTextBox.TabIndex = 13
         '
         'ProductGroup
@@ -215,41 +197,41 @@ Partial Class ProductNormForm3
         Me.ProductGroup.Controls.Add(Me.Cmd_next_nl)
         Me.ProductGroup.Controls.Add(Me.SaveButton)
         Me.ProductGroup.Controls.Add(Me.ExitButton)
-        Me.ProductGroup.Location = New System.Drawing.Point(12, 192)
+        Me.ProductGroup.Location = New Point(12, 192)
         Me.ProductGroup.Name = "ProductGroup"
-        Me.ProductGroup.Size = New System.Drawing.Size(736, 56)
+        Me.ProductGroup.Size = New Size(736, 56)
         Me.ProductGroup.TabIndex = 2
         Me.ProductGroup.Text = "Thực hiện"
         '
         'Cmd_next_nl
         '
-        Me.Cmd_next_nl.Location = New System.Drawing.Point(12, 22)
+        Me.Cmd_next_nl.Location = New Point(12, 22)
         Me.Cmd_next_nl.Name = "Cmd_next_nl"
-        Me.Cmd_next_nl.Size = New System.Drawing.Size(140, 26)
+        Me.Cmd_next_nl.Size = New Size(140, 26)
         Me.Cmd_next_nl.TabIndex = 0
         Me.Cmd_next_nl.Text = "Tiếp tục"
         '
         'SaveButton
         '
-        Me.SaveButton.Location = New System.Drawing.Point(160, 22)
+        Me.SaveButton.Location = New Point(160, 22)
         Me.SaveButton.Name = "SaveButton"
-        Me.SaveButton.Size = New System.Drawing.Size(140, 26)
+        Me.SaveButton.Size = New Size(140, 26)
         Me.SaveButton.TabIndex = 1
         Me.SaveButton.Text = "Lưu (F4)"
         '
         'ExitButton
         '
-        Me.ExitButton.Location = New System.Drawing.Point(584, 22)
+        Me.ExitButton.Location = New Point(584, 22)
         Me.ExitButton.Name = "ExitButton"
-        Me.ExitButton.Size = New System.Drawing.Size(140, 26)
+        Me.ExitButton.Size = New Size(140, 26)
         Me.ExitButton.TabIndex = 2
         Me.ExitButton.Text = "Thoát"
         '
         'NormGrid
         '
-        Me.NormGrid.Location = New System.Drawing.Point(12, 256)
+        Me.NormGrid.Location = New Point(12, 256)
         Me.NormGrid.Name = "NormGrid"
-        Me.NormGrid.Size = New System.Drawing.Size(736, 292)
+        Me.NormGrid.Size = New Size(736, 292)
         Me.NormGrid.TabIndex = 3
         Me.NormGrid.MainView = Me.NormGridView
         '
@@ -260,7 +242,7 @@ Partial Class ProductNormForm3
         '
         'ProductNormForm3
         '
-        Me.ClientSize = New System.Drawing.Size(760, 560)
+        Me.ClientSize = New Size(760, 560)
         Me.Controls.Add(Me.HeaderLabel)
         Me.Controls.Add(Me.InputGroup)
         Me.Controls.Add(Me.ProductGroup)

@@ -96,70 +96,65 @@ Partial Class ReportPrintForm9
         '
         'TitleLabel
         '
-        Me.TitleLabel.Location = New System.Drawing.Point(12, 10)
+        Me.TitleLabel.Location = New Point(12, 10)
         Me.TitleLabel.Name = "TitleLabel"
-        Me.TitleLabel.Size = New System.Drawing.Size(600, 18)
-        Me.TitleLabel.TabIndex = 0
+        Me.TitleLabel.Size = New Size(600, 18)
         Me.TitleLabel.Text = "LỌC DỮ LIỆU BÁO CÁO"
         '
         'MonthLabel
         '
-        Me.MonthLabel.Location = New System.Drawing.Point(12, 42)
+        Me.MonthLabel.Location = New Point(12, 42)
         Me.MonthLabel.Name = "MonthLabel"
-        Me.MonthLabel.Size = New System.Drawing.Size(60, 16)
-        Me.MonthLabel.TabIndex = 1
+        Me.MonthLabel.Size = New Size(60, 16)
         Me.MonthLabel.Text = "Tháng"
         '
         'cboThang
         '
-        Me.cboThang.Location = New System.Drawing.Point(90, 39)
+        Me.cboThang.Location = New Point(90, 39)
         Me.cboThang.Name = "cboThang"
-        Me.cboThang.Size = New System.Drawing.Size(70, 20)
+        Me.cboThang.Size = New Size(70, 20)
         Me.cboThang.TabIndex = 2
         '
         'FromDateLabel
         '
-        Me.FromDateLabel.Location = New System.Drawing.Point(180, 42)
+        Me.FromDateLabel.Location = New Point(180, 42)
         Me.FromDateLabel.Name = "FromDateLabel"
-        Me.FromDateLabel.Size = New System.Drawing.Size(60, 16)
-        Me.FromDateLabel.TabIndex = 3
+        Me.FromDateLabel.Size = New Size(60, 16)
         Me.FromDateLabel.Text = "Từ ngày"
         '
         'FromDateEditor
         '
-        Me.FromDateEditor.Location = New System.Drawing.Point(246, 39)
+        Me.FromDateEditor.Location = New Point(246, 39)
         Me.FromDateEditor.Name = "FromDateEditor"
-        Me.FromDateEditor.Size = New System.Drawing.Size(110, 20)
+        Me.FromDateEditor.Size = New Size(110, 20)
         Me.FromDateEditor.TabIndex = 4
         '
         'ToDateLabel
         '
-        Me.ToDateLabel.Location = New System.Drawing.Point(376, 42)
+        Me.ToDateLabel.Location = New Point(376, 42)
         Me.ToDateLabel.Name = "ToDateLabel"
-        Me.ToDateLabel.Size = New System.Drawing.Size(60, 16)
-        Me.ToDateLabel.TabIndex = 5
+        Me.ToDateLabel.Size = New Size(60, 16)
         Me.ToDateLabel.Text = "Đến ngày"
         '
         'TxtDenNgay
         '
-        Me.TxtDenNgay.Location = New System.Drawing.Point(442, 39)
+        Me.TxtDenNgay.Location = New Point(442, 39)
         Me.TxtDenNgay.Name = "TxtDenNgay"
-        Me.TxtDenNgay.Size = New System.Drawing.Size(110, 20)
+        Me.TxtDenNgay.Size = New Size(110, 20)
         Me.TxtDenNgay.TabIndex = 6
         '
         'PrintDateLabel
         '
-        Me.PrintDateLabel.Location = New System.Drawing.Point(12, 72)
+        Me.PrintDateLabel.Location = New Point(12, 72)
         Me.PrintDateLabel.Name = "PrintDateLabel"
-        Me.PrintDateLabel.Size = New System.Drawing.Size(60, 16)
-        Me.PrintDateLabel.TabIndex = 7
+        Me.PrintDateLabel.Size = New Size(60, 16)
         Me.PrintDateLabel.Text = "Ngày in"
         '
         'PrintDateEditor
         '
-        Me.PrintDateEditor.Location = New System.Drawing.Point(90, 69)
+        Me.PrintDateEditor.Location = New Point(90, 69)
         Me.PrintDateEditor.Name = "PrintDateEditor"
-        Me.PrintDateEditor.Size = New System.Drawing.Size(110, 20)
+        Me.PrintDateEditor.Size = New Size(110, 20)
         Me.PrintDateEditor.TabIndex = 8
         '
         'FilterGroup
@@ -178,228 +173,216 @@ Partial Class ReportPrintForm9
         Me.FilterGroup.Controls.Add(Me.DmcoCombo)
         Me.FilterGroup.Controls.Add(Me.MarketingLabel)
         Me.FilterGroup.Controls.Add(Me.MarketingCombo)
-        Me.FilterGroup.Location = New System.Drawing.Point(12, 100)
+        Me.FilterGroup.Location = New Point(12, 100)
         Me.FilterGroup.Name = "FilterGroup"
-        Me.FilterGroup.Size = New System.Drawing.Size(616, 250)
+        Me.FilterGroup.Size = New Size(616, 250)
         Me.FilterGroup.TabIndex = 9
         Me.FilterGroup.Text = "Điều kiện lọc"
         '
         'RegionLabel
         '
-        Me.RegionLabel.Location = New System.Drawing.Point(12, 29)
+        Me.RegionLabel.Location = New Point(12, 29)
         Me.RegionLabel.Name = "RegionLabel"
-        Me.RegionLabel.Size = New System.Drawing.Size(110, 16)
-        Me.RegionLabel.TabIndex = 0
+        Me.RegionLabel.Size = New Size(110, 16)
         Me.RegionLabel.Text = "Vùng"
         '
         'RegionCombo
         '
-        Me.RegionCombo.Location = New System.Drawing.Point(130, 26)
+        Me.RegionCombo.Location = New Point(130, 26)
         Me.RegionCombo.Name = "RegionCombo"
-        Me.RegionCombo.Size = New System.Drawing.Size(300, 20)
+        Me.RegionCombo.Size = New Size(300, 20)
         Me.RegionCombo.TabIndex = 1
         '
         'lbl_nv_ban
         '
-        Me.lbl_nv_ban.Location = New System.Drawing.Point(12, 59)
+        Me.lbl_nv_ban.Location = New Point(12, 59)
         Me.lbl_nv_ban.Name = "lbl_nv_ban"
-        Me.lbl_nv_ban.Size = New System.Drawing.Size(110, 16)
-        Me.lbl_nv_ban.TabIndex = 2
+        Me.lbl_nv_ban.Size = New Size(110, 16)
         Me.lbl_nv_ban.Text = "Nhân viên bán"
         '
         'SalesRepCombo
         '
-        Me.SalesRepCombo.Location = New System.Drawing.Point(130, 56)
+        Me.SalesRepCombo.Location = New Point(130, 56)
         Me.SalesRepCombo.Name = "SalesRepCombo"
-        Me.SalesRepCombo.Size = New System.Drawing.Size(300, 20)
+        Me.SalesRepCombo.Size = New Size(300, 20)
         Me.SalesRepCombo.TabIndex = 3
         '
         'CustomerLabel
         '
-        Me.CustomerLabel.Location = New System.Drawing.Point(12, 89)
+        Me.CustomerLabel.Location = New Point(12, 89)
         Me.CustomerLabel.Name = "CustomerLabel"
-        Me.CustomerLabel.Size = New System.Drawing.Size(110, 16)
-        Me.CustomerLabel.TabIndex = 4
+        Me.CustomerLabel.Size = New Size(110, 16)
         Me.CustomerLabel.Text = "Khách hàng"
         '
         'CustomerCombo
         '
-        Me.CustomerCombo.Location = New System.Drawing.Point(130, 86)
+        Me.CustomerCombo.Location = New Point(130, 86)
         Me.CustomerCombo.Name = "CustomerCombo"
-        Me.CustomerCombo.Size = New System.Drawing.Size(300, 20)
+        Me.CustomerCombo.Size = New Size(300, 20)
         Me.CustomerCombo.TabIndex = 5
         '
         'ContractNoLabel
         '
-        Me.ContractNoLabel.Location = New System.Drawing.Point(12, 119)
+        Me.ContractNoLabel.Location = New Point(12, 119)
         Me.ContractNoLabel.Name = "ContractNoLabel"
-        Me.ContractNoLabel.Size = New System.Drawing.Size(110, 16)
-        Me.ContractNoLabel.TabIndex = 6
+        Me.ContractNoLabel.Size = New Size(110, 16)
         Me.ContractNoLabel.Text = "Số hợp đồng"
         '
         'ContractNoCombo
         '
-        Me.ContractNoCombo.Location = New System.Drawing.Point(130, 116)
+        Me.ContractNoCombo.Location = New Point(130, 116)
         Me.ContractNoCombo.Name = "ContractNoCombo"
-        Me.ContractNoCombo.Size = New System.Drawing.Size(300, 20)
+        Me.ContractNoCombo.Size = New Size(300, 20)
         Me.ContractNoCombo.TabIndex = 7
         '
         'ProductGroupLabel
         '
-        Me.ProductGroupLabel.Location = New System.Drawing.Point(12, 149)
+        Me.ProductGroupLabel.Location = New Point(12, 149)
         Me.ProductGroupLabel.Name = "ProductGroupLabel"
-        Me.ProductGroupLabel.Size = New System.Drawing.Size(110, 16)
-        Me.ProductGroupLabel.TabIndex = 8
+        Me.ProductGroupLabel.Size = New Size(110, 16)
         Me.ProductGroupLabel.Text = "Nhóm hàng"
         '
         'Cbo_nhom_hh
         '
-        Me.Cbo_nhom_hh.Location = New System.Drawing.Point(130, 146)
+        Me.Cbo_nhom_hh.Location = New Point(130, 146)
         Me.Cbo_nhom_hh.Name = "Cbo_nhom_hh"
-        Me.Cbo_nhom_hh.Size = New System.Drawing.Size(300, 20)
+        Me.Cbo_nhom_hh.Size = New Size(300, 20)
         Me.Cbo_nhom_hh.TabIndex = 9
         '
         'DmcoLabel
         '
-        Me.DmcoLabel.Location = New System.Drawing.Point(12, 179)
+        Me.DmcoLabel.Location = New Point(12, 179)
         Me.DmcoLabel.Name = "DmcoLabel"
-        Me.DmcoLabel.Size = New System.Drawing.Size(110, 16)
-        Me.DmcoLabel.TabIndex = 10
+        Me.DmcoLabel.Size = New Size(110, 16)
         Me.DmcoLabel.Text = "Cơ quan"
         '
         'DmcoCombo
         '
-        Me.DmcoCombo.Location = New System.Drawing.Point(130, 176)
+        Me.DmcoCombo.Location = New Point(130, 176)
         Me.DmcoCombo.Name = "DmcoCombo"
-        Me.DmcoCombo.Size = New System.Drawing.Size(300, 20)
+        Me.DmcoCombo.Size = New Size(300, 20)
         Me.DmcoCombo.TabIndex = 11
         '
         'MarketingLabel
         '
-        Me.MarketingLabel.Location = New System.Drawing.Point(12, 209)
+        Me.MarketingLabel.Location = New Point(12, 209)
         Me.MarketingLabel.Name = "MarketingLabel"
-        Me.MarketingLabel.Size = New System.Drawing.Size(110, 16)
-        Me.MarketingLabel.TabIndex = 12
+        Me.MarketingLabel.Size = New Size(110, 16)
         Me.MarketingLabel.Text = "Tiếp thị"
         '
         'MarketingCombo
         '
-        Me.MarketingCombo.Location = New System.Drawing.Point(130, 206)
+        Me.MarketingCombo.Location = New Point(130, 206)
         Me.MarketingCombo.Name = "MarketingCombo"
-        Me.MarketingCombo.Size = New System.Drawing.Size(300, 20)
+        Me.MarketingCombo.Size = New Size(300, 20)
         Me.MarketingCombo.TabIndex = 13
         '
         'DebitAccountLabel
         '
-        Me.DebitAccountLabel.Location = New System.Drawing.Point(12, 363)
+        Me.DebitAccountLabel.Location = New Point(12, 363)
         Me.DebitAccountLabel.Name = "DebitAccountLabel"
-        Me.DebitAccountLabel.Size = New System.Drawing.Size(110, 16)
-        Me.DebitAccountLabel.TabIndex = 10
+        Me.DebitAccountLabel.Size = New Size(110, 16)
         Me.DebitAccountLabel.Text = "TK nợ"
         '
         'DebitAccountEditor
         '
-        Me.DebitAccountEditor.Location = New System.Drawing.Point(142, 360)
+        Me.DebitAccountEditor.Location = New Point(142, 360)
         Me.DebitAccountEditor.Name = "DebitAccountEditor"
-        Me.DebitAccountEditor.Size = New System.Drawing.Size(300, 20)
+        Me.DebitAccountEditor.Size = New Size(300, 20)
         Me.DebitAccountEditor.TabIndex = 11
         '
         'VoucherTypeLabel
         '
-        Me.VoucherTypeLabel.Location = New System.Drawing.Point(12, 393)
+        Me.VoucherTypeLabel.Location = New Point(12, 393)
         Me.VoucherTypeLabel.Name = "VoucherTypeLabel"
-        Me.VoucherTypeLabel.Size = New System.Drawing.Size(110, 16)
-        Me.VoucherTypeLabel.TabIndex = 12
+        Me.VoucherTypeLabel.Size = New Size(110, 16)
         Me.VoucherTypeLabel.Text = "Loại TK"
         '
         'VoucherTypeCombo
         '
-        Me.VoucherTypeCombo.Location = New System.Drawing.Point(142, 390)
+        Me.VoucherTypeCombo.Location = New Point(142, 390)
         Me.VoucherTypeCombo.Name = "VoucherTypeCombo"
-        Me.VoucherTypeCombo.Size = New System.Drawing.Size(300, 20)
+        Me.VoucherTypeCombo.Size = New Size(300, 20)
         Me.VoucherTypeCombo.TabIndex = 13
         '
         'RevenueAccountLabel
         '
-        Me.RevenueAccountLabel.Location = New System.Drawing.Point(12, 423)
+        Me.RevenueAccountLabel.Location = New Point(12, 423)
         Me.RevenueAccountLabel.Name = "RevenueAccountLabel"
-        Me.RevenueAccountLabel.Size = New System.Drawing.Size(110, 16)
-        Me.RevenueAccountLabel.TabIndex = 14
+        Me.RevenueAccountLabel.Size = New Size(110, 16)
         Me.RevenueAccountLabel.Text = "TK doanh thu"
         '
         'RevenueAccountEditor
         '
-        Me.RevenueAccountEditor.Location = New System.Drawing.Point(142, 420)
+        Me.RevenueAccountEditor.Location = New Point(142, 420)
         Me.RevenueAccountEditor.Name = "RevenueAccountEditor"
-        Me.RevenueAccountEditor.Size = New System.Drawing.Size(300, 20)
+        Me.RevenueAccountEditor.Size = New Size(300, 20)
         Me.RevenueAccountEditor.TabIndex = 15
         '
         'SortEditor
         '
-        Me.SortEditor.Location = New System.Drawing.Point(142, 450)
+        Me.SortEditor.Location = New Point(142, 450)
         Me.SortEditor.Name = "SortEditor"
-        Me.SortEditor.Size = New System.Drawing.Size(300, 20)
+        Me.SortEditor.Size = New Size(300, 20)
         Me.SortEditor.TabIndex = 16
         '
         'OptionsGroup
         '
         Me.OptionsGroup.Controls.Add(Me.ColorModeRadio)
-        Me.OptionsGroup.Location = New System.Drawing.Point(456, 360)
+        Me.OptionsGroup.Location = New Point(456, 360)
         Me.OptionsGroup.Name = "OptionsGroup"
-        Me.OptionsGroup.Size = New System.Drawing.Size(172, 90)
+        Me.OptionsGroup.Size = New Size(172, 90)
         Me.OptionsGroup.TabIndex = 17
         Me.OptionsGroup.Text = "Màu in"
         '
         'ColorModeRadio
         '
-        Me.ColorModeRadio.Location = New System.Drawing.Point(8, 24)
+        Me.ColorModeRadio.Location = New Point(8, 24)
         Me.ColorModeRadio.Name = "ColorModeRadio"
-        Me.ColorModeRadio.Size = New System.Drawing.Size(156, 58)
+        Me.ColorModeRadio.Size = New Size(156, 58)
         Me.ColorModeRadio.TabIndex = 0
         Me.ColorModeRadio.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem("1", "In màu"), New DevExpress.XtraEditors.Controls.RadioGroupItem("0", "Trắng đen")})
         Me.ColorModeRadio.SelectedIndex = 0
         '
         'StatusLabel
         '
-        Me.StatusLabel.Location = New System.Drawing.Point(12, 482)
+        Me.StatusLabel.Location = New Point(12, 482)
         Me.StatusLabel.Name = "StatusLabel"
-        Me.StatusLabel.Size = New System.Drawing.Size(300, 16)
-        Me.StatusLabel.TabIndex = 18
         '
         'ProgressBar
         '
-        Me.ProgressBar.Location = New System.Drawing.Point(12, 504)
+        Me.ProgressBar.Location = New Point(12, 504)
         Me.ProgressBar.Name = "ProgressBar"
-        Me.ProgressBar.Size = New System.Drawing.Size(300, 20)
+        Me.ProgressBar.Size = New Size(300, 20)
         Me.ProgressBar.TabIndex = 19
         '
         'CmdOK
         '
-        Me.CmdOK.Location = New System.Drawing.Point(320, 500)
+        Me.CmdOK.Location = New Point(320, 500)
         Me.CmdOK.Name = "CmdOK"
-        Me.CmdOK.Size = New System.Drawing.Size(100, 28)
+        Me.CmdOK.Size = New Size(100, 28)
         Me.CmdOK.TabIndex = 20
         Me.CmdOK.Text = "Đồng ý"
         '
         'ListAllButton
         '
-        Me.ListAllButton.Location = New System.Drawing.Point(424, 500)
+        Me.ListAllButton.Location = New Point(424, 500)
         Me.ListAllButton.Name = "ListAllButton"
-        Me.ListAllButton.Size = New System.Drawing.Size(100, 28)
+        Me.ListAllButton.Size = New Size(100, 28)
         Me.ListAllButton.TabIndex = 21
         Me.ListAllButton.Text = "Xuất Excel"
         '
         'ExitButton
         '
-        Me.ExitButton.Location = New System.Drawing.Point(528, 500)
+        Me.ExitButton.Location = New Point(528, 500)
         Me.ExitButton.Name = "ExitButton"
-        Me.ExitButton.Size = New System.Drawing.Size(100, 28)
+        Me.ExitButton.Size = New Size(100, 28)
         Me.ExitButton.TabIndex = 22
         Me.ExitButton.Text = "Thoát"
         '
         'ReportPrintForm9
         '
-        Me.ClientSize = New System.Drawing.Size(640, 560)
+        Me.ClientSize = New Size(640, 560)
         Me.Controls.Add(Me.TitleLabel)
         Me.Controls.Add(Me.MonthLabel)
         Me.Controls.Add(Me.cboThang)

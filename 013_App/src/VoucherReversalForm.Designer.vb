@@ -89,33 +89,33 @@ Partial Class VoucherReversalForm
         '
         'TopDockArea
         '
-        Me.TopDockArea.Location = New System.Drawing.Point(0, 0)
+        Me.TopDockArea.Location = New Point(0, 0)
         Me.TopDockArea.Name = "TopDockArea"
-        Me.TopDockArea.Size = New System.Drawing.Size(960, 0)
+        Me.TopDockArea.Size = New Size(960, 0)
         Me.TopDockArea.TabIndex = 0
         Me.TopDockArea.Dock = System.Windows.Forms.DockStyle.Top
         '
         'BottomDockArea
         '
-        Me.BottomDockArea.Location = New System.Drawing.Point(0, 620)
+        Me.BottomDockArea.Location = New Point(0, 620)
         Me.BottomDockArea.Name = "BottomDockArea"
-        Me.BottomDockArea.Size = New System.Drawing.Size(960, 0)
+        Me.BottomDockArea.Size = New Size(960, 0)
         Me.BottomDockArea.TabIndex = 1
         Me.BottomDockArea.Dock = System.Windows.Forms.DockStyle.Bottom
         '
         'LeftDockArea
         '
-        Me.LeftDockArea.Location = New System.Drawing.Point(0, 0)
+        Me.LeftDockArea.Location = New Point(0, 0)
         Me.LeftDockArea.Name = "LeftDockArea"
-        Me.LeftDockArea.Size = New System.Drawing.Size(0, 620)
+        Me.LeftDockArea.Size = New Size(0, 620)
         Me.LeftDockArea.TabIndex = 2
         Me.LeftDockArea.Dock = System.Windows.Forms.DockStyle.Left
         '
         'RightDockArea
         '
-        Me.RightDockArea.Location = New System.Drawing.Point(960, 0)
+        Me.RightDockArea.Location = New Point(960, 0)
         Me.RightDockArea.Name = "RightDockArea"
-        Me.RightDockArea.Size = New System.Drawing.Size(0, 620)
+        Me.RightDockArea.Size = New Size(0, 620)
         Me.RightDockArea.TabIndex = 3
         Me.RightDockArea.Dock = System.Windows.Forms.DockStyle.Right
         '
@@ -128,63 +128,57 @@ Partial Class VoucherReversalForm
         Me.SecondaryGroup.Controls.Add(Me.DatabaseListLabel)
         Me.SecondaryGroup.Controls.Add(Me.MonthComboBox)
         Me.SecondaryGroup.Controls.Add(Me.OpenFixedAssetButton)
-        Me.SecondaryGroup.Location = New System.Drawing.Point(8, 8)
+        Me.SecondaryGroup.Location = New Point(8, 8)
         Me.SecondaryGroup.Name = "SecondaryGroup"
-        Me.SecondaryGroup.Size = New System.Drawing.Size(944, 64)
+        Me.SecondaryGroup.Size = New Size(944, 64)
         Me.SecondaryGroup.TabIndex = 4
         Me.SecondaryGroup.Text = "Điều kiện lọc"
         '
         'VoucherDateLabel
         '
-        Me.VoucherDateLabel.Location = New System.Drawing.Point(12, 30)
+        Me.VoucherDateLabel.Location = New Point(12, 30)
         Me.VoucherDateLabel.Name = "VoucherDateLabel"
-        Me.VoucherDateLabel.Size = New System.Drawing.Size(50, 16)
-        Me.VoucherDateLabel.TabIndex = 0
         Me.VoucherDateLabel.Text = "Từ ngày"
         '
         'txt_tu_ngay
         '
-        Me.txt_tu_ngay.Location = New System.Drawing.Point(66, 27)
+        Me.txt_tu_ngay.Location = New Point(66, 27)
         Me.txt_tu_ngay.Name = "txt_tu_ngay"
-        Me.txt_tu_ngay.Size = New System.Drawing.Size(100, 20)
+        Me.txt_tu_ngay.Size = New Size(100, 20)
         Me.txt_tu_ngay.TabIndex = 1
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(182, 30)
+        Me.Label8.Location = New Point(182, 30)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(55, 16)
-        Me.Label8.TabIndex = 2
         Me.Label8.Text = "Đến ngày"
         '
         'ToDateEdit
         '
-        Me.ToDateEdit.Location = New System.Drawing.Point(240, 27)
+        Me.ToDateEdit.Location = New Point(240, 27)
         Me.ToDateEdit.Name = "ToDateEdit"
-        Me.ToDateEdit.Size = New System.Drawing.Size(100, 20)
+        Me.ToDateEdit.Size = New Size(100, 20)
         Me.ToDateEdit.TabIndex = 3
         '
         'DatabaseListLabel
         '
-        Me.DatabaseListLabel.Location = New System.Drawing.Point(360, 30)
+        Me.DatabaseListLabel.Location = New Point(360, 30)
         Me.DatabaseListLabel.Name = "DatabaseListLabel"
-        Me.DatabaseListLabel.Size = New System.Drawing.Size(40, 16)
-        Me.DatabaseListLabel.TabIndex = 4
         Me.DatabaseListLabel.Text = "Tháng"
         '
         'MonthComboBox
         '
-        Me.MonthComboBox.Location = New System.Drawing.Point(404, 27)
+        Me.MonthComboBox.Location = New Point(404, 27)
         Me.MonthComboBox.Name = "MonthComboBox"
-        Me.MonthComboBox.Size = New System.Drawing.Size(70, 20)
+        Me.MonthComboBox.Size = New Size(70, 20)
         Me.MonthComboBox.TabIndex = 5
         Me.MonthComboBox.Properties.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12"})
         '
         'OpenFixedAssetButton
         '
-        Me.OpenFixedAssetButton.Location = New System.Drawing.Point(494, 24)
+        Me.OpenFixedAssetButton.Location = New Point(494, 24)
         Me.OpenFixedAssetButton.Name = "OpenFixedAssetButton"
-        Me.OpenFixedAssetButton.Size = New System.Drawing.Size(120, 26)
+        Me.OpenFixedAssetButton.Size = New Size(120, 26)
         Me.OpenFixedAssetButton.TabIndex = 6
         Me.OpenFixedAssetButton.Text = "Lọc chứng từ (F3)"
         '
@@ -197,9 +191,9 @@ Partial Class VoucherReversalForm
         Me.MainTabControl.Controls.Add(Me.TabPage5)
         Me.MainTabControl.Controls.Add(Me.XtraTabPage6)
         Me.MainTabControl.Controls.Add(Me.TabPage7)
-        Me.MainTabControl.Location = New System.Drawing.Point(8, 80)
+        Me.MainTabControl.Location = New Point(8, 80)
         Me.MainTabControl.Name = "MainTabControl"
-        Me.MainTabControl.Size = New System.Drawing.Size(944, 470)
+        Me.MainTabControl.Size = New Size(944, 470)
         Me.MainTabControl.TabIndex = 5
         '
         'XtraTabPage2
@@ -213,9 +207,9 @@ Partial Class VoucherReversalForm
         '
         'DmGridControl
         '
-        Me.DmGridControl.Location = New System.Drawing.Point(4, 4)
+        Me.DmGridControl.Location = New Point(4, 4)
         Me.DmGridControl.Name = "DmGridControl"
-        Me.DmGridControl.Size = New System.Drawing.Size(460, 434)
+        Me.DmGridControl.Size = New Size(460, 434)
         Me.DmGridControl.TabIndex = 0
         Me.DmGridControl.MainView = Me.DmGridView
         '
@@ -226,9 +220,9 @@ Partial Class VoucherReversalForm
         '
         'VoucherGridControl
         '
-        Me.VoucherGridControl.Location = New System.Drawing.Point(470, 4)
+        Me.VoucherGridControl.Location = New Point(470, 4)
         Me.VoucherGridControl.Name = "VoucherGridControl"
-        Me.VoucherGridControl.Size = New System.Drawing.Size(462, 210)
+        Me.VoucherGridControl.Size = New Size(462, 210)
         Me.VoucherGridControl.TabIndex = 1
         Me.VoucherGridControl.MainView = Me.VoucherGridView
         '
@@ -239,9 +233,9 @@ Partial Class VoucherReversalForm
         '
         'DetailGridControl
         '
-        Me.DetailGridControl.Location = New System.Drawing.Point(470, 220)
+        Me.DetailGridControl.Location = New Point(470, 220)
         Me.DetailGridControl.Name = "DetailGridControl"
-        Me.DetailGridControl.Size = New System.Drawing.Size(462, 218)
+        Me.DetailGridControl.Size = New Size(462, 218)
         Me.DetailGridControl.TabIndex = 2
         Me.DetailGridControl.MainView = Me.DetailGridView
         '
@@ -259,9 +253,9 @@ Partial Class VoucherReversalForm
         '
         'Lst_DanhMuc_XuLy
         '
-        Me.Lst_DanhMuc_XuLy.Location = New System.Drawing.Point(4, 4)
+        Me.Lst_DanhMuc_XuLy.Location = New Point(4, 4)
         Me.Lst_DanhMuc_XuLy.Name = "Lst_DanhMuc_XuLy"
-        Me.Lst_DanhMuc_XuLy.Size = New System.Drawing.Size(928, 434)
+        Me.Lst_DanhMuc_XuLy.Size = New Size(928, 434)
         Me.Lst_DanhMuc_XuLy.TabIndex = 0
         '
         'TabPage3
@@ -297,9 +291,9 @@ Partial Class VoucherReversalForm
         '
         'FixedAssetGridControl
         '
-        Me.FixedAssetGridControl.Location = New System.Drawing.Point(4, 4)
+        Me.FixedAssetGridControl.Location = New Point(4, 4)
         Me.FixedAssetGridControl.Name = "FixedAssetGridControl"
-        Me.FixedAssetGridControl.Size = New System.Drawing.Size(928, 434)
+        Me.FixedAssetGridControl.Size = New Size(928, 434)
         Me.FixedAssetGridControl.TabIndex = 0
         Me.FixedAssetGridControl.MainView = Me.FixedAssetGridView
         '
@@ -312,31 +306,31 @@ Partial Class VoucherReversalForm
         '
         Me.PrimaryGroup.Controls.Add(Me.ProcessButton)
         Me.PrimaryGroup.Controls.Add(Me.ExitButton)
-        Me.PrimaryGroup.Location = New System.Drawing.Point(8, 556)
+        Me.PrimaryGroup.Location = New Point(8, 556)
         Me.PrimaryGroup.Name = "PrimaryGroup"
-        Me.PrimaryGroup.Size = New System.Drawing.Size(944, 56)
+        Me.PrimaryGroup.Size = New Size(944, 56)
         Me.PrimaryGroup.TabIndex = 6
         Me.PrimaryGroup.Text = "Thực hiện"
         '
         'ProcessButton
         '
-        Me.ProcessButton.Location = New System.Drawing.Point(12, 22)
+        Me.ProcessButton.Location = New Point(12, 22)
         Me.ProcessButton.Name = "ProcessButton"
-        Me.ProcessButton.Size = New System.Drawing.Size(120, 26)
+        Me.ProcessButton.Size = New Size(120, 26)
         Me.ProcessButton.TabIndex = 0
         Me.ProcessButton.Text = "Xử lý"
         '
         'ExitButton
         '
-        Me.ExitButton.Location = New System.Drawing.Point(812, 22)
+        Me.ExitButton.Location = New Point(812, 22)
         Me.ExitButton.Name = "ExitButton"
-        Me.ExitButton.Size = New System.Drawing.Size(120, 26)
+        Me.ExitButton.Size = New Size(120, 26)
         Me.ExitButton.TabIndex = 1
         Me.ExitButton.Text = "Thoát"
         '
         'VoucherReversalForm
         '
-        Me.ClientSize = New System.Drawing.Size(960, 620)
+        Me.ClientSize = New Size(960, 620)
         Me.Controls.Add(Me.TopDockArea)
         Me.Controls.Add(Me.BottomDockArea)
         Me.Controls.Add(Me.LeftDockArea)

@@ -24,4 +24,33 @@ Public Class WarehouseTransferFormTests
             Assert.Equal("K1,K2", f.UnprocessedWarehouseEdit.Text)
         End Using
     End Sub
+    <Fact>
+    Public Sub ProcessingBeforeTheOpeningStockSaysSo()
+        TestDatabase.Create()
+        Using f As New WarehouseTransferForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.ProcessButton.PerformClick()
+            Assert.StartsWith("Chưa tính tồn đầu kỳ", Assert.Single(boxes.Texts))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ProcessingHandsTheChoicesToTheTransferDialogWhichLogsTheRequest()
+        TestDatabase.Create()
+        TestDatabase.Exec("CREATE TABLE Tmp_tkTonKho (Mk_Kho nvarchar(20) NULL)")
+        TestDatabase.Exec("INSERT INTO Tmp_tkTonKho (Mk_Kho) VALUES ('K1')")
+        Using f As New WarehouseTransferForm()
+            f.Show()
+            f.UnprocessedWarehouseEdit.Text = "K9"
+            f.ExportToExcelCheck.Checked = True
+            Dim seen As String = Nothing
+            WhenShown(Of mm)(Sub(d)
+                                 seen = d.Txt_KhoKPXL.Text & "|" & d.i_Thang & "|" & d.opt_XuatExcel.Checked & "|" & d.Opt_GopTheoHoaDon.Checked
+                                 d.OkButton.PerformClick()
+                             End Sub)
+            f.ProcessButton.PerformClick()
+            Assert.Equal("K9|" & Today.Month & "|True|False", seen)
+        End Using
+        Assert.Equal("19", TestDatabase.Scalar("SELECT Ma_CN FROM BrariTor_DACID"))
+    End Sub
 End Class

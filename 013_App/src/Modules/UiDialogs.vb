@@ -119,3 +119,11 @@ Public NotInheritable Class CMD_DMVT
         End Try
     End Sub
 End Class
+
+''' <summary>GridListForm's F12 closes the list and brings back this grid screen (on_fn), which no other form of the program does.</summary>
+Partial Class ClosableGridForm
+    Public Sub on_fn()
+        Show()
+        Activate()
+    End Sub
+End Class
