@@ -140,13 +140,16 @@ Public Class AccountPostingForm
     ''' <summary>
     ''' The period's closing entry (voucher KC): the balance that the debit account's rows of the month
     ''' leave on its credit side, times the rate in %, goes to the credit account on the month's last day
-    ''' (a debit balance the other way). Run again, it replaces its entry.
+    ''' (a debit balance the other way). Run again, it replaces its entry; refused in a closed period.
     ''' </summary>
     Private Sub Ket_chuyen()
         Dim tkNo = AccValue(txt_tkno), tkCo = AccValue(CreditLookUp)
         If tkNo = "" OrElse tkCo = "" Then Return
         Dim obj As New mayxuat, giaidoan = CInt(Me.StageTextBox.Text) * 100 + 1
         Dim d1 = Date.ParseExact(obj.timngaydauthang(giaidoan), "dd/MM/yyyy", Nothing), d2 = Date.ParseExact(obj.timngaycuoithang(giaidoan), "dd/MM/yyyy", Nothing)
+        If CInt(AccQuery("SELECT COUNT(*) FROM Khoa_so WHERE Ngay_khoa >= @p0", {d2}).Rows(0)(0)) > 0 Then
+            MsgBox("Kỳ " & Me.StageTextBox.Text & " đã khoá sổ, không kết chuyển được.", MsgBoxStyle.Exclamation) : Return
+        End If
         Dim soCt = "KC" & Me.StageTextBox.Text & "-" & tkNo & "-" & tkCo
         AccExec("DELETE FROM Ct WHERE ma_ct = 'KC' AND so_ct = @p0", soCt)
         Dim du = CDec(AccQuery("SELECT ISNULL(SUM(Ps_co - Ps_no), 0) FROM v_so_cai WHERE Tk LIKE @p0 AND ngay_ct >= @p1 AND ngay_ct <= @p2", {tkNo & "%", d1, d2}).Rows(0)(0)) * CDec(Val(RateTextBox.Text)) / 100

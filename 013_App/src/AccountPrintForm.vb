@@ -91,7 +91,7 @@ Public NotInheritable Class AccountPrintForm
         If OptChiInhdNo.Checked Then w &= " AND s.Ma_dtpn IN (SELECT Ma_dtpn FROM v_so_cai WHERE Tk LIKE " & AccArg(a, Para_1 & "%") & " AND ngay_ct <= " & AccArg(a, Para_7) & " GROUP BY Ma_dtpn HAVING SUM(Ps_no - Ps_co) > 0)"
         Dim t = AccLedger(Para_6, Para_7, w, a, OptLoaiTien.SelectedIndex = 1, Para_15 = 0, If(Para_15 = 0, "s.ngay_ct, s.so_ct", "s.Ma_dtpn, s.ngay_ct, s.so_ct"))
         AccReport(If(OptNgonNgu.SelectedIndex = 1, "PAYABLES/RECEIVABLES LEDGER", "SỔ CHI TIẾT CÔNG NỢ"), AccPeriod(Para_6, Para_7, Para_8, " - TK " & Para_1 & If(Para_15 = 0, " - " & Para_2, "")), t,
-            "ngay_ct|Ngày|70", "so_ct|Số CT|60", "Ma_dtpn|Đối tượng|70", "dien_giai|Diễn giải|200", "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90", "Du|Số dư|90")
+            "ngay_ct|Ngày|70", "so_ct|Số CT|80", "Ma_dtpn|Đối tượng|70", "dien_giai|Diễn giải|200", "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90", "Du|Số dư|90")
     End Sub
 End Class
 
@@ -109,7 +109,7 @@ Friend Module AccountForms
     Friend Const SqlMarketing As String = "SELECT Ma_tt, Ma_tt_Ten FROM dmbp ORDER BY Ma_tt"
     Friend ReadOnly BalanceColumns As String() = {"Ma|Mã|70", "Ten|Tên|150", "Dn_dau|Dư nợ đầu kỳ|85", "Dc_dau|Dư có đầu kỳ|85", "Ps_no|Phát sinh nợ|85", "Ps_co|Phát sinh có|85", "Dn_cuoi|Dư nợ cuối kỳ|85", "Dc_cuoi|Dư có cuối kỳ|85"}
     Friend ReadOnly StockColumns As String() = {"Ma|Mã vật tư|70", "Ten|Tên vật tư|140", "Sl_dau|SL đầu|55", "Dn_dau|Tiền đầu kỳ|80", "Sl_no|SL nhập|55", "Ps_no|Tiền nhập|80", "Sl_co|SL xuất|55", "Ps_co|Tiền xuất|80", "Sl_cuoi|SL cuối|55", "Dn_cuoi|Tiền cuối kỳ|80"}
-    Friend ReadOnly StockLedgerColumns As String() = {"ngay_ct|Ngày|70", "so_ct|Số CT|60", "ma_vt|Vật tư|60", "dien_giai|Diễn giải|160", "Tk_du|TK ĐƯ|50", "Sl_no|SL nhập|55", "Ps_no|Tiền nhập|80", "Sl_co|SL xuất|55", "Ps_co|Tiền xuất|80", "Du|Tồn (tiền)|80"}
+    Friend ReadOnly StockLedgerColumns As String() = {"ngay_ct|Ngày|70", "so_ct|Số CT|80", "ma_vt|Vật tư|60", "dien_giai|Diễn giải|160", "Tk_du|TK ĐƯ|50", "Sl_no|SL nhập|55", "Ps_no|Tiền nhập|80", "Sl_co|SL xuất|55", "Ps_co|Tiền xuất|80", "Du|Tồn (tiền)|80"}
     ''' <summary>The report last shown by a print form.</summary>
     Friend AccLastReport As DevExpress.XtraReports.UI.XtraReport
 
@@ -295,7 +295,15 @@ Friend Module AccountForms
         head.Controls.Add(lbl(subtitle, 40, 38, 700, Nothing))
         Dim x As Single = 40
         For Each c In columns
-            Dim s = c.Split("|"c), w = CSng(s(2))
+            Dim s = c.Split("|"c), w = CSng(s(2)), col = rows.Columns(s(0))
+            ' Numbers (#,##0.##) and dates (dd/MM/yyyy) are shown from a text column beside theirs.
+            If col IsNot Nothing AndAlso col.DataType IsNot GetType(String) AndAlso Not rows.Columns.Contains(s(0) & "_s") Then
+                rows.Columns.Add(s(0) & "_s", GetType(String))
+                For Each r As DataRow In rows.Rows
+                    If Not IsDBNull(r(col)) Then r(s(0) & "_s") = If(TypeOf r(col) Is Date, AccDateText(CDate(r(col))), CDec(r(col)).ToString("#,##0.##", Globalization.CultureInfo.InvariantCulture))
+                Next
+            End If
+            If col IsNot Nothing AndAlso col.DataType IsNot GetType(String) Then s(0) &= "_s"
             page.Controls.Add(lbl(s(1), x, 2, w, New Font("Tahoma", 8, FontStyle.Bold)))
             Dim cell = lbl("", x, 0, w, New Font("Tahoma", 8))
             cell.DataBindings.Add("Text", Nothing, s(0))

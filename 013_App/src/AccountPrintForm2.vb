@@ -74,7 +74,7 @@ Public NotInheritable Class AccountPrintForm2
         Dim a As New List(Of Object)
         Dim t = AccLedger(tungay, denngay, " AND s.Tk LIKE " & AccArg(a, temp & "%"), a, OptLoaiTien.SelectedIndex = 1, True)
         f7 = CDbl(t.Rows(0)("Du")) : f8 = CDbl(t.Rows(t.Rows.Count - 1)("Ps_no")) : f9 = CDbl(t.Rows(t.Rows.Count - 1)("Ps_co")) : f10 = CDbl(t.Rows(t.Rows.Count - 1)("Du"))
-        Dim cols As New List(Of String) From {"ngay_ct|Ngày|70", "so_ct|Số CT|60"}
+        Dim cols As New List(Of String) From {"ngay_ct|Ngày|70", "so_ct|Số CT|80"}
         If OptCoInLctg.Checked Then cols.Add("ma_ct|Loại|40")
         If OptInHd.Checked Then cols.Add("so_hoadon|Hoá đơn|60")
         If OptInMakh.Checked Then cols.Add("Ma_dtpn|Mã KH|60")

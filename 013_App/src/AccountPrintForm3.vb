@@ -159,7 +159,7 @@ Public Class AccountPrintForm3
         Dim nt = OptLoaiTien.SelectedIndex = 1, title = If(OptNgonNgu.SelectedIndex = 1, "SUMMARY OF RECEIVABLES AND PAYABLES", "BẢNG TỔNG HỢP CÔNG NỢ")
         If OptMauIn.SelectedIndex = 1 Then
             AccReport(title, AccPeriod(vFromDate, vToDate, AccDate(TxtNgayIn)), AccLedger(vFromDate, vToDate, w, a, nt, False, "s.Ma_dtpn, s.ngay_ct, s.so_ct"),
-                      "Ma_dtpn|Đối tượng|70", "ngay_ct|Ngày|70", "so_ct|Số CT|60", "dien_giai|Diễn giải|200", "Tk|TK|50", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90")
+                      "Ma_dtpn|Đối tượng|70", "ngay_ct|Ngày|70", "so_ct|Số CT|80", "dien_giai|Diễn giải|200", "Tk|TK|50", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90")
             Return
         End If
         Dim t = AccBalances(vFromDate, vToDate, If(OptXuLyButruKh.Checked, "s.Ma_dtpn", "s.Ma_dtpn + ' / ' + s.Tk"), "d.Ten_dtpn", " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, nt, OptTruCkVaoPsNo.Checked)

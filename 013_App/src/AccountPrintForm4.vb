@@ -131,7 +131,7 @@ Partial Public NotInheritable Class AccountPrintForm4
             Dim last = t.Rows(t.Rows.Count - 1), r = t.Rows.Add()
             r("dien_giai") = "Cộng bù trừ" : r("Ps_no") = CDec(last("Ps_no")) - CDec(last("Ps_co"))
         End If
-        Dim cols As New List(Of String) From {"so_hop_dong|Hợp đồng|70", "Ma_dtpn|Đối tượng|70", "ngay_ct|Ngày|70", "so_ct|Số CT|60", "dien_giai|Diễn giải|180", "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|85", "Ps_co|Phát sinh có|85"}
+        Dim cols As New List(Of String) From {"so_hop_dong|Hợp đồng|70", "Ma_dtpn|Đối tượng|70", "ngay_ct|Ngày|70", "so_ct|Số CT|80", "dien_giai|Diễn giải|180", "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|85", "Ps_co|Phát sinh có|85"}
         If PrintBalanceCheck.Checked Then cols.Add("Du|Số dư|85")
         AccReport(If(LanguageOptions.SelectedIndex = 1, "LEDGER BY CONTRACT", "SỔ CHI TIẾT CÔNG NỢ THEO HỢP ĐỒNG"), AccPeriod(dFromDate, dToDate, dPrintDate), t, cols.ToArray())
     End Sub

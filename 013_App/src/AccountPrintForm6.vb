@@ -209,7 +209,7 @@ Public NotInheritable Class AccountPrintForm6
             Return
         End If
         Dim t = AccLedger(tu_ngay, den_ngay, w, a, nt, ExtraCheck.Checked, If(PrintAccountTreeCheck.Checked, "s.Tk, s.ngay_ct, s.so_ct", "s.ngay_ct, s.so_ct"))
-        Dim cols As New List(Of String) From {"ngay_ct|Ngày|70", "so_ct|Số CT|60", "ma_ct|Loại|40", "dien_giai|Diễn giải|180", "Tk|TK|50", "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|85", "Ps_co|Phát sinh có|85"}
+        Dim cols As New List(Of String) From {"ngay_ct|Ngày|70", "so_ct|Số CT|80", "ma_ct|Loại|40", "dien_giai|Diễn giải|180", "Tk|TK|50", "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|85", "Ps_co|Phát sinh có|85"}
         If ExtraCheck.Checked Then cols.Add("Du|Số dư|85")
         AccReport(Ten_BC, AccPeriod(tu_ngay, den_ngay, NgayCT), t, cols.ToArray())
     End Sub

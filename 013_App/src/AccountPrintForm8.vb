@@ -94,7 +94,7 @@ Partial Public NotInheritable Class AccountPrintForm8
         Dim t = AccLedger(ld_Tu_Ngay, ld_Den_Ngay, ls_Whe, a, False, False, "s.Tk, s.ngay_ct, s.so_ct")
         Dim last = t.Rows(t.Rows.Count - 1)
         If TotalQuantityCheckBox.Checked Then last("Sl_no") = t.Compute("SUM(Sl_no)", "") : last("Sl_co") = t.Compute("SUM(Sl_co)", "")
-        Dim cols As New List(Of String) From {"ngay_ct|Ngày|70", "so_ct|Số CT|60", "Tk|TK|45", "ma_vt|Vật tư|60", "Ma_dtpn|Đối tượng|60"}
+        Dim cols As New List(Of String) From {"ngay_ct|Ngày|70", "so_ct|Số CT|80", "Tk|TK|45", "ma_vt|Vật tư|60", "Ma_dtpn|Đối tượng|60"}
         If ShowNotesCheckBox.Checked Then cols.Add("dien_giai|Diễn giải|160")
         cols.AddRange({"Tk_du|TK ĐƯ|45", "Sl_no|SL nợ|50", "Sl_co|SL có|50", "Ps_no|Phát sinh nợ|85", "Ps_co|Phát sinh có|85"})
         AccReport("SỔ CHI TIẾT TÀI KHOẢN THEO VẬT TƯ", AccPeriod(ld_Tu_Ngay, ld_Den_Ngay, ld_Ngay_In), t, AccColumns(cols.ToArray(), QuantityCheckBox.Checked))

@@ -505,6 +505,7 @@ Partial Class AccountingVoucherForm
         'LedgerGridView
         '
         LedgerGrid.MainView = LedgerGridView
+        LedgerGridView.OptionsView.ColumnAutoWidth = False
         '
         'DetailGroup
         '

@@ -152,7 +152,8 @@ Public NotInheritable Partial Class AccountingVoucherForm
         LedgerGridView.FocusedRowHandle = LedgerGridView.RowCount - 1
         isEdited = True
         ShowTotals()
-        LedgerGrid.Focus()
+        LedgerGrid.Select()
+        LedgerGrid.CurrentCell = LedgerGrid(0, LedgerGridView.FocusedRowHandle)
     End Sub
 
     ''' <summary>
