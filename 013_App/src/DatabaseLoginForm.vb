@@ -22,10 +22,30 @@ Public NotInheritable Class DatabaseLoginForm
     ''' The connection text for the server, database and account chosen: a Windows sign-in
     ''' names no account.
     ''' </summary>
-    Private Function ConnectionText(ByVal database As String) As String
+    Private Function ConnectionText(ByVal database As String, Optional ByVal encrypted As Boolean = False) As String
         Dim s = "Data Source=" & ServerNameText.Text.Trim() & ";" & If(database = "", "", "Initial Catalog=" & database & ";")
-        If Not SecondCheck.Checked Then s &= "User ID=" & UserNameText.Text & ";Password=" & PasswordText.Text & ";"
+        If Not SecondCheck.Checked Then s &= "User ID=" & UserNameText.Text & ";Password=" & If(encrypted, Global.App.Singletons.MaintenanceData.Encrypt(PasswordText.Text), PasswordText.Text) & ";"
         Return s
+    End Function
+
+    ''' <summary>
+    ''' Signs in with the typed password, then with the form the maintenance tool keeps for a user
+    ''' whose password is encrypted ("T"); returns the database signed in to.
+    ''' </summary>
+    Private Function SignIn(ByVal database As String) As String
+        Dim refused As Exception = Nothing
+        For Each encrypted In {False, True}
+            Try
+                Using c As New SqlConnection(ConnectionText(database, encrypted))
+                    c.Open()
+                    Return CStr(New SqlCommand("SELECT DB_NAME()", c).ExecuteScalar())
+                End Using
+            Catch ex As SqlException
+                refused = ex
+                If SecondCheck.Checked Then Exit For
+            End Try
+        Next
+        Throw refused
     End Function
 
     ''' <summary>
@@ -57,11 +77,7 @@ Public NotInheritable Class DatabaseLoginForm
         If Not KetnoiCSDLmacdinh AndAlso db = "" Then MsgBox("Chưa chọn cơ sở dữ liệu.", MsgBoxStyle.Exclamation) : Exit Sub
         ProgressBar.Position = 0
         Try
-            Using c As New SqlConnection(ConnectionText(db))
-                c.Open()
-                ProgressBar.Position = 50
-                db = CStr(New SqlCommand("SELECT DB_NAME()", c).ExecuteScalar())
-            End Using
+            db = SignIn(db)
         Catch ex As Exception
             ProgressBar.Position = 0
             MsgBox("Không đăng nhập được: " & ex.Message, MsgBoxStyle.Exclamation)

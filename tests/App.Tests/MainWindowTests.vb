@@ -268,4 +268,24 @@ Public Class MainWindowTests
             m.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub DatabaseLoginTakesAPasswordKeptEncrypted()
+        Dim db = NewSession(), user = "u" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        TestDatabase.Exec("CREATE LOGIN [" & user & "] WITH PASSWORD = '" & Global.App.Singletons.MaintenanceData.Encrypt("mk123") & "'")
+        Using f As New DatabaseLoginForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.SecondCheck.Checked = False
+            f.UserNameText.Text = user
+            f.PasswordText.Text = "sai"
+            f.FirstCheck.Checked = True
+            f.OkButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.PasswordText.Text = "mk123"
+            f.OkButton.PerformClick()
+            Assert.False(f.Visible)
+            Assert.Equal(user, giaidieu.Ten_Nhan_Vien)
+        End Using
+        MainMenuAlias.f_L_Menu.Dispose()
+    End Sub
 End Class
