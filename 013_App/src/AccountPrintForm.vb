@@ -217,6 +217,15 @@ Friend Module AccountForms
         Return w
     End Function
 
+    ''' <summary>A grid shows only the columns given ("field|caption|width"), with their captions.</summary>
+    Friend Sub AccGridColumns(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal columns As String())
+        For Each c As DevExpress.XtraGrid.Columns.GridColumn In view.Columns
+            Dim spec = columns.FirstOrDefault(Function(x) x.Split("|"c)(0) = c.FieldName)
+            c.Visible = spec IsNot Nothing
+            If spec IsNot Nothing Then c.Caption = spec.Split("|"c)(1)
+        Next
+    End Sub
+
     ''' <summary>The columns without the quantities (Sl_) unless asked.</summary>
     Friend Function AccColumns(ByVal columns As String(), ByVal quantity As Boolean) As String()
         Return columns.Where(Function(c) quantity OrElse Not c.StartsWith("Sl_")).ToArray()

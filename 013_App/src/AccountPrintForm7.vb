@@ -113,6 +113,7 @@ Partial Public NotInheritable Class AccountPrintForm7
 
     Private Sub Cmd_XemTongHop_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_XemTongHop.Click
         SummaryGrid.DataSource = Summary()
+        AccGridColumns(SummaryGridView, StockColumns)
         MainTabControl.SelectedTabPage = SecondTabPage
     End Sub
 
@@ -122,6 +123,7 @@ Partial Public NotInheritable Class AccountPrintForm7
         If ncMa_SP = "" Then Return
         Dim a As New List(Of Object), w = Choice(a) & " AND s.ma_vt = " & AccArg(a, ncMa_SP)
         DetailGrid.DataSource = AccLedger(ndTu_Ngay_Ct, ndDen_Ngay_Ct, w, a, False, True)
+        AccGridColumns(DetailGridView, StockLedgerColumns)
         Dim v = AccQuery("SELECT Ten_vt, Dvt FROM dmvt WHERE Ma_vt = @p0", {ncMa_SP})
         txt_Madmf12.Text = If(v.Rows.Count > 0, v.Rows(0)(0).ToString(), "") : UnitLabel.Text = If(v.Rows.Count > 0, v.Rows(0)(1).ToString(), "")
         a = New List(Of Object) : w = Choice(a) & " AND s.ma_vt = " & AccArg(a, ncMa_SP)
