@@ -20,6 +20,7 @@ Public Class ProductNormForm3
     Dim Chuoi_NL As String
     Dim Chuoi_TP As String
     Dim so_luong_NL As Double
+    Dim Ky_SoPhat As String
 #End Region
 #Region "Cac su kien he thong"
     Private Sub ProductNormForm3_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
@@ -58,8 +59,7 @@ Public Class ProductNormForm3
         Dim thang1, nam As Double
         Call LOAD_TABLE_nguyenlieu()
         Call LOAD_TABLE_ktdinhmucnguyenlieu()
-        ' A row with a SoPhat value must be focused, because ToString on Nothing throws.
-        THANG = Me.NormGridView.GetFocusedRowCellValue("SoPhat").ToString
+        THANG = Ky()
         Van_Bang_DM = " select month(ngayNK),year(ngayNK) from v_dsthanhpham1 where Sophat=@sophat GROUP By Month(ngayNK),year(ngayNK)Order By Year(ngayNK),Month(ngayNK) "
         Dim cmd As New SqlCommand(Van_Bang_DM, CONNECT)
         cmd.Parameters.AddWithValue("@sophat", THANG)
@@ -96,8 +96,7 @@ where  sophat>'200706' order by sophat desc "
            ("[SoPhat] like '200712%' or[SoPhat] like '200711%' or [SoPhat] like '200706%'  or [SoPhat] like '200710%' or [SoPhat] like '200709%' or [SoPhat] like '200707%'", "Văn viết lấy tháng này.")
     End Sub
     ''' <summary>
-    ''' This replaces TABLE_thanhpham and the grid's data source, so the product list bound by
-    ''' Load_thanhpham is no longer shown.
+    ''' This replaces TABLE_thanhpham; the grid keeps the product list bound by Load_thanhpham.
     ''' </summary>
     Private Sub Load_nguyenlieu()
         Dim van__ngay_nhap As String
@@ -107,8 +106,14 @@ where  sophat>'200706' order by sophat desc "
         ADAP = New SqlDataAdapter(van__ngay_nhap, CONNECT)
         TABLE_thanhpham = New DataTable()
         ADAP.Fill(TABLE_thanhpham)
-        Me.NormGrid.DataSource = TABLE_thanhpham
     End Sub
+
+    ''' <summary>The focused product's SoPhat, kept for when the grid shows the norms instead.</summary>
+    Private Function Ky() As String
+        Dim v = Me.NormGridView.GetFocusedRowCellValue("SoPhat")
+        If v IsNot Nothing Then Ky_SoPhat = v.ToString
+        Return Ky_SoPhat
+    End Function
 
     ''' <summary>
     ''' The lookup stores Ma_vt and displays MaHang. Both columns must come back from Select * on
@@ -136,7 +141,7 @@ where  sophat>'200706' order by sophat desc "
         Dim msgloi As Long
         Dim thang As String
         Dim i As Integer
-        thang = Me.NormGridView.GetFocusedRowCellValue("SoPhat").ToString
+        thang = Ky()
         Van_Bang_DM = "SELECT id_nguyenlieu,mahang,ten_nguyenlieu,SUM(tonggiatri) as tonggiatri,SUM(tonggiavon) as tonggiavon
 	,SUM(soluong) as soluong,Sum(soluongok) as soluongok
 	,gianguyenlieu, dvt,donvisolieu,from_stringdate,to_stringdate
@@ -166,6 +171,8 @@ where  sophat>'200706' order by sophat desc "
         For i = 0 To table_ton.Rows.Count - 1
             Me.NormGridView.SetRowCellValue(i, "gianguyenlieu", table_ton.Rows(i).Item("gianguyenlieu"))
         Next
+        Me.NormGridView.ActiveFilter.Clear()
+        Me.NormGridView.Columns.Clear()
 
         Me.NormGrid.DataSource = TABLE_thanhpham
     End Sub

@@ -23,7 +23,7 @@ sealed class Session
     public long RowCount;
     public int TranCount => tran;
     readonly HashSet<string> attached = new(IC);
-    HashSet<string> textCols; long textVer = -1;
+    HashSet<string> textCols, dateCols; long textVer = -1;
 
     public Session(Server s) { srv = s; Spid = s.NextSpid(); }
     public void Close() => c?.Dispose();
@@ -244,6 +244,8 @@ sealed class Session
             var it = t.Skip(a).Take(b - a).ToList();
             if (it.Count > 2 && it[0].Name && it[1].Op("=")) { r.AddRange(it.Skip(2)); r.Add(new Tok(K.W, "AS")); r.Add(it[0]); continue; }
             r.AddRange(it);
+            if (it.Count > 2 && it[0].Op("(") && Parse.Match(it, 0) == it.Count - 1 && it.Skip(1).SkipLast(1).All(x => x.Name || x.Op(".")))
+            { r.Add(new Tok(K.W, "AS")); r.Add(it[^2]); continue; } // (col) keeps the column's name
             bool simple = it.All(x => x.Name || x.Op(".") || x.Op("*"));
             bool alias = it.Count > 1 && (it[^2].Is("AS") || (it[^1].Name && !it[^1].Is("END") && !it[^2].Op(".") && !(it[^2].K == K.O && !it[^2].Op(")"))));
             if (!simple && !alias) { r.Add(new Tok(K.W, "AS")); r.Add(new Tok(K.Q, "")); }
@@ -555,18 +557,33 @@ sealed class Session
         Server.Exec(c, $"ATTACH DATABASE @0 AS {new Tok(K.Q, db)}", file); attached.Add(db);
     }
 
+    public bool IsDateColumn(string name) => !IsTextColumn(name) && dateCols.Contains(name);
+
+    /// <summary>A stored inline table-valued function: its parameters and the tokens of the SELECT it returns; null if none.</summary>
+    public (List<string> ps, List<Tok> body)? Function(string name)
+    {
+        if (Server.Scalar(c, "SELECT def FROM main.sysprocs WHERE name = @0", name) is not string def) return null;
+        var t = Lex.Run(def);
+        if (!t[t.FindIndex(x => x.Is("PROC", "PROCEDURE", "FUNCTION"))].Is("FUNCTION")) return null;
+        int o = t.FindIndex(x => x.Op("(")), a = t.FindIndex(x => x.Is("RETURN")) + 1, b = t.Count;
+        if (t[a].Op("(")) b = Parse.Match(t, a++);
+        return (Parse.Split(t, o + 1, Parse.Match(t, o)).Where(p => p.b > p.a).Select(p => VN(t[p.a].S)).ToList(), t.GetRange(a, b - a));
+    }
+
     public bool IsTextColumn(string name)
     {
         var ver = (long)Server.Scalar(c, "PRAGMA schema_version");
         if (textCols == null || ver != textVer)
         {
-            textCols = new(IC); textVer = ver;
+            textCols = new(IC); dateCols = new(IC); textVer = ver;
             try
             {
                 using var cmd = c.CreateCommand();
                 cmd.CommandText = "SELECT p.name, p.type FROM main.sqlite_master m JOIN pragma_table_info(m.name, 'main') p WHERE m.type IN ('table','view')";
                 using var r = cmd.ExecuteReader();
-                while (r.Read()) if (Regex.IsMatch(r.GetString(1), "char|text|sysname", RegexOptions.IgnoreCase)) textCols.Add(r.GetString(0));
+                while (r.Read())
+                    if (Regex.IsMatch(r.GetString(1), "char|text|sysname", RegexOptions.IgnoreCase)) textCols.Add(r.GetString(0));
+                    else if (Values.FromDecl(r.GetString(1))?.Ty == Ty.DateTime) dateCols.Add(r.GetString(0));
             }
             catch (SqliteException) { }
         }
@@ -634,7 +651,7 @@ sealed class Session
                 break;
             case "VIEW": NonQuery(t.Where((x, k) => !(x.Is("SCHEMABINDING") || (x.Is("WITH") && k + 1 < t.Count && t[k + 1].Is("SCHEMABINDING")))).ToList()); break;
             case "INDEX": NonQuery(Schema.Index(t, i, unique)); break;
-            case "PROC": case "PROCEDURE": SaveProc(t, i, t[1].Is("OR")); break;
+            case "PROC": case "PROCEDURE": case "FUNCTION": SaveProc(t, i, t[1].Is("OR")); break;
             case "SCHEMA": break; // names take any schema: dbsys.x is x
             default: throw new SqlErr(343, $"Unknown object type '{t[i].S}' used in a CREATE, DROP, or ALTER statement.");
         }
@@ -690,7 +707,7 @@ sealed class Session
                         NonQuery(t.Take(2).Append(new Tok(K.W, "IF")).Append(new Tok(K.W, "EXISTS")).Concat(t.Skip(a).Take(b - a)).ToList());
                     else throw new SqlErr(3701, $"Cannot drop the {kind.ToLowerInvariant()} '{name}', because it does not exist or you do not have permission.", 11);
                     break;
-                case "PROC": case "PROCEDURE":
+                case "PROC": case "PROCEDURE": case "FUNCTION":
                     if (Server.Exec(c, "DELETE FROM main.sysprocs WHERE name = @0", name) == 0 && i == 2)
                         throw new SqlErr(3701, $"Cannot drop the procedure '{name}', because it does not exist or you do not have permission.", 11);
                     break;

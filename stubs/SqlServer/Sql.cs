@@ -196,6 +196,7 @@ sealed class Tr
 
     readonly List<Tok> t; readonly Session s; readonly StringBuilder o = new();
     readonly HashSet<int> concat = new();
+    Dictionary<string, string> bind; // an inline function's parameters: the SQL of their arguments
     public readonly HashSet<string> Vars = new(StringComparer.OrdinalIgnoreCase);
 
     Tr(List<Tok> t, Session s) { this.t = t; this.s = s; }
@@ -237,6 +238,7 @@ sealed class Tr
             if (x.Name) { i = Name(i, b); continue; }
             if (x.K == K.V) { Var(x.S); continue; }
             if (x.Op("+") && StrAt(i - 1, true) || x.Op("+") && StrAt(i + 1, false)) { concat.Add(i); E("||"); continue; }
+            if (x.K == K.S && DateLit(i)) { E("_dt(" + x + ")"); continue; }
             E(x.ToString());
         }
         while (limits.Count > 0) E("LIMIT " + limits.Pop().n);
@@ -245,6 +247,7 @@ sealed class Tr
 
     void Var(string v)
     {
+        if (bind != null && bind.TryGetValue(v, out var arg)) { E(arg); return; }
         if (!v.StartsWith("@@")) { Vars.Add(v.ToLowerInvariant()); E(v.ToLowerInvariant()); return; }
         E(v.ToUpperInvariant() switch
         {
@@ -270,6 +273,7 @@ sealed class Tr
             else if (t[j + 1].Op(".") && j + 2 < b && t[j + 2].Name) { parts.Add(new Tok(K.W, "dbo")); j++; }
             else break;
         }
+        if (i > 0 && t[i - 1].Is("FROM", "JOIN", "APPLY") && j < b && t[j].Op("(") && s.Function(parts[^1].S) is { } f) return Inline(parts[^1].S, f, j);
         if (parts.Count == 1 && j < b && t[j].Op("(") && parts[0].K == K.W) return Func(parts[0].S, j);
         if (parts.Count > 3) parts.RemoveRange(0, parts.Count - 3);
         string Q(Tok x) => x.ToString();
@@ -334,6 +338,29 @@ sealed class Tr
                 break;
         }
         return close;
+    }
+
+    /// <summary>An inline table-valued function in FROM: its SELECT as a subquery, its parameters bound to the call's arguments.</summary>
+    int Inline(string name, (List<string> ps, List<Tok> body) f, int open)
+    {
+        int close = Parse.Match(t, open);
+        var args = Parse.Split(t, open + 1, close).Where(r => r.b > r.a).ToList();
+        if (args.Count != f.ps.Count) throw new SqlErr(args.Count < f.ps.Count ? 313 : 8144, $"An {(args.Count < f.ps.Count ? "insufficient" : "excessive")} number of arguments were supplied for the procedure or function {name}.");
+        var tr = new Tr(f.body, s) { bind = new(StringComparer.OrdinalIgnoreCase) };
+        for (int k = 0; k < args.Count; k++) { tr.bind[f.ps[k]] = "(" + Run(t, s, out var v, args[k].a, args[k].b) + ")"; Vars.UnionWith(v); }
+        tr.R(0, f.body.Count); Vars.UnionWith(tr.Vars);
+        E("(" + tr.o + ")"); return close;
+    }
+
+    /// <summary>Whether the string literal at i is compared with a datetime column, so SQL Server reads it as a datetime.</summary>
+    bool DateLit(int i)
+    {
+        bool Cmp(int k) => k >= 0 && k < t.Count && t[k].K == K.O && t[k].S is "=" or "<" or ">" or "<=" or ">=" or "<>" or "!=";
+        int n = -1;
+        if (i >= 2 && (Cmp(i - 1) || t[i - 1].Is("BETWEEN"))) n = i - 2;
+        else if (i >= 4 && t[i - 1].Is("AND") && t[i - 3].Is("BETWEEN")) n = i - 4;
+        else if (Cmp(i + 1) && i + 2 < t.Count) { n = i + 2; while (n + 2 < t.Count && t[n + 1].Op(".") && t[n + 2].Name) n += 2; }
+        return n >= 0 && t[n].Name && s.IsDateColumn(t[n].S);
     }
 
     /// <summary>Whether the operand of "+" at k is a string, so "+" is concatenation.</summary>

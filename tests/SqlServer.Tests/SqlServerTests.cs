@@ -220,5 +220,30 @@ namespace SqlServer.Tests
             Assert.Equal(0, rs.State);
             cn.Close();
         }
+
+        [Fact]
+        public void InlineTableFunctionInFromTakesItsArguments()
+        {
+            var db = NewDb("f", "CREATE TABLE K (ma nvarchar(10), thang nvarchar(6), sl int)");
+            using (var c = Open(db))
+            {
+                Scalar(c, "INSERT INTO K VALUES ('a', '200712', 2), ('b', '200712', 3), ('a', '200711', 5)");
+                Scalar(c, "CREATE FUNCTION dbo.F_k(@ma nvarchar(10), @thang nvarchar(6)) RETURNS TABLE AS RETURN (SELECT ma, sl * 10 AS gt FROM K WHERE ma >= @ma AND thang = @thang)");
+                Assert.Equal(30L, Convert.ToInt64(Scalar(c, "SELECT SUM(gt) FROM dbo.F_k('b', @t) f WHERE f.ma <> 'c'", new SqlParameter("@t", "200712"))));
+                Assert.Throws<SqlException>(() => Scalar(c, "SELECT * FROM dbo.F_k('a')"));
+            }
+        }
+
+        [Fact]
+        public void DatetimeColumnComparedWithADateLiteralKeepsThatDaysMidnight()
+        {
+            var db = NewDb("d", "CREATE TABLE K (Ngay_ct datetime, Ma nvarchar(30))");
+            using (var c = Open(db))
+            {
+                Scalar(c, "INSERT INTO K VALUES ('2026-12-15', '2026-12-15 00:00:00.000'), ('2026-12-16', 'x')");
+                Assert.Equal(1, Scalar(c, "SELECT COUNT(*) FROM K WHERE Ngay_ct <= '2026-12-15'"));
+                Assert.Equal(0, Scalar(c, "SELECT COUNT(*) FROM K WHERE Ma <= '2026-12-15'"));
+            }
+        }
     }
 }

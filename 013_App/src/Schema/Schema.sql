@@ -232,3 +232,24 @@ FROM Vc_hop_dong h LEFT JOIN dmkh k ON k.Ma_kh = h.Ma_kh
   LEFT JOIN Ct c ON c.so_hop_dong = h.So_hop_dong AND c.tk_co LIKE @tk_doanhthu + '%' AND c.ngay_ct >= @tu_ngay AND c.ngay_ct < DATEADD(day, 1, @den_ngay)
 GROUP BY h.So_hop_dong, h.Ma_kh, k.ten_kh, h.Ngay_hop_dong, h.Gia_tri ORDER BY h.So_hop_dong
 GO
+-- ProductNormForm3: a month's bill of materials (the period's products times their norms, at the material's average receipt
+-- price up to that month) and the month-end balance of work in progress (account 154) per material.
+CREATE FUNCTION dbo.F_bang_bom_dinhmuc_nguyenlieu_an(@donvi nvarchar(20), @sophat nvarchar(20)) RETURNS TABLE AS RETURN (
+SELECT b.*, b.soluong * b.gianguyenlieu AS tonggiatri, b.soluong * b.gianguyenlieu AS tonggiavon FROM (
+  SELECT n.Ma_vt AS id_nguyenlieu, n.mahang, n.ten_nguyenlieu, n.dvt, @donvi AS donvisolieu, p.soluong * d.dinhmuc_1_sp AS soluong,
+    p.soluong AS soluongok, ISNULL(g.gia, 0) AS gianguyenlieu, LEFT(@sophat, 6) + '01' AS from_stringdate,
+    CONVERT(nvarchar(8), DATEADD(day, -1, DATEADD(month, 1, CONVERT(datetime, LEFT(@sophat, 6) + '01', 112))), 112) AS to_stringdate
+  FROM dsthanhpham p JOIN ktmuahangck d ON d.ma_tp = p.mahang AND d.giaidoan = LEFT(p.sophat, 6) JOIN timnguyenlieu n ON n.Ma_vt = d.ma_nl
+  LEFT JOIN (SELECT ma_vt, SUM(so_tien) / NULLIF(SUM(so_luong), 0) AS gia FROM Ct WHERE tk_no LIKE '152%'
+    AND YEAR(ngay_ct) * 100 + MONTH(ngay_ct) <= CAST(LEFT(@sophat, 6) AS int) GROUP BY ma_vt) g ON g.ma_vt = n.Ma_vt
+  WHERE p.sophat = @sophat) b)
+GO
+CREATE FUNCTION dbo.F_boc_ton_thtg_len_xuong(@sophat nvarchar(20), @kho_tu nvarchar(20), @kho_den nvarchar(20), @vt_tu nvarchar(30),
+  @vt_den nvarchar(30), @vv_den nvarchar(20), @lsx_den nvarchar(30)) RETURNS TABLE AS RETURN (
+SELECT n.Ma_vt AS id_nguyenlieu, n.mahang, n.ten_nguyenlieu, n.dvt, c.ma_kho,
+  CASE WHEN c.tk_no LIKE '154%' THEN c.so_luong ELSE -c.so_luong END AS slcuoi, CASE WHEN c.tk_no LIKE '154%' THEN c.so_tien ELSE -c.so_tien END AS tgcuoi
+FROM Ct c JOIN timnguyenlieu n ON n.Ma_vt = c.ma_vt
+WHERE (c.tk_no LIKE '154%' OR c.tk_co LIKE '154%') AND YEAR(c.ngay_ct) * 100 + MONTH(c.ngay_ct) <= CAST(LEFT(@sophat, 6) AS int)
+  AND ISNULL(c.ma_kho, @kho_tu) BETWEEN @kho_tu AND @kho_den AND c.ma_vt BETWEEN @vt_tu AND @vt_den
+  AND ISNULL(c.ma_vv, '') <= @vv_den AND ISNULL(c.lenhsx, '') <= @lsx_den)
+GO
