@@ -237,7 +237,7 @@ namespace SqlServer.Tests
         [Fact]
         public void DatetimeColumnComparedWithADateLiteralKeepsThatDaysMidnight()
         {
-            var db = NewDb("d", "CREATE TABLE K (Ngay_ct datetime, Ma nvarchar(30))");
+            var db = NewDb("t", "CREATE TABLE K (Ngay_ct datetime, Ma nvarchar(30))");
             using (var c = Open(db))
             {
                 Scalar(c, "INSERT INTO K VALUES ('2026-12-15', '2026-12-15 00:00:00.000'), ('2026-12-16', 'x')");
