@@ -49,4 +49,17 @@ Public Class CustomerCodeFormTests
             Assert.Equal("AB12CD34", Global.App.AppConfig.LicenseText)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub EnterMovesToTheNextField()
+        Using f As New Global.App.CustomerCodeForm()
+            f.Show()
+            f._txtTenkh.Focus()
+            Application.DoEvents()
+            Dim handler = GetType(Global.App.CustomerCodeForm).GetMethod("txtTenkh_KeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            handler.Invoke(f, {f._txtTenkh, New KeyEventArgs(Keys.Enter)})
+            Application.DoEvents()
+            Assert.True(f.txtNvCai.Focused)
+        End Using
+    End Sub
 End Class
