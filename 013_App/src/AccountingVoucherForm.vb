@@ -158,7 +158,8 @@ Public NotInheritable Partial Class AccountingVoucherForm
 
     ''' <summary>
     ''' Saves the voucher: its lines replace those stored under its code and number. Refused: no line, an
-    ''' account not in the chart, an amount not above 0, a date on or before the books' closing (Khoa_so).
+    ''' account not in the chart, an amount not above 0, a date on or before the books' closing (Khoa_so) or in a month
+    ''' locked for the user (MonthLocked).
     ''' </summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         LedgerGrid.EndEdit()
@@ -174,6 +175,8 @@ Public NotInheritable Partial Class AccountingVoucherForm
                 fault = "Số tiền phải lớn hơn 0."
             ElseIf IsDBNull(r("ngay_ct")) OrElse (Not IsDBNull(locked) AndAlso CDate(r("ngay_ct")) <= CDate(locked)) Then
                 fault = "Sổ đã khoá đến ngày " & If(IsDBNull(locked), "", AccDateText(CDate(locked))) & ": ngày chứng từ phải sau ngày khoá sổ."
+            ElseIf MonthLocked(CDate(r("ngay_ct"))) Then
+                fault = "Tháng " & CDate(r("ngay_ct")).ToString("MM/yyyy") & " đã khoá: không được ghi chứng từ vào tháng này."
             End If
         Next
         If fault <> "" Then MsgBox(fault, MsgBoxStyle.Exclamation, "Lưu chứng từ") : Return

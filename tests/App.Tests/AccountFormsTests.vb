@@ -269,4 +269,24 @@ Public Class AccountFormsTests
         End Using
         Assert.Equal(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM Ct WHERE so_tien = 100")))
     End Sub
+
+    <Fact>
+    Public Sub VoucherInAMonthLockedForTheUserIsRefused()
+        Seed()
+        Using l As New LockPermissionForm(), boxes As New MessageBoxes()
+            l.Show()
+            l.LockListSecond.SetSelected(3, True)
+            l.LockButton.PerformClick()
+        End Using
+        Using f As New AccountingVoucherForm(), boxes As New MessageBoxes()
+            f.Show()
+            AddLine(f, #4/20/2026#, "111", "511", 100)
+            f.SaveButton.PerformClick()
+            Assert.StartsWith("Tháng 04/2026 đã khoá", Assert.Single(boxes.Texts))
+            f.LedgerGridView.SetRowCellValue(0, "ngay_ct", #5/4/2026#)
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+        End Using
+        Assert.Equal(#5/4/2026#, CDate(TestDatabase.Scalar("SELECT ngay_ct FROM Ct WHERE so_tien = 100")))
+    End Sub
 End Class

@@ -87,6 +87,14 @@ Module DataSession
         End Try
     End Function
 
+    ''' <summary>True when LockPermissionForm has locked the month of ngay for the user signed in (an active row of BrariTor_ThangDaoDong_Khoa).</summary>
+    Public Function MonthLocked(ByVal ngay As Date) As Boolean
+        Using c As New SqlCommand("SELECT COUNT(*) FROM BrariTor_ThangDaoDong_Khoa WHERE Nam_So = @p0 AND Thang = @p1 AND User_ID = @p2 AND ACTIVE = 1", SqlConn)
+            c.Parameters.AddWithValue("@p0", ngay.Year) : c.Parameters.AddWithValue("@p1", ngay.Month) : c.Parameters.AddWithValue("@p2", giaidieu.Ten_Nhan_Vien)
+            Return CInt(c.ExecuteScalar()) > 0
+        End Using
+    End Function
+
     Public Sub ConnectData()
         Con = SqlConn
     End Sub
