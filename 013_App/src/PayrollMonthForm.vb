@@ -25,4 +25,17 @@ Public Class PayrollMonthForm
         AddHandler Me.Load, AddressOf PayrollMonthForm_Load
     End Sub
 
+
+    Private Sub PayrollMonthForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        PayrollInit(MonthCombo, YearCombo, PayrollTypeCombo, "VP")
+    End Sub
+
+    ''' <summary>The month's payroll of the type chosen, to Excel.</summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OkButton.Click
+        PayrollPrint(PayrollTypeCombo, YearCombo, MonthCombo, MonthCombo, Nothing, ProgressBar)
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click
+        Close()
+    End Sub
 End Class

@@ -1,3 +1,7 @@
+Imports DevExpress.XtraEditors
+Imports Infragistics.Win.Misc
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinProgressBar
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class SalaryPrintForm
     Inherits System.Windows.Forms.Form
@@ -16,6 +20,36 @@ Partial Class SalaryPrintForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        TitleLabel = New UltraLabel() : GroupBox = New UltraGroupBox() : MonthLabel = New UltraLabel() : MonthCombo = New UltraComboEditor()
+        YearLabel = New UltraLabel() : YearCombo = New UltraComboEditor() : PayrollTypeLabel = New UltraLabel() : PayrollTypeCombo = New UltraComboEditor()
+        UltraLabel1 = New UltraLabel() : PrintDateEditor = New UltraDateTimeEditor() : ProgressBar = New UltraProgressBar()
+        OkButton = New SimpleButton() : CloseButton = New SimpleButton()
+        SuspendLayout()
+        TitleLabel.Bounds = New Rectangle(12, 10, 360, 22) : TitleLabel.Text = "IN BẢNG LƯƠNG" : TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        GroupBox.Bounds = New Rectangle(12, 36, 360, 120) : GroupBox.Text = "Điều kiện"
+        MonthLabel.Bounds = New Rectangle(12, 24, 70, 20) : MonthLabel.Text = "Tháng"
+        MonthCombo.Bounds = New Rectangle(90, 22, 60, 20)
+        YearLabel.Bounds = New Rectangle(170, 24, 50, 20) : YearLabel.Text = "Năm"
+        YearCombo.Bounds = New Rectangle(220, 22, 80, 20)
+        PayrollTypeLabel.Bounds = New Rectangle(12, 54, 70, 20) : PayrollTypeLabel.Text = "Loại lương"
+        PayrollTypeCombo.Bounds = New Rectangle(90, 52, 210, 20)
+        UltraLabel1.Bounds = New Rectangle(12, 84, 70, 20) : UltraLabel1.Text = "Ngày in"
+        PrintDateEditor.Bounds = New Rectangle(90, 82, 110, 20)
+        GroupBox.Controls.AddRange(New Control() {MonthLabel, MonthCombo, YearLabel, YearCombo, PayrollTypeLabel, PayrollTypeCombo, UltraLabel1, PrintDateEditor})
+        ProgressBar.Bounds = New Rectangle(12, 164, 360, 14)
+        OkButton.Bounds = New Rectangle(200, 186, 80, 26) : OkButton.Text = "Đồng ý"
+        CloseButton.Bounds = New Rectangle(292, 186, 80, 26) : CloseButton.Text = "Thoát"
+        ClientSize = New Size(384, 224)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "In bảng lương"
+        Controls.AddRange(New Control() {TitleLabel, GroupBox, ProgressBar, OkButton, CloseButton})
+        Name = "SalaryPrintForm"
+        ResumeLayout(False)
+    End Sub
+
 
     Friend WithEvents TitleLabel As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents GroupBox As Infragistics.Win.Misc.UltraGroupBox

@@ -54,7 +54,7 @@ CREATE TABLE dmbp (Ma_tt nvarchar(20) NOT NULL PRIMARY KEY, Ma_tt_Ten nvarchar(2
 GO
 CREATE TABLE Dmco (Madmco nvarchar(20) NOT NULL PRIMARY KEY, Ten_Dmco nvarchar(255) NULL)
 GO
-CREATE TABLE dmnv (Ma_nv nvarchar(20) NOT NULL PRIMARY KEY, Ho_va_Ten nvarchar(255) NULL)
+CREATE TABLE dmnv (Ma_nv nvarchar(20) NOT NULL PRIMARY KEY, Ho_va_Ten nvarchar(255) NULL, Ma_bp nvarchar(20) NULL)
 GO
 CREATE TABLE Vc_hop_dong (So_hop_dong nvarchar(30) NOT NULL PRIMARY KEY, Ma_kh nvarchar(20) NULL, Ngay_hop_dong datetime NULL, Gia_tri decimal(18, 2) NULL)
 GO
@@ -252,4 +252,8 @@ FROM Ct c JOIN timnguyenlieu n ON n.Ma_vt = c.ma_vt
 WHERE (c.tk_no LIKE '154%' OR c.tk_co LIKE '154%') AND YEAR(c.ngay_ct) * 100 + MONTH(c.ngay_ct) <= CAST(LEFT(@sophat, 6) AS int)
   AND ISNULL(c.ma_kho, @kho_tu) BETWEEN @kho_tu AND @kho_den AND c.ma_vt BETWEEN @vt_tu AND @vt_den
   AND ISNULL(c.ma_vv, '') <= @vv_den AND ISNULL(c.lenhsx, '') <= @lsx_den)
+GO
+-- Payroll forms: salary lines per payroll type (TV seasonal, VP office), year, month and employee.
+CREATE TABLE Bang_luong (Loai_luong nvarchar(10) NOT NULL, Nam int NOT NULL, Thang int NOT NULL, Ma_nv nvarchar(20) NOT NULL,
+  Luong_ctu decimal(18, 2) NULL, He_so decimal(18, 4) NULL, Luong decimal(18, 2) NULL, PRIMARY KEY (Loai_luong, Nam, Thang, Ma_nv))
 GO
