@@ -57,4 +57,143 @@ Partial Public NotInheritable Class DiscountVoucherForm
     End Sub
 
 
+
+    Private busy As Boolean
+
+    Private Sub DiscountVoucherForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        cnSmartPro = NewConnection()
+        adapter = New System.Data.SqlClient.SqlDataAdapter(AccountForms.SqlAccounts, cnSmartPro)
+        table = New System.Data.DataTable
+        adapter.Fill(table)
+        For Each l In {_txt_TKNO, _txt_TKCO}
+            l.Properties.ValueMember = "Tk" : l.Properties.DisplayMember = "Tk" : l.Properties.DataSource = table
+        Next
+        _opt_TinhChietKhau.SelectedIndex = 0
+        Txt_TS_GTGT.EditValue = 10
+    End Sub
+
+    ''' <summary>
+    ''' Discount = goods x rate (or as typed, or goods - goods after discount typed). Before tax: the
+    ''' tax is on the goods after discount; after tax: on the goods, and the discount comes off the
+    ''' total. Total = goods + tax - discount.
+    ''' </summary>
+    Private Sub Recalc(ByVal changed As Object)
+        If busy Then Return
+        busy = True
+        Try
+            TienHangTruocCK = VcNum(Txt_TienHang) : TSGTGT = VcNum(Txt_TS_GTGT)
+            If changed Is Txt_TienHang OrElse changed Is Txt_PTCK Then Txt_TienChietKhau.EditValue = Math.Round(TienHangTruocCK * VcNum(Txt_PTCK) / 100)
+            If changed Is Txt_TienHangSau Then Txt_TienChietKhau.EditValue = TienHangTruocCK - VcNum(Txt_TienHangSau)
+            Dim ck As Double = VcNum(Txt_TienChietKhau)
+            TienHangSau = TienHangTruocCK - ck
+            If changed IsNot Txt_TienHangSau Then Txt_TienHangSau.EditValue = TienHangSau
+            Dim truocThue = _opt_TinhChietKhau.SelectedIndex <> 1
+            TongChietKhauTruocThue = If(truocThue, ck, 0) : TongChietKhauSauThue = If(truocThue, 0, ck)
+            If changed IsNot Txt_TongTienThue AndAlso changed IsNot Txt_TongThanhToan Then Txt_TongTienThue.EditValue = Math.Round(If(truocThue, TienHangSau, TienHangTruocCK) * TSGTGT / 100)
+            If changed IsNot Txt_TongThanhToan Then Txt_TongThanhToan.EditValue = TienHangTruocCK + VcNum(Txt_TongTienThue) - ck
+        Finally
+            busy = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Saves the discount (code CK, working date): the discount on the accounts chosen, with the tax
+    ''' it takes off when it is given before tax. Refused: no discount, an unknown account, a locked date.
+    ''' </summary>
+    Private Sub CmdOK_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(Nothing)
+        Dim ck = VcNum(Txt_TienChietKhau), ngay = G.Von_bang_ngay.Date
+        If ck <= 0 Then MsgBox("Chưa có tiền chiết khấu.", MsgBoxStyle.Exclamation) : Txt_TienHang.Focus() : Return
+        If VcLinesRefused(ngay, AccValue(_txt_TKNO), AccValue(_txt_TKCO)) Then Return
+        Dim so = VcNextNumber("CK")
+        VcSave("CK", so, {New Dictionary(Of String, Object) From {{"ngay_ct", ngay}, {"kieu_ct", Text}, {"dien_giai", _txt_DiengiaiCK.Text},
+            {"tk_no", AccValue(_txt_TKNO)}, {"tk_co", AccValue(_txt_TKCO)}, {"ma_dtpn_co", If(_txt_CoDienGiai.Text.Trim() = "", Nothing, _txt_CoDienGiai.Text.Trim())},
+            {"so_tien", ck}, {"chiet_khau", ck}, {"tien_thue", If(TongChietKhauTruocThue > 0, Math.Round(ck * TSGTGT / 100), 0)}}})
+        MsgBox("Đã lưu chứng từ " & so & ".", MsgBoxStyle.Information)
+        For Each t In {Txt_TienHang, Txt_PTCK, Txt_TienChietKhau, _txt_DiengiaiCK}
+            t.EditValue = Nothing
+        Next
+        Recalc(Nothing)
+    End Sub
+
+    Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub _opt_TinhChietKhau_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(Nothing)
+    End Sub
+    Private Sub _txt_TKNO_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub _txt_TKCO_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub Txt_TienHang_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub Txt_TienHang_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub Txt_TienHang_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub Txt_PTCK_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub Txt_PTCK_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub Txt_PTCK_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub Txt_TienChietKhau_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub Txt_TienChietKhau_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub Txt_TienChietKhau_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub Txt_TS_GTGT_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub Txt_TS_GTGT_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub Txt_TS_GTGT_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub Txt_TongTienThue_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub Txt_TongTienThue_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub Txt_TongTienThue_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub Txt_TongThanhToan_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub Txt_TongThanhToan_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub Txt_TongThanhToan_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub _txt_CoDienGiai_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub Txt_TienHangSau_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub Txt_TienHangSau_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub Txt_TienHangSau_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+
 End Class

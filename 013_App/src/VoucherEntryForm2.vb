@@ -49,4 +49,164 @@ Public NotInheritable Class VoucherEntryForm2
         AddHandler CreditAccountLookup2.KeyDown, AddressOf CreditAccountLookup2_KeyDown
         AddHandler DebitAccountLookup2.KeyDown, AddressOf DebitAccountLookup2_KeyDown
     End Sub
+
+    Private busy As Boolean
+
+    Private Sub VoucherEntryForm2_Load(ByVal sender As Object, ByVal e As EventArgs)
+        taoketnoi(cnnc)
+        da = New SqlDataAdapter(AccountForms.SqlAccounts, cnnc)
+        dt = New DataTable
+        da.Fill(dt)
+        For Each l In {DebitAccountLookup1, CreditAccountLookup1, DebitAccountLookup2, CreditAccountLookup2}
+            l.Properties.ValueMember = "Tk" : l.Properties.DisplayMember = "Tk" : l.Properties.DataSource = dt
+        Next
+        VatRate.EditValue = 10
+    End Sub
+
+    ''' <summary>
+    ''' Each line: discount = goods x rate (or as typed), goods after discount = goods - discount;
+    ''' tax = both lines after discount x VAT rate (or as typed); total = goods after discount + tax
+    ''' (a total typed leaves the difference as another amount).
+    ''' </summary>
+    Private Sub Recalc(ByVal changed As Object)
+        If busy Then Return
+        busy = True
+        Try
+            Tien_Hang_Truoc_KC1 = VcNum(TxtTienhang1) : Tien_Hang_Truoc_KC2 = VcNum(GoodsAmountEdit2)
+            If changed Is TxtTienhang1 OrElse changed Is DiscountRate1 Then DiscountAmount1.EditValue = Math.Round(Tien_Hang_Truoc_KC1 * VcNum(DiscountRate1) / 100)
+            If changed Is Nothing AndAlso VcNum(DiscountRateEdit2) <> 0 Then DiscountAmountEdit2.EditValue = Math.Round(Tien_Hang_Truoc_KC2 * VcNum(DiscountRateEdit2) / 100)
+            Tien_Hang_KC1 = VcNum(DiscountAmount1) : Tien_Hang_KC2 = VcNum(DiscountAmountEdit2)
+            If changed IsNot GoodsAfterDiscount1 Then GoodsAfterDiscount1.EditValue = Tien_Hang_Truoc_KC1 - Tien_Hang_KC1
+            GoodsAfterDiscountEdit2.EditValue = Tien_Hang_Truoc_KC2 - Tien_Hang_KC2
+            Tien_Hang_Sau_KC1 = VcNum(GoodsAfterDiscount1) : Tien_Hang_Sau_KC2 = VcNum(GoodsAfterDiscountEdit2)
+            Tien_He_Thong = Tien_Hang_Sau_KC1 + Tien_Hang_Sau_KC2
+            Thue_Suat = VcNum(VatRate)
+            If changed IsNot TotalTax AndAlso changed IsNot GrandTotal Then TotalTax.EditValue = Math.Round(Tien_He_Thong * Thue_Suat / 100)
+            Tien_Thue = VcNum(TotalTax)
+            If changed IsNot GrandTotal Then GrandTotal.EditValue = Tien_He_Thong + Tien_Thue
+            Tong_Thanh_Toan = VcNum(GrandTotal)
+            Tien_Khac = Tong_Thanh_Toan - Tien_He_Thong - Tien_Thue
+        Finally
+            busy = False
+        End Try
+    End Sub
+
+    ''' <summary>Saves the invoice's lines (code GT, working date) with their share of the tax. Refused: no goods amount, an unknown account, a locked date.</summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(Nothing)
+        If Tien_Hang_Truoc_KC1 <= 0 Then MsgBox("Nhập tiền hàng.", MsgBoxStyle.Exclamation) : TxtTienhang1.Focus() : Return
+        Dim two = Tien_Hang_Truoc_KC2 > 0, ngay = G.Von_bang_ngay.Date
+        Dim accs As New List(Of String) From {AccValue(DebitAccountLookup1), AccValue(CreditAccountLookup1)}
+        If two Then accs.AddRange({AccValue(DebitAccountLookup2), AccValue(CreditAccountLookup2)})
+        If VcLinesRefused(ngay, accs.ToArray()) Then Return
+        Dim tax1 = If(Tien_He_Thong = 0, 0, Math.Round(Tien_Thue * Tien_Hang_Sau_KC1 / Tien_He_Thong))
+        Dim line = Function(i As Integer, amount As Double, disc As Double, tax As Double, text As String) New Dictionary(Of String, Object) From {
+            {"ngay_ct", ngay}, {"kieu_ct", Text}, {"dien_giai", text}, {"tk_no", accs(i)}, {"tk_co", accs(i + 1)}, {"so_tien", amount}, {"chiet_khau", disc}, {"tien_thue", tax}}
+        Dim lines As New List(Of Dictionary(Of String, Object)) From {line(0, Tien_Hang_Sau_KC1, Tien_Hang_KC1, tax1, DescriptionEdit1.Text)}
+        If two Then lines.Add(line(2, Tien_Hang_Sau_KC2, Tien_Hang_KC2, Tien_Thue - tax1, DescriptionEdit2.Text))
+        Dim so = VcNextNumber("GT")
+        VcSave("GT", so, lines)
+        MsgBox("Đã lưu chứng từ " & so & ".", MsgBoxStyle.Information)
+        For Each t In {TxtTienhang1, DiscountRate1, DiscountAmount1, GoodsAmountEdit2, DiscountRateEdit2, DiscountAmountEdit2, DescriptionEdit1, DescriptionEdit2}
+            t.EditValue = Nothing
+        Next
+        Recalc(Nothing)
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+    Private Sub DebitAccountLookup1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub CreditAccountLookup1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtTienhang1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtTienhang1_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub TxtTienhang1_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub DiscountRate1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DiscountRate1_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub DiscountRate1_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub DiscountAmount1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DiscountAmount1_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub DiscountAmount1_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub GoodsAfterDiscount1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub GoodsAfterDiscount1_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub GoodsAfterDiscount1_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub VatRate_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub VatRate_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub VatRate_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub TotalTax_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TotalTax_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub TotalTax_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub GrandTotal_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub GrandTotal_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Recalc(sender)
+    End Sub
+    Private Sub GrandTotal_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub DescriptionEdit1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DescriptionEdit2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub GoodsAfterDiscountEdit2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DiscountAmountEdit2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DiscountRateEdit2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub GoodsAmountEdit2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub CreditAccountLookup2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DebitAccountLookup2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
 End Class

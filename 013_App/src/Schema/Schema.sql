@@ -256,4 +256,13 @@ GO
 -- Payroll forms: salary lines per payroll type (TV seasonal, VP office), year, month and employee.
 CREATE TABLE Bang_luong (Loai_luong nvarchar(10) NOT NULL, Nam int NOT NULL, Thang int NOT NULL, Ma_nv nvarchar(20) NOT NULL,
   Luong_ctu decimal(18, 2) NULL, He_so decimal(18, 4) NULL, Luong decimal(18, 2) NULL, PRIMARY KEY (Loai_luong, Nam, Thang, Ma_nv))
+-- Voucher entry (issue 19): InvoiceEntryForm, VoucherForm, JournalEntryForm, DiscountVoucherForm, DebtPaymentForm,
+-- PayableVoucherForm, VoucherEntryForm, VoucherEntryForm2 save their lines in Ct. The entries by operation code
+-- (JournalEntryForm adds them, the invoice form offers them).
+CREATE TABLE Dm_nghiep_vu (Ma_nghiep_vu nvarchar(20) NOT NULL PRIMARY KEY, Dien_giai nvarchar(255) NULL, Tk_no nvarchar(20) NULL, Tk_co nvarchar(20) NULL)
+GO
+-- VoucherEntryForm: a contract's name, value in USD, content, accounts and opening work in progress.
+ALTER TABLE Vc_hop_dong ADD Ten_hop_dong nvarchar(255) NULL, Gia_tri_usd decimal(18, 2) NULL, Noi_dung nvarchar(255) NULL,
+  Chi_tiet_khac nvarchar(255) NULL, Tk_chi_phi nvarchar(20) NULL, Tk_do_dang nvarchar(20) NULL, Dddk_621 decimal(18, 2) NULL,
+  Dddk_622 decimal(18, 2) NULL, Dddk_623 decimal(18, 2) NULL, Dddk_627 decimal(18, 2) NULL, Ngay_ket_chuyen_632 datetime NULL
 GO

@@ -1,0 +1,66 @@
+Imports System.Data.SqlClient
+
+''' <summary>
+''' The voucher-entry forms (issue 19) save their lines in Ct, which the account books and the
+''' ledger view v_so_cai read; numbers run per code on the AutoNumber counter "Ct" &amp; code.
+''' </summary>
+Friend Module VoucherLines
+    Friend Function VcNextNumber(ByVal maCt As String) As String
+        Return maCt & Val_String(CStr(Val(Data_String_NameTable("Ct" & maCt)) + 1))
+    End Function
+
+    ''' <summary>Why lines dated ngay may not be saved ("" when they may): the books closed on or after that day.</summary>
+    Friend Function VcDateFault(ByVal ngay As Date) As String
+        Dim k = AccQuery("SELECT MAX(Ngay_khoa) FROM Khoa_so", {}).Rows(0)(0)
+        If Not IsDBNull(k) AndAlso ngay <= CDate(k) Then Return "Sổ đã khoá đến ngày " & AccDateText(CDate(k)) & "."
+        Return ""
+    End Function
+
+    ''' <summary>The first of the accounts that the chart lacks, or Nothing.</summary>
+    Friend Function VcUnknownAccount(ByVal ParamArray accounts() As String) As String
+        Dim known = AccQuery("SELECT Tk FROM dmtk", {}).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToList()
+        Return accounts.FirstOrDefault(Function(a) Not known.Contains(If(a, "").Trim()))
+    End Function
+
+    ''' <summary>Shows fault and gives True when there is one.</summary>
+    Friend Function VcRefused(ByVal fault As String) As Boolean
+        If fault <> "" Then MsgBox(fault, MsgBoxStyle.Exclamation, "Lưu chứng từ")
+        Return fault <> ""
+    End Function
+
+    ''' <summary>Checks the date and accounts of a voucher's lines; True (after the message) when one is refused.</summary>
+    Friend Function VcLinesRefused(ByVal ngay As Date, ByVal ParamArray accounts() As String) As Boolean
+        Dim tk = VcUnknownAccount(accounts)
+        Return VcRefused(If(tk IsNot Nothing, "Tài khoản '" & tk & "' không có trong danh mục.", VcDateFault(ngay)))
+    End Function
+
+    ''' <summary>Writes the lines (column, value) of voucher maCt/soCt in place of those stored; a new number moves the counter on.</summary>
+    Friend Sub VcSave(ByVal maCt As String, ByVal soCt As String, ByVal lines As IEnumerable(Of Dictionary(Of String, Object)))
+        Dim isNew = soCt = VcNextNumber(maCt)
+        Using cn = NewConnection(), tx = cn.BeginTransaction()
+            Dim cmd As New SqlCommand("DELETE FROM Ct WHERE ma_ct = @p0 AND so_ct = @p1", cn, tx)
+            cmd.Parameters.AddWithValue("@p0", maCt) : cmd.Parameters.AddWithValue("@p1", soCt)
+            cmd.ExecuteNonQuery()
+            For Each l In lines
+                l("ma_ct") = maCt : l("so_ct") = soCt : l("nguoi_lap") = giaidieu.Ten_Nhan_Vien
+                Dim cols = l.Keys.ToList()
+                cmd = New SqlCommand("INSERT INTO Ct (" & String.Join(", ", cols) & ") VALUES (" & String.Join(", ", cols.Select(Function(c, i) "@p" & i)) & ")", cn, tx)
+                For i = 0 To cols.Count - 1
+                    cmd.Parameters.AddWithValue("@p" & i, If(l(cols(i)), DBNull.Value))
+                Next
+                cmd.ExecuteNonQuery()
+            Next
+            tx.Commit()
+            If isNew Then Update_Key_AutoNumber("Ct" & maCt, cn)
+        End Using
+    End Sub
+
+    Friend Sub VcDelete(ByVal maCt As String, ByVal soCt As String)
+        AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND so_ct = @p1", maCt, soCt)
+    End Sub
+
+    Friend Function VcNum(ByVal editor As Control) As Decimal
+        Dim d As Decimal
+        Return If(Decimal.TryParse(editor.Text, Globalization.NumberStyles.Number, Globalization.CultureInfo.CurrentCulture, d), d, 0D)
+    End Function
+End Module
