@@ -101,4 +101,30 @@ Public Class VoucherFormsTests
         Assert.Equal({"KH01", "154"}, {r("Ma_kh"), r("Tk_chi_phi")})
         Assert.Equal({50000000D, 1000D, 500D}, {CDec(r("Gia_tri")), CDec(r("Dddk_621")), CDec(r("Dddk_627"))})
     End Sub
+
+    ''' <summary>Locks month m of 2026 for the test's user as LockPermissionForm does.</summary>
+    Friend Shared Sub LockMonth(ByVal m As Integer)
+        Using l As New LockPermissionForm(), boxes As New MessageBoxes()
+            l.Show()
+            l.LockListSecond.SetSelected(m - 1, True)
+            l.LockButton.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VatAndDiscountInAMonthLockedForTheUserAreRefused()
+        Seed()
+        LockMonth(4)
+        Using f As New VoucherEntryForm2(), d As New DiscountVoucherForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.DebitAccountLookup1.EditValue = "131" : f.CreditAccountLookup1.EditValue = "511" : f.TxtTienhang1.EditValue = "1000"
+            f.OkButton.PerformClick()
+            d.Show()
+            d._txt_TKNO.EditValue = "5211" : d._txt_TKCO.EditValue = "131" : d.Txt_TienChietKhau.EditValue = "100"
+            d.CmdOK.PerformClick()
+            Assert.Equal(2, boxes.Texts.Count)
+            Assert.All(boxes.Texts, Sub(t) Assert.StartsWith("Tháng 04/2026 đã khoá", t))
+        End Using
+        Assert.Equal(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM Ct")))
+    End Sub
 End Class

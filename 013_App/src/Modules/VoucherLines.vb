@@ -9,8 +9,9 @@ Friend Module VoucherLines
         Return maCt & Val_String(CStr(Val(Data_String_NameTable("Ct" & maCt)) + 1))
     End Function
 
-    ''' <summary>Why lines dated ngay may not be saved ("" when they may): the books closed on or after that day.</summary>
+    ''' <summary>Why lines dated ngay may not be saved ("" when they may): its month locked for the user, the books closed on or after that day.</summary>
     Friend Function VcDateFault(ByVal ngay As Date) As String
+        If MonthLocked(ngay) Then Return "Tháng " & ngay.ToString("MM/yyyy") & " đã khoá: không được ghi chứng từ vào tháng này."
         Dim k = AccQuery("SELECT MAX(Ngay_khoa) FROM Khoa_so", {}).Rows(0)(0)
         If Not IsDBNull(k) AndAlso ngay <= CDate(k) Then Return "Sổ đã khoá đến ngày " & AccDateText(CDate(k)) & "."
         Return ""
