@@ -28,5 +28,44 @@ Public NotInheritable Class DateRangePrintForm
         AddHandler ProgressBar.Enter, AddressOf ProgressBar_Enter
     End Sub
 
+    Private Sub DateRangePrintForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        MonthLabel.Text = Thangstr : FromDateLabel.Text = ngaystr : ToDateLabel.Text = denstr
+        AccInitPeriod(MonthEdit, FromDateEdit, ToDateEdit, VoucherDateEdit)
+    End Sub
+
+    Private Sub DateRangePrintForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Key_F(Me, e)
+    End Sub
+
+    Private Sub MonthEdit_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthEdit, FromDateEdit, ToDateEdit)
+    End Sub
+
+    Private Sub VoucherDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ToDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub FromDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        OkButton.Focus()
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>Print: the general journal of the days from and to, whatever month they fall in.</summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim d1, d2, dp As Date
+        If Not BookPeriod(FromDateEdit, ToDateEdit, VoucherDateEdit, d1, d2, dp) Then Return
+        AccReport(Thang12_So_nhat_chung, ngaystr & " " & AccDateText(d1) & " " & denstr & " " & AccDateText(d2), BookJournal(d1, d2, "", New List(Of Object), False), BookColumns(JournalColumns, 0))
+    End Sub
 End Class
 End Namespace

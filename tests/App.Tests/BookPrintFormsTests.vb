@@ -1,0 +1,103 @@
+Imports App
+
+''' <summary>The account-book print forms (issue 20), each on a database of its own: a chart of accounts and vouchers of February and March 2026.</summary>
+Public Class BookPrintFormsTests
+    Private Shared Sub Seed()
+        TestDatabase.Create("book")
+        G.Von_bang_ngay = #3/31/2026#
+        For Each a In {"111|Tiền mặt", "131|Phải thu của khách hàng", "1311|Phải thu ngắn hạn", "511|Doanh thu bán hàng", "642|Chi phí quản lý", "911|Xác định kết quả"}
+            TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES (@p0, @p1)", a.Split("|"c))
+        Next
+        Voucher("HD0001", #2/20/2026#, "131", "511", 5000000, "KH01", "VV1", "HD-01")
+        Voucher("PT0002", #3/10/2026#, "111", "131", 3000000, Nothing, Nothing, Nothing)
+        Voucher("HD0003", #3/12/2026#, "1311", "511", 1000000, "KH02", "VV1", "HD-02")
+        Voucher("PC0004", #3/20/2026#, "642", "111", 400000, Nothing, "VV2", Nothing)
+        Voucher("KC0005", #3/31/2026#, "511", "911", 6000000, Nothing, Nothing, Nothing)
+    End Sub
+
+    Private Shared Sub Voucher(soCt As String, ngay As Date, tkNo As String, tkCo As String, amount As Decimal, dtpn As String, vv As String, hd As String)
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, so_tien, tien_nt, ma_dtpn_no, ma_vv, so_hop_dong, nguoi_lap) VALUES (LEFT(@p0, 2), @p0, @p1, @p0, @p2, @p3, @p4, @p4 / 25000, @p5, @p6, @p7, 'ke toan')",
+                          soCt, ngay, tkNo, tkCo, amount, dtpn, vv, hd)
+    End Sub
+
+    ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the rows of the report shown (its preview closed).</summary>
+    Private Shared Function Print(f As Form, button As Button, ParamArray sets() As Object) As DataTable
+        Seed()
+        AccountForms.AccLastReport = Nothing
+        Using f
+            f.Show()
+            For i = 0 To sets.Length - 1 Step 2
+                Dim c = sets(i), v = sets(i + 1)
+                If TypeOf c Is CheckBox Then
+                    c.Checked = v
+                ElseIf TypeOf c Is DevExpress.XtraEditors.RadioGroup OrElse TypeOf c Is DevExpress.XtraEditors.ComboBoxEdit Then
+                    c.SelectedIndex = v
+                ElseIf TypeOf c Is ComboBox Then
+                    c.EditValue = v
+                Else
+                    c.Text = v
+                End If
+            Next
+            button.PerformClick()
+        End Using
+        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+            p.Close()
+        Next
+        Return If(AccountForms.AccLastReport Is Nothing, Nothing, CType(AccountForms.AccLastReport.DataSource, DataTable))
+    End Function
+
+    Private Shared Function Col(t As DataTable, name As String) As String()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), "", Convert.ToString(r(name)))).ToArray()
+    End Function
+
+    Private Shared Function Amounts(t As DataTable, name As String) As Decimal()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), 0D, CDec(r(name)))).ToArray()
+    End Function
+
+    Private Shared Function Title() As String
+        Return CType(AccountForms.AccLastReport.Bands(0), DevExpress.XtraReports.UI.Band).Controls(0).Text
+    End Function
+
+    <Fact>
+    Public Sub GeneralJournalListsTheMonthsLinesWithoutTheClosingEntries()
+        Dim f As New ReportPrintForm()
+        Dim t = Print(f, f.CmdIn, f.OptInTatCaCT, False)
+        Assert.Equal({"PT0002", "HD0003", "PC0004", ""}, Col(t, "so_ct"))
+        Assert.Equal({"111", "1311", "642", ""}, Col(t, "tk_no"))
+        Assert.Equal(4400000D, Amounts(t, "so_tien").Last())
+    End Sub
+
+    <Fact>
+    Public Sub APeriodEndingBeforeItStartsOrABadDateIsRefused()
+        Seed()
+        AccountForms.AccLastReport = Nothing
+        Using f As New ReportPrintForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.TxtTuNgay.Text = "31/03/2026" : f.TxtDenNgay.Text = "01/03/2026"
+            f.CmdIn.PerformClick()
+            f.TxtDenNgay.Text = "2026-03-31"
+            f.CmdIn.PerformClick()
+            Assert.Equal({"Từ ngày phải trước đến ngày", "Ngày phải ghi dạng dd/MM/yyyy"}, boxes.Texts)
+        End Using
+        Assert.Null(AccountForms.AccLastReport)
+    End Sub
+    <Fact>
+    Public Sub BookForADateRangeCrossesTheMonthsAndAnEmptyRangeGivesOnlyTheTotal()
+        Dim f As New Accounting.DateRangePrintForm()
+        Dim t = Print(f, f.OkButton, f.FromDateEdit, "15/02/2026", f.ToDateEdit, "10/03/2026")
+        Assert.Equal({"HD0001", "PT0002", ""}, Col(t, "so_ct"))
+        Dim g As New Accounting.DateRangePrintForm()
+        Assert.Equal({0D}, Amounts(Print(g, g.OkButton, g.FromDateEdit, "01/01/2026", g.ToDateEdit, "31/01/2026"), "so_tien"))
+    End Sub
+
+    <Fact>
+    Public Sub VoucherListOfSeveralMonthsForAProjectGoesToItsWorkbook()
+        Dim folder = NewExcelFolder()
+        Dim f As New Accounting.MonthlyVoucherPrintForm()
+        Print(f, f.OkButton, f.PrintMultipleMonthsCheck, True, f.FromMonthEdit, 1, f.ToMonthEdit, 2, f.ProjectCheck, True, f.PrintAllProjectGroupsCheck, False, f.ProjectGroupLookUp, "VV1", f.TemplateOptions, 1)
+        Dim text = WorkbookText(IO.Path.Combine(folder, "Bang_ke_chung_tu.xls"))
+        Assert.Contains("HD0001", text)
+        Assert.Contains("HD0003", text)
+        Assert.DoesNotContain("PC0004", text)
+    End Sub
+End Class
