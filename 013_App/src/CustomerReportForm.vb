@@ -61,4 +61,65 @@ Public NotInheritable Class CustomerReportForm
         AddHandler MonthCombo.SelectedIndexChanged, AddressOf MonthCombo_SelectedIndexChanged
     End Sub
 
+    Private Sub CustomerReportForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        LoadAllComboButton_Click(sender, e)
+        CurrencyRadio.SelectedIndex = 0 : LanguageRadio.SelectedIndex = 0 : PrintTemplateRadio.SelectedIndex = 0
+        PrintSubAccountsCheck.Checked = True
+        InterestByAccountCheck_CheckedChanged(sender, e)
+        AccInitPeriod(MonthCombo, FromDateText, ToDateText, PrintDateText)
+    End Sub
+
+    Private Sub CustomerReportForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        If vConnect_Main IsNot Nothing Then vConnect_Main.Dispose()
+    End Sub
+
+    Private Sub CustomerReportForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Key_F(Me, e)
+    End Sub
+
+    ''' <summary>Fills (again) every lookup from the catalogs and the vouchers.</summary>
+    Private Sub LoadAllComboButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        AccFill(AccountCodeLookupEdit, SqlAccounts) : AccFill(CustomerCodeLookup, SqlPartners)
+        AccFill(GroupCodeLookup, SqlPartnerGroups) : AccFill(GroupCodeMainLookup, SqlPartnerGroups1) : AccFill(SalesAgentLookup, SqlMarketing)
+        AccFill(InvoiceNumberLookup, "SELECT DISTINCT so_hoadon FROM Ct WHERE so_hoadon <> '' ORDER BY so_hoadon")
+    End Sub
+
+    Private Sub InterestByAccountCheck_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccountCodeLookupEdit.Enabled = Not InterestByAccountCheck.Checked
+        AccountListText.Enabled = InterestByAccountCheck.Checked
+    End Sub
+
+    Private Sub CustomerCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Delete Then CustomerCodeLookup.EditValue = Nothing Else AccEnterTab(e)
+    End Sub
+
+    Private Sub MonthCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthCombo, FromDateText, ToDateText)
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        PrintButton.Focus()
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>Print: the customers' debts on the account(s) chosen (every account with partners when asked): each customer's balances, or the customer's vouchers with the running balance.</summary>
+    Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        vTu_ngay = AccDate(FromDateText) : vDen_ngay = AccDate(ToDateText) : vNgay_ct = AccDate(PrintDateText)
+        vMadtpn = AccValue(CustomerCodeLookup) : vSo_hd = AccValue(InvoiceNumberLookup)
+        vDs_tk = If(PrintAllAccountsCheck.Checked, AccAll(True), AccountListText.Text)
+        Dim a As New List(Of Object), w = AccCondition("s.Tk", AccValue(AccountCodeLookupEdit), vDs_tk, InterestByAccountCheck.Checked OrElse PrintAllAccountsCheck.Checked, PrintSubAccountsCheck.Checked, a)
+        If w = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
+        w &= AccPartnerCondition(a, AccValue(GroupCodeLookup), vMadtpn, CustomerGroupText.Text.Trim(), AccValue(GroupCodeMainLookup), AccValue(SalesAgentLookup))
+        If vSo_hd <> "" Then w &= " AND s.so_hoadon = " & AccArg(a, vSo_hd)
+        Dim title = If(LanguageRadio.SelectedIndex = 1, "DEBTS BY CUSTOMER", "CÔNG NỢ THEO KHÁCH HÀNG"), nt = CurrencyRadio.SelectedIndex = 1
+        If PrintTemplateRadio.SelectedIndex = 0 Then
+            AccReport(title, AccPeriod(vTu_ngay, vDen_ngay, vNgay_ct), AccBalances(vTu_ngay, vDen_ngay, "s.Ma_dtpn", "d.Ten_dtpn", " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, nt, DeductReceivableCheck.Checked), BalanceColumns)
+        Else
+            AccReport(title, AccPeriod(vTu_ngay, vDen_ngay, vNgay_ct), AccLedger(vTu_ngay, vDen_ngay, w, a, nt, True, "s.Ma_dtpn, s.ngay_ct, s.so_ct"),
+                      "Ma_dtpn|Khách hàng|70", "ngay_ct|Ngày|70", "so_ct|Số CT|80", "so_hoadon|Hoá đơn|60", "dien_giai|Diễn giải|170", "Tk|TK|45", "Tk_du|TK ĐƯ|45", "Ps_no|Phát sinh nợ|85", "Ps_co|Phát sinh có|85", "Du|Số dư|85")
+        End If
+    End Sub
 End Class

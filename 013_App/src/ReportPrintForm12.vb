@@ -61,4 +61,44 @@ Public NotInheritable Class ReportPrintForm12
         AddHandler MonthComboBox.SelectedIndexChanged, AddressOf MonthComboBox_SelectedIndexChanged
         AddHandler Prg.Enter, AddressOf Prg_Enter
     End Sub
+
+    Private Sub ReportPrintForm12_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        AccFill(AccountCodeLookUp, SqlAccounts) : AccFill(MadmLookUp, SqlPartners) : AccFill(txt_MaNhom, SqlPartnerGroups)
+        CurrencyComboBox.SelectedIndex = 0 : ModelComboBox.SelectedIndex = 0 : PrintStyleRadio.SelectedIndex = 0
+        PrintByListCheck_CheckedChanged(sender, e)
+        AccInitPeriod(MonthComboBox, FromDateEdit, ToDateEdit, PrintDateEdit)
+    End Sub
+
+    Private Sub MadmLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Delete Then MadmLookUp.EditValue = Nothing Else AccEnterTab(e)
+    End Sub
+
+    Private Sub PrintByListCheck_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccountCodeLookUp.Enabled = Not PrintByListCheck.Checked
+        AccountListEdit.Enabled = PrintByListCheck.Checked
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub MonthComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthComboBox, FromDateEdit, ToDateEdit)
+    End Sub
+
+    Private Sub Prg_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        PrintButton.Focus()
+    End Sub
+
+    ''' <summary>Print: each partner's (or group's) opening balance, movements and closing balance on the account(s) chosen, for the partner, group and code characters chosen.</summary>
+    Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        mv_DauKy = AccDate(FromDateEdit) : mv_CuoiKy = AccDate(ToDateEdit) : mv_NgayLamViec = AccDate(PrintDateEdit)
+        mv_MaDTPN = AccValue(MadmLookUp) : mv_Manhom = AccValue(txt_MaNhom) : mv_DsTaiKhoan_In = AccountListEdit.Text
+        Dim a As New List(Of Object), w = AccCondition("s.Tk", AccValue(AccountCodeLookUp), mv_DsTaiKhoan_In, PrintByListCheck.Checked, True, a)
+        If w = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
+        w &= AccPartnerCondition(a, mv_Manhom, mv_MaDTPN, "", "", "") & AccCutCondition("s.Ma_dtpn", FromCharEdit.Text, ToCharEdit.Text, CodeGroupEdit.Text, SymbolEdit.Text, a)
+        Dim byGroup = PrintStyleRadio.SelectedIndex = 1
+        Dim t = AccBalances(mv_DauKy, mv_CuoiKy, If(byGroup, "d.Ma_nhom", "s.Ma_dtpn"), If(byGroup, "d.Ma_nhom", "d.Ten_dtpn"), " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, CurrencyComboBox.SelectedIndex = 1)
+        AccReport("TỔNG HỢP CÔNG NỢ", AccPeriod(mv_DauKy, mv_CuoiKy, mv_NgayLamViec), t, BalanceColumns)
+    End Sub
 End Class

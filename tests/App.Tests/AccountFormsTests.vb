@@ -24,7 +24,7 @@ Public Class AccountFormsTests
     End Sub
 
     ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...), clicks print and gives the rows of the report shown (its preview closed).</summary>
-    Private Shared Function Print(f As Form, button As Button, ParamArray sets() As Object) As DataTable
+    Friend Shared Function Print(f As Form, button As Button, ParamArray sets() As Object) As DataTable
         Seed()
         AccountForms.AccLastReport = Nothing
         Using f
@@ -49,11 +49,11 @@ Public Class AccountFormsTests
         Return CType(AccountForms.AccLastReport.DataSource, DataTable)
     End Function
 
-    Private Shared Function Col(t As DataTable, name As String) As String()
+    Friend Shared Function Col(t As DataTable, name As String) As String()
         Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), "", Convert.ToString(r(name)))).ToArray()
     End Function
 
-    Private Shared Function Amounts(t As DataTable, name As String) As Decimal()
+    Friend Shared Function Amounts(t As DataTable, name As String) As Decimal()
         Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), 0D, CDec(r(name)))).ToArray()
     End Function
 

@@ -1,0 +1,43 @@
+Imports App
+
+''' <summary>The debt books (issue 22) on the account forms' data: vouchers of February and March 2026 on 131, 1311 and 331.</summary>
+Public Class DebtBookTests
+    Private Shared Function Print(f As Form, button As Button, ParamArray sets() As Object) As DataTable
+        Return AccountFormsTests.Print(f, button, sets)
+    End Function
+
+    Private Shared Function Col(t As DataTable, name As String) As String()
+        Return AccountFormsTests.Col(t, name)
+    End Function
+
+    Private Shared Function Amounts(t As DataTable, name As String) As Decimal()
+        Return AccountFormsTests.Amounts(t, name)
+    End Function
+
+    <Fact>
+    Public Sub DetailBookGoesPartnerByPartnerAfterTheOpeningBalance()
+        Dim f As New ReportPrintForm11()
+        Dim t = Print(f, f.PrintButton, f.AccountLookup, "131", f.PrintStyleRadio, 1)
+        Assert.Equal({"", "HD0002", "PT0003", "HD0004", ""}, Col(t, "so_ct"))
+        Assert.Equal({"", "KH01", "KH01", "KH02", ""}, Col(t, "Ma_dtpn"))
+        Assert.Equal({5000000D, 7000000D, 4000000D, 5000000D, 5000000D}, Amounts(t, "Du"))
+    End Sub
+
+    <Fact>
+    Public Sub SummaryNetsEachPartnersAccountsOfTheList()
+        Dim f As New ReportPrintForm12()
+        Dim t = Print(f, f.PrintButton, f.PrintByListCheck, True, f.AccountListEdit, "131,331")
+        Assert.Equal({"KH01", "KH02", ""}, Col(t, "Ma"))
+        Assert.Equal({4000000D, 0D, 4000000D}, Amounts(t, "Dn_cuoi"))
+        Assert.Equal({0D, 3000000D, 3000000D}, Amounts(t, "Dc_cuoi"))
+    End Sub
+
+    <Fact>
+    Public Sub CustomerDetailTakesEveryDebtAccountOfTheCustomer()
+        Dim f As New CustomerReportForm()
+        Dim t = Print(f, f.PrintButton, f.PrintAllAccountsCheck, True, f.CustomerCodeLookup, "KH02", f.PrintTemplateRadio, 1)
+        Assert.Equal({"", "HD0004", "PN0005", ""}, Col(t, "so_ct"))
+        Assert.Equal({"", "1311", "331", ""}, Col(t, "Tk"))
+        Assert.Equal(-3000000D, Amounts(t, "Du").Last())
+    End Sub
+End Class
