@@ -37,4 +37,56 @@ Public NotInheritable Class LedgerPrintForm
         AddHandler Me.FromNumberEdit.KeyDown, AddressOf FromNumberEdit_KeyDown
     End Sub
 
+    Private Sub Form_Load(ByVal sender As Object, ByVal e As EventArgs)
+        AccFill(CategoryLookup, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
+        MonthCombo.SelectedIndex = G.Von_bang_ngay.Month - 1
+    End Sub
+
+    Private Sub Form_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        cmm_db.Dispose()
+    End Sub
+
+    Private Sub MonthCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthCombo, FromDateEdit, ToDateEdit)
+    End Sub
+
+    Private Sub ToDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub MonthCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub FromDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ToNumberEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub FromNumberEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub PrintProgress_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        PrintButton.Select()
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>Print: the lines of the kind's vouchers in the period, numbers from..to (empty: no bound), in the order of their numbers.</summary>
+    Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        strMa_ct = AccValue(CategoryLookup)
+        If strMa_ct = "" Then MsgBox("Chưa chọn loại chứng từ.", MsgBoxStyle.Exclamation) : Return
+        ngay1 = AccDate(FromDateEdit) : ngay2 = AccDate(ToDateEdit) : dsoatdau = Val(FromNumberEdit.Text) : dsocuoi = Val(ToNumberEdit.Text)
+        If dsocuoi > 0 AndAlso dsoatdau > dsocuoi Then MsgBox("Số đầu lớn hơn số cuối.", MsgBoxStyle.Exclamation) : Return
+        Dim a As New List(Of Object)
+        Dim t = DebtVouchers(ngay1, ngay2, " AND c.ma_ct = " & AccArg(a, strMa_ct), a, dsoatdau, dsocuoi, "c.so_ct, c.ngay_ct")
+        PrintProgress.Position = PrintProgress.Properties.Maximum
+        AccReport("SỔ THEO SỐ CHỨNG TỪ", AccPeriod(ngay1, ngay2, Today, " - " & strMa_ct), t, "so_ct|Số CT|80", "ngay_ct|Ngày|70", "dien_giai|Diễn giải|200", "tk_no|TK nợ|50", "tk_co|TK có|50", "Ma_dtpn|Đối tượng|70", "so_tien|Số tiền|100")
+    End Sub
 End Class

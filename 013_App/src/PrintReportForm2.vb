@@ -51,4 +51,75 @@ Public NotInheritable Class PrintReportForm2
         AddHandler OptInNhieu.EditValueChanged, AddressOf OptInNhieu_EditValueChanged
         AddHandler OptInNhieu.KeyDown, AddressOf OptInNhieu_KeyDown
     End Sub
+
+    ' No constructor line wires Load: the form's own event does, through Handles.
+    Private Sub PrintReportForm2_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        AccFill(TxtMatk, SqlAccounts)
+        AccFill(TxtMadtpn, SqlPartners)
+        OptMauIn.SelectedIndex = 0 : OptLoaiTien.SelectedIndex = 0 : OptInNhieu.SelectedIndex = 0 : ComboBoxEdit1.SelectedIndex = 0 : OPtExport_Excel.SelectedIndex = 0
+        AccInitPeriod(TxtThang, TxtTuNgay, TxtDenNgay, TxtNgayIn)
+    End Sub
+
+    Private Sub TxtThang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(TxtThang, TxtTuNgay, TxtDenNgay)
+    End Sub
+
+    Private Sub TxtNgayIn_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtDenNgay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtThang_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtTuNgay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub OptInNhieu_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    ''' <summary>Enter on a partner: when printing many, the partner joins the list to print; then the next field.</summary>
+    Private Sub TxtMadtpn_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Dim p = AccValue(TxtMadtpn)
+        If e.KeyCode = Keys.Enter AndAlso OptInNhieu.SelectedIndex = 1 AndAlso p <> "" Then TxtDsDtpnIn.Text = If(TxtDsDtpnIn.Text.Trim() = "", "", TxtDsDtpnIn.Text.Trim() & ",") & p
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub OptLoaiTien_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        LblTenLoaiTien.Text = If(OptLoaiTien.SelectedIndex = 1, "Ngoại tệ", "Việt Nam đồng")
+    End Sub
+
+    ''' <summary>Many partners: the list to print is open for input.</summary>
+    Private Sub OptInNhieu_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        TxtDsDtpnIn.Enabled = OptInNhieu.SelectedIndex = 1
+    End Sub
+
+    Private Sub Prg_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Cmd_In.Select()
+    End Sub
+
+    Private Sub CmdThoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>Print: each partner's debts on every account (or the account chosen), to the report or to Excel.</summary>
+    Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim tk = AccValue(TxtMatk), many = OptInNhieu.SelectedIndex = 1
+        TU_Ngay = AccDate(TxtTuNgay) : den_ngay = AccDate(TxtDenNgay)
+        Dim partners = If(many, TxtDsDtpnIn.Text.Split(","c).Select(Function(x) x.Trim()).Where(Function(x) x <> "").ToArray(), {AccValue(TxtMadtpn)}.Where(Function(x) x <> "").ToArray())
+        If partners.Length = 0 AndAlso Not many Then MsgBox("Chưa chọn đối tượng.", MsgBoxStyle.Exclamation) : Return
+        If partners.Length = 0 Then partners = DebtPartners(tk, den_ngay)
+        Dim t = DebtBook(TU_Ngay, den_ngay, tk, partners, OptLoaiTien.SelectedIndex = 1, Prg, If(ComboBoxEdit1.SelectedIndex = 1, "s.so_ct, s.ngay_ct", "s.ngay_ct, s.so_ct"))
+        If t Is Nothing Then MsgBox("Không có số liệu.", MsgBoxStyle.Information) : Return
+        If OPtExport_Excel.SelectedIndex = 1 Then AccExcel(oExcel, t, "so_cong_no_doi_tuong") : Return
+        Dim cols As New List(Of String) From {"Ma_dtpn|Đối tượng|70", "ngay_ct|Ngày|70", "so_ct|Số CT|80", "dien_giai|Diễn giải|" & If(OptMauIn.SelectedIndex = 1, 150, 190), "Tk|TK|50", "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90"}
+        If OptMauIn.SelectedIndex = 0 Then cols.Add("Du|Số dư|90")
+        AccReport("SỔ CÔNG NỢ THEO ĐỐI TƯỢNG", AccPeriod(TU_Ngay, den_ngay, AccDate(TxtNgayIn), If(tk = "", "", " - TK " & tk) & " - " & LblTenLoaiTien.Text), t, cols.ToArray())
+    End Sub
 End Class

@@ -50,4 +50,56 @@ Public Class VoucherPrintForm2
         AddHandler ToNumberEdit.KeyDown, AddressOf ToNumberEdit_KeyDown
     End Sub
 
+    Private Sub VoucherPrintForm2_Load(ByVal sender As Object, ByVal e As EventArgs)
+        AccFill(VoucherTypeLookup, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
+        PrintChoiceGroup.SelectedIndex = 0
+        MonthComboBox.SelectedIndex = G.Von_bang_ngay.Month - 1
+    End Sub
+
+    Private Sub VoucherPrintForm2_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        _sqlCommand.Dispose()
+    End Sub
+
+    Private Sub MonthComboBox_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthComboBox, FromDateEdit, ToDateEdit)
+    End Sub
+
+    Private Sub ToDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub MonthComboBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub FromDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ToNumberEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub PrintProgress_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        PrintProgress.Refresh()
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>Print: the lines of the period's vouchers that name a partner (of the kind chosen, numbers from..to), to the screen or to Excel.</summary>
+    Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        iTuso = Val(FromNumberEdit.Text) : iDenSo = Val(ToNumberEdit.Text)
+        If iDenSo > 0 AndAlso iTuso > iDenSo Then MsgBox("Số đầu lớn hơn số cuối.", MsgBoxStyle.Exclamation) : Return
+        Tu_Ngay = AccDate(FromDateEdit) : Den_Ngay = AccDate(ToDateEdit)
+        Dim a As New List(Of Object), kind = AccValue(VoucherTypeLookup)
+        Dim t = DebtVouchers(Tu_Ngay, Den_Ngay, " AND COALESCE(NULLIF(c.ma_dtpn_no, ''), c.ma_dtpn_co, '') <> ''" & If(kind = "", "", " AND c.ma_ct = " & AccArg(a, kind)), a, iTuso, iDenSo)
+        PrintProgress.Position = PrintProgress.Properties.Maximum
+        If PrintChoiceGroup.SelectedIndex = 1 Then AccExcel(_wordApp, t, "bang_ke_chung_tu_cong_no") : Return
+        Dim cols As New List(Of String) From {"ngay_ct|Ngày|70", "so_ct|Số CT|80", "dien_giai|Diễn giải|170", "tk_no|TK nợ|50", "tk_co|TK có|50", "Ma_dtpn|Mã ĐT|60", "Ten_dtpn|Tên đối tượng|130", "so_tien|Số tiền|90"}
+        If PrintWarehouseCheck.Checked Then cols.Add("ma_kho|Kho|50")
+        If PrintSignerCheck.Checked Then cols.Add("nguoi_lap|Người lập|70")
+        AccReport("BẢNG KÊ CHỨNG TỪ CÔNG NỢ", AccPeriod(Tu_Ngay, Den_Ngay, Today), t, cols.ToArray())
+    End Sub
 End Class

@@ -265,4 +265,10 @@ GO
 ALTER TABLE Vc_hop_dong ADD Ten_hop_dong nvarchar(255) NULL, Gia_tri_usd decimal(18, 2) NULL, Noi_dung nvarchar(255) NULL,
   Chi_tiet_khac nvarchar(255) NULL, Tk_chi_phi nvarchar(20) NULL, Tk_do_dang nvarchar(20) NULL, Dddk_621 decimal(18, 2) NULL,
   Dddk_622 decimal(18, 2) NULL, Dddk_623 decimal(18, 2) NULL, Dddk_627 decimal(18, 2) NULL, Ngay_ket_chuyen_632 datetime NULL
+-- Debt books and voucher lists (issue 23): the lookups of PrintReportForm (units, and the partners and accounts of the chart).
+CREATE TABLE DON_VI (MA_DON_VI nvarchar(20) NOT NULL PRIMARY KEY, TEN_DON_VI nvarchar(255) NULL)
+GO
+CREATE VIEW DTPN AS SELECT Ma_dtpn AS MA_DTPN, Ten_dtpn AS TEN_DTPN FROM dmdtpn
+GO
+CREATE VIEW TK AS SELECT Tk AS MA_TK, Ten_tk AS TEN_TK FROM dmtk
 GO
