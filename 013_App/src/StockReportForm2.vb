@@ -41,4 +41,113 @@ Partial Public Class StockReportForm2
     Public Sub New()
         InitializeComponent()
     End Sub
+    ' No constructor wires these: the form's WithEvents controls do, through Handles.
+    Private Sub StockReportForm2_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        AccFill(AccountCodeEdit, SqlAccounts) : AccFill(WarehouseEdit, SqlWarehouses)
+        TemplateRadio.SelectedIndex = 0 : CurrencyTypeEdit.SelectedIndex = 0 : SubtotalGroupEdit.SelectedIndex = 0 : QuantityEdit.SelectedIndex = 0
+        CheckAllAccountsCheck.Checked = True
+        AccInitPeriod(MonthEdit, FromDateEdit, ToDateEdit, PrintDateEdit)
+    End Sub
+
+    Private Sub MonthEdit_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MonthEdit.SelectedIndexChanged
+        AccSetMonth(MonthEdit, FromDateEdit, ToDateEdit)
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click
+        Close()
+    End Sub
+
+    Private Sub ChooseAccountsButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ChooseAccountsButton.Click
+        AccChoose(AccountListEdit)
+        PrintByAccountsCheck.Checked = AccountListEdit.Text <> ""
+    End Sub
+
+    Private Sub ListWarehouseAccountsButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListWarehouseAccountsButton.Click
+        AccountListEdit.Text = StockAccountList()
+        PrintByAccountsCheck.Checked = True
+    End Sub
+
+    Private Sub ChooseWarehouseButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ChooseWarehouseButton.Click
+        If AccValue(WarehouseEdit) = "" Then Return
+        WarehouseListEdit.Text = If(WarehouseListEdit.Text.Trim() = "", "", WarehouseListEdit.Text.Trim() & ",") & AccValue(WarehouseEdit)
+        PrintByWarehousesCheck.Checked = True
+    End Sub
+
+    ''' <summary>Print: the item's stock card in the warehouse(s) chosen: each receipt and issue with the running quantity (and the amounts with the second template).</summary>
+    Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_In.Click
+        MaLoc = txt_Mahh.Text.Trim()
+        If MaLoc = "" Then MsgBox("Chưa chọn vật tư.", MsgBoxStyle.Exclamation) : Return
+        Dim d1 = AccDate(FromDateEdit), d2 = AccDate(ToDateEdit), a As New List(Of Object)
+        Makhos = If(CheckAllWarehousesCheck.Checked, "", If(PrintByWarehousesCheck.Checked, WarehouseListEdit.Text, AccValue(WarehouseEdit)))
+        sMaTaiKhoan = If(CheckAllAccountsCheck.Checked, "", If(PrintByAccountsCheck.Checked, AccountListEdit.Text, AccValue(AccountCodeEdit)))
+        Dim t = StockLedger(d1, d2, StockCondition(a, sMaTaiKhoan, Makhos, MaLoc), a, CurrencyTypeEdit.SelectedIndex = 1)
+        Dim cols = StockCardColumns.Concat(If(TemplateRadio.SelectedIndex = 1, {"Ps_no|Tiền nhập|80", "Ps_co|Tiền xuất|80", "Du|Tồn (tiền)|80"}, {})).ToArray()
+        AccReport("THẺ KHO", AccPeriod(d1, d2, AccDate(PrintDateEdit), " - " & MaLoc & If(Makhos = "", "", " - Kho " & Makhos)), t, cols)
+    End Sub
 End Class
+
+''' <summary>
+''' What the stock, warehouse and lot books share: the stock accounts (15x) and warehouses, the condition of a choice
+''' on the ledger's stock rows (v_so_cai), the stock ledger with its running quantity, and the lots (ktdmlo, Ct.so_lo).
+''' </summary>
+Friend Module StockForms
+    Friend Const SqlWarehouses As String = "SELECT MK_Kho, Ten_Kho FROM bDanhMucMaKhoHang ORDER BY MK_Kho"
+    Friend Const SqlCustomers As String = "SELECT Ma_kh, ten_kh FROM dmkh ORDER BY Ma_kh"
+    Friend ReadOnly StockCardColumns As String() = {"ngay_ct|Ngày|70", "so_ct|Số CT|80", "dien_giai|Diễn giải|170", "Tk_du|TK ĐƯ|50", "Sl_no|Nhập|60", "Sl_co|Xuất|60", "Sl_ton|Tồn|60"}
+
+    ''' <summary>The stock accounts (15x) that the vouchers name with an item, comma separated.</summary>
+    Friend Function StockAccountList() As String
+        Return String.Join(",", AccQuery("SELECT DISTINCT Tk FROM v_so_cai WHERE Tk LIKE '15%' AND ma_vt <> '' ORDER BY Tk", {}).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+    End Function
+
+    ''' <summary>The column IN the comma-separated codes given (none: no condition).</summary>
+    Friend Function StockIn(ByVal column As String, ByVal list As String, ByVal args As List(Of Object)) As String
+        Dim codes = list.Split(","c).Select(Function(c) c.Trim()).Where(Function(c) c <> "").ToList()
+        If codes.Count = 0 Then Return ""
+        Return " AND " & column & " IN (" & String.Join(", ", codes.Select(Function(c) AccArg(args, c))) & ")"
+    End Function
+
+    ''' <summary>The ledger's stock rows: an item on the accounts given (with their sub-accounts; none: every 15x account), in the warehouses given, of the item given.</summary>
+    Friend Function StockCondition(ByVal args As List(Of Object), ByVal accounts As String, ByVal warehouses As String, Optional ByVal item As String = "") As String
+        Dim w = AccCondition("s.Tk", "", accounts, True, True, args)
+        If w = "" Then w = " AND s.Tk LIKE '15%'"
+        w = " AND s.ma_vt <> ''" & w & StockIn("s.ma_kho", warehouses, args)
+        If item <> "" Then w &= " AND s.ma_vt = " & AccArg(args, item)
+        Return w
+    End Function
+
+    ''' <summary>The ledger (AccLedger: opening row first, total last) with the running quantity Sl_ton; the total row holds the quantities in and out.</summary>
+    Friend Function StockLedger(ByVal d1 As Date, ByVal d2 As Date, ByVal where As String, ByVal args As List(Of Object), ByVal nt As Boolean, Optional ByVal order As String = "s.ngay_ct, s.so_ct") As DataTable
+        Dim t = AccLedger(d1, d2, where, args, nt, True, order)
+        ' AccLedger gave d1 the second last parameter.
+        Dim q = CDec(AccQuery("SELECT ISNULL(SUM(s.Sl_no - s.Sl_co), 0) FROM v_so_cai s WHERE s.ngay_ct < @p" & (args.Count - 2) & where, args).Rows(0)(0))
+        t.Columns.Add("Sl_ton", GetType(Decimal))
+        For Each r As DataRow In t.Rows
+            If Not IsDBNull(r("Sl_no")) Then q += CDec(r("Sl_no")) - CDec(r("Sl_co"))
+            r("Sl_ton") = q
+        Next
+        Dim last = t.Rows(t.Rows.Count - 1)
+        last("Sl_no") = t.Compute("SUM(Sl_no)", "") : last("Sl_co") = t.Compute("SUM(Sl_co)", "")
+        Return t
+    End Function
+    ''' <summary>
+    ''' The issues from stock (rows where the stock account is credited) from d1 to d2 under where: each line, or summed by
+    ''' the columns of group, with the revenue (the revenue accounts' credits for the item and customer) when accounts are
+    ''' given; a total row last.
+    ''' </summary>
+    Friend Function StockIssues(ByVal d1 As Date, ByVal d2 As Date, ByVal where As String, ByVal args As List(Of Object), ByVal group As String, Optional ByVal revenue As String = "") As DataTable
+        Dim a1 = AccArg(args, d1), a2 = AccArg(args, d2), period = " ngay_ct >= " & a1 & " AND ngay_ct <= " & a2
+        Dim cols = If(group = "", "s.ngay_ct, s.so_ct, s.dien_giai, s.Tk_du, s.ma_kh, s.ma_kho, s.ma_vt, v.Ten_vt, s.Sl_co, s.Ps_co",
+            group & ", MAX(v.Ten_vt) AS Ten_vt, SUM(s.Sl_co) AS Sl_co, SUM(s.Ps_co) AS Ps_co")
+        If revenue <> "" Then cols &= ", (SELECT ISNULL(SUM(r.so_tien), 0) FROM Ct r WHERE r." & period & " AND r.ma_vt = s.ma_vt AND r.ma_kh = s.ma_kh" & AccCondition("r.tk_co", "", revenue, True, True, args) & ") AS Doanh_thu"
+        Dim t = AccQuery("SELECT " & cols & " FROM v_so_cai s LEFT JOIN dmvt v ON v.Ma_vt = s.ma_vt WHERE s." & period & " AND (s.Sl_co <> 0 OR s.Ps_co <> 0)" & where &
+            If(group = "", " ORDER BY s.ngay_ct, s.so_ct", " GROUP BY " & group & " ORDER BY " & group), args)
+        Dim total = t.NewRow()
+        For Each c As DataColumn In t.Columns
+            c.ReadOnly = False : c.AllowDBNull = True
+            If {"Sl_co", "Ps_co", "Doanh_thu"}.Contains(c.ColumnName) Then total(c) = t.Compute("SUM(" & c.ColumnName & ")", "")
+        Next
+        total("Ten_vt") = "Cộng" : t.Rows.Add(total)
+        Return t
+    End Function
+End Module

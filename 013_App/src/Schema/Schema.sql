@@ -271,4 +271,12 @@ GO
 CREATE VIEW DTPN AS SELECT Ma_dtpn AS MA_DTPN, Ten_dtpn AS TEN_DTPN FROM dmdtpn
 GO
 CREATE VIEW TK AS SELECT Tk AS MA_TK, Ten_tk AS TEN_TK FROM dmtk
+-- Stock, warehouse and lot books (issue 21): the lot of a voucher line, the lots (item, number, lot date, expiry) and the stock count
+-- (book and counted quantity of each item in each warehouse).
+ALTER TABLE Ct ADD so_lo nvarchar(30) NULL
+GO
+CREATE TABLE ktdmlo (Madm nvarchar(30) NOT NULL, Solo nvarchar(30) NOT NULL, Ngaylo datetime NULL, Hansudung datetime NULL, PRIMARY KEY (Madm, Solo))
+GO
+CREATE TABLE Kiem_ke (Ma_kho nvarchar(20) NOT NULL, Ma_vt nvarchar(30) NOT NULL, Sl_so_sach decimal(18, 3) NOT NULL DEFAULT 0, Sl_thuc_te decimal(18, 3) NULL,
+  PRIMARY KEY (Ma_kho, Ma_vt))
 GO

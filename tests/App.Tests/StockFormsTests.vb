@@ -1,0 +1,109 @@
+Imports App
+
+''' <summary>The stock, warehouse and lot books (issue 21) on stock vouchers of February and March 2026: two warehouses, two items, a customer.</summary>
+Public Class StockFormsTests
+    Public Shared Sub Seed()
+        TestDatabase.Create("stock")
+        G.Von_bang_ngay = #3/31/2026#
+        TestDatabase.Exec("INSERT INTO bDanhMucMaKhoHang (MK_Kho, Ten_Kho) VALUES ('K1', N'Kho chính'), ('K2', N'Kho phụ')")
+        TestDatabase.Exec("INSERT INTO dmkh (Ma_kh, ten_kh) VALUES ('KH01', N'Công ty A')")
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('VT01', N'Thép', 'kg'), ('VT02', N'Ốc', 'cái')")
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('152', N'Nguyên liệu'), ('156', N'Hàng hoá'), ('331', N'Phải trả'), ('632', N'Giá vốn')")
+        Voucher("PN0001", #2/20/2026#, "152", "331", "VT02", "K1", 3, 300000)
+        Voucher("PN0002", #3/1/2026#, "156", "331", "VT01", "K1", 10, 1000000)
+        Voucher("PN0003", #3/5/2026#, "156", "331", "VT01", "K2", 5, 500000)
+        Voucher("PX0004", #3/10/2026#, "632", "156", "VT01", "K1", 4, 400000, "KH01")
+        Voucher("HD0005", #3/10/2026#, "131", "511", "VT01", Nothing, 4, 600000, "KH01")
+        Voucher("PX0006", #3/15/2026#, "621", "152", "VT02", "K1", 1, 100000)
+    End Sub
+
+    Public Shared Sub Voucher(soCt As String, ngay As Date, tkNo As String, tkCo As String, vt As String, kho As String, qty As Decimal, amount As Decimal, Optional kh As String = Nothing, Optional lo As String = Nothing)
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, ma_vt, ma_kho, so_luong, so_tien, ma_kh, so_lo) VALUES (LEFT(@p0, 2), @p0, @p1, @p0, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9)",
+                          soCt, ngay, tkNo, tkCo, vt, kho, qty, amount, kh, lo)
+    End Sub
+
+    ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the rows of the report shown (its preview closed).</summary>
+    Public Shared Function Print(f As Form, button As Button, ParamArray sets() As Object) As DataTable
+        AccountForms.AccLastReport = Nothing
+        Using f
+            f.Show()
+            For i = 0 To sets.Length - 1 Step 2
+                Dim c = sets(i), v = sets(i + 1)
+                If TypeOf c Is CheckBox Then
+                    c.Checked = v
+                ElseIf TypeOf c Is DevExpress.XtraEditors.RadioGroup Then
+                    c.SelectedIndex = v
+                ElseIf TypeOf c Is DevExpress.XtraEditors.GridLookUpEdit Then
+                    c.EditValue = v
+                Else
+                    c.Text = v
+                End If
+            Next
+            button.PerformClick()
+        End Using
+        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+            p.Close()
+        Next
+        Return If(AccountForms.AccLastReport Is Nothing, Nothing, CType(AccountForms.AccLastReport.DataSource, DataTable))
+    End Function
+
+    Public Shared Function Col(t As DataTable, name As String) As String()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), "", Convert.ToString(r(name)))).ToArray()
+    End Function
+
+    Public Shared Function Amounts(t As DataTable, name As String) As Decimal()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), 0D, CDec(r(name)))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub StockCardRunsTheItemsQuantityInTheWarehouse()
+        Seed()
+        Dim f As New StockReportForm2()
+        Dim t = Print(f, f.Cmd_In, f.txt_Mahh, "VT01", f.WarehouseEdit, "K1")
+        Assert.Equal({"", "PN0002", "PX0004", ""}, Col(t, "so_ct"))
+        Assert.Equal({0D, 10D, 6D, 6D}, Amounts(t, "Sl_ton"))
+    End Sub
+
+    <Fact>
+    Public Sub SummaryGivesEachItemsOpeningInOutAndClosingStock()
+        Seed()
+        Dim f As New InventorySummaryForm()
+        Dim t = Print(f, f.OkButton)
+        Assert.Equal({"VT01", "VT02", ""}, Col(t, "Ma"))
+        Assert.Equal({0D, 3D, 3D}, Amounts(t, "Sl_dau"))
+        Assert.Equal({11D, 2D, 13D}, Amounts(t, "Sl_cuoi"))
+        Assert.Equal({1100000D, 200000D, 1300000D}, Amounts(t, "Dn_cuoi"))
+    End Sub
+
+    <Fact>
+    Public Sub DetailBookPrintsEveryItemOfTheAccountOneAfterAnother()
+        Seed()
+        Dim f As New ReportPrintForm5()
+        Dim t = Print(f, f.PrintButton, f.MultiPrintRadioGroup, 1)
+        Assert.Equal({"", "PN0002", "PN0003", "PX0004", "", "", "PX0006", ""}, Col(t, "so_ct"))
+        Assert.Equal({0D, 10D, 15D, 11D, 11D, 3D, 2D, 2D}, Amounts(t, "Sl_ton"))
+    End Sub
+
+    <Fact>
+    Public Sub IssueListKeepsTheCustomersIssuesFromStock()
+        Seed()
+        Dim f As New WarehouseStockExportForm()
+        Dim t = Print(f, f.CmdOk, f.CheckAllMaKh, False, f.CboMakh, "KH01")
+        Assert.Equal({"PX0004", ""}, Col(t, "so_ct"))
+        Assert.Equal({4D, 4D}, Amounts(t, "Sl_co"))
+    End Sub
+
+    <Fact>
+    Public Sub BooksRefuseAMissingItemOrAccount()
+        Seed()
+        Using boxes As New MessageBoxes()
+            Dim f1 As New StockReportForm2()
+            Assert.Null(Print(f1, f1.Cmd_In))
+            Dim f2 As New InventorySummaryForm()
+            Assert.Null(Print(f2, f2.OkButton, f2.MaterialStockText, "", f2.ProductStockText, ""))
+            Dim f3 As New WarehouseStockExportForm()
+            Assert.Null(Print(f3, f3.CmdOk, f3.TxtDstkKtdm, ""))
+            Assert.Equal(3, boxes.Texts.Count)
+        End Using
+    End Sub
+End Class
