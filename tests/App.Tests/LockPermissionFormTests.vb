@@ -20,6 +20,7 @@ Public Class LockPermissionFormTests
             f.LockButton.PerformClick()
             Assert.Equal({3, 5}, Months("BrariTor_ThangDaoDong_Khoa"))
             Assert.Equal({"17"}, LogCodes())
+            Assert.Matches("^\d\d:\d\d:\d\d$", CStr(TestDatabase.Scalar("SELECT Gio FROM BrariTor_DACID")))
             Assert.Equal("Tháng 3 - Khóa", f.LockListSecond.Items(2).ToString())
             Assert.Empty(f.LockListSecond.SelectedIndices)
         End Using

@@ -2,15 +2,32 @@ Imports App
 
 Public Class WarehouseTransferFormTests
     Implements IDisposable
-    ' The form reads dates written day first, as the program's Vietnamese users write them.
+    ' The form reads dates written day first, in the culture that the program's start sets.
     Private ReadOnly culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("vi-VN")
+        App.My.MyApplication.UseCulture()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Threading.Thread.CurrentThread.CurrentCulture = culture
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub OpensFromItsMenuItemOnTheYearsFirstAndLastDay()
+        TestDatabase.Create()
+        Dim m = MainMenuAlias.f_L_Menu
+        Try
+            m.Show()
+            m.Bar_xlct_02_01.PerformClick()
+            Using f = Application.OpenForms.OfType(Of WarehouseTransferForm)().Single()
+                Assert.Equal("01/01/" & Today.Year, f.FromDateEdit.Text)
+                Assert.Equal("31/12/" & Today.Year, f.txt_Den_ngay.Text)
+            End Using
+        Finally
+            m.Dispose()
+        End Try
     End Sub
     <Fact>
     Public Sub OpeningShowsTheBookTheMonthAndTheWarehousesLeftOut()

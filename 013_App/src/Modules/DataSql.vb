@@ -148,8 +148,9 @@ Module DataSql
         Return CDate(d).ToString("yyyy-MM-dd")
     End Function
 
-    Public Function Time() As Date
-        Return TimeOfDay
+    ''' <summary>The time of day alone ("14:08:44"), as the action log stores it.</summary>
+    Public Function Time() As String
+        Return TimeOfDay.ToString("HH:mm:ss")
     End Function
 
     ''' <summary>Mid(s, start, length) as a number.</summary>
