@@ -41,6 +41,6 @@ Public NotInheritable Class AccountReportForm
             t = g
         End If
         AccReport(If(LanguageOption.SelectedIndex = 1, "GENERAL LEDGER", "SỔ CÁI TÀI KHOẢN"), AccPeriod(d1, d2, AccDate(PrintDateEdit), " - TK " & tk), t,
-                  "ngay_ct|Ngày|70", "so_ct|Số CT|80", "dien_giai|Diễn giải|220", "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90", "Du|Số dư|90")
+                  "ngay_ct|Ngày|70", "so_ct|Số CT|100", "dien_giai|Diễn giải|220", "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90", "Du|Số dư|90")
     End Sub
 End Class

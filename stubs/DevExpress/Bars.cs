@@ -54,9 +54,15 @@ namespace DevExpress.XtraBars
     public partial class BarListItem : BarItem { }
     public partial class BarToolbarsListItem : BarItem { }
 
+    /// <summary>A caption: plain text on a bar, a bold heading over the items that follow it in a menu.</summary>
     public partial class BarStaticItem : BarItem
     {
-        internal override ToolStripItem CreateTool(bool inMenu) { var t = new ToolStripLabel(); t.Click += (s, e) => OnClick(); return t; }
+        internal override ToolStripItem CreateTool(bool inMenu)
+        {
+            var t = new ToolStripLabel(); t.Click += (s, e) => OnClick();
+            if (inMenu) { t.Font = new Font(t.Font, FontStyle.Bold); t.Margin = new Padding(0, 2, 0, 2); }
+            return t;
+        }
     }
 
     /// <summary>An item that holds links to other items.</summary>

@@ -129,6 +129,12 @@ Public Class AccountFormsTests
         Dim t = Print(f, f.PrintButton, f.AccountLookUp, "511", f.CacheGroupOption, 1)
         Assert.Equal({"Số dư đầu kỳ", "Cộng ngày", "Cộng ngày", "Cộng phát sinh"}, Col(t, "dien_giai"))
         Assert.Equal({0D, 2000000D, 1000000D, 3000000D}, Amounts(t, "Ps_co"))
+        ' A voucher number fits on one line of its column (sizes in hundredths of an inch).
+        Dim cell = AccountForms.AccLastReport.Bands.OfType(Of DevExpress.XtraReports.UI.DetailBand)().Single().Controls.Single(Function(c) c.DataBindings(0).DataMember = "so_ct")
+        Using b As New Drawing.Bitmap(1, 1)
+            b.SetResolution(100, 100)
+            Assert.InRange(Drawing.Graphics.FromImage(b).MeasureString("PK0000000001", cell.Font).Width, 0, cell.SizeF.Width)
+        End Using
     End Sub
 
     <Fact>
