@@ -79,12 +79,31 @@ Public Class DebtFormsTests
     End Sub
 
     <Fact>
-    Public Sub PrintsWithoutAnAccountOrWithNumbersReversedAreRefused()
+    Public Sub ReceiptsListTakesTheCashReceiptsWithAMonthlySubtotal()
+        Dim f As New VoucherPrintForm6()
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, so_tien) VALUES ('PC', 'PC0004', @p0, 'PC0004', '642', '111', 100000)", #3/11/2026#)
+        Dim t = Print(f, f.PrintButton, f.PrintPaymentCheck, False, f.MonthlySubtotalCheck, True)
+        Assert.Equal({"PT0003", "Cộng tháng 03/2026", "Cộng phát sinh"}, Col(t, "dien_giai"))
+        Assert.Equal({3000000D, 3000000D, 3000000D}, t.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Ps_no"))))
+    End Sub
+
+    <Fact>
+    Public Sub VoucherBookByTemplateSumsTheAccountPairsInExcel()
+        Dim f As New LedgerPrintForm2(), folder = NewExcelFolder()
+        Print(f, f.CmdOK, f.TemplateChoice, 1, f.AccountCodeEdit, "131")
+        Assert.Equal("tk_no|tk_co|so_tien|131|511|2000000.00|111|131|3000000.00|1311|511|1000000.00|Cộng|6000000.00", WorkbookText(IO.Path.Combine(folder, "chung_tu_ghi_so.xls")))
+    End Sub
+
+    <Fact>
+    Public Sub PrintsWithoutAnAccountWithNumbersReversedOrWithoutVouchersAreRefused()
         Dim f As New PrintReportForm()
         Assert.Null(Print(f, f.CmdIn, f.TxtMadtpn, "KH01"))
         Assert.Equal({"Chưa chọn tài khoản."}, Refusals)
         Dim g As New VoucherPrintForm2()
         Assert.Null(Print(g, g.PrintButton, g.FromNumberEdit, "5", g.ToNumberEdit, "2"))
         Assert.Equal({"Số đầu lớn hơn số cuối."}, Refusals)
+        Dim h As New VoucherPrintForm6()
+        Assert.Null(Print(h, h.PrintButton, h.PrintPaymentCheck, False, h.PrintReceiptCheck, False))
+        Assert.Equal({"Chưa chọn phiếu thu hay phiếu chi."}, Refusals)
     End Sub
 End Class
