@@ -45,7 +45,6 @@ Partial Class SalaryEntryForm
         UltraLabel2.Bounds = New Rectangle(12, 198, 300, 20)
         CmdOK.Bounds = New Rectangle(140, 224, 80, 26) : CmdOK.Text = "Ghi"
         SimpleButton1.Bounds = New Rectangle(230, 224, 80, 26) : SimpleButton1.Text = "Thoát"
-        AcceptButton = CmdOK
         ClientSize = New Size(324, 262)
         StartPosition = FormStartPosition.CenterScreen
         Text = "Nhập lương thời vụ"
