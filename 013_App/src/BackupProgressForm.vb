@@ -26,4 +26,35 @@ Public Class BackupProgressForm
     End Sub
 #End Region
 
+
+    ''' <summary>The backup goes to the working database's name and the time, in the Backup folder beside the Excel files.</summary>
+    Private Sub BackupProgressForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        smsdb = ConnectionStrings.DatabaseName
+        TxtCheDoHienHanh.Text = IO.Path.Combine(IO.Path.GetDirectoryName(ExcelFolder), "Backup", smsdb & "_" & Now.ToString("yyyyMMdd_HHmm") & ".bak")
+    End Sub
+
+    Private Sub Cmd_Backup_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_Backup.Click
+        Using d As New SaveFileDialog With {.FileName = TxtCheDoHienHanh.Text, .Filter = "Sao lưu (*.bak)|*.bak"}
+            If d.ShowDialog() = DialogResult.OK Then TxtCheDoHienHanh.Text = d.FileName
+        End Using
+    End Sub
+
+    ''' <summary>BACKUP DATABASE of the working database to the file shown.</summary>
+    Private Sub Cmd_XuLy_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Prg.Position = 0
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(TxtCheDoHienHanh.Text))
+        msql = "BACKUP DATABASE [" & smsdb & "] TO DISK = @p0"
+        Try
+            AccExec(msql, TxtCheDoHienHanh.Text)
+        Catch ex As SqlException
+            MsgBox("Không sao lưu được: " & ex.Message, MsgBoxStyle.Exclamation)
+            Return
+        End Try
+        Prg.Position = Prg.Maximum
+        MsgBox("Đã sao lưu vào " & TxtCheDoHienHanh.Text, MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub CmdThoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
 End Class

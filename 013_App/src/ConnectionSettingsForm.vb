@@ -5,7 +5,9 @@ Partial Public NotInheritable Class ConnectionSettingsForm
     End Sub
 
     Private Sub ConnectionSettingsForm_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
-
+        MachineNameEditor.Text = KeptSettings()(0)
+        TcpNameTextBox.Text = KeptSettings()(1)
+        AddressLabel.Text = "Kết nối: " & KeptServer()
     End Sub
 
     Private Sub ConnectionSettingsForm_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
@@ -29,8 +31,32 @@ Partial Public NotInheritable Class ConnectionSettingsForm
             MachineNameEditor.Focus()
             Exit Sub
         End If
+        If Not TcpNameTextBox.Text.Trim().All(AddressOf Char.IsDigit) Then
+            MsgBox("Cổng TCP phải là số.", MsgBoxStyle.Exclamation)
+            TcpNameTextBox.Focus()
+            Exit Sub
+        End If
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(SettingsFile))
+        IO.File.WriteAllLines(SettingsFile, {MachineNameEditor.Text.Trim(), TcpNameTextBox.Text.Trim()})
+        AddressLabel.Text = "Kết nối: " & KeptServer()
+        MsgBox("Đã lưu; lần khởi động sau chương trình kết nối " & KeptServer() & ".", MsgBoxStyle.Information)
 
     End Sub
 
 
 End Class
+
+''' <summary>The server kept for the next start (ConnectionSettingsForm): its name and TCP port, a line each.</summary>
+Friend Module ServerSettings
+    Friend ReadOnly SettingsFile As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "App", "Server.txt")
+
+    Friend Function KeptSettings() As String()
+        Return If(IO.File.Exists(SettingsFile), IO.File.ReadAllLines(SettingsFile).Concat({"", ""}).Take(2).ToArray(), {"", ""})
+    End Function
+
+    ''' <summary>The kept server as SqlClient names it: name, or name,port; "" when none is kept.</summary>
+    Friend Function KeptServer() As String
+        Dim s = KeptSettings()
+        Return s(0) & If(s(0) <> "" AndAlso s(1) <> "", "," & s(1), "")
+    End Function
+End Module

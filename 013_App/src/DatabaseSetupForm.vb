@@ -11,6 +11,8 @@ Public NotInheritable Class DatabaseSetupForm
 
     Private Sub DocumentToServer_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         Call Resetdulieu()
+        HostLabel.Text = "Máy chủ: " & ConnectionStrings.ServerName
+        DataFolderEditor.Text = IO.Path.GetDirectoryName(CStr(AccQuery("SELECT filename FROM sysdatabases WHERE name = @p0", {"master"}).Rows(0)(0)))
     End Sub
 
     ''' <summary>
@@ -31,8 +33,27 @@ Public NotInheritable Class DatabaseSetupForm
     End Sub
 
     Private Sub CmdOK_Click(sender As System.Object, e As System.EventArgs) Handles OkButton.Click
-
-
+        Dim name = DatabaseNameEditor.Text.Trim(), started = Now
+        If name = "" Then MsgBox("Chưa nhập tên cơ sở dữ liệu.", MsgBoxStyle.Exclamation) : DatabaseNameEditor.Focus() : Exit Sub
+        Prg.Value = 0
+        ProgressLabel.Text = "Đang tạo " & name & "..."
+        Try
+            mConnect = NewConnection("master")
+            mcommand = New SqlCommand("CREATE DATABASE [" & name.Replace("]", "]]") & "]", mConnect)
+            mcommand.ExecuteNonQuery()
+            mConnect.Dispose()
+        Catch ex As SqlException
+            ProgressLabel.Text = ""
+            MsgBox("Không tạo được cơ sở dữ liệu: " & ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End Try
+        Prg.Value = 30
+        Using cn = NewConnection(name)
+            Schema.Apply(cn)
+        End Using
+        Prg.Value = 100
+        ProgressLabel.Text = "Đã tạo cơ sở dữ liệu " & name
+        CollationTimeLabel.Text = "Thời gian: " & CInt((Now - started).TotalSeconds) & " giây"
     End Sub
 
 End Class

@@ -36,4 +36,43 @@ Public Class FormatSettingsForm
 
 #End Region
 
+
+    ''' <summary>The formats in force: the ones kept in HT_ThietLap, else the program's culture.</summary>
+    Private Sub FormatSettingsForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Dim nf = Globalization.CultureInfo.CurrentCulture.NumberFormat
+        Txt_PhanCachThapPhan.Text = nf.NumberDecimalSeparator
+        Txt_PhanCachNhom.Text = nf.NumberGroupSeparator
+        Txt_Format_Date.Text = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
+        _txt_KieuDinhDang.SelectedIndex = 2
+    End Sub
+
+    ''' <summary>A preset fills the three formats: Vietnamese (1.234,5 and dd/MM/yyyy) or international (1,234.5 and MM/dd/yyyy).</summary>
+    Private Sub txt_KieuDinhDang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If _txt_KieuDinhDang.SelectedIndex > 1 Then Return
+        Dim vn = _txt_KieuDinhDang.SelectedIndex = 0
+        Txt_PhanCachThapPhan.Text = If(vn, ",", ".")
+        Txt_PhanCachNhom.Text = If(vn, ".", ",")
+        Txt_Format_Date.Text = If(vn, "dd/MM/yyyy", "MM/dd/yyyy")
+    End Sub
+
+    ''' <summary>The formats take effect in the program and are kept in HT_ThietLap; one separator for both, or an empty one, is refused.</summary>
+    Private Sub Cmd_OK_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim dec = Txt_PhanCachThapPhan.Text, grp = Txt_PhanCachNhom.Text, dt = Txt_Format_Date.Text.Trim()
+        If dec = "" OrElse grp = "" OrElse dt = "" OrElse dec = grp Then
+            MsgBox("Phân cách thập phân và phân cách nhóm phải khác nhau; không để trống định dạng.", MsgBoxStyle.Exclamation)
+            Return
+        End If
+        Dim c = CType(Globalization.CultureInfo.CurrentCulture.Clone(), Globalization.CultureInfo)
+        c.NumberFormat.NumberDecimalSeparator = dec : c.NumberFormat.NumberGroupSeparator = grp : c.DateTimeFormat.ShortDatePattern = dt
+        Threading.Thread.CurrentThread.CurrentCulture = c
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = c
+        For Each kv In {({"PHAN_CACH_THAP_PHAN", dec}), ({"PHAN_CACH_NHOM", grp}), ({"DINH_DANG_NGAY", dt})}
+            AccExec("DELETE FROM HT_ThietLap WHERE Ma_Thiet_Lap = @p0; INSERT INTO HT_ThietLap (Ma_Thiet_Lap, Gia_Tri) VALUES (@p0, @p1)", kv(0), kv(1))
+        Next
+        Close()
+    End Sub
+
+    Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
 End Class

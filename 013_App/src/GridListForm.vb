@@ -19,4 +19,25 @@ Public NotInheritable Class GridListForm
         End If
     End Sub
      
+
+    ''' <summary>The program's settings (HT_ThietLap) in the grid, edited in place and kept when the list closes.</summary>
+    Private Sub GridListForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        FormSQLText = "SELECT Ma_Thiet_Lap, Gia_Tri FROM HT_ThietLap ORDER BY Ma_Thiet_Lap"
+        cnn = NewConnection()
+        da = New SqlDataAdapter(FormSQLText, cnn)
+        Dim builder As New SqlCommandBuilder(da)
+        dtgrid = New DataTable
+        da.Fill(dtgrid)
+        MainGrid.DataSource = dtgrid
+        MainGrid.AllowUserToAddRows = True
+    End Sub
+
+    Private Sub GridListForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        MainGrid.EndEdit()
+        For i = 0 To MainGridView.RowCount - 1
+            MainGridView.GetDataRow(i).EndEdit()
+        Next
+        da.Update(dtgrid)
+        cnn.Dispose()
+    End Sub
 End Class

@@ -13,6 +13,20 @@ Partial Class TableListForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        MainGrid = New DevExpress.XtraGrid.GridControl() : MainGridView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        SuspendLayout()
+        MainGrid.Dock = DockStyle.Fill : MainGrid.MainView = MainGridView
+        ClientSize = New Size(560, 420)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Danh sách bảng dữ liệu (nhấn đúp: chọn bảng, cột; F12: đóng)"
+        Controls.Add(MainGrid)
+        Name = "TableListForm"
+        ResumeLayout(False)
+    End Sub
+
     Friend WithEvents MainGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents MainGridView As DevExpress.XtraGrid.Views.Grid.GridView
 End Class

@@ -104,4 +104,16 @@ Public NotInheritable Class TextReplaceForm
     End Sub
 
 #End Region
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub Form_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If adoConnection IsNot Nothing Then adoConnection.Close()
+    End Sub
 End Class

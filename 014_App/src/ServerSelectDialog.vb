@@ -3,6 +3,7 @@ Public NotInheritable Class ServerSelectDialog
 
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Txt_Ten_Server.Items.Add(Amkn(19) & Amkn(20) & Amkn(21) & Amkn(35) & Amkn(1) & Amkn(24) & Amkn(8) & Amkn(0) & Amkn(3))
+        Txt_Ten_Server.Text = KeptServer()
     End Sub
 
 

@@ -144,6 +144,7 @@ sealed class Session
             case "CREATE": Create(t); break;
             case "ALTER": Alter(t); break;
             case "DROP": Drop(t); break;
+            case "BACKUP": Backup(t); break;
             case "TRUNCATE":
                 var tb = T(t, out _, 2, t.Count);
                 Server.Exec(c, "DELETE FROM " + tb); try { Server.Exec(c, "DELETE FROM sqlite_sequence WHERE name = @0", t[^1].S); } catch (SqliteException) { }
@@ -753,6 +754,16 @@ sealed class Session
         if (attached.Remove(name)) Server.Exec(c, $"DETACH DATABASE {new Tok(K.Q, name)}");
         srv.MExec("DELETE FROM sysdbs WHERE name = @0", name);
         foreach (var f in new[] { file, file + "-wal", file + "-shm" }) File.Delete(f);
+    }
+
+    /// <summary>BACKUP DATABASE name TO DISK = file (text or variable): a copy of the database's file.</summary>
+    void Backup(List<Tok> t)
+    {
+        var file = srv.DbFile(t[2].S) ?? throw new SqlErr(911, $"Database '{t[2].S}' does not exist. Make sure that the name is entered correctly.");
+        var to = Arg(t, "DISK") ?? throw new SqlErr(102, "Incorrect syntax near 'BACKUP'.");
+        if (to.StartsWith('@')) to = Values.Text(vars[to]);
+        using (var n = Server.Raw(file)) Server.Exec(n, "PRAGMA wal_checkpoint(TRUNCATE)");
+        File.Copy(file, to.Replace('\\', '/'), true);
     }
 
     void DetachDb(string name)
