@@ -330,7 +330,16 @@ Partial Public NotInheritable Class RibbonForm
     End Sub
 
     Private Sub MenuItem_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
-        MenuForms.Run(e.Item)
+        If e.Item Is Bar_So_kthd_07 Then OpenContractLedger() Else MenuForms.Run(e.Item)
+    End Sub
+
+    ' The contract ledger: a window over its grid (ReportGrid), and ReportPrintForm9 over it, handed
+    ' that window and grid as the source that its choices filter.
+    Private Sub OpenContractLedger()
+        Dim grid As New ReportGrid With {.Dock = DockStyle.Fill, .ReadOnly = True}, report As New Form With {.Text = Bar_So_kthd_07.Caption, .Size = New Size(900, 500)}
+        report.Controls.Add(grid)
+        report.Show()
+        Call New ReportPrintForm9().loadform("so_cai_chi_tiet_doanh_thu", report, grid)
     End Sub
 
     ''' <summary>

@@ -33,4 +33,30 @@ Public Class ReportPrintForm9Tests
         Dim book = IO.Directory.GetFiles(folder).Single()
         Assert.StartsWith("SỔ CÁI CHI TIẾT DOANH THU|", WorkbookText(book))
     End Sub
+    <Fact>
+    Public Sub TheMenuOpensItOverTheContractLedgerWhichShowsTheChosenMonthsContractRows()
+        TestDatabase.Create()
+        For Each r In {"1|3|5|C1", "2|3|20|C2", "3|4|2|C1", "4|3|7|"}
+            Dim v = r.Split("|"c)
+            TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien, so_hop_dong) VALUES ('HD', @p0, @p1, '131', '511', 100, @p2)", v(0), New Date(Today.Year, CInt(v(1)), CInt(v(2))), If(v(3) = "", Nothing, v(3)))
+        Next
+        TestDatabase.Exec("INSERT INTO Vc_hop_dong (So_hop_dong) VALUES ('C1'), ('C2')")
+        Dim m = MainMenuAlias.f_L_Menu, before = Application.OpenForms.Cast(Of Form)().ToList()
+        Try
+            m.Show()
+            m.Bar_So_kthd_07.PerformClick()
+            Dim f = Application.OpenForms.OfType(Of ReportPrintForm9)().Single()
+            f.cboThang.Value = 3
+            f.ContractNoCombo.Value = "C1"
+            f.CmdOK.PerformClick()
+            Dim report = Application.OpenForms.Cast(Of Form)().Single(Function(x) x.Text = m.Bar_So_kthd_07.Caption)
+            Dim rows = CType(report.Controls.OfType(Of ReportGrid)().Single().DataSource, DataTable)
+            Assert.Equal({"1"}, rows.Rows.Cast(Of DataRow)().Select(Function(x) CStr(x("So_ct"))).ToArray())
+        Finally
+            For Each x In Application.OpenForms.Cast(Of Form)().Except(before).ToList()
+                x.Dispose()
+            Next
+            m.Dispose()
+        End Try
+    End Sub
 End Class

@@ -58,3 +58,43 @@ Public NotInheritable Class fr
         End Property
     End Class
 End Class
+
+''' <summary>
+''' The source grid that ReportPrintForm9 filters (loadform's our_grid) for the contract ledger: the
+''' voucher lines that carry a contract in the dialog's period (cls), read again as the dialog sets
+''' its filter (" and [column] = 'value'" ...) and its order.
+''' </summary>
+Public Class ReportGrid
+    Inherits DataGridView
+    Private _filter As String = "", _sort As String = ""
+    Public Property GroupByString As String = ""
+
+    Public Property RowFilter As String
+        Get
+            Return _filter
+        End Get
+        Set(ByVal value As String)
+            _filter = value : Reload()
+        End Set
+    End Property
+
+    Public Property SortString As String
+        Get
+            Return _sort
+        End Get
+        Set(ByVal value As String)
+            _sort = value : Reload()
+        End Set
+    End Property
+
+    Private Sub Reload()
+        Dim t As New DataTable
+        Using cmd As New SqlClient.SqlCommand("SELECT * FROM (SELECT ngay_ct AS Ngay_ct, so_ct AS So_ct, so_hop_dong AS So_hop_dong, ma_kh AS Ma_kh, tk_no AS ma_tk, tk_co AS TK_Co, so_tien AS So_tien, dien_giai AS Dien_giai FROM Ct " &
+                                              "WHERE so_hop_dong IS NOT NULL AND ngay_ct >= @p0 AND ngay_ct < @p1) r WHERE 1=1" & _filter & If(_sort = "", "", " ORDER BY " & _sort), SqlConn)
+            cmd.Parameters.AddWithValue("@p0", New Date(cls.tu_nam, cls.tu_thang, cls.tu_ngay))
+            cmd.Parameters.AddWithValue("@p1", New Date(cls.den_nam, cls.den_thang, cls.den_ngay).AddDays(1))
+            Call New SqlClient.SqlDataAdapter(cmd).Fill(t)
+        End Using
+        DataSource = t
+    End Sub
+End Class
