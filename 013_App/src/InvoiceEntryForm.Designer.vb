@@ -1,3 +1,11 @@
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
+Imports Infragistics.Win.Misc
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win.UltraWinTabControl
+Imports Infragistics.Win.UltraWinToolbars
+Imports Infragistics.Win.UltraWinToolTip
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class InvoiceEntryForm
     Inherits System.Windows.Forms.Form
@@ -13,6 +21,156 @@ Partial Class InvoiceEntryForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    ''' <summary>Places a row of controls at y from x on: (control, width, caption or Nothing) each, 4 pixels apart.</summary>
+    Private Shared Sub Row(ByVal parent As Control, ByVal x As Integer, ByVal y As Integer, ByVal ParamArray items() As Object)
+        For i = 0 To items.Length - 1 Step 3
+            Dim c = CType(items(i), Control), w = CInt(items(i + 1))
+            c.Bounds = New Rectangle(x, If(TypeOf c Is Label, y + 3, y), w, If(TypeOf c Is Button, 24, 20))
+            If items(i + 2) IsNot Nothing Then c.Text = CStr(items(i + 2))
+            parent.Controls.Add(c)
+            x += w + 4
+        Next
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        components = New System.ComponentModel.Container()
+        SttLabel = New Label() : SttEditor = New UltraNumericEditor() : CommandTabs = New UltraTabControl()
+        SharedControlsPage = New UltraTabSharedControlsPage() : FirstTabPage = New UltraTabPageControl() : HdKeyLabel = New Label()
+        LblMaNghiepVu = New Label() : HdKeyEditor = New UltraTextEditor() : MonthBalanceGroup = New UltraGroupBox()
+        MonthDebitTotalEditor = New UltraNumericEditor() : MonthDebitLedgerEditor = New UltraNumericEditor()
+        MonthCreditLedgerEditor = New UltraNumericEditor() : MonthCreditTotalEditor = New UltraNumericEditor()
+        Txt_sd_madtpnno_thang = New UltraNumericEditor() : MonthPartnerCreditEditor = New UltraNumericEditor()
+        MonthDebitAccountEditor = New UltraNumericEditor() : MonthCreditAccountEditor = New UltraNumericEditor() : Cmd_Sodu_Ngay = New UltraGroupBox()
+        DayDebitTotalEditor = New UltraNumericEditor() : DayDebitLedgerEditor = New UltraNumericEditor() : DayCreditLedgerEditor = New UltraNumericEditor()
+        DayCreditTotalEditor = New UltraNumericEditor() : DayPartnerDebitEditor = New UltraNumericEditor() : DayPartnerCreditEditor = New UltraNumericEditor()
+        DayDebitAccountEditor = New UltraNumericEditor() : DayCreditAccountEditor = New UltraNumericEditor() : SecondaryGroup = New UltraGroupBox()
+        EurAmountLabel = New Label() : EurAmountEditor = New UltraNumericEditor() : VcPostButton = New UltraButton() : VcRateLabel = New Label()
+        LblDG_VC = New Label() : VcUnitAmountEditor = New UltraNumericEditor() : txtPTVC = New UltraTextEditor() : VcTotalLabel = New Label()
+        VcTotalEditor = New UltraNumericEditor() : UnitEditor = New UltraComboEditor() : TaxAccountEditor = New UltraTextEditor()
+        VatRateEditor = New UltraTextEditor() : DongTotalEditor = New UltraNumericEditor() : ImportTaxEditor = New UltraNumericEditor()
+        ImportRateLabel = New Label() : UsdTotalLabel = New Label() : UsdTotalEditor = New UltraNumericEditor() : ExchangeRateLabel = New Label()
+        ExchangeRateEditor = New UltraNumericEditor() : DongSettledLabel = New Label() : TxtTTVND_TT = New UltraNumericEditor()
+        TaxDongEditor = New UltraNumericEditor() : TaxDongLabel = New Label() : LblTKTHUE = New Label() : VatRateLabel = New Label()
+        DongTotalLabel = New Label() : DongUnitPriceLabel = New Label() : DongUnitPriceEditor = New UltraNumericEditor() : TxtLUONG = New UltraNumericEditor()
+        QuantityLabel = New Label() : Group01 = New UltraGroupBox() : CoItemNameLabel = New UltraLabel() : CoPartnerNameLabel = New UltraLabel()
+        CoDebtorNameLabel = New UltraLabel() : CoAccountNameLabel = New UltraLabel() : NoItemNameLabel = New UltraLabel()
+        NoPartnerNameLabel = New UltraLabel() : NoDebtorNameLabel = New UltraLabel() : NoAccountNameLabel = New UltraLabel() : CoItemCodeLabel = New Label()
+        LblMAYTCPCO = New Label() : CoDebtorCodeLabel = New Label() : CoAccountCodeLabel = New Label() : NoItemCodeLabel = New Label()
+        NoPartnerCodeLabel = New Label() : NoDebtorCodeLabel = New Label() : NoAccountCodeLabel = New Label() : ItemGrid = New UltraGrid()
+        VoucherDateEditor = New UltraDateTimeEditor() : InvoiceDateEditor = New UltraDateTimeEditor() : InvoiceSerialEditor = New UltraTextEditor()
+        VoucherNumberEditor = New UltraTextEditor() : VoucherCodeLabel = New Label() : DescriptionLabel = New Label() : InvoiceVatLabel = New Label()
+        ContractNumberLabel = New Label() : VoucherDateLabel = New Label() : VoucherNumberLabel = New Label() : LblNGAY_HD = New Label()
+        InvoiceNumberLabel = New Label() : LblSR_HD = New Label() : TransactionCodeLabel = New Label() : CategoryLabel = New Label()
+        TabPage2 = New UltraTabPageControl() : UltraTabPageControl3 = New UltraTabPageControl() : ToolbarsManager = New UltraToolbarsManager()
+        DockAreaLeft = New UltraToolbarsDockArea() : _NHAPPS_Toolbars_Dock_Area_Right = New UltraToolbarsDockArea()
+        DockAreaBottom = New UltraToolbarsDockArea() : _NHAPPS_Toolbars_Dock_Area_Top = New UltraToolbarsDockArea() : AddressEditor = New UltraTextEditor()
+        AddressLabel = New UltraLabel() : TaxCodeEditor = New UltraTextEditor() : LblMS_DN = New UltraLabel() : TxtTENKH = New UltraTextEditor()
+        CustomerSubCodeLabel = New UltraLabel() : ClearTextEditor = New UltraTextEditor() : ClearLabel = New UltraLabel() : CboNv_ban = New UltraCombo()
+        TransactionCodeCombo = New UltraCombo() : TxtGHICHU = New UltraTextEditor() : LblGhiChu = New UltraLabel() : SalesStaffEditor = New UltraTextEditor()
+        SalesStaffLabel = New UltraLabel() : CustomerAddressEditor = New UltraTextEditor() : CustomerAddressLabel = New UltraLabel()
+        CustomerEditor = New UltraTextEditor() : CustomerLabel = New UltraLabel() : InvoiceEditor = New UltraTextEditor() : InvoiceLabel = New UltraLabel()
+        PaymentMethodEditor = New UltraTextEditor() : LblHTTT = New UltraLabel() : PaymentCodeEditor = New UltraComboEditor()
+        PaymentCodeLabel = New UltraLabel() : LoanEditor = New UltraComboEditor() : LoanLabel = New UltraLabel() : ItemNameEditor = New UltraTextEditor()
+        ItemNameLabel = New UltraLabel() : RegionCodeCombo = New UltraCombo() : RegionNameEditor = New UltraTextEditor() : RegionCodeLabel = New UltraLabel()
+        SalesAgentCodeCombo = New UltraCombo() : SalesAgentNameEditor = New UltraTextEditor() : SalesAgentCodeLabel = New UltraLabel()
+        ExportDealerCombo = New UltraCombo() : ImportDealerCombo = New UltraCombo() : ExportDealerNameEditor = New UltraTextEditor()
+        ExportDealerLabel = New UltraLabel() : TxtTENDTNHAN = New UltraTextEditor() : ImportDealerLabel = New UltraLabel() : SaveButton = New UltraButton()
+        TotalsGroup = New UltraGroupBox() : TotalDiscountEditor = New UltraNumericEditor() : TotalDiscountLabel = New Label()
+        TotalPayableEditor = New UltraNumericEditor() : TxtTongTienThue = New UltraNumericEditor() : TotalGoodsEditor = New UltraNumericEditor()
+        TotalPayableLabel = New Label() : TotalTaxLabel = New Label() : TotalGoodsLabel = New Label() : ItemSubformGrid = New UltraGrid()
+        CustomerNameLabel = New UltraLabel() : CmdQuayLai = New UltraButton() : ParcelCountLabel = New Label() : DiscountVndLabel = New Label()
+        DiscountVndEditor = New UltraNumericEditor() : DescriptionCombo = New UltraComboEditor() : DiscountRateLabel = New Label()
+        DiscountLabel = New UltraLabel() : DiscountRateEditor = New UltraNumericEditor() : ImportRateEditor = New UltraNumericEditor()
+        UltraTabPageControl4 = New UltraTabPageControl() : UltraGroupBox1 = New UltraGroupBox() : CopyButton = New UltraButton()
+        PreviewCopyButton = New UltraButton() : CopyHintLabel = New Label() : CopySourceLabel = New Label() : CopyTransactionCodeCombo = New UltraCombo()
+        CopyDateEditor = New UltraDateTimeEditor() : CopyTargetLabel = New Label() : CopyLoadButton = New UltraButton()
+        CopyCustomerNameEditor = New UltraTextEditor() : CopyCustomerCodeEditor = New UltraTextEditor() : CopyCaptionLabel = New UltraLabel()
+        CopyVoucherCombo = New UltraCombo() : Grid_XemCtuCopy = New GridControl() : Grid_XemCtuCopy_View = New GridView() : PreviousLabel = New Label()
+        PreviousYearEditor = New UltraTextEditor() : ImeiLabel = New Label() : DebitAccountCombo = New UltraCombo() : txtMADTGT = New UltraCombo()
+        DebitYtcpCombo = New UltraCombo() : DebitPartnerCombo = New UltraCombo() : ContractNoCombo = New UltraCombo() : ContractCombo = New UltraCombo()
+        TxtMa_CT = New UltraCombo() : TxtLENHSX = New UltraCombo() : ItemCreditCombo = New UltraCombo() : WorkshopCombo = New UltraCombo()
+        txtMAYTCPCO = New UltraCombo() : SerialCombo = New UltraCombo() : CreditPartnerCombo = New UltraCombo() : CreditAccountHhCombo = New UltraCombo()
+        CreditAccountCombo = New UltraCombo() : txtMADMNO = New UltraCombo() : ImeiCombo = New UltraCombo() : LcgtCombo = New UltraCombo()
+        UltraToolTipManager1 = New UltraToolTipManager() : txtHDVAT = New UltraComboEditor() : txtMa_tt = New UltraCombo()
+        TxtSoPGH = New UltraCombo() : CustomerCodeCombo = New UltraCombo() : CustomerCodeLabel = New Label() : SubCustomerCodeCombo = New UltraCombo()
+        OperationCodeCombo = New UltraCombo()
+        SuspendLayout()
+        For Each d In {DockAreaLeft, _NHAPPS_Toolbars_Dock_Area_Right, DockAreaBottom, _NHAPPS_Toolbars_Dock_Area_Top}
+            d.Size = Size.Empty
+        Next
+        DockAreaLeft.Dock = DockStyle.Left : _NHAPPS_Toolbars_Dock_Area_Right.Dock = DockStyle.Right : DockAreaBottom.Dock = DockStyle.Bottom : _NHAPPS_Toolbars_Dock_Area_Top.Dock = DockStyle.Top
+        CommandTabs.Dock = DockStyle.Fill
+        CommandTabs.Controls.AddRange(New Control() {SharedControlsPage, FirstTabPage, TabPage2, UltraTabPageControl3, UltraTabPageControl4})
+        FirstTabPage.Text = "Chứng từ" : TabPage2.Text = "Số dư" : UltraTabPageControl3.Text = "Thông tin khác" : UltraTabPageControl4.Text = "Sao chép chứng từ"
+        Dim p = FirstTabPage
+        Row(p, 8, 8, VoucherCodeLabel, 45, "Mã CT", TxtMa_CT, 70, Nothing, VoucherNumberLabel, 40, "Số CT", VoucherNumberEditor, 110, Nothing, VoucherDateLabel, 50, "Ngày CT", VoucherDateEditor, 100, Nothing,
+            TransactionCodeLabel, 75, "Mã giao dịch", TransactionCodeCombo, 70, Nothing, LblMaNghiepVu, 80, "Mã nghiệp vụ", OperationCodeCombo, 80, Nothing, CategoryLabel, 250, "")
+        Row(p, 8, 34, InvoiceNumberLabel, 45, "Số HĐ", InvoiceEditor, 90, Nothing, LblSR_HD, 45, "Ký hiệu", InvoiceSerialEditor, 70, Nothing, LblNGAY_HD, 50, "Ngày HĐ", InvoiceDateEditor, 100, Nothing,
+            InvoiceVatLabel, 50, "Loại HĐ", txtHDVAT, 90, Nothing, InvoiceLabel, 65, "Số phiếu giao", TxtSoPGH, 80, Nothing, ContractNumberLabel, 55, "Hợp đồng", ContractCombo, 90, Nothing, ContractNoCombo, 100, Nothing)
+        Row(p, 8, 60, CustomerCodeLabel, 65, "Khách hàng", CustomerCodeCombo, 90, Nothing, CustomerSubCodeLabel, 45, "Mã phụ", SubCustomerCodeCombo, 70, Nothing, CustomerNameLabel, 30, "Tên", TxtTENKH, 260, Nothing,
+            LblMS_DN, 30, "MST", TaxCodeEditor, 110, Nothing)
+        Row(p, 8, 86, AddressLabel, 65, "Địa chỉ", AddressEditor, 429, Nothing, LblGhiChu, 50, "Ghi chú", TxtGHICHU, 270, Nothing)
+        Row(p, 8, 112, DescriptionLabel, 65, "Diễn giải", DescriptionCombo, 429, Nothing, HdKeyLabel, 50, "Tìm số", HdKeyEditor, 110, Nothing, ClearLabel, 50, "Xoá số", ClearTextEditor, 106, Nothing)
+        Group01.Bounds = New Rectangle(8, 138, 976, 74) : Group01.Text = "Định khoản (F2: thêm dòng)"
+        Row(Group01, 8, 18, NoAccountCodeLabel, 45, "TK nợ", DebitAccountCombo, 70, Nothing, NoAccountNameLabel, 120, "", NoDebtorCodeLabel, 40, "ĐT nợ", DebitPartnerCombo, 80, Nothing, NoDebtorNameLabel, 120, "",
+            NoPartnerCodeLabel, 40, "ĐTGT", txtMADTGT, 70, Nothing, NoPartnerNameLabel, 100, "", NoItemCodeLabel, 40, "Vật tư", txtMADMNO, 80, Nothing, NoItemNameLabel, 100, "")
+        Row(Group01, 8, 44, CoAccountCodeLabel, 45, "TK có", CreditAccountCombo, 70, Nothing, CoAccountNameLabel, 120, "", CoDebtorCodeLabel, 40, "ĐT có", CreditPartnerCombo, 80, Nothing, CoDebtorNameLabel, 120, "",
+            LblMAYTCPCO, 40, "YTCP", txtMAYTCPCO, 70, Nothing, CoPartnerNameLabel, 100, "", CoItemCodeLabel, 40, "VT có", ItemCreditCombo, 80, Nothing, CoItemNameLabel, 100, "")
+        SecondaryGroup.Bounds = New Rectangle(8, 216, 976, 126) : SecondaryGroup.Text = "Dòng hàng"
+        Row(SecondaryGroup, 8, 18, SttLabel, 30, "STT", SttEditor, 35, Nothing, ItemNameLabel, 55, "Tên hàng", ItemNameEditor, 220, Nothing, UnitEditor, 60, Nothing, QuantityLabel, 55, "Số lượng", TxtLUONG, 70, Nothing,
+            DongUnitPriceLabel, 50, "Đơn giá", DongUnitPriceEditor, 90, Nothing, DongTotalLabel, 60, "Thành tiền", DongTotalEditor, 110, Nothing)
+        Row(SecondaryGroup, 8, 44, VatRateLabel, 60, "Thuế suất", VatRateEditor, 40, Nothing, TaxDongLabel, 55, "Tiền thuế", TaxDongEditor, 90, Nothing, LblTKTHUE, 50, "TK thuế", TaxAccountEditor, 60, Nothing,
+            DiscountRateLabel, 40, "% CK", DiscountRateEditor, 40, Nothing, DiscountVndLabel, 50, "Tiền CK", DiscountVndEditor, 90, Nothing, DongSettledLabel, 65, "Thanh toán", TxtTTVND_TT, 110, Nothing)
+        Row(SecondaryGroup, 8, 70, UsdTotalLabel, 60, "Tiền USD", UsdTotalEditor, 80, Nothing, ExchangeRateLabel, 45, "Tỷ giá", ExchangeRateEditor, 70, Nothing, EurAmountLabel, 55, "Tiền EUR", EurAmountEditor, 70, Nothing,
+            ImportRateLabel, 65, "Thuế NK %", ImportRateEditor, 40, Nothing, ImportTaxEditor, 90, Nothing, DiscountLabel, 280, "Enter ở ô Thanh toán: thêm dòng")
+        Row(SecondaryGroup, 8, 96, LblDG_VC, 70, "Đơn giá VC", VcUnitAmountEditor, 80, Nothing, VcTotalLabel, 50, "Tiền VC", VcTotalEditor, 90, Nothing, VcRateLabel, 40, "PTVC", txtPTVC, 120, Nothing,
+            VcPostButton, 150, "Phân bổ vận chuyển")
+        ItemGrid.Bounds = New Rectangle(8, 348, 700, 236) : ItemGrid.AllowUserToAddRows = False : ItemSubformGrid.Bounds = New Rectangle(716, 348, 268, 236)
+        TotalsGroup.Bounds = New Rectangle(8, 588, 700, 46) : TotalsGroup.Text = "Tổng cộng"
+        Row(TotalsGroup, 8, 18, TotalGoodsLabel, 55, "Tiền hàng", TotalGoodsEditor, 105, Nothing, TotalTaxLabel, 55, "Tiền thuế", TxtTongTienThue, 100, Nothing, TotalDiscountLabel, 50, "Chiết khấu", TotalDiscountEditor, 100, Nothing,
+            TotalPayableLabel, 65, "Thanh toán", TotalPayableEditor, 110, Nothing)
+        Row(p, 716, 600, SaveButton, 90, "Lưu (F3)", CmdQuayLai, 90, "Quay lại", PreviousLabel, 35, "Năm", PreviousYearEditor, 45, Nothing)
+        p.Controls.AddRange(New Control() {Group01, SecondaryGroup, ItemGrid, ItemSubformGrid, TotalsGroup})
+        p = UltraTabPageControl3
+        Row(p, 8, 8, CustomerLabel, 90, "Người mua hàng", CustomerEditor, 250, Nothing, CustomerAddressLabel, 50, "Địa chỉ", CustomerAddressEditor, 350, Nothing)
+        Row(p, 8, 34, SalesStaffLabel, 90, "Nhân viên bán", CboNv_ban, 90, Nothing, SalesStaffEditor, 156, Nothing, LblHTTT, 50, "HTTT", PaymentMethodEditor, 120, Nothing, PaymentCodeLabel, 50, "Mã TT", PaymentCodeEditor, 80, Nothing,
+            LoanLabel, 40, "Vay", LoanEditor, 80, Nothing)
+        Row(p, 8, 60, RegionCodeLabel, 90, "Khu vực", RegionCodeCombo, 90, Nothing, RegionNameEditor, 156, Nothing, SalesAgentCodeLabel, 50, "Đại lý", SalesAgentCodeCombo, 90, Nothing, SalesAgentNameEditor, 200, Nothing)
+        Row(p, 8, 86, ExportDealerLabel, 90, "Đơn vị giao", ExportDealerCombo, 90, Nothing, ExportDealerNameEditor, 156, Nothing, ImportDealerLabel, 50, "Đơn vị nhận", ImportDealerCombo, 90, Nothing, TxtTENDTNHAN, 200, Nothing)
+        Row(p, 8, 112, ImeiLabel, 90, "Serial / IMEI", SerialCombo, 90, Nothing, ImeiCombo, 156, Nothing)
+        Row(p, 8, 138, ParcelCountLabel, 90, "Chi tiết khác", WorkshopCombo, 80, Nothing, TxtLENHSX, 80, Nothing, DebitYtcpCombo, 80, Nothing, txtMa_tt, 80, Nothing, LcgtCombo, 80, Nothing, CreditAccountHhCombo, 80, Nothing)
+        For Each t In {(WorkshopCombo, "Kho"), (TxtLENHSX, "Lệnh sản xuất"), (DebitYtcpCombo, "Vụ việc / yếu tố chi phí nợ"), (txtMa_tt, "Mã tiếp thị"), (LcgtCombo, "Loại chi phí giá thành"), (CreditAccountHhCombo, "TK có hàng hoá")}
+            UltraToolTipManager1.SetToolTip(t.Item1, t.Item2)
+        Next
+        MonthBalanceGroup.Bounds = New Rectangle(8, 8, 480, 130) : MonthBalanceGroup.Text = "Trong tháng"
+        Cmd_Sodu_Ngay.Bounds = New Rectangle(496, 8, 480, 130) : Cmd_Sodu_Ngay.Text = "Trong ngày"
+        Dim caps = {"PS nợ TK nợ", "PS có TK nợ", "PS nợ TK có", "PS có TK có", "Dư ĐT nợ", "Dư ĐT có", "Dư TK nợ", "Dư TK có"}
+        For Each g In {(MonthBalanceGroup, New Control() {MonthDebitTotalEditor, MonthDebitLedgerEditor, MonthCreditLedgerEditor, MonthCreditTotalEditor, Txt_sd_madtpnno_thang, MonthPartnerCreditEditor, MonthDebitAccountEditor, MonthCreditAccountEditor}),
+                       (Cmd_Sodu_Ngay, New Control() {DayDebitTotalEditor, DayDebitLedgerEditor, DayCreditLedgerEditor, DayCreditTotalEditor, DayPartnerDebitEditor, DayPartnerCreditEditor, DayDebitAccountEditor, DayCreditAccountEditor})}
+            For i = 0 To 7
+                g.Item2(i).Bounds = New Rectangle(110 + (i Mod 2) * 240, 20 + (i \ 2) * 26, 120, 20) : g.Item2(i).Enabled = False
+                Dim l As New Label With {.Text = caps(i), .Bounds = New Rectangle(8 + (i Mod 2) * 240, 23 + (i \ 2) * 26, 100, 20)}
+                g.Item1.Controls.AddRange({l, g.Item2(i)})
+            Next
+        Next
+        TabPage2.Controls.AddRange(New Control() {MonthBalanceGroup, Cmd_Sodu_Ngay})
+        UltraGroupBox1.Bounds = New Rectangle(8, 8, 976, 76) : UltraGroupBox1.Text = "Chứng từ nguồn"
+        Row(UltraGroupBox1, 8, 18, CopyCaptionLabel, 45, "Mã CT", CopyTransactionCodeCombo, 70, Nothing, CopyHintLabel, 70, "Khách hàng", CopyCustomerCodeEditor, 90, Nothing, CopyCustomerNameEditor, 200, Nothing,
+            CopySourceLabel, 45, "Số CT", CopyVoucherCombo, 120, Nothing, CopyLoadButton, 80, "Nạp", PreviewCopyButton, 80, "Xem")
+        Row(UltraGroupBox1, 8, 46, CopyTargetLabel, 115, "Ngày chứng từ mới", CopyDateEditor, 100, Nothing, CopyButton, 120, "Sao chép")
+        Grid_XemCtuCopy.MainView = Grid_XemCtuCopy_View : Grid_XemCtuCopy.Bounds = New Rectangle(8, 90, 976, 540)
+        UltraTabPageControl4.Controls.AddRange(New Control() {UltraGroupBox1, Grid_XemCtuCopy})
+        txtHDVAT.Items.AddRange(New Object() {"Hoá đơn GTGT", "Hoá đơn bán hàng", "Không hoá đơn"})
+        ClientSize = New Size(1000, 690)
+        Controls.AddRange(New Control() {CommandTabs, DockAreaLeft, _NHAPPS_Toolbars_Dock_Area_Right, DockAreaBottom, _NHAPPS_Toolbars_Dock_Area_Top})
+        KeyPreview = True
+        StartPosition = FormStartPosition.CenterScreen
+        Name = "InvoiceEntryForm"
+        Text = "Nhập hoá đơn mua bán"
+        ResumeLayout(False)
+    End Sub
 
     Friend WithEvents SttLabel As System.Windows.Forms.Label
     Friend WithEvents SttEditor As Infragistics.Win.UltraWinEditors.UltraNumericEditor

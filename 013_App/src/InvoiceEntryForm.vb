@@ -294,4 +294,767 @@ Public NotInheritable Class InvoiceEntryForm
         AddHandler SubCustomerCodeCombo.KeyDown, AddressOf SubCustomerCodeCombo_KeyDown
         AddHandler OperationCodeCombo.KeyDown, AddressOf OperationCodeCombo_KeyDown
     End Sub
+
+    Private ReadOnly bs As New BindingSource, bound As New List(Of Control)
+    Private maCt As String = "HD", soCt As String, loading, refreshing As Boolean
+    Private Const TaxKind As String = "Thuế GTGT"
+    ''' <summary>The line columns: those of Ct, and the names, unit price, rates and settled amount worked out from them.</summary>
+    Private Shared ReadOnly LineColumns As String() = {"ma_vt", "ten_vt", "dvt", "so_luong", "don_gia", "so_tien", "thue_suat", "tien_thue", "ty_le_ck", "chiet_khau",
+        "ts_nk", "thue_nk", "tien_nt", "ty_gia", "thanh_toan", "tk_no", "ma_dtpn_no", "tk_co", "ma_dtpn_co"}
+    Private Shared ReadOnly SavedColumns As String() = {"ma_vt", "so_luong", "so_tien", "tien_thue", "chiet_khau", "tien_nt", "ty_gia", "tk_no", "ma_dtpn_no", "tk_co", "ma_dtpn_co"}
+
+    Private Shared Function Num(ByVal r As DataRow, ByVal c As String) As Decimal
+        Return If(IsDBNull(r(c)), 0D, CDec(r(c)))
+    End Function
+
+    Private Function Lines() As List(Of DataRow)
+        Return tbVcthdon.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
+    End Function
+
+    Private Shared Function Lookup(ByVal sql As String, ByVal code As Object) As String
+        Dim t = AccQuery(sql, {If(code, "").ToString().Trim()})
+        Return If(t.Rows.Count = 0 OrElse IsDBNull(t.Rows(0)(0)), "", CStr(t.Rows(0)(0)))
+    End Function
+
+    Private Shared Sub Fill(ByVal c As Infragistics.Win.UltraWinGrid.UltraCombo, ByVal sql As String, ByVal ParamArray args() As Object)
+        Dim t = AccQuery(sql, args)
+        c.DataSource = t : c.DisplayMember = t.Columns(0).ColumnName : c.ValueMember = t.Columns(0).ColumnName
+        c.SelectedIndex = -1
+    End Sub
+
+    ''' <summary>The catalogs in the combos, the lines' table bound to the grid and to the line fields, then a new invoice of code HD.</summary>
+    Private Sub InvoiceEntryForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        For Each c In {TxtMa_CT, TransactionCodeCombo, CopyTransactionCodeCombo}
+            Fill(c, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
+        Next
+        For Each c In {DebitAccountCombo, CreditAccountCombo, CreditAccountHhCombo}
+            Fill(c, AccountForms.SqlAccounts)
+        Next
+        For Each c In {DebitPartnerCombo, CreditPartnerCombo, txtMADTGT}
+            Fill(c, AccountForms.SqlPartners)
+        Next
+        Fill(txtMADMNO, AccountForms.SqlMaterials) : Fill(ItemCreditCombo, AccountForms.SqlMaterials)
+        Fill(CustomerCodeCombo, "SELECT Ma_kh, ten_kh FROM dmkh ORDER BY Ma_kh") : Fill(SubCustomerCodeCombo, "SELECT Ma_kh, ten_kh FROM dmkh ORDER BY Ma_kh")
+        Fill(ContractCombo, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong") : Fill(ContractNoCombo, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong")
+        Fill(OperationCodeCombo, "SELECT Ma_nghiep_vu, Dien_giai, Tk_no, Tk_co FROM Dm_nghiep_vu ORDER BY Ma_nghiep_vu")
+        Fill(CboNv_ban, "SELECT Ma_nv, Ho_va_Ten FROM dmnv ORDER BY Ma_nv") : Fill(txtMa_tt, AccountForms.SqlMarketing)
+        UnitEditor.Items.AddRange(AccQuery("SELECT DISTINCT Dvt FROM dmvt WHERE Dvt <> ''", {}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
+        tbVcthdon = New DataTable
+        For Each c In LineColumns
+            Dim text = c.StartsWith("ma_") OrElse c.StartsWith("tk_") OrElse c = "ten_vt" OrElse c = "dvt"
+            tbVcthdon.Columns.Add(c, If(text, GetType(String), GetType(Decimal))).DefaultValue = If(text, CObj(DBNull.Value), 0D)
+        Next
+        AddHandler tbVcthdon.ColumnChanged, AddressOf Line_ColumnChanged
+        bs.DataSource = tbVcthdon
+        ItemGrid.DataSource = bs
+        For Each b In {(CType(txtMADMNO, Control), "ma_vt"), (ItemNameEditor, "ten_vt"), (UnitEditor, "dvt"), (TxtLUONG, "so_luong"), (DongUnitPriceEditor, "don_gia"), (DongTotalEditor, "so_tien"),
+                       (VatRateEditor, "thue_suat"), (TaxDongEditor, "tien_thue"), (DiscountRateEditor, "ty_le_ck"), (DiscountVndEditor, "chiet_khau"), (ImportRateEditor, "ts_nk"), (ImportTaxEditor, "thue_nk"),
+                       (UsdTotalEditor, "tien_nt"), (ExchangeRateEditor, "ty_gia"), (TxtTTVND_TT, "thanh_toan"), (DebitAccountCombo, "tk_no"), (DebitPartnerCombo, "ma_dtpn_no"), (CreditAccountCombo, "tk_co"), (CreditPartnerCombo, "ma_dtpn_co")}
+            b.Item1.DataBindings.Add("Text", bs, b.Item2, True, DataSourceUpdateMode.OnPropertyChanged)
+            bound.Add(b.Item1)
+        Next
+        AddHandler bs.PositionChanged, Sub() ShowTotals()
+        TxtMa_CT.Value = maCt
+        _isLoaded = True
+    End Sub
+
+    ''' <summary>A line's amount is quantity x unit price (or USD x rate); tax, discount and import tax follow their rates; settled = amount + tax - discount.</summary>
+    Private Sub Line_ColumnChanged(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
+        If loading Then Return
+        Dim r = e.Row, c = e.Column.ColumnName
+        Dim setv = Sub(col As String, v As Decimal)
+                       If Num(r, col) <> v Then r(col) = v
+                   End Sub
+        Select Case c
+            Case "ma_vt"
+                Dim t = AccQuery("SELECT Ten_vt, Dvt FROM dmvt WHERE Ma_vt = @p0", {r("ma_vt")})
+                If t.Rows.Count > 0 Then r("ten_vt") = t.Rows(0)(0) : r("dvt") = t.Rows(0)(1)
+            Case "so_luong", "don_gia"
+                If Num(r, "so_luong") <> 0 AndAlso Num(r, "don_gia") <> 0 Then setv("so_tien", Math.Round(Num(r, "so_luong") * Num(r, "don_gia")))
+            Case "tien_nt", "ty_gia"
+                If Num(r, "tien_nt") <> 0 AndAlso Num(r, "ty_gia") <> 0 Then setv("so_tien", Math.Round(Num(r, "tien_nt") * Num(r, "ty_gia")))
+        End Select
+        For Each d In {("thue_suat", "tien_thue"), ("ty_le_ck", "chiet_khau"), ("ts_nk", "thue_nk")}
+            If (c = "so_tien" AndAlso Num(r, d.Item1) <> 0) OrElse c = d.Item1 Then setv(d.Item2, Math.Round(Num(r, "so_tien") * Num(r, d.Item1) / 100))
+        Next
+        If c = "so_tien" OrElse c = "tien_thue" OrElse c = "chiet_khau" Then setv("thanh_toan", Num(r, "so_tien") + Num(r, "tien_thue") - Num(r, "chiet_khau"))
+        Check_Sua = True
+        ShowTotals()
+    End Sub
+
+    ''' <summary>The line fields again from the line in focus (what its changes worked out), and the totals.</summary>
+    Private Sub ShowTotals()
+        If tbVcthdon Is Nothing OrElse refreshing Then Return
+        refreshing = True
+        SttEditor.Value = bs.Position + 1
+        If Not loading AndAlso bs.Current IsNot Nothing Then
+            For Each c In bound
+                c.DataBindings(0).ReadValue()
+                If c.Text = "" AndAlso TypeOf c Is ComboBox Then CType(c, ComboBox).SelectedIndex = -1 ' Mono keeps the item chosen when the text is cleared
+            Next
+        End If
+        refreshing = False
+        Dim sum = Function(c As String) Lines().Sum(Function(r) Num(r, c))
+        TotalGoodsEditor.Value = sum("so_tien") : TxtTongTienThue.Value = sum("tien_thue") : TotalDiscountEditor.Value = sum("chiet_khau")
+        TotalPayableEditor.Value = sum("so_tien") + sum("tien_thue") - sum("chiet_khau")
+    End Sub
+
+    ''' <summary>A new line, with the accounts, partners, VAT and exchange rate of the line before.</summary>
+    Private Sub AddLine()
+        Dim r = tbVcthdon.NewRow(), prev = Lines().LastOrDefault()
+        If prev IsNot Nothing Then
+            For Each c In {"tk_no", "ma_dtpn_no", "tk_co", "ma_dtpn_co", "thue_suat", "ty_gia"}
+                r(c) = prev(c)
+            Next
+        End If
+        tbVcthdon.Rows.Add(r)
+        bs.Position = bs.Count - 1
+        ShowTotals()
+        txtMADMNO.Focus()
+    End Sub
+
+    Private Sub SetHeader(ByVal h As DataRow)
+        Dim v = Function(c As String) If(h Is Nothing OrElse IsDBNull(h(c)), "", h(c).ToString())
+        VoucherNumberEditor.Text = soCt
+        VoucherDateEditor.Value = If(h Is Nothing, G.Von_bang_ngay.Date, CDate(h("ngay_ct")))
+        InvoiceDateEditor.Value = VoucherDateEditor.Value
+        InvoiceEditor.Text = v("so_hoadon") : InvoiceSerialEditor.Text = v("serial_hd") : CustomerCodeCombo.Value = v("ma_kh") : DescriptionCombo.Text = v("dien_giai")
+        ContractCombo.Value = v("so_hop_dong") : CustomerEditor.Text = v("nguoigiao") : TxtLENHSX.Text = v("lenhsx") : WorkshopCombo.Text = v("ma_kho")
+        DebitYtcpCombo.Text = v("ma_vv") : txtMADTGT.Value = v("ma_dtgt") : TaxAccountEditor.Text = ""
+        If h Is Nothing Then TxtTENKH.Text = "" : AddressEditor.Text = "" : TaxCodeEditor.Text = ""
+    End Sub
+
+    Private Sub NewVoucher()
+        loading = True
+        soCt = VcNextNumber(maCt)
+        tbVcthdon.Rows.Clear()
+        SetHeader(Nothing)
+        loading = False
+        AddLine()
+        Check_Sua = False : Check_Sua_Ngay_hoa_HD_VAT = False
+        ShowTotals()
+        ShowList()
+    End Sub
+
+    ''' <summary>Shows voucher code/so: its goods lines, their unit prices and rates worked out, and the tax account of its VAT lines.</summary>
+    Private Function LoadVoucher(ByVal code As String, ByVal so As String) As Boolean
+        Dim t = AccQuery("SELECT * FROM Ct WHERE ma_ct = @p0 AND so_ct = @p1 ORDER BY Id", {code, so})
+        If t.Rows.Count = 0 Then MsgBox("Không có chứng từ " & so & ".", MsgBoxStyle.Exclamation) : Return False
+        loading = True
+        soCt = so
+        tbVcthdon.Rows.Clear()
+        SetHeader(t.Rows(0))
+        For Each r As DataRow In t.Rows
+            If CStr(If(IsDBNull(r("kieu_ct")), "", r("kieu_ct"))) = TaxKind Then
+                TaxAccountEditor.Text = CStr(If(CStr(r("tk_no")).StartsWith("133"), r("tk_no"), r("tk_co")))
+                Continue For
+            End If
+            Dim l = tbVcthdon.NewRow(), amount = Num(r, "so_tien")
+            For Each c In SavedColumns
+                l(c) = r(c)
+            Next
+            If Num(r, "so_luong") <> 0 Then l("don_gia") = Math.Round(amount / Num(r, "so_luong"), 2)
+            If amount <> 0 Then l("thue_suat") = Math.Round(Num(r, "tien_thue") * 100 / amount, 2) : l("ty_le_ck") = Math.Round(Num(r, "chiet_khau") * 100 / amount, 2)
+            l("thanh_toan") = amount + Num(r, "tien_thue") - Num(r, "chiet_khau")
+            l("ten_vt") = Lookup("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", r("ma_vt")) : l("dvt") = Lookup("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", r("ma_vt"))
+            tbVcthdon.Rows.Add(l)
+        Next
+        tbVcthdon.AcceptChanges()
+        loading = False
+        Check_Sua = False
+        ShowTotals()
+        ShowList()
+        Return True
+    End Function
+
+    ''' <summary>The saved vouchers of the code, beside the lines.</summary>
+    Private Sub ShowList()
+        ItemSubformGrid.DataSource = AccQuery("SELECT so_ct, MIN(ngay_ct) AS ngay_ct, SUM(so_tien) AS so_tien FROM Ct WHERE ma_ct = @p0 GROUP BY so_ct ORDER BY so_ct", {maCt})
+    End Sub
+
+    Private Sub ItemSubformGrid_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles ItemSubformGrid.CellDoubleClick
+        If e.RowIndex >= 0 Then LoadVoucher(maCt, CStr(ItemSubformGrid.Rows(e.RowIndex).Cells("so_ct").Value))
+    End Sub
+
+    ''' <summary>The next (or previous) saved voucher of the code; past the last, the first.</summary>
+    Private Sub Browse(ByVal forward As Boolean)
+        Dim nums = AccQuery("SELECT DISTINCT so_ct FROM Ct WHERE ma_ct = @p0 ORDER BY so_ct", {maCt}).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToList()
+        If nums.Count = 0 Then MsgBox("Chưa có chứng từ nào.", MsgBoxStyle.Information) : Return
+        Dim s = If(forward, nums.FirstOrDefault(Function(x) String.CompareOrdinal(x, soCt) > 0), nums.LastOrDefault(Function(x) String.CompareOrdinal(x, soCt) < 0))
+        LoadVoucher(maCt, If(s, If(forward, nums(0), nums.Last())))
+    End Sub
+
+    ''' <summary>
+    ''' Saves the invoice: a Ct line per goods line with the header's date, invoice, customer and
+    ''' contract, and for each line's VAT a line on the tax account (debit when it is 133, else credit).
+    ''' Refused: no line with an amount, tax without a tax account, an unknown account, a locked date.
+    ''' </summary>
+    Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ItemGrid.EndEdit() : bs.EndEdit()
+        Dim ngay = VoucherDateEditor.Value.Date, taxAcc = TaxAccountEditor.Text.Trim(), goods = Lines().Where(Function(r) Num(r, "so_tien") <> 0).ToList()
+        If goods.Count = 0 Then MsgBox("Hoá đơn chưa có dòng hàng nào có tiền.", MsgBoxStyle.Exclamation) : Return
+        Dim taxed = goods.Where(Function(r) Num(r, "tien_thue") <> 0).ToList()
+        If taxed.Count > 0 AndAlso taxAcc = "" Then MsgBox("Nhập TK thuế cho tiền thuế.", MsgBoxStyle.Exclamation) : TaxAccountEditor.Focus() : Return
+        Dim accounts = goods.SelectMany(Function(r) {CStr(If(IsDBNull(r("tk_no")), "", r("tk_no"))), CStr(If(IsDBNull(r("tk_co")), "", r("tk_co")))}).ToList()
+        If taxed.Count > 0 Then accounts.Add(taxAcc)
+        If VcLinesRefused(ngay, accounts.ToArray()) Then Return
+        Dim opt = Function(s As String) If(s.Trim() = "", Nothing, CObj(s.Trim()))
+        Dim head = Function() New Dictionary(Of String, Object) From {{"ngay_ct", ngay}, {"kieu_ct", If(CategoryLabel.Text = "", "Hoá đơn", CategoryLabel.Text)}, {"dien_giai", opt(DescriptionCombo.Text)},
+            {"so_hoadon", opt(InvoiceEditor.Text)}, {"serial_hd", opt(InvoiceSerialEditor.Text)}, {"ma_kh", opt(CustomerCodeCombo.Text)}, {"so_hop_dong", opt(ContractCombo.Text)},
+            {"nguoigiao", opt(CustomerEditor.Text)}, {"lenhsx", opt(TxtLENHSX.Text)}, {"ma_kho", opt(WorkshopCombo.Text)}, {"ma_vv", opt(DebitYtcpCombo.Text)}, {"ma_dtgt", opt(txtMADTGT.Text)}}
+        Dim rows As New List(Of Dictionary(Of String, Object))
+        For Each r In goods
+            Dim l = head()
+            For Each c In SavedColumns
+                l(c) = If(IsDBNull(r(c)), Nothing, r(c))
+            Next
+            rows.Add(l)
+        Next
+        For Each r In taxed
+            Dim l = head(), input = taxAcc.StartsWith("133")
+            l("kieu_ct") = TaxKind : l("so_tien") = Num(r, "tien_thue")
+            l("tk_no") = If(input, taxAcc, r("tk_no")) : l("ma_dtpn_no") = If(input, Nothing, r("ma_dtpn_no"))
+            l("tk_co") = If(input, r("tk_co"), taxAcc) : l("ma_dtpn_co") = If(input, r("ma_dtpn_co"), Nothing)
+            rows.Add(l)
+        Next
+        VcSave(maCt, soCt, rows)
+        LoadVoucher(maCt, soCt)
+    End Sub
+
+    ''' <summary>Deletes the voucher whose number is typed (after asking); refused in a locked month.</summary>
+    Private Sub DeleteVoucher(ByVal so As String)
+        Dim d = AccQuery("SELECT MIN(ngay_ct) FROM Ct WHERE ma_ct = @p0 AND so_ct = @p1", {maCt, so}).Rows(0)(0)
+        If IsDBNull(d) Then MsgBox("Không có chứng từ " & so & ".", MsgBoxStyle.Exclamation) : Return
+        If VcRefused(VcDateFault(CDate(d))) Then Return
+        If MsgBox("Xoá chứng từ " & so & "?", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question) = MsgBoxResult.Cancel Then Return
+        VcDelete(maCt, so)
+        ClearTextEditor.Text = ""
+        NewVoucher()
+    End Sub
+
+    ''' <summary>The operation's entry (JournalEntryForm's catalog) onto the line in focus: its accounts and text.</summary>
+    Private Sub ApplyOperation()
+        Dim t = AccQuery("SELECT Tk_no, Tk_co, Dien_giai FROM Dm_nghiep_vu WHERE Ma_nghiep_vu = @p0", {OperationCodeCombo.Text.Trim()})
+        If t.Rows.Count = 0 OrElse bs.Current Is Nothing Then Return
+        Dim r = CType(bs.Current, DataRowView).Row
+        r("tk_no") = t.Rows(0)(0) : r("tk_co") = t.Rows(0)(1)
+        If DescriptionCombo.Text = "" Then DescriptionCombo.Text = CStr(If(IsDBNull(t.Rows(0)(2)), "", t.Rows(0)(2)))
+    End Sub
+
+    Private Sub OperationCodeCombo_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles OperationCodeCombo.SelectionChangeCommitted
+        BeginInvoke(New MethodInvoker(AddressOf ApplyOperation))
+    End Sub
+
+    ''' <summary>F2 adds a line, F3 saves, F4 shows the next voucher, F5 starts a new one, Escape closes.</summary>
+    Private Sub InvoiceEntryForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Select Case e.KeyCode
+            Case Keys.F2 : AddLine()
+            Case Keys.F3 : SaveButton.PerformClick()
+            Case Keys.F4 : Browse(True)
+            Case Keys.F5 : NewVoucher()
+            Case Keys.Escape : Close()
+        End Select
+    End Sub
+
+    Private Sub InvoiceEntryForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        If Check_Sua AndAlso MsgBox("Chứng từ chưa lưu. Thoát?", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question) = MsgBoxResult.Cancel Then e.Cancel = True
+    End Sub
+
+    Private Sub TxtMa_CT_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If loading OrElse tbVcthdon Is Nothing OrElse TxtMa_CT.Text.Trim() = "" Then Return
+        maCt = TxtMa_CT.Text.Trim()
+        CategoryLabel.Text = Lookup("SELECT ten_ct FROM dmct WHERE ma_ct = @p0", maCt)
+        NewVoucher()
+    End Sub
+
+    Private Sub HdKeyEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter AndAlso HdKeyEditor.Text.Trim() <> "" Then LoadVoucher(maCt, HdKeyEditor.Text.Trim()) Else AccEnterTab(e)
+    End Sub
+
+    Private Sub ClearTextEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter AndAlso ClearTextEditor.Text.Trim() <> "" Then DeleteVoucher(ClearTextEditor.Text.Trim()) Else AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtTTVND_TT_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then AddLine()
+    End Sub
+
+    Private Sub OperationCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then ApplyOperation()
+        AccEnterTab(e)
+    End Sub
+
+    ''' <summary>F2 in the contract adds one (VoucherEntryForm) and chooses it.</summary>
+    Private Sub ContractCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode <> Keys.F2 Then AccEnterTab(e) : Return
+        Using f As New VoucherEntryForm()
+            f.ContractNumberEdit.Text = ContractCombo.Text : f.VoucherCodeEdit.Text = CustomerCodeCombo.Text
+            If f.ShowDialog(Me) <> DialogResult.OK Then Return
+            Fill(ContractCombo, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong") : Fill(ContractNoCombo, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong")
+            ContractCombo.Value = f.HiddenContractNoEdit.Text
+        End Using
+        e.Handled = True
+    End Sub
+
+    Private Sub ContractCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If ContractNoCombo.Text <> ContractCombo.Text Then ContractNoCombo.Value = ContractCombo.Text
+        Check_Sua = True
+    End Sub
+
+    Private Sub ContractNoCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If ContractCombo.Text <> ContractNoCombo.Text Then ContractCombo.Value = ContractNoCombo.Text
+    End Sub
+
+    Private Sub CustomerCodeCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Dim t = AccQuery("SELECT ten_kh, dia_chi, ma_so_thue FROM dmkh WHERE Ma_kh = @p0", {CustomerCodeCombo.Text.Trim()})
+        If t.Rows.Count = 0 Then Return
+        TxtTENKH.Text = If(t.Rows(0)(0), "").ToString() : AddressEditor.Text = If(t.Rows(0)(1), "").ToString() : TaxCodeEditor.Text = If(t.Rows(0)(2), "").ToString()
+        Check_Sua = True
+    End Sub
+
+    Private Sub VoucherDateEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Vangay = VoucherDateEditor.Value.Date
+        If Not Check_Sua_Ngay_hoa_HD_VAT Then InvoiceDateEditor.Value = VoucherDateEditor.Value
+    End Sub
+
+    Private Sub InvoiceDateEditor_Leave(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua_Ngay_hoa_HD_VAT = InvoiceDateEditor.Value.Date <> VoucherDateEditor.Value.Date
+    End Sub
+
+    Private Sub InvoiceSerialEditor_Leave(ByVal sender As Object, ByVal e As EventArgs)
+        InvoiceSerialEditor.Text = InvoiceSerialEditor.Text.Trim().ToUpper()
+    End Sub
+
+    ''' <summary>The previous saved voucher of the code.</summary>
+    Private Sub CmdQuayLai_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Browse(False)
+    End Sub
+
+    Private Sub CmdQuayLai_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Escape Then Close()
+    End Sub
+
+    Private Sub DescriptionCombo_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        DescriptionCombo.Items.Clear()
+        DescriptionCombo.Items.AddRange(AccQuery("SELECT DISTINCT dien_giai FROM Ct WHERE ma_ct = @p0 AND dien_giai <> ''", {maCt}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
+    End Sub
+
+    ''' <summary>Transport: the cost per unit gives the total over the lines' quantity; Phân bổ adds the total to the lines' amounts by quantity.</summary>
+    Private Sub VcUnitAmountEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If VcUnitAmountEditor.Focused Then VcTotalEditor.Value = VcNum(VcUnitAmountEditor) * Lines().Sum(Function(r) Num(r, "so_luong"))
+    End Sub
+
+    Private Sub VcPostButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim total = VcNum(VcTotalEditor), q = Lines().Sum(Function(r) Num(r, "so_luong"))
+        If total = 0 OrElse q = 0 Then MsgBox("Nhập tiền vận chuyển và số lượng hàng.", MsgBoxStyle.Exclamation) : Return
+        For Each r In Lines()
+            r("so_tien") = Num(r, "so_tien") + Math.Round(total * Num(r, "so_luong") / q)
+        Next
+        VcUnitAmountEditor.Value = 0 : VcTotalEditor.Value = 0
+        ShowTotals()
+    End Sub
+
+    ''' <summary>Enter in the source's code or customer lists that code's vouchers (of that customer).</summary>
+    Private Sub CopyTransactionCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            Fill(CopyVoucherCombo, "SELECT DISTINCT so_ct FROM Ct WHERE ma_ct = @p0 AND (@p1 = '' OR ma_kh = @p1) ORDER BY so_ct", CopyTransactionCodeCombo.Text.Trim(), CopyCustomerCodeEditor.Text.Trim())
+            CopyCustomerNameEditor.Text = Lookup("SELECT ten_kh FROM dmkh WHERE Ma_kh = @p0", CopyCustomerCodeEditor.Text)
+        End If
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CopyCustomerCodeEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        CopyTransactionCodeCombo_KeyDown(sender, e)
+    End Sub
+
+    Private Sub CopyVoucherCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then PreviewCopyButton.PerformClick()
+    End Sub
+
+    Private Sub Grid_XemCtuCopy_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then CopyButton.PerformClick()
+    End Sub
+
+    Private Function CopyQuery() As DataTable
+        Return AccQuery("SELECT * FROM Ct WHERE ma_ct = @p0 AND so_ct = @p1 ORDER BY Id", {CopyTransactionCodeCombo.Text.Trim(), CopyVoucherCombo.Text.Trim()})
+    End Function
+
+    Private Sub PreviewCopyButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Grid_XemCtuCopy.DataSource = CopyQuery()
+    End Sub
+
+    ''' <summary>The source voucher's lines into a new voucher of this code, dated as chosen, to be saved as such.</summary>
+    Private Sub CopyButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Not LoadVoucher(CopyTransactionCodeCombo.Text.Trim(), CopyVoucherCombo.Text.Trim()) Then Return
+        soCt = VcNextNumber(maCt) : VoucherNumberEditor.Text = soCt
+        VoucherDateEditor.Value = CopyDateEditor.Value
+        Check_Sua = True
+        CommandTabs.SelectedTab = FirstTabPage
+    End Sub
+
+
+    Private Sub HdKeyEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub EurAmountEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub VcUnitAmountEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub txtPTVC_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub VcTotalEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub VcTotalEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub UnitEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub UnitEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub TaxAccountEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub VatRateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub VatRateEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub DongTotalEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DongTotalEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub ImportTaxEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub ImportTaxEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub UsdTotalEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub UsdTotalEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub ExchangeRateEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub ExchangeRateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtTTVND_TT_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub TaxDongEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TaxDongEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub DongUnitPriceEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub DongUnitPriceEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtLUONG_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtLUONG_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub VoucherDateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub InvoiceDateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub InvoiceDateEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True
+    End Sub
+    Private Sub InvoiceSerialEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub InvoiceSerialEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub VoucherNumberEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub VoucherNumberEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub AddressEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub AddressEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub TaxCodeEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TaxCodeEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub TxtTENKH_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtTENKH_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub CboNv_ban_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TransactionCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtGHICHU_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtGHICHU_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub SalesStaffEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub SalesStaffEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub CustomerAddressEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub CustomerAddressEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub CustomerEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub InvoiceEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub PaymentMethodEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub PaymentCodeEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub LoanEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub ItemNameEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub ItemNameEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub RegionCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub RegionNameEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub RegionNameEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub SalesAgentCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub SalesAgentNameEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub SalesAgentNameEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub ExportDealerCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub ImportDealerCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub ExportDealerNameEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub ExportDealerNameEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub TxtTENDTNHAN_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtTENDTNHAN_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub SaveButton_Leave(ByVal sender As Object, ByVal e As EventArgs)
+        SaveButton.BackColor = SystemColors.Control
+    End Sub
+    Private Sub SaveButton_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        SaveButton.BackColor = SystemColors.Highlight
+    End Sub
+    Private Sub CmdQuayLai_Leave(ByVal sender As Object, ByVal e As EventArgs)
+        CmdQuayLai.BackColor = SystemColors.Control
+    End Sub
+    Private Sub CmdQuayLai_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CmdQuayLai.BackColor = SystemColors.Highlight
+    End Sub
+    Private Sub DiscountVndEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DiscountVndEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub DescriptionCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DescriptionCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub DiscountRateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DiscountRateEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub ImportRateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub ImportRateEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub CopyDateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub PreviousYearEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub PreviousYearEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub DebitAccountCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DebitAccountCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        NoAccountNameLabel.Text = Lookup("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", DebitAccountCombo.Text)
+    End Sub
+    Private Sub txtMADTGT_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub txtMADTGT_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        NoPartnerNameLabel.Text = Lookup("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", txtMADTGT.Text)
+    End Sub
+    Private Sub DebitYtcpCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub DebitYtcpCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DebitPartnerCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        NoDebtorNameLabel.Text = Lookup("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", DebitPartnerCombo.Text)
+    End Sub
+    Private Sub DebitPartnerCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub ContractNoCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtMa_CT_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtLENHSX_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub TxtLENHSX_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub ItemCreditCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub ItemCreditCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        CoItemNameLabel.Text = Lookup("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", ItemCreditCombo.Text)
+    End Sub
+    Private Sub WorkshopCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub WorkshopCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub txtMAYTCPCO_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub txtMAYTCPCO_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        CoPartnerNameLabel.Text = txtMAYTCPCO.Text
+    End Sub
+    Private Sub SerialCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub SerialCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub CreditPartnerCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        CoDebtorNameLabel.Text = Lookup("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", CreditPartnerCombo.Text)
+    End Sub
+    Private Sub CreditPartnerCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub CreditAccountHhCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub CreditAccountHhCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub CreditAccountCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        CoAccountNameLabel.Text = Lookup("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", CreditAccountCombo.Text)
+    End Sub
+    Private Sub CreditAccountCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub txtMADMNO_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub txtMADMNO_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        NoItemNameLabel.Text = Lookup("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", txtMADMNO.Text)
+        ShowTotals()
+    End Sub
+    Private Sub txtMADMNO_Click(ByVal sender As Object, ByVal e As EventArgs)
+        txtMADMNO.DroppedDown = True
+    End Sub
+    Private Sub ImeiCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub ImeiCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub LcgtCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub LcgtCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub txtHDVAT_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub txtHDVAT_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        sender.SelectAll()
+    End Sub
+    Private Sub txtMa_tt_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub txtMa_tt_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub TxtSoPGH_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Check_Sua = True : ShowTotals()
+    End Sub
+    Private Sub CustomerCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub SubCustomerCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
 End Class
