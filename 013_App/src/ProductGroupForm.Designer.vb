@@ -1,3 +1,5 @@
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ProductGroupForm
     Inherits DevExpress.XtraEditors.XtraForm
@@ -13,6 +15,29 @@ Partial Class ProductGroupForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        GridControl = New GridControl()
+        GridView = New GridView()
+        SuspendLayout()
+        '
+        'GridControl
+        '
+        GridControl.Dock = DockStyle.Fill
+        GridControl.AllowUserToAddRows = True
+        GridControl.MainView = GridView
+        '
+        'ProductGroupForm
+        '
+        ClientSize = New Size(480, 400)
+        KeyPreview = True
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Danh mục nhóm hàng"
+        Controls.Add(GridControl)
+        Name = "ProductGroupForm"
+        ResumeLayout(False)
+    End Sub
 
     Friend WithEvents GridControl As DevExpress.XtraGrid.GridControl
     Friend WithEvents GridView As DevExpress.XtraGrid.Views.Grid.GridView

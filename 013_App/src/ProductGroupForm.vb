@@ -9,4 +9,22 @@ Public NotInheritable Class ProductGroupForm
     Private da As SqlDataAdapter
     Private strma As String
 
+    ''' <summary>The catalog (dmnhomvt) in the grid: a new row adds, a cell edited changes, Delete removes.</summary>
+    Private Sub ProductGroupForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        dt = CatTable(sqlketnoi, da, "SELECT Ma_nhom, Ten_nhom FROM dmnhomvt ORDER BY Ma_nhom")
+        CatGrid(GridControl, dt, "Ma_nhom|Mã nhóm", "Ten_nhom|Tên nhóm hàng")
+    End Sub
+
+    ''' <summary>The changes are saved as the form closes; an empty or repeated code keeps it open.</summary>
+    Private Sub ProductGroupForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
+        CatEndEdit(GridControl)
+        If dt IsNot Nothing AndAlso Not CatSave(da, dt, "Ma_nhom") Then e.Cancel = True
+    End Sub
+
+    Private Sub GridView_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles GridView.KeyDown
+        If e.KeyCode = Keys.Escape Then Close()
+        If e.KeyCode <> Keys.Delete OrElse GridView.FocusedRowHandle < 0 Then Return
+        strma = Convert.ToString(GridView.GetFocusedRowCellValue("Ma_nhom"))
+        If MsgBox("Xóa " & strma & "?", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question) = MsgBoxResult.Ok Then GridView.DeleteSelectedRows()
+    End Sub
 End Class

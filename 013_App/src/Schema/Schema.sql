@@ -280,3 +280,17 @@ GO
 CREATE TABLE Kiem_ke (Ma_kho nvarchar(20) NOT NULL, Ma_vt nvarchar(30) NOT NULL, Sl_so_sach decimal(18, 3) NOT NULL DEFAULT 0, Sl_thuc_te decimal(18, 3) NULL,
   PRIMARY KEY (Ma_kho, Ma_vt))
 GO
+-- Catalogs (issue 18): product groups (ProductGroupForm), cost items (CostCenterForm), descriptions (NoteEditForm),
+-- costing objects (ObjectUpdateForm), production orders (OrderForm), contracts' due date and account (ContractEntryForm).
+CREATE TABLE dmnhomvt (Ma_nhom nvarchar(20) NOT NULL PRIMARY KEY, Ten_nhom nvarchar(200) NULL)
+GO
+CREATE TABLE Khoan_muc_cp (Ma_kmcp nvarchar(20) NOT NULL PRIMARY KEY, Ten_kmcp nvarchar(200) NULL)
+GO
+CREATE TABLE Dien_giai (Dien_giai nvarchar(255) NOT NULL PRIMARY KEY)
+GO
+CREATE TABLE Dm_dtgt (Ma_dtgt nvarchar(20) NOT NULL PRIMARY KEY, Ten_dtgt nvarchar(200) NULL, Tk nvarchar(20) NULL, Ngay datetime NULL)
+GO
+CREATE TABLE Lenh_sx (Ma_lenh nvarchar(30) NOT NULL PRIMARY KEY, Ten_lenh nvarchar(200) NULL, Ngay datetime NULL, Ma_kh nvarchar(20) NULL, Noi_dung nvarchar(255) NULL)
+GO
+ALTER TABLE Vc_hop_dong ADD Ngay_dao_han datetime NULL, Tk nvarchar(20) NULL
+GO
