@@ -77,4 +77,105 @@ Partial Public NotInheritable Class ReportSelectionForm
         AddHandler CmdGetAllTkdt.Click, AddressOf CmdGetAllTkdt_Click
     End Sub
 
+    Private Sub ReportSelectionForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        AccFill(Cbo_Ma_kho, SqlWarehouses) : AccFill(CboMakh, SqlCustomers)
+        OptChonMauIn.SelectedIndex = 0 : OptChonInMaKho.SelectedIndex = 0 : OptChonInMakh.SelectedIndex = 0
+        CheckAllMaKho.Checked = True : Check_all_MaKh.Checked = True
+        TxtDstkKtdm.Text = StockAccountList() : CmdGetAllTkdt_Click(sender, e)
+        AccInitPeriod(txt_thang, TxtTuNgay, TxtDenNgay, TxtNgayIn)
+    End Sub
+
+    Private Sub ReportSelectionForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        If cnnOpen IsNot Nothing Then cnnOpen.Dispose()
+    End Sub
+
+    Private Sub txt_thang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(txt_thang, TxtTuNgay, TxtDenNgay)
+    End Sub
+
+    Private Sub CboMakh_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtNgayIn_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtDenNgay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub txt_thang_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtTuNgay_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub Prg_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CmdOk.Focus()
+    End Sub
+
+    Private Sub CmdThoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub CmdHelp_Click(ByVal sender As Object, ByVal e As EventArgs)
+        MsgBox("Số lượng và giá vốn xuất từ các TK kho, doanh thu từ các TK doanh thu của cùng vật tư và khách hàng; theo kho và khách hàng đã chọn (trống: tất cả).", MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub CmdChonTkXuatkho_Click(ByVal sender As Object, ByVal e As EventArgs)
+        AccChoose(TxtDstkKtdm)
+    End Sub
+
+    Private Sub CmdGetAllTkhh_Click(ByVal sender As Object, ByVal e As EventArgs)
+        TxtDstkKtdm.Text = StockAccountList()
+    End Sub
+
+    Private Sub CmdChonTkDoanhthu_Click(ByVal sender As Object, ByVal e As EventArgs)
+        AccChoose(TxtDstkDoanhthu)
+    End Sub
+
+    ''' <summary>The revenue accounts (51x) that the vouchers credit.</summary>
+    Private Sub CmdGetAllTkdt_Click(ByVal sender As Object, ByVal e As EventArgs)
+        TxtDstkDoanhthu.Text = String.Join(",", AccQuery("SELECT DISTINCT tk_co FROM Ct WHERE tk_co LIKE '51%' ORDER BY tk_co", {}).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+    End Sub
+
+    Private Sub CmdListMaKho_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If AccValue(Cbo_Ma_kho) = "" Then Return
+        Dim_Strma_kho = If(Dim_Strma_kho = "", "", Dim_Strma_kho & ",") & AccValue(Cbo_Ma_kho) : CheckAllMaKho.Checked = False
+        LblMatk.Text = "Mã kho: " & Dim_Strma_kho
+    End Sub
+
+    Private Sub CmdListMakh_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If AccValue(CboMakh) = "" Then Return
+        Dim_Strmakh = If(Dim_Strmakh = "", "", Dim_Strmakh & ",") & AccValue(CboMakh) : Check_all_MaKh.Checked = False
+        LblMadtpn.Text = "Khách hàng: " & Dim_Strmakh
+    End Sub
+
+    Private Sub CheckAllMaKho_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If Not CheckAllMaKho.Checked Then Return
+        Dim_Strma_kho = "" : LblMatk.Text = "Mã kho" : Cbo_Ma_kho.EditValue = Nothing
+    End Sub
+
+    Private Sub Check_all_MaKh_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If Not Check_all_MaKh.Checked Then Return
+        Dim_Strmakh = "" : LblMadtpn.Text = "Khách hàng" : CboMakh.EditValue = Nothing
+    End Sub
+
+    ''' <summary>Print: the goods issued (quantity, cost) and their revenue, by warehouse and customer (or with either merged), in the order of the template.</summary>
+    Private Sub CmdOk_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Chon_tk_xuathang = TxtDstkKtdm.Text.Trim() : Chon_tk_doanhthu = TxtDstkDoanhthu.Text.Trim()
+        If Chon_tk_xuathang = "" Then MsgBox("Chưa chọn tài khoản kho.", MsgBoxStyle.Exclamation) : Return
+        Dim d1 = AccDate(TxtTuNgay), d2 = AccDate(TxtDenNgay), a As New List(Of Object)
+        Dim kho = If(CheckAllMaKho.Checked, "", If(Dim_Strma_kho <> "", Dim_Strma_kho, AccValue(Cbo_Ma_kho)))
+        Dim kh = If(Check_all_MaKh.Checked, "", If(Dim_Strmakh <> "", Dim_Strmakh, AccValue(CboMakh)))
+        Dim w = StockCondition(a, Chon_tk_xuathang, kho) & StockIn("s.ma_kh", kh, a)
+        Dim keys = If(OptChonMauIn.SelectedIndex = 1, {"s.ma_kh", "s.ma_kho"}, {"s.ma_kho", "s.ma_kh"}).Where(Function(k) Not (k = "s.ma_kho" AndAlso OptChonInMaKho.SelectedIndex = 1) AndAlso Not (k = "s.ma_kh" AndAlso OptChonInMakh.SelectedIndex = 1))
+        StrSQL = String.Join(", ", keys.Concat({"s.ma_vt"}))
+        Dim t = StockIssues(d1, d2, w, a, StrSQL, Chon_tk_doanhthu)
+        Dim cols = keys.Select(Function(k) If(k = "s.ma_kho", "ma_kho|Kho|60", "ma_kh|Khách hàng|80")).Concat({"ma_vt|Vật tư|70", "Ten_vt|Tên vật tư|160", "Sl_co|Số lượng|70", "Ps_co|Giá vốn|90", "Doanh_thu|Doanh thu|90"}).ToArray()
+        AccReport("SỔ HÀNG HOÁ THEO KHO VÀ KHÁCH HÀNG", AccPeriod(d1, d2, AccDate(TxtNgayIn)), t, cols)
+    End Sub
 End Class

@@ -139,7 +139,7 @@ Friend Module StockForms
         Dim a1 = AccArg(args, d1), a2 = AccArg(args, d2), period = " ngay_ct >= " & a1 & " AND ngay_ct <= " & a2
         Dim cols = If(group = "", "s.ngay_ct, s.so_ct, s.dien_giai, s.Tk_du, s.ma_kh, s.ma_kho, s.ma_vt, v.Ten_vt, s.Sl_co, s.Ps_co",
             group & ", MAX(v.Ten_vt) AS Ten_vt, SUM(s.Sl_co) AS Sl_co, SUM(s.Ps_co) AS Ps_co")
-        If revenue <> "" Then cols &= ", (SELECT ISNULL(SUM(r.so_tien), 0) FROM Ct r WHERE r." & period & " AND r.ma_vt = s.ma_vt AND r.ma_kh = s.ma_kh" & AccCondition("r.tk_co", "", revenue, True, True, args) & ") AS Doanh_thu"
+        If revenue <> "" Then cols &= ", (SELECT ISNULL(SUM(r.so_tien), 0) FROM Ct r WHERE r." & period & " AND r.ma_vt = s.ma_vt" & If(group.Split(","c).Select(Function(g) g.Trim()).Contains("s.ma_kh"), " AND r.ma_kh = s.ma_kh", "") & AccCondition("r.tk_co", "", revenue, True, True, args) & ") AS Doanh_thu"
         Dim t = AccQuery("SELECT " & cols & " FROM v_so_cai s LEFT JOIN dmvt v ON v.Ma_vt = s.ma_vt WHERE s." & period & " AND (s.Sl_co <> 0 OR s.Ps_co <> 0)" & where &
             If(group = "", " ORDER BY s.ngay_ct, s.so_ct", " GROUP BY " & group & " ORDER BY " & group), args)
         Dim total = t.NewRow()
@@ -149,5 +149,19 @@ Friend Module StockForms
         Next
         total("Ten_vt") = "Cộng" : t.Rows.Add(total)
         Return t
+    End Function
+
+    Friend ReadOnly LotColumns As String() = {"ma_vt|Vật tư|60", "Ten_vt|Tên vật tư|130", "so_lo|Số lô|70", "Ngaylo|Ngày lô|70", "Hansudung|Hạn dùng|70", "ma_kho|Kho|50", "Tk|TK|40", "Sl_ton|Tồn|60", "Gia|Giá|70"}
+
+    ''' <summary>
+    ''' The lots in stock up to a day (the vouchers' lines with a lot, Ct.so_lo: received on a stock account, issued from it),
+    ''' per item, lot, warehouse and account, with their dates (ktdmlo) and average cost; the oldest lot first.
+    ''' </summary>
+    Friend Function LotStock(ByVal asOf As Date, Optional ByVal item As String = "") As DataTable
+        Dim a As New List(Of Object), d = AccArg(a, asOf), w = " AND so_lo <> '' AND ngay_ct <= " & d & If(item = "", "", " AND ma_vt = " & AccArg(a, item))
+        Return AccQuery("SELECT y.*, v.Ten_vt, l.Ngaylo, l.Hansudung, y.Tien_ton / y.Sl_ton AS Gia FROM (SELECT x.ma_vt, x.so_lo, x.ma_kho, x.Tk, SUM(x.sl) AS Sl_ton, SUM(x.tien) AS Tien_ton FROM (" &
+            "SELECT ma_vt, so_lo, ma_kho, tk_no AS Tk, so_luong AS sl, so_tien AS tien FROM Ct WHERE tk_no LIKE '15%'" & w & " UNION ALL " &
+            "SELECT ma_vt, so_lo, ma_kho, tk_co, -so_luong, -so_tien FROM Ct WHERE tk_co LIKE '15%'" & w & ") x GROUP BY x.ma_vt, x.so_lo, x.ma_kho, x.Tk HAVING SUM(x.sl) > 0) y " &
+            "LEFT JOIN ktdmlo l ON l.Madm = y.ma_vt AND l.Solo = y.so_lo LEFT JOIN dmvt v ON v.Ma_vt = y.ma_vt ORDER BY y.ma_vt, l.Ngaylo, y.so_lo", a)
     End Function
 End Module

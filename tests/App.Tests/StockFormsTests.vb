@@ -106,4 +106,40 @@ Public Class StockFormsTests
             Assert.Equal(3, boxes.Texts.Count)
         End Using
     End Sub
+    <Fact>
+    Public Sub GoodsByWarehouseAndCustomerCarryTheirRevenue()
+        Seed()
+        Dim f As New ReportSelectionForm()
+        Dim t = Print(f, f.CmdOk)
+        Assert.Equal({"VT02", "VT01", ""}, Col(t, "ma_vt"))
+        Assert.Equal({"K1", "K1", ""}, Col(t, "ma_kho"))
+        Assert.Equal({0D, 600000D, 600000D}, Amounts(t, "Doanh_thu"))
+    End Sub
+
+    ''' <summary>Two lots of VT01 received in March: L1 (10 at 100,000) and the later L2 (5 at 120,000).</summary>
+    Public Shared Sub SeedLots()
+        Seed()
+        TestDatabase.Exec("INSERT INTO ktdmlo (Madm, Solo, Ngaylo, Hansudung) VALUES ('VT01', 'L1', @p0, @p1), ('VT01', 'L2', @p2, @p1)", #3/2/2026#, #3/1/2027#, #3/6/2026#)
+        Voucher("PN0007", #3/2/2026#, "156", "331", "VT01", "K1", 10, 1000000, lo:="L1")
+        Voucher("PN0008", #3/6/2026#, "156", "331", "VT01", "K1", 5, 600000, lo:="L2")
+    End Sub
+
+    <Fact>
+    Public Sub IssueByLotTakesTheOldestLotFirstAndRefusesMoreThanALotHolds()
+        SeedLots()
+        Using f As New ExportStockForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.TotalExportText.Text = "12"
+            Assert.Equal("12", f.SelectedTotalText.Text)
+            f.SaveButton.PerformClick()
+            Dim t = TestDatabase.Table("SELECT so_lo, so_luong, so_tien, tk_co FROM Ct WHERE ma_ct = 'PX' AND so_lo <> '' ORDER BY so_lo")
+            Assert.Equal({"L1", "L2"}, Col(t, "so_lo"))
+            Assert.Equal({10D, 2D}, Amounts(t, "so_luong"))
+            Assert.Equal({1000000D, 240000D}, Amounts(t, "so_tien"))
+            f.BatchGridView.SetRowCellValue(0, "Sl_xuat", 4D)
+            f.SaveButton.PerformClick()
+            Assert.StartsWith("Lô L2 chỉ còn 3", boxes.Texts.Last())
+        End Using
+        Assert.Equal(2, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM Ct WHERE ma_ct = 'PX' AND so_lo <> ''")))
+    End Sub
 End Class
