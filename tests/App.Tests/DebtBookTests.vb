@@ -40,4 +40,24 @@ Public Class DebtBookTests
         Assert.Equal({"", "1311", "331", ""}, Col(t, "Tk"))
         Assert.Equal(-3000000D, Amounts(t, "Du").Last())
     End Sub
+
+    <Fact>
+    Public Sub OpeningBalancesOfTheNextMonthAreWrittenPerPartner()
+        AccountFormsTests.Seed()
+        Using f As New OpeningBalanceForm()
+            f.Show()
+            f.AccountCodeLookup.EditValue = "131"
+            f.ProcessBalanceButton.PerformClick()
+            f.ImportButton.PerformClick()
+        End Using
+        Assert.Equal(2, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM So_du_dtpn WHERE Ngay = @p0 AND Tk = '131'", #4/1/2026#)))
+        Using f As New OpeningBalanceForm()
+            f.Show()
+            f.AccountCodeLookup.EditValue = "131"
+            f.LoadGridButton.PerformClick()
+            Dim t = CType(f.Grid.DataSource, DataTable)
+            Assert.Equal({"KH01", "KH02"}, Col(t, "Ma_dtpn"))
+            Assert.Equal({4000000D, 1000000D}, Amounts(t, "Du_no"))
+        End Using
+    End Sub
 End Class
