@@ -87,4 +87,138 @@ Public NotInheritable Class LedgerExportForm2
         AddHandler ExitButton.Click, AddressOf ExitButton_Click
     End Sub
 
+    Private Sub LedgerExportForm2_Load(ByVal sender As Object, ByVal e As EventArgs)
+        AccFill(Txt_MATK, SqlAccounts)
+        CashInRadio.SelectedIndex = 0
+        AccInitPeriod(MonthCombo, FromDateEdit, ToDateEdit, PrintDateEdit)
+    End Sub
+
+    Private Sub LedgerExportForm2_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        sqlConnect?.Dispose()
+    End Sub
+
+    Private Sub LedgerExportForm2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Escape Then Close()
+    End Sub
+
+    ''' <summary>A lookup is filled from its catalog the first time it is entered.</summary>
+    Private Sub Fill(ByVal lookup As DevExpress.XtraEditors.GridLookUpEdit, ByVal sql As String)
+        If lookup.Properties.DataSource Is Nothing Then AccFill(lookup, sql)
+    End Sub
+
+    ''' <summary>A choice changed: the balances shown no longer fit it; the box (when given) shows the chosen row's second column.</summary>
+    Private Sub Changed(Optional ByVal lookup As DevExpress.XtraEditors.GridLookUpEdit = Nothing, Optional ByVal box As Control = Nothing)
+        BalanceGrid.DataSource = Nothing
+        If box Is Nothing Then Return
+        Dim t = TryCast(lookup.Properties.DataSource, DataTable)
+        box.Text = If(t Is Nothing OrElse lookup.SelectedIndex < 0, "", Convert.ToString(lookup.Properties.View.GetFocusedRowCellValue(t.Columns(1).ColumnName)))
+    End Sub
+
+    Private Sub MonthCombo_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthCombo, FromDateEdit, ToDateEdit)
+    End Sub
+
+    Private Sub MonthCombo_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        MonthCombo.SelectAll()
+    End Sub
+
+    Private Sub VoucherCodeLookup_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Fill(VoucherCodeLookup, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
+    End Sub
+
+    Private Sub ContractNoLookup_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Fill(ContractNoLookup, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong")
+    End Sub
+
+    Private Sub DocNoLookup_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Fill(DocNoLookup, "SELECT DISTINCT so_hoadon FROM Ct WHERE so_hoadon <> '' ORDER BY so_hoadon")
+    End Sub
+
+    Private Sub DebtCodeLookup_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Fill(DebtCodeLookup, SqlPartners)
+    End Sub
+
+    Private Sub BudgetCodeLookup_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Fill(BudgetCodeLookup, "SELECT DISTINCT ma_vv FROM Ct WHERE ma_vv <> '' ORDER BY ma_vv")
+    End Sub
+
+    Private Sub CostCodeLookup_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Fill(CostCodeLookup, "SELECT DISTINCT lenhsx FROM Ct WHERE lenhsx <> '' ORDER BY lenhsx")
+    End Sub
+
+    Private Sub Txt_MATK_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Changed(Txt_MATK, FirstTextEdit)
+    End Sub
+
+    Private Sub DebtCodeLookup_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Changed(DebtCodeLookup, SecondTextEdit)
+    End Sub
+
+    Private Sub ContractNoLookup_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Changed(ContractNoLookup, ThirdTextEdit)
+    End Sub
+
+    Private Sub VoucherCodeLookup_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Changed()
+    End Sub
+
+    Private Sub DocNoLookup_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Changed()
+    End Sub
+
+    Private Sub BudgetCodeLookup_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Changed()
+    End Sub
+
+    Private Sub CostCodeLookup_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Changed()
+    End Sub
+
+    Private Sub BalanceGrid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub DebtCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub Txt_MATK_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub BudgetCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CostCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' The partners' balances on the account (with its sub-accounts) for the period, under the codes chosen (partner, voucher
+    ''' kind, contract, invoice, job, production order): into the grid and into an Excel workbook.
+    ''' </summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim tk = AccValue(Txt_MATK)
+        If tk = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
+        TuNgay_ = AccDate(FromDateEdit) : DenNgay_ = AccDate(ToDateEdit)
+        Dim a As New List(Of Object), w = " AND s.Tk LIKE " & AccArg(a, tk & "%") & " AND s.Ma_dtpn <> ''"
+        For Each f In {({"s.Ma_dtpn", AccValue(DebtCodeLookup)}), ({"s.ma_ct", AccValue(VoucherCodeLookup)}), ({"s.so_hop_dong", AccValue(ContractNoLookup)}), ({"s.so_hoadon", AccValue(DocNoLookup)}), ({"s.ma_vv", AccValue(BudgetCodeLookup)})}
+            If f(1) <> "" Then w &= " AND " & f(0) & " = " & AccArg(a, f(1))
+        Next
+        Ma_KMP = AccValue(CostCodeLookup)
+        If Ma_KMP <> "" Then w &= " AND s.Id IN (SELECT Id FROM Ct WHERE lenhsx = " & AccArg(a, Ma_KMP) & ")"
+        tmpTable = AccBalances(TuNgay_, DenNgay_, "s.Ma_dtpn", "d.Ten_dtpn", " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, CashInRadio.SelectedIndex = 1)
+        For Each c In tmpTable.Columns.Cast(Of DataColumn)().Where(Function(x) x.ColumnName.StartsWith("Sl_")).ToList()
+            tmpTable.Columns.Remove(c)
+        Next
+        BalanceGrid.DataSource = tmpTable
+        AccGridColumns(BalanceGridView, BalanceColumns)
+        AccExcel(xls, tmpTable, "so_du_cong_no_" & tk)
+        ProgressBar.Position = ProgressBar.Properties.Maximum
+    End Sub
 End Class

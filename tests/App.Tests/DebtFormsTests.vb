@@ -95,6 +95,16 @@ Public Class DebtFormsTests
     End Sub
 
     <Fact>
+    Public Sub DebtBalancesGoToTheGridAndToExcel()
+        Dim f As New LedgerExportForm2(), folder = NewExcelFolder()
+        Print(f, f.OkButton, f.Txt_MATK, "131")
+        Dim t = CType(f.BalanceGrid.DataSource, DataTable)
+        Assert.Equal({"KH01", "KH02", ""}, Col(t, "Ma"))
+        Assert.Equal({"4000000", "1000000", "5000000"}, Col(t, "Dn_cuoi"))
+        Assert.Contains("KH01|Công ty A|5000000|0|2000000|3000000|4000000|0", WorkbookText(IO.Path.Combine(folder, "so_du_cong_no_131.xls")))
+    End Sub
+
+    <Fact>
     Public Sub PrintsWithoutAnAccountWithNumbersReversedOrWithoutVouchersAreRefused()
         Dim f As New PrintReportForm()
         Assert.Null(Print(f, f.CmdIn, f.TxtMadtpn, "KH01"))
@@ -105,5 +115,9 @@ Public Class DebtFormsTests
         Dim h As New VoucherPrintForm6()
         Assert.Null(Print(h, h.PrintButton, h.PrintPaymentCheck, False, h.PrintReceiptCheck, False))
         Assert.Equal({"Chưa chọn phiếu thu hay phiếu chi."}, Refusals)
+        Dim k As New LedgerExportForm2()
+        Print(k, k.OkButton)
+        Assert.Equal({"Chưa chọn tài khoản."}, Refusals)
+        Assert.Null(k.BalanceGrid.DataSource)
     End Sub
 End Class
