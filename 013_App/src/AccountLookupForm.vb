@@ -47,11 +47,20 @@ Partial Public NotInheritable Class AccountLookupForm
         Close()
     End Sub
 
-    ''' <summary>Hands the account chosen (among those with rows, else in the chart) back to the caller in Tag.</summary>
+    ''' <summary>
+    ''' The account chosen (among those with rows, else in the chart): handed back in Tag to the form
+    ''' that asked for it (a dialog there); opened from the main window, its balances in the period shown.
+    ''' </summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim tk = AccValue(ResultAccountLookup)
         If tk = "" Then tk = AccValue(AccountCodeLookup)
         If tk = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
+        If Not Modal Then
+            Dim a As New List(Of Object), where = " AND s.Tk LIKE " & AccArg(a, tk & "%"), d1 = AccDate(FromDateEdit), d2 = AccDate(ToDateEdit)
+            AccReport("SỐ DƯ TÀI KHOẢN " & tk, AccPeriod(d1, d2, AccDate(PrintDateEdit)), AccBalances(d1, d2, "s.Tk", "k.Ten_tk", " LEFT JOIN dmtk k ON k.Tk = s.Tk", where, a, False),
+                      "Ma|Tài khoản|60", "Ten|Tên tài khoản|180", "Dn_dau|Dư nợ đầu kỳ|80", "Dc_dau|Dư có đầu kỳ|80", "Ps_no|Phát sinh nợ|80", "Ps_co|Phát sinh có|80", "Dn_cuoi|Dư nợ cuối kỳ|80", "Dc_cuoi|Dư có cuối kỳ|80")
+            Return
+        End If
         Tag = tk
         DialogResult = DialogResult.OK
         Close()

@@ -162,16 +162,40 @@ Public Class AccountFormsTests
     End Sub
 
     <Fact>
-    Public Sub LookupHandsTheChosenAccountBack()
+    Public Sub LookupHandsTheChosenAccountBackToTheFormThatAsks()
         Seed()
-        Using f As New AccountLookupForm()
+        Using f As New AccountPrintForm7()
             f.Show()
-            Assert.Equal({"111", "131", "1311", "152", "331", "511"}, CType(f.ResultAccountLookup.Properties.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
-            f.ResultAccountLookup.EditValue = "1311"
-            f.PrintButton.PerformClick()
-            Assert.Equal(DialogResult.OK, f.DialogResult)
-            Assert.Equal("1311", f.Tag)
+            WhenShown(Of AccountLookupForm)(Sub(d)
+                                                Assert.Equal({"111", "131", "1311", "152", "331", "511"}, CType(d.ResultAccountLookup.Properties.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+                                                d.ResultAccountLookup.EditValue = "1311"
+                                                d.PrintButton.PerformClick()
+                                            End Sub)
+            f.PickAccountsButton.PerformClick()
+            Assert.Equal("1311", f.AccountListEdit.Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub LookupFromTheMainWindowShowsTheAccountsBalances()
+        Seed()
+        Dim m = MainMenuAlias.f_L_Menu
+        Try
+            m.Show()
+            m.Bar_Soketoan_11.PerformClick()
+            Using d = Application.OpenForms.OfType(Of AccountLookupForm)().Single()
+                d.AccountCodeLookup.EditValue = "131"
+                d.PrintButton.PerformClick()
+            End Using
+            Dim t = CType(AccountForms.AccLastReport.DataSource, DataTable)
+            Assert.Equal({"131", "1311", ""}, Col(t, "Ma"))
+            Assert.Equal({4000000D, 1000000D, 5000000D}, Amounts(t, "Dn_cuoi"))
+        Finally
+            For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+                p.Close()
+            Next
+            m.Dispose()
+        End Try
     End Sub
 
     <Fact>
