@@ -92,10 +92,10 @@ Friend Module BookPrints
     Friend ReadOnly JournalColumns As String() = {"ngay_ct|Ngày|Date|70", "so_ct|Số CT|Voucher|80", "dien_giai|Diễn giải|Description|220", "tk_no|TK nợ|Debit acc.|60", "tk_co|TK có|Credit acc.|60", "so_tien|Số tiền|Amount|100"}
     Friend ReadOnly LedgerColumns As String() = {"ngay_ct|Ngày|Date|70", "so_ct|Số CT|Voucher|80", "ma_ct|Loại CT|Type|45", "dien_giai|Diễn giải|Description|200", "Tk|TK|Account|50", "Tk_du|TK ĐƯ|Offset acc.|50", "nguoi_lap|Người lập|Prepared by|80", "Ps_no|Phát sinh nợ|Debit|90", "Ps_co|Phát sinh có|Credit|90", "Du|Số dư|Balance|90"}
 
-    ''' <summary>The from, to and print dates (dd/MM/yyyy); a date that does not read, or from after to, is refused with a message.</summary>
+    ''' <summary>The from, to and print dates (dd/MM/yyyy; today without a print box); a date that does not read, or from after to, is refused with a message.</summary>
     Friend Function BookPeriod(ByVal fromBox As Control, ByVal toBox As Control, ByVal printBox As Control, ByRef d1 As Date, ByRef d2 As Date, ByRef printed As Date) As Boolean
-        Dim ok = {fromBox, toBox, printBox}.All(Function(b) Date.TryParseExact(b.Text.Trim(), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, Nothing))
-        If ok Then d1 = AccDate(fromBox) : d2 = AccDate(toBox) : printed = AccDate(printBox)
+        Dim ok = {fromBox, toBox, If(printBox, toBox)}.All(Function(b) Date.TryParseExact(b.Text.Trim(), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, Nothing))
+        If ok Then d1 = AccDate(fromBox) : d2 = AccDate(toBox) : printed = If(printBox Is Nothing, Today, AccDate(printBox))
         If ok AndAlso d1 <= d2 Then Return True
         VBMsg.Msg.Msg(If(ok, "Từ ngày phải trước đến ngày", "Ngày phải ghi dạng dd/MM/yyyy"), "FF")
         Return False
@@ -127,9 +127,20 @@ Friend Module BookPrints
     Friend Function BookPrint(ByVal vn As String, ByVal en As String, ByVal language As Integer, ByVal nt As Boolean, ByVal style As Integer, ByVal where As String, ByVal args As List(Of Object), ByVal d1 As Date, ByVal d2 As Date, ByVal printed As Date, Optional ByVal colour As Boolean = False) As DevExpress.XtraReports.UI.XtraReport
         Dim t = If(style = 1, AccLedger(d1, d2, where, args, nt, False, "s.ngay_ct, s.so_ct, s.Id, s.Ps_co"), BookJournal(d1, d2, where, args, nt))
         Dim cols = If(style = 1, BookColumns(LedgerColumns, language, "ngay_ct", "so_ct", "dien_giai", "Tk", "Tk_du", "Ps_no", "Ps_co"), BookColumns(JournalColumns, language))
-        Dim rpt = AccBuildReport(BookText(vn, en, language), AccPeriod(d1, d2, printed), t, cols)
+        Return BookShow(BookText(vn, en, language), AccPeriod(d1, d2, printed), t, cols, colour)
+    End Function
+
+    ''' <summary>The rows as a report shown in preview, its title in colour unless black and white.</summary>
+    Friend Function BookShow(ByVal title As String, ByVal subtitle As String, ByVal t As DataTable, ByVal cols As String(), ByVal colour As Boolean) As DevExpress.XtraReports.UI.XtraReport
+        Dim rpt = AccBuildReport(title, subtitle, t, cols)
         If colour Then rpt.Bands(0).Controls(0).ForeColor = Color.DarkBlue
         rpt.ShowPreview()
         Return rpt
+    End Function
+
+    ''' <summary>Refuses, with a message, a print that needs an account when none is chosen.</summary>
+    Friend Function BookAccount(ByVal tk As String) As Boolean
+        If tk = "" Then VBMsg.Msg.Msg("Chưa chọn tài khoản", "FF")
+        Return tk <> ""
     End Function
 End Module

@@ -100,4 +100,19 @@ Public Class BookPrintFormsTests
         Assert.Contains("HD0003", text)
         Assert.DoesNotContain("PC0004", text)
     End Sub
+    <Fact>
+    Public Sub BilingualBookCaptionsInBothLanguagesWithALinePerAccount()
+        Dim f As New LanguagePrintForm()
+        Dim t = Print(f, f.PrintButton, f.LanguageRadio, 2, f.PrintStyleGroup, 1)
+        Assert.Equal("SỔ NHẬT KÝ CHUNG / GENERAL JOURNAL", Title())
+        Assert.Equal({"111", "131", "1311", "511", "642", "111", "511", "911", ""}, Col(t, "Tk"))
+    End Sub
+
+    <Fact>
+    Public Sub BookByTemplateInBlackAndWhiteTakesTheForeignCurrency()
+        Dim f As New SimplePrintForm()
+        Dim t = Print(f, f.PrintButton, f.ColorChoice, 1, f.CurrencyChoice, 1)
+        Assert.Equal({120D, 40D, 16D, 240D, 416D}, Amounts(t, "so_tien"))
+        Assert.Equal(Drawing.Color.Black, CType(AccountForms.AccLastReport.Bands(0), DevExpress.XtraReports.UI.Band).Controls(0).ForeColor)
+    End Sub
 End Class
