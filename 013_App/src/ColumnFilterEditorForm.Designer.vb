@@ -15,6 +15,31 @@ Partial Class ColumnFilterEditorForm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        TableNameLabel = New DevExpress.XtraEditors.LabelControl() : TableNameValueLabel = New DevExpress.XtraEditors.LabelControl() : ColumnTitleLabel = New DevExpress.XtraEditors.LabelControl()
+        ColumnNameLabel = New DevExpress.XtraEditors.LabelControl() : ConditionGroup = New DevExpress.XtraEditors.GroupControl() : FilterTypeList = New DevExpress.XtraEditors.ListBoxControl()
+        ConditionOptionGroup = New DevExpress.XtraEditors.RadioGroup() : ValueGroup = New DevExpress.XtraEditors.GroupControl() : FilterValueEdit = New DevExpress.XtraEditors.TextEdit() : TxtThucHienLoc = New DevExpress.XtraEditors.TextEdit()
+        SuspendLayout()
+        TableNameLabel.Location = New Point(12, 10) : TableNameLabel.Text = "Bảng:" : TableNameValueLabel.Location = New Point(60, 10)
+        ColumnTitleLabel.Location = New Point(12, 30) : ColumnTitleLabel.Text = "Cột:" : ColumnNameLabel.Location = New Point(60, 30)
+        ConditionGroup.Bounds = New Rectangle(12, 50, 360, 130) : ConditionGroup.Text = "Cách lọc"
+        FilterTypeList.Bounds = New Rectangle(8, 24, 344, 70)
+        ConditionOptionGroup.Bounds = New Rectangle(8, 98, 344, 26)
+        ConditionOptionGroup.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Lọc mới"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Lọc thêm")})
+        ConditionGroup.Controls.AddRange(New Control() {FilterTypeList, ConditionOptionGroup})
+        ValueGroup.Bounds = New Rectangle(12, 184, 360, 76) : ValueGroup.Text = "Giá trị, biểu thức lọc"
+        FilterValueEdit.Bounds = New Rectangle(8, 24, 344, 20) : TxtThucHienLoc.Bounds = New Rectangle(8, 48, 344, 20)
+        ValueGroup.Controls.AddRange(New Control() {FilterValueEdit, TxtThucHienLoc})
+        ClientSize = New Size(384, 270)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Sửa bộ lọc"
+        Controls.AddRange(New Control() {TableNameLabel, TableNameValueLabel, ColumnTitleLabel, ColumnNameLabel, ConditionGroup, ValueGroup})
+        Name = "ColumnFilterEditorForm"
+        ResumeLayout(False)
+    End Sub
+
+
     Friend WithEvents ColumnNameLabel As DevExpress.XtraEditors.LabelControl
     Friend WithEvents FilterValueEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents TableNameLabel As DevExpress.XtraEditors.LabelControl

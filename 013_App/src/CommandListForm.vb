@@ -10,4 +10,12 @@ Public NotInheritable Class CommandListForm
     Private da As SqlDataAdapter
     Private sqlketnoi As SqlConnection
 
+
+    Private Sub CommandListForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        FillList(GridControl, "Lenh_sx", "SELECT Ma_lenh, Ten_lenh, Ngay, Ma_kh, Noi_dung FROM Lenh_sx ORDER BY Ma_lenh")
+    End Sub
+
+    Private Sub CommandListForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Escape Then Close()
+    End Sub
 End Class

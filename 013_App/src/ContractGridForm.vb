@@ -14,4 +14,13 @@ Public NotInheritable Class ContractGridForm
         AddHandler ContractGrid.KeyDown, AddressOf ContractGrid_KeyDown
     End Sub
 
+
+    Private Sub ContractGridForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        StrSQL = "SELECT So_hop_dong, Ngay_hop_dong, Ma_kh, Gia_tri FROM Vc_hop_dong ORDER BY So_hop_dong"
+        FillList(ContractGrid, "Vc_hop_dong", StrSQL)
+    End Sub
+
+    Private Sub ContractGrid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Escape Then Close()
+    End Sub
 End Class

@@ -19,5 +19,19 @@ Partial Class DataGridForm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        MainGrid = New Infragistics.Win.UltraWinGrid.UltraGrid()
+        SuspendLayout()
+        MainGrid.Dock = DockStyle.Fill : MainGrid.ReadOnly = True
+        ClientSize = New Size(640, 420)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Xem bảng dữ liệu"
+        Controls.Add(MainGrid)
+        Name = "DataGridForm"
+        ResumeLayout(False)
+    End Sub
+
+
     Friend WithEvents MainGrid As Infragistics.Win.UltraWinGrid.UltraGrid
 End Class

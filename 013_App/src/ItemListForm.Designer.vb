@@ -14,6 +14,21 @@ Partial Class ItemListForm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        MainGrid = New DevExpress.XtraGrid.GridControl() : MainGridView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        SuspendLayout()
+        MainGrid.Dock = DockStyle.Fill : MainGrid.MainView = MainGridView : MainGridView.OptionsBehavior.Editable = False
+        ClientSize = New Size(640, 420)
+        KeyPreview = True
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Danh sách vật tư (F12: đóng)"
+        Controls.Add(MainGrid)
+        Name = "ItemListForm"
+        ResumeLayout(False)
+    End Sub
+
+
     Friend WithEvents MainGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents MainGridView As DevExpress.XtraGrid.Views.Grid.GridView
 End Class

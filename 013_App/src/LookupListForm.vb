@@ -20,4 +20,8 @@ Public NotInheritable Class LookupListForm
     Private Sub HandleViewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MainGridView.KeyDown
         If e.KeyCode = Keys.F12 Then Me.Close()
     End Sub
+
+    Private Sub LookupListForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        FillList(MainGrid, "dmdtpn", "SELECT Ma_dtpn, Ten_dtpn, Ma_nhom FROM dmdtpn ORDER BY Ma_dtpn")
+    End Sub
 End Class

@@ -11,5 +11,19 @@ Partial Class NoteForm
         MyBase.Dispose(disposing)
     End Sub
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        NoteText = New RichTextBox()
+        SuspendLayout()
+        NoteText.Dock = DockStyle.Fill
+        ClientSize = New Size(520, 400)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Sổ tay ghi chú"
+        Controls.Add(NoteText)
+        Name = "NoteForm"
+        ResumeLayout(False)
+    End Sub
+
     Friend WithEvents NoteText As System.Windows.Forms.RichTextBox
 End Class

@@ -14,6 +14,21 @@ Partial Class PgHListForm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        GridControl = New DevExpress.XtraGrid.GridControl() : GridView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        SuspendLayout()
+        GridControl.Dock = DockStyle.Fill : GridControl.MainView = GridView : GridView.OptionsBehavior.Editable = False
+        ClientSize = New Size(640, 420)
+        KeyPreview = True
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Danh sách phiếu giao hàng"
+        Controls.Add(GridControl)
+        Name = "PgHListForm"
+        ResumeLayout(False)
+    End Sub
+
+
     Friend WithEvents GridControl As DevExpress.XtraGrid.GridControl
     Friend WithEvents GridView As DevExpress.XtraGrid.Views.Grid.GridView
 

@@ -12,11 +12,10 @@ Public NotInheritable Class PgHListForm
     Private cmd As SqlCommand
     Private sqlketnoi As SqlConnection
     Private Sub FrmKhuonvithoitian_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
-
+        FillList(GridControl, "Ct", "SELECT so_ct, ngay_ct, nguoigiao, ma_vt, so_luong, dien_giai FROM Ct WHERE nguoigiao <> '' ORDER BY ngay_ct, so_ct")
     End Sub
     Private Sub FrmKhuonvithoitian_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
-
+        If sqlketnoi IsNot Nothing Then sqlketnoi.Dispose()
     End Sub
 
 End Class

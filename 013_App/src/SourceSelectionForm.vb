@@ -42,4 +42,33 @@ Public Class SourceSelectionForm
         AddHandler Cmd_OK.Click, AddressOf Cmd_OK_Click
     End Sub
 
+
+    Private Sub SourceSelectionForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        tb = AccQuery("SELECT name FROM sys.databases WHERE name NOT IN ('master', 'tempdb', 'model', 'msdb') ORDER BY name", {})
+        Lst_Nguon.DataSource = tb
+    End Sub
+
+    Private Sub Lst_Nguon_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then Cmd_OK.PerformClick()
+    End Sub
+
+    ''' <summary>The database in focus becomes the session's (_value1); one without the program's accounts (dmtk) is refused.</summary>
+    Private Sub Cmd_OK_Click(ByVal sender As Object, ByVal e As EventArgs)
+        _value1 = CStr(Lst_Nguon_View.GetFocusedRowCellValue("name"))
+        Try
+            cn = NewConnection(_value1)
+            Call New SqlCommand("SELECT COUNT(*) FROM dmtk", cn).ExecuteScalar()
+            cn.Dispose()
+        Catch ex As SqlException
+            MsgBox("Cơ sở dữ liệu " & _value1 & " không có dữ liệu kế toán.", MsgBoxStyle.Exclamation)
+            Return
+        End Try
+        ConnectionStrings.DatabaseName = _value1
+        G.NameDtbHienHanh = _value1
+        Close()
+    End Sub
+
+    Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
 End Class
