@@ -42,4 +42,64 @@ Public NotInheritable Class ReportPrintForm6
 #End Region
     Private xlApp As Microsoft.Office.Interop.Excel.Application
 
+    Private Sub ReportPrintForm6_Load(ByVal sender As Object, ByVal e As EventArgs)
+        ft.Lookup(ComboAccount, SqlAccounts) : ft.Lookup(ComboDealer, SqlPartners)
+        ft.Lookup(ComboContract, "SELECT So_hop_dong FROM Vc_hop_dong UNION SELECT so_hop_dong FROM Ct WHERE so_hop_dong <> '' ORDER BY 1")
+        OptionSetMultiple.CheckedIndex = 1 : OptionSetLanguage.CheckedIndex = 0 : OptionSetCurrency.CheckedIndex = 0
+        ComboMonth.SelectedIndex = G.Von_bang_ngay.Month - 1
+        DateTimePrintDate.Value = Today
+    End Sub
+
+    Private Sub ReportPrintForm6_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If ConNhap IsNot Nothing Then ConNhap.Close()
+    End Sub
+
+    Private Sub ReportPrintForm6_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Key_F(Me, e)
+    End Sub
+
+    Private Sub ButtonExit_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub ComboMonth_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If ComboMonth.SelectedIndex < 0 Then Return
+        Tungay = New Date(G.Von_bang_ngay.Year, ComboMonth.SelectedIndex + 1, 1)
+        DateTimeFromDate.Value = Tungay : DateTimeToDate.Value = Tungay.AddMonths(1).AddDays(-1)
+    End Sub
+
+    Private Sub ComboDealer_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Delete Then ComboDealer.Value = Nothing
+    End Sub
+
+    Private Sub ComboContract_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Delete Then ComboContract.Value = Nothing
+    End Sub
+
+    Private Sub ProgressBar_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        ProgressBar.Refresh()
+    End Sub
+
+    ''' <summary>One contract: it may be chosen; all contracts: each goes on its line.</summary>
+    Private Sub OptionSetMultiple_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        ComboContract.Enabled = OptionSetMultiple.CheckedIndex = 0
+    End Sub
+
+    Private Shared Function V(ByVal c As Infragistics.Win.UltraWinGrid.UltraCombo) As String
+        Return If(c.Value, "").ToString().Trim()
+    End Function
+
+    ''' <summary>Print: each contract's opening balance, movements and closing balance on the account, for the partner chosen; to Excel when asked.</summary>
+    Private Sub ButtonPrint_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Tungay = DateTimeFromDate.Value.Date : DenNgay = DateTimeToDate.Value.Date : NgayInPhieu = DateTimePrintDate.Value.Date
+        Ma_Tk = V(ComboAccount) : Ma_Dt = V(ComboDealer) : So_Hop_Dong = If(OptionSetMultiple.CheckedIndex = 0, V(ComboContract), "")
+        Dim a As New List(Of Object), w = AccCondition("s.Tk", Ma_Tk, "", False, True, a) & " AND s.so_hop_dong <> ''"
+        If Ma_Tk = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
+        If Ma_Dt <> "" Then w &= " AND s.Ma_dtpn = " & AccArg(a, Ma_Dt)
+        If So_Hop_Dong <> "" Then w &= " AND s.so_hop_dong = " & AccArg(a, So_Hop_Dong)
+        Dim t = AccBalances(Tungay, DenNgay, "s.so_hop_dong", "d.Ten_dtpn", " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, OptionSetCurrency.CheckedIndex = 1)
+        ProgressBar.Value = 100
+        If CheckExportExcel.Checked Then AccExcel(xlApp, t, "cong_no_hop_dong") : Return
+        AccReport(If(OptionSetLanguage.CheckedIndex = 1, "DEBTS BY CONTRACT", "TỔNG HỢP CÔNG NỢ THEO HỢP ĐỒNG"), AccPeriod(Tungay, DenNgay, NgayInPhieu, "   TK " & Ma_Tk), t, BalanceColumns)
+    End Sub
 End Class

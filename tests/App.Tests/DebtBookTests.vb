@@ -14,6 +14,20 @@ Public Class DebtBookTests
         Return AccountFormsTests.Amounts(t, name)
     End Function
 
+    ''' <summary>Shows the form as the menu does, sets its fields and clicks as asked, and gives the rows of the report shown (its preview closed).</summary>
+    Private Shared Function Shown(Of T As Form)(f As T, act As Action(Of T)) As DataTable
+        AccountFormsTests.Seed()
+        AccountForms.AccLastReport = Nothing
+        Using f
+            f.Show()
+            act(f)
+        End Using
+        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+            p.Close()
+        Next
+        Return CType(AccountForms.AccLastReport.DataSource, DataTable)
+    End Function
+
     <Fact>
     Public Sub DetailBookGoesPartnerByPartnerAfterTheOpeningBalance()
         Dim f As New ReportPrintForm11()
@@ -59,5 +73,23 @@ Public Class DebtBookTests
             Assert.Equal({"KH01", "KH02"}, Col(t, "Ma_dtpn"))
             Assert.Equal({4000000D, 1000000D}, Amounts(t, "Du_no"))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReconciliationSetsTheMaterialsBoughtAgainstTheGoodsSold()
+        Dim f As New ReportPrintForm10()
+        Dim t = Print(f, f.CmdIn, f.TxtTknoTp, "131", f.TxtTkcoNl, "331")
+        Assert.Equal({"", "HD0002", "HD0004", "", "", "PN0005", "", ""}, Col(t, "so_ct"))
+        Assert.Equal({0D, 2000000D, 1000000D, 3000000D, 0D, 4000000D, 4000000D, -1000000D}, Amounts(t, "so_tien"))
+    End Sub
+
+    <Fact>
+    Public Sub ContractSummaryGivesEachContractsBalances()
+        Dim t = Shown(New ReportPrintForm6(), Sub(f)
+                                                  f.ComboAccount.Value = "131"
+                                                  f.ButtonPrint.PerformClick()
+                                              End Sub)
+        Assert.Equal({"HD-01", ""}, Col(t, "Ma"))
+        Assert.Equal({2000000D, 2000000D}, Amounts(t, "Dn_cuoi"))
     End Sub
 End Class
