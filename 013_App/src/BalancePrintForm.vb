@@ -115,4 +115,31 @@ Public NotInheritable Class BalancePrintForm
     Private Sub Cmd_XuLy_Sodu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_XuLy_Sodu.Click
 
     End Sub
+    ''' <summary>The lookups (voucher kinds, contracts, accounts, customers, voucher numbers) and the working month.</summary>
+    Private Sub LoadData()
+        AccFill(Txt_MA_CT, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct") : AccFill(txt_So_hopdong, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong")
+        AccFill(txt_Matk, SqlAccounts) : AccFill(txt_Madtpn, SqlCustomers) : AccFill(txt_Soct_U, "SELECT DISTINCT so_ct FROM Ct ORDER BY so_ct")
+        Opt_chon_mau_in.SelectedIndex = 0 : Cbo_LoaiTien.SelectedIndex = 0
+        AccInitPeriod(CboThang, txt_tu_ngay, txt_den_ngay, txt_ngay_in_so)
+    End Sub
+
+    ''' <summary>The spare parts issued (the stock accounts credited) in the period for the choice, each line or summed by part, into a workbook.</summary>
+    Private Sub Process_Bao_Cao()
+        tu_ngay = AccDate(txt_tu_ngay) : den_ngay = AccDate(txt_den_ngay)
+        MA_CT = AccValue(Txt_MA_CT) : So_hopdong = AccValue(txt_So_hopdong) : Matk = AccValue(txt_Matk) : Madtpn = AccValue(txt_Madtpn) : Soct = AccValue(txt_Soct_U)
+        Dim a As New List(Of Object), w = StockCondition(a, Matk, "") & StockIn("s.ma_ct", MA_CT, a) & StockIn("s.so_hop_dong", So_hopdong, a) & StockIn("s.ma_kh", Madtpn, a) & StockIn("s.so_ct", Soct, a)
+        Dim t = StockIssues(tu_ngay, den_ngay, w, a, If(Opt_chon_mau_in.SelectedIndex = 1, "s.ma_vt", ""))
+        If t.Rows.Count = 1 Then MsgBox("Không có phụ tùng xuất trong kỳ.", MsgBoxStyle.Exclamation) : Return
+        AccExcel(appExcel, t, "BaoCaoXuatPhuTung")
+    End Sub
 End Class
+
+Namespace Global.TORTEZADatabase
+    Public Module Module_ADO
+        ''' <summary>As a print form closes: the workbook it kept is saved where it was saved before, and both are let go.</summary>
+        Public Sub Save_Room_For_ModuleName(ByRef xl As Excel.Application, ByRef book As Excel.Workbook)
+            If book IsNot Nothing AndAlso book.FullName <> "" Then book.Save()
+            book = Nothing : xl = Nothing
+        End Sub
+    End Module
+End Namespace

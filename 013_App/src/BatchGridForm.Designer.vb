@@ -1,3 +1,7 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraEditors.Controls
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class BatchGridForm
     Inherits DevExpress.XtraEditors.XtraForm
@@ -13,6 +17,24 @@ Partial Class BatchGridForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        BatchGrid = New GridControl()
+        BatchGridView = New GridView()
+        SuspendLayout()
+        BatchGrid.Bounds = New Rectangle(0, 0, 640, 400)
+        BatchGrid.Dock = DockStyle.Fill
+        BatchGrid.MainView = BatchGridView
+        ClientSize = New Size(640, 400)
+        KeyPreview = True
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Danh sách lô hàng"
+        Controls.AddRange(New Control() {BatchGrid})
+        Name = "BatchGridForm"
+        ResumeLayout(False)
+        PerformLayout()
+    End Sub
 
     Friend WithEvents BatchGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents BatchGridView As DevExpress.XtraGrid.Views.Grid.GridView

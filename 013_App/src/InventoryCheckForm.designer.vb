@@ -1,3 +1,7 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraEditors.Controls
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class InventoryCheckForm
     Inherits DevExpress.XtraEditors.XtraForm
@@ -13,6 +17,24 @@ Partial Class InventoryCheckForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        GridControl = New GridControl()
+        GridView = New GridView()
+        SuspendLayout()
+        GridControl.Bounds = New Rectangle(0, 0, 640, 400)
+        GridControl.Dock = DockStyle.Fill
+        GridControl.MainView = GridView
+        ClientSize = New Size(640, 400)
+        KeyPreview = True
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Kiểm kê kho"
+        Controls.AddRange(New Control() {GridControl})
+        Name = "InventoryCheckForm"
+        ResumeLayout(False)
+        PerformLayout()
+    End Sub
 
     Friend WithEvents GridControl As DevExpress.XtraGrid.GridControl
     Friend WithEvents GridView As DevExpress.XtraGrid.Views.Grid.GridView

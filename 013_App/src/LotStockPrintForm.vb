@@ -19,4 +19,69 @@ Public Class LotStockPrintForm
     Dim VCoInHanDung, VCoXuLyDiengiaiBTenkh As Boolean
     Dim VKieuIn As System.Windows.Forms.DialogResult
 
+    ' No constructor wires these: the form's WithEvents controls do, through Handles.
+    Private Sub LotStockPrintForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        AccFill(_txt_Matk, SqlAccounts) : AccFill(_txt_Madm, SqlMaterials) : AccFill(_txt_Makho, SqlWarehouses)
+        AccFill(txt_lo, "SELECT Solo, Madm FROM ktdmlo ORDER BY Solo")
+        OptMau_In.SelectedIndex = 0 : OptInHangLoat.SelectedIndex = 0 : _txt_LoaiTien.SelectedIndex = 0
+        CheckAllMaKho.Checked = True
+        AccInitPeriod(_txt_thang, _txt_tu_ngay, _txt_den_ngay, _txt_ngay_in)
+    End Sub
+
+    Private Sub _txt_thang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _txt_thang.SelectedIndexChanged
+        AccSetMonth(_txt_thang, _txt_tu_ngay, _txt_den_ngay)
+    End Sub
+
+    Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_Thoat.Click
+        Close()
+    End Sub
+
+    Private Sub CmdAnTTchung_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdAnTTchung.Click
+        GroupTTchung.Visible = Not GroupTTchung.Visible
+    End Sub
+
+    ''' <summary>The lot list (BatchGridForm): the lot chosen there with Enter is the one printed.</summary>
+    Private Sub CmdListLo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdListLo.Click
+        Using f As New BatchGridForm()
+            If f.ShowDialog() = DialogResult.OK AndAlso f.Tag IsNot Nothing Then txt_lo.EditValue = f.Tag.ToString() : CheckAllLo.Checked = False
+        End Using
+    End Sub
+
+    ''' <summary>The choice: accounts, item, lot and warehouse (each unless its "all" is ticked), on the lines that carry a lot.</summary>
+    Private Function Choice(ByVal a As List(Of Object)) As String
+        FronTime = AccDate(_txt_tu_ngay) : ToiTime = AccDate(_txt_den_ngay) : ScanTime = AccDate(_txt_ngay_in)
+        Mh_Matk = AccValue(_txt_Matk) : Mh_dsMadm = If(CheckAllMadm.Checked, "", If(_txt_dsMadmIn.Text.Trim() <> "", _txt_dsMadmIn.Text, AccValue(_txt_Madm)))
+        Mh_dsMalo = If(CheckAllLo.Checked, "", AccValue(txt_lo)) : Mh_dsMakho = If(CheckAllMaKho.Checked, "", AccValue(_txt_Makho))
+        Return StockCondition(a, Mh_Matk, Mh_dsMakho) & StockIn("s.ma_vt", Mh_dsMadm, a) & StockIn("c.so_lo", Mh_dsMalo, a) & " AND c.so_lo <> ''"
+    End Function
+
+    ''' <summary>Each lot's opening stock, receipts, issues and closing stock in the period.</summary>
+    Private Sub Cmd_XemTongHop_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_XemTongHop.Click
+        Dim a As New List(Of Object), w = Choice(a)
+        Grid_Ktdmlo_TongHop.DataSource = AccBalances(FronTime, ToiTime, "s.ma_vt + ' / ' + c.so_lo", "v.Ten_vt", " JOIN Ct c ON c.Id = s.Id LEFT JOIN dmvt v ON v.Ma_vt = s.ma_vt", w, a, _txt_LoaiTien.SelectedIndex = 1)
+        AccGridColumns(Grid_Ktdmlo_TongHop_View, StockColumns)
+        XtraTabControl1.SelectedTabPage = XtraTabPage2
+    End Sub
+
+    ''' <summary>Print: the book of each lot chosen (opening, receipts and issues with the running stock), one lot after another; to Excel if asked.</summary>
+    Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_In.Click
+        Dim a As New List(Of Object), w = Choice(a)
+        Dim lots = AccQuery("SELECT DISTINCT s.ma_vt, c.so_lo FROM v_so_cai s JOIN Ct c ON c.Id = s.Id WHERE s.ngay_ct <= " & AccArg(a, ToiTime) & w &
+            If(_chb_NoInMaKoPs.Checked, " AND s.ngay_ct >= " & AccArg(a, FronTime), "") & " ORDER BY s.ma_vt, c.so_lo", a)
+        If lots.Rows.Count = 0 Then MsgBox("Không có lô hàng nào theo điều kiện đã chọn.", MsgBoxStyle.Exclamation) : Return
+        Dim t As DataTable = Nothing
+        For Each l As DataRow In lots.Rows
+            Dim b As New List(Of Object)
+            Dim lw = StockCondition(b, Mh_Matk, Mh_dsMakho) & " AND s.ma_vt = " & AccArg(b, l(0)) & " AND s.Id IN (SELECT Id FROM Ct WHERE so_lo = " & AccArg(b, l(1)) & ")"
+            Dim one = StockLedger(FronTime, ToiTime, lw, b, _txt_LoaiTien.SelectedIndex = 1)
+            one.Columns.Add("so_lo", GetType(String))
+            For Each r As DataRow In one.Rows : r("so_lo") = l(1) : r("ma_vt") = l(0) : Next
+            If t Is Nothing Then t = one Else t.Merge(one)
+        Next
+        Grid_ktdmlo_ChiTiet.DataSource = t
+        Dim cols = {"ma_vt|Vật tư|60", "so_lo|Số lô|60", "ngay_ct|Ngày|70", "so_ct|Số CT|70", "dien_giai|Diễn giải|150", "Tk_du|TK ĐƯ|45", "Sl_no|Nhập|55", "Sl_co|Xuất|55", "Sl_ton|Tồn|55", "Ps_no|Tiền nhập|80", "Ps_co|Tiền xuất|80", "Du|Tồn (tiền)|80"}
+        If _chb_ChiInSoLuong.Checked OrElse OptMau_In.SelectedIndex = 1 Then cols = cols.Take(9).ToArray()
+        AccGridColumns(Grid_Ktdmlo_ChiTiet_View, cols)
+        If _chb_ExToExcel.Checked Then AccExcel(Nothing, t, "SoChiTietLoHang") Else AccReport("SỔ CHI TIẾT LÔ HÀNG", AccPeriod(FronTime, ToiTime, ScanTime), t, cols)
+    End Sub
 End Class

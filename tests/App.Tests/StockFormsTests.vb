@@ -142,4 +142,83 @@ Public Class StockFormsTests
         End Using
         Assert.Equal(2, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM Ct WHERE ma_ct = 'PX' AND so_lo <> ''")))
     End Sub
+    <Fact>
+    Public Sub LotEntrySavesTheReceiptWithItsLotAndRefusesATakenLot()
+        Seed()
+        Using f As New LotEntryForm2(), boxes As New MessageBoxes()
+            f.Show()
+            f.AccountCodeLookup.EditValue = "156" : f.VendorStockEdit.Text = "K1"
+            For i = 1 To 2
+                f.ItemCodeLookup.EditValue = "VT01" : f.txt_Lo.Text = "L9" : f.ExpiryDateEdit.Text = "10/03/2027" : f.StockOnHandEdit.Text = "7" : f.ExportPriceEdit.Text = "100000"
+                f.AddItemButton.PerformClick()
+                f.SaveButton.PerformClick()
+            Next
+            Assert.Equal("Lô L9 của VT01 đã có.", boxes.Texts.Last())
+        End Using
+        Dim t = TestDatabase.Table("SELECT tk_no, tk_co, ma_kho, so_luong, so_tien FROM Ct WHERE so_lo = 'L9'")
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal({"156", "331", "K1"}, {Col(t, "tk_no")(0), Col(t, "tk_co")(0), Col(t, "ma_kho")(0)})
+        Assert.Equal({7D, 700000D}, {Amounts(t, "so_luong")(0), Amounts(t, "so_tien")(0)})
+        Assert.Equal(#3/10/2027#, CDate(TestDatabase.Scalar("SELECT Hansudung FROM ktdmlo WHERE Madm = 'VT01' AND Solo = 'L9'")))
+    End Sub
+
+    <Fact>
+    Public Sub LotListShowsEachLotsStockAndEnterChoosesOne()
+        SeedLots()
+        Voucher("PX0009", #3/20/2026#, "632", "156", "VT01", "K1", 4, 400000, lo:="L1")
+        Using f As New BatchGridForm()
+            f.Show()
+            Dim t = CType(f.BatchGrid.DataSource, DataTable)
+            Assert.Equal({"L1", "L2"}, Col(t, "so_lo"))
+            Assert.Equal({6D, 5D}, Amounts(t, "Sl_ton"))
+            f.BatchGridView.FocusedRowHandle = 1
+            PressKey(f.BatchGrid, Keys.Enter)
+            Assert.Equal("L2", f.Tag)
+            Assert.Equal(DialogResult.OK, f.DialogResult)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LotBookRunsEachLotsStockOneLotAfterAnother()
+        SeedLots()
+        Voucher("PX0009", #3/20/2026#, "632", "156", "VT01", "K1", 4, 400000, lo:="L1")
+        Dim f As New LotStockPrintForm()
+        Dim t = Print(f, f.Cmd_In)
+        Assert.Equal({"L1", "L1", "L1", "L1", "L2", "L2", "L2"}, Col(t, "so_lo"))
+        Assert.Equal({"", "PN0007", "PX0009", "", "", "PN0008", ""}, Col(t, "so_ct"))
+        Assert.Equal({0D, 10D, 6D, 6D, 0D, 5D, 5D}, Amounts(t, "Sl_ton"))
+    End Sub
+
+    <Fact>
+    Public Sub SparePartsIssuesGoIntoAWorkbookAndAnEmptyChoiceIsRefused()
+        Seed()
+        Dim folder = NewExcelFolder()
+        Using f As New BalancePrintForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.CmdOK.PerformClick()
+            f.txt_Soct_U.EditValue = "PN0002"
+            f.CmdOK.PerformClick()
+            Assert.Single(boxes.Texts)
+        End Using
+        Dim text = WorkbookText(IO.Path.Combine(folder, "BaoCaoXuatPhuTung.xls"))
+        Assert.Contains("PX0004", text)
+        Assert.Contains("PX0006", text)
+        Assert.DoesNotContain("PN0002", text)
+    End Sub
+
+    <Fact>
+    Public Sub StockCountKeepsTheCountedQuantityBesideTheBookOne()
+        Seed()
+        Dim t As DataTable
+        Using f As New InventoryCheckForm()
+            f.Show()
+            t = CType(f.GridControl.DataSource, DataTable)
+            Assert.Equal({"VT01", "VT02", "VT01"}, Col(t, "Ma_vt"))
+            Assert.Equal({6D, 2D, 5D}, Amounts(t, "Sl_so_sach"))
+            f.GridView.SetRowCellValue(0, "Sl_thuc_te", 5D)
+            f.Close()
+        End Using
+        Assert.Equal(-1D, Amounts(t, "Chenh_lech")(0))
+        Assert.Equal(5D, CDec(TestDatabase.Scalar("SELECT Sl_thuc_te FROM Kiem_ke WHERE Ma_kho = 'K1' AND Ma_vt = 'VT01'")))
+    End Sub
 End Class
