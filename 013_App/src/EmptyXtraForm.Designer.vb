@@ -12,4 +12,11 @@ Partial Class EmptyXtraForm
     End Sub
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        ClientSize = New Size(400, 300)
+        Text = "EmptyXtraForm"
+        Name = "EmptyXtraForm"
+    End Sub
+
 End Class

@@ -12,4 +12,19 @@ Partial Class ItemGridForm
     End Sub
     Private components As System.ComponentModel.IContainer
     Friend WithEvents ItemGrid As Infragistics.Win.UltraWinGrid.UltraGrid
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        ItemGrid = New Infragistics.Win.UltraWinGrid.UltraGrid()
+        CType(ItemGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        SuspendLayout()
+        ItemGrid.Dock = DockStyle.Fill
+        ItemGrid.ReadOnly = True
+        ClientSize = New Size(600, 400)
+        Text = "Danh sách"
+        Controls.Add(ItemGrid)
+        Name = "ItemGridForm"
+        CType(ItemGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        ResumeLayout(False)
+    End Sub
+
 End Class

@@ -1,3 +1,4 @@
+Imports Infragistics.Win.Misc
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class LookupListForm2
     Inherits System.Windows.Forms.Form
@@ -16,4 +17,21 @@ Partial Class LookupListForm2
 
     Friend WithEvents TitleLabel As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents ItemList As DevExpress.XtraEditors.ListBoxControl
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        TitleLabel = New UltraLabel()
+        ItemList = New DevExpress.XtraEditors.ListBoxControl()
+        SuspendLayout()
+        TitleLabel.Bounds = New Rectangle(12, 10, 276, 20)
+        TitleLabel.Text = "DANH SÁCH"
+        TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        ItemList.Bounds = New Rectangle(12, 36, 276, 300)
+        ClientSize = New Size(300, 348)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Danh sách"
+        Controls.AddRange(New Control() {TitleLabel, ItemList})
+        Name = "LookupListForm2"
+        ResumeLayout(False)
+    End Sub
+
 End Class

@@ -1,3 +1,7 @@
+Imports DevExpress.XtraEditors
+Imports Infragistics.Win.Misc
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinProgressBar
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MonthSelectForm
     Inherits System.Windows.Forms.Form
@@ -25,4 +29,40 @@ Partial Class MonthSelectForm
     Friend WithEvents OkButton As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents Txt_tkno As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents Label2 As Infragistics.Win.Misc.UltraLabel
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Label1 = New UltraLabel()
+        Label6 = New UltraLabel()
+        MonthComboBox = New UltraComboEditor()
+        Label2 = New UltraLabel()
+        Txt_tkno = New ComboBoxEdit()
+        ProgressBar = New UltraProgressBar()
+        OkButton = New SimpleButton()
+        ExitButton = New SimpleButton()
+        SuspendLayout()
+        Label1.Bounds = New Rectangle(12, 10, 296, 20)
+        Label1.Text = "CHỌN THÁNG"
+        Label1.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        Label6.Bounds = New Rectangle(12, 44, 90, 20)
+        Label6.Text = "Tháng"
+        MonthComboBox.Bounds = New Rectangle(110, 41, 80, 21)
+        MonthComboBox.DropDownStyle = ComboBoxStyle.DropDownList
+        MonthComboBox.Items.AddRange(New Object() {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12})
+        Label2.Bounds = New Rectangle(12, 72, 90, 20)
+        Label2.Text = "Tài khoản nợ"
+        Txt_tkno.Bounds = New Rectangle(110, 69, 198, 21)
+        ProgressBar.Bounds = New Rectangle(12, 102, 296, 18)
+        OkButton.Bounds = New Rectangle(126, 130, 88, 26)
+        OkButton.Text = "Đồng ý"
+        ExitButton.Bounds = New Rectangle(220, 130, 88, 26)
+        ExitButton.Text = "Thoát"
+        AcceptButton = OkButton
+        ClientSize = New Size(320, 168)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Chọn tháng"
+        Controls.AddRange(New Control() {Label1, Label6, MonthComboBox, Label2, Txt_tkno, ProgressBar, OkButton, ExitButton})
+        Name = "MonthSelectForm"
+        ResumeLayout(False)
+    End Sub
+
 End Class

@@ -1,3 +1,6 @@
+Imports Infragistics.Win.Misc
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinProgressBar
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MonthSelectionForm
     Inherits System.Windows.Forms.Form
@@ -23,4 +26,34 @@ Partial Class MonthSelectionForm
     Friend WithEvents ProgressBar As Infragistics.Win.UltraWinProgressBar.UltraProgressBar
     Friend WithEvents MonthEditor As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Friend WithEvents ExitButton As Infragistics.Win.Misc.UltraButton
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        TitleLabel = New UltraLabel()
+        MonthLabel = New UltraLabel()
+        MonthEditor = New UltraComboEditor()
+        ProgressBar = New UltraProgressBar()
+        OkButton = New UltraButton()
+        ExitButton = New UltraButton()
+        SuspendLayout()
+        TitleLabel.Bounds = New Rectangle(12, 10, 276, 20)
+        TitleLabel.Text = "CHỌN THÁNG"
+        TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        MonthLabel.Bounds = New Rectangle(12, 44, 80, 20)
+        MonthLabel.Text = "Tháng"
+        MonthEditor.Bounds = New Rectangle(100, 41, 80, 21)
+        MonthEditor.DropDownStyle = ComboBoxStyle.DropDownList
+        ProgressBar.Bounds = New Rectangle(12, 74, 276, 18)
+        OkButton.Bounds = New Rectangle(106, 102, 88, 26)
+        OkButton.Text = "Đồng ý"
+        ExitButton.Bounds = New Rectangle(200, 102, 88, 26)
+        ExitButton.Text = "Thoát"
+        AcceptButton = OkButton
+        ClientSize = New Size(300, 140)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Chọn tháng"
+        Controls.AddRange(New Control() {TitleLabel, MonthLabel, MonthEditor, ProgressBar, OkButton, ExitButton})
+        Name = "MonthSelectionForm"
+        ResumeLayout(False)
+    End Sub
+
 End Class

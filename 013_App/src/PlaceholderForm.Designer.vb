@@ -14,4 +14,11 @@ Partial Class PlaceholderForm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        ClientSize = New Size(400, 300)
+        Text = "PlaceholderForm"
+        Name = "PlaceholderForm"
+    End Sub
+
 End Class
