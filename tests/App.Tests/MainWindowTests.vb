@@ -90,7 +90,7 @@ Public Class MainWindowTests
                 Assert.Equal("master", m.LblTendata.Text)
                 Assert.False(m.Bar_luong_vp_04.Enabled)
                 Assert.False(m.Bar_CongCu_ChonExcel.Enabled)
-                Assert.Null(MenuForms.Find("PlaceholderForm"))
+                Assert.Null(MenuForms.Find("InputDialog"))
                 ' The list views show each menu's items, a disabled one grey; activating that opens nothing.
                 Dim grey = m.ulv_DanhMuc.Items.Cast(Of ListViewItem)().First(Function(i) Not CType(i.Tag, DevExpress.XtraBars.BarItem).Enabled)
                 Assert.Equal(Drawing.SystemColors.GrayText, grey.ForeColor)
