@@ -330,7 +330,13 @@ Partial Public NotInheritable Class RibbonForm
     End Sub
 
     Private Sub MenuItem_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs)
-        If e.Item Is Bar_So_kthd_07 Then OpenContractLedger() Else MenuForms.Run(e.Item)
+        If e.Item Is Bar_So_kthd_07 Then
+            OpenContractLedger()
+        ElseIf e.Item Is Bar_CongCu_01 Then
+            MenuForms.StartConvertDB()
+        Else
+            MenuForms.Run(e.Item)
+        End If
     End Sub
 
     ' The contract ledger: a window over its grid (ReportGrid), and ReportPrintForm9 over it, handed
@@ -591,6 +597,13 @@ Friend Module MenuForms
     Function CompanyName() As String
         Return If(CStr(Scalar("SELECT TenDVCS FROM HT_CongTy")), G.Dvsd)
     End Function
+
+    ''' <summary>
+    ''' Starts the font converter (ConvertDB.exe, beside App) as a program of its own, so that its Exit ends only it.
+    ''' </summary>
+    Sub StartConvertDB()
+        Process.Start(New ProcessStartInfo("mono", "ConvertDB.exe") With {.WorkingDirectory = IO.Path.GetDirectoryName(GetType(MenuForms).Assembly.Location), .UseShellExecute = False})
+    End Sub
 
     ''' <summary>
     ''' Starts the remote-support program where this machine has it, else says it is missing.

@@ -126,8 +126,12 @@ namespace ConvertDB.vnConvert
             if (string.IsNullOrEmpty(s)) return FontIndex.Empty;
             FontIndex best = FontIndex.Unknow;
             int bestScore = 0;
+            // A character that no byte read as Windows-1252 gives (such as "ế") rules out the 8-bit encodings.
+            bool bytes = true;
+            foreach (char c in s) if (CharByte(c) < 0) bytes = false;
             foreach (FontIndex f in Sources)
             {
+                if (!bytes && (f == FontIndex.UTF || (Tables.ContainsKey(f) && f != FontIndex.UTH && f != FontIndex.VIQR))) continue;
                 int sc = Score(Decode(s, f));
                 if (sc > bestScore) { bestScore = sc; best = f; }
             }

@@ -224,6 +224,20 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub TheFontConverterStartsAsAProgramOfItsOwn()
+        WithMainWindow(
+            Sub(m)
+                Dim mine = Function() Process.GetProcesses().Where(Function(p) IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("ConvertDB.exe") AndAlso
+                                                                      IO.File.ReadAllText("/proc/" & p.Id & "/stat").Split(" "c)(3) = CStr(Process.GetCurrentProcess().Id)).ToList()
+                m.Bar_CongCu_01.PerformClick()
+                Assert.Empty(Application.OpenForms.OfType(Of ConvertDB.VietFontConverter.frmMain)())
+                Dim started = Assert.Single(mine())
+                Assert.False(started.WaitForExit(3000))
+                started.Kill()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheTabbedMenuListsTheFunctionsInTheBuildAndOpensThem()
         WithMainWindow(
             Sub(m)

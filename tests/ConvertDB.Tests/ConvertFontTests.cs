@@ -105,6 +105,14 @@ namespace ConvertDB.Tests
         }
 
         [Fact]
+        public void UnicodeTextWithADashIsNoneOfTheEightBitEncodings()
+        {
+            string s = "Phiếu nhập kho số 12 – ngày 5";
+            Assert.Equal(FontIndex.UNI, ConvertFont.Detect(s));
+            Assert.False(new ConvertFont().Convert(ref s, FontIndex.Unknow, FontIndex.UNI));
+        }
+
+        [Fact]
         public void ConvertsAndDetectsTheClipboard()
         {
             Clipboard.SetText(To(FontIndex.TCV));
