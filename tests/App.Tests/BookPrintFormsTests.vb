@@ -115,4 +115,48 @@ Public Class BookPrintFormsTests
         Assert.Equal({120D, 40D, 16D, 240D, 416D}, Amounts(t, "so_tien"))
         Assert.Equal(Drawing.Color.Black, CType(AccountForms.AccLastReport.Bands(0), DevExpress.XtraReports.UI.Band).Controls(0).ForeColor)
     End Sub
+    <Fact>
+    Public Sub BookByOptionsShowsTheAccountsLedgerWithItsSubAccountsAndOpeningBalance()
+        Dim f As New PrintOptionsForm()
+        Dim t = Print(f, f.PrintButton, f.AccountLookUp, "131")
+        Assert.Equal({"", "PT0002", "HD0003", ""}, Col(t, "so_ct"))
+        Assert.Equal({5000000D, 2000000D, 3000000D, 3000000D}, Amounts(t, "Du"))
+    End Sub
+
+    <Fact>
+    Public Sub AccountDetailByRangeTotalsEachAccountOfTheRange()
+        Dim f As New PrintOptionsForm2()
+        Dim t = Print(f, f.PrintButton, f.AccountCodeEdit, "13", f.PrintStyleGroup, 1)
+        Assert.Equal({"131", "1311", ""}, Col(t, "Ma"))
+        Assert.Equal({2000000D, 1000000D, 3000000D}, Amounts(t, "Dn_cuoi"))
+    End Sub
+
+    <Fact>
+    Public Sub BookByColourAndLanguageTakesTheColumnsCheckedAndTheAccountAlone()
+        Dim f As New PrintOptionsForm3()
+        Dim t = Print(f, f.PrintButton, f.AccountLookUp, "131", f.ChildAccountCheck, False, f.DocumentTypeCheck, True, f.LanguageGroup, 1)
+        Assert.Equal({"", "PT0002", ""}, Col(t, "so_ct"))
+        Assert.Equal("ACCOUNT LEDGER 131", Title())
+        Assert.Contains(CType(AccountForms.AccLastReport.Bands(1), DevExpress.XtraReports.UI.Band).Controls, Function(c) c.Text = "Type")
+    End Sub
+
+    <Fact>
+    Public Sub BookByAccountCodeTotalsByOffsetAccount()
+        Dim f As New PrintOptionsForm4()
+        Dim t = Print(f, f.PrintButton, f.AccountCodeLookup, "511", f.TemplateOptions, 1)
+        Assert.Equal({"131", "1311", "911", ""}, Col(t, "Ma"))
+        Assert.Equal({0D, 0D, 6000000D, 6000000D}, Amounts(t, "Ps_no"))
+    End Sub
+
+    <Fact>
+    Public Sub ABookOfAnAccountWithNoAccountChosenIsRefused()
+        Seed()
+        AccountForms.AccLastReport = Nothing
+        Using f As New PrintOptionsForm4(), boxes As New MessageBoxes()
+            f.Show()
+            f.PrintButton.PerformClick()
+            Assert.Equal({"Chưa chọn tài khoản"}, boxes.Texts)
+        End Using
+        Assert.Null(AccountForms.AccLastReport)
+    End Sub
 End Class
