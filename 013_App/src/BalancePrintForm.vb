@@ -57,7 +57,7 @@ Public NotInheritable Class BalancePrintForm
 
 #Region " Xu ly su kien tren form "
     Private Sub NgayInSo_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_ngay_in_so.KeyDown
-
+        AccEnterTab(e)
     End Sub
 
     Private Sub TuNgay_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_tu_ngay.KeyDown
@@ -70,7 +70,7 @@ Public NotInheritable Class BalancePrintForm
     End Sub
 
     Private Sub DenNgay_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_den_ngay.KeyDown
-
+        AccEnterTab(e)
     End Sub
     ''' <summary>
     ''' The highlight is set on every key press, not only Enter. Enter moves on to the contract-hide
@@ -115,6 +115,10 @@ Public NotInheritable Class BalancePrintForm
     Private Sub Cmd_XuLy_Sodu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_XuLy_Sodu.Click
 
     End Sub
+    Private Sub CboThang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CboThang.SelectedIndexChanged
+        AccSetMonth(CboThang, txt_tu_ngay, txt_den_ngay)
+    End Sub
+
     ''' <summary>The lookups (voucher kinds, contracts, accounts, customers, voucher numbers) and the working month.</summary>
     Private Sub LoadData()
         AccFill(Txt_MA_CT, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct") : AccFill(txt_So_hopdong, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong")
