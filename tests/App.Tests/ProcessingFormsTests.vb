@@ -1,0 +1,105 @@
+Imports App
+
+''' <summary>The voucher processing forms (issue 31) on vouchers of 2026, March the working month.</summary>
+Public Class ProcessingFormsTests
+    Private Shared Sub Seed()
+        TestDatabase.Create("proc")
+        G.Von_bang_ngay = #3/31/2026#
+        For Each v In {"PT0002|2/10/2026|111|131|1000400", "PT0001|3/5/2026|111|131|2000600", "PC0001|3/7/2026|642|111|300000", "HD0009|3/1/2026|131|511|5000000"}
+            Dim s = v.Split("|"c)
+            TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, so_tien) VALUES (LEFT(@p0, 2), @p0, @p1, @p0, @p2, @p3, @p4)", s(0), Date.Parse(s(1), Globalization.CultureInfo.InvariantCulture), s(2), s(3), CDec(s(4)))
+        Next
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('111', N'Tiền mặt'), ('131', N'Phải thu'), ('511', N'Doanh thu'), ('642', N'Chi phí'), ('911', N'Kết quả')")
+    End Sub
+
+    Private Shared Function Balance(tk As String) As Decimal()
+        Dim t = TestDatabase.Table("SELECT Du_no, Du_co FROM So_du_tk WHERE Ngay = @p0 AND Tk = @p1", #3/31/2026#, tk)
+        Return If(t.Rows.Count = 0, Nothing, New Decimal() {CDec(t.Rows(0)(0)), CDec(t.Rows(0)(1))})
+    End Function
+
+    <Fact>
+    Public Sub PeriodProcessingKeepsEveryAccountsBalanceAndRefusesAnEndBeforeTheStart()
+        Seed()
+        Using f As New PeriodProcessForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.ToDateEdit.Text = "01/01/2026"
+            f.ProcessButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.ToDateEdit.Text = "31/03/2026"
+            f.ProcessButton.PerformClick()
+            Assert.Equal("4", f.ResultEdit.Text)
+        End Using
+        Assert.Equal({2701000D, 0D}, Balance("111"))
+        Assert.Equal({0D, 5000000D}, Balance("511"))
+    End Sub
+
+    <Fact>
+    Public Sub LedgerProcessingClosesAnAccountToTheIntermediateOneButNotInALockedMonth()
+        Seed()
+        Using f As New LedgerProcessForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.Txt_Matk.EditValue = "511" : f.AccountLookup.EditValue = "911" : f.ProcessTypeOption.SelectedIndex = 1
+            TestDatabase.Exec("INSERT INTO BrariTor_ThangDaoDong_Khoa (SoPhieu, Nam_So, Thang, User_ID, ACTIVE) VALUES ('K1', 2026, 3, @p0, 1)", giaidieu.Ten_Nhan_Vien)
+            f.RunButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            TestDatabase.Exec("DELETE FROM BrariTor_ThangDaoDong_Khoa")
+            f.RunButton.PerformClick()
+        End Using
+        Dim r = TestDatabase.Table("SELECT tk_no, tk_co, so_tien FROM Ct WHERE ma_ct = 'KC'").Rows(0)
+        Assert.Equal({"511", "911", "5000000"}, {CStr(r(0)), CStr(r(1)), CDec(r(2)).ToString("0")})
+    End Sub
+
+    <Fact>
+    Public Sub SortNumbersEachCodesVouchersByDateAndCheckOnlyChangesNothing()
+        Seed()
+        Using f As New SortProgressForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.SortOptionRadioGroup.SelectedIndex = 0
+            f.NoSortCheckEdit.Checked = True
+            f.OkButton.PerformClick()
+            Assert.Equal(1, TestDatabase.Scalar("SELECT COUNT(*) FROM Ct WHERE so_ct = 'PT0002' AND ngay_ct = @p0", #2/10/2026#))
+            f.NoSortCheckEdit.Checked = False
+            f.OkButton.PerformClick()
+        End Using
+        Assert.Equal({"HD0009", "PC0001", "PT0001", "PT0002"}, TestDatabase.Table("SELECT so_ct FROM Ct ORDER BY ngay_ct").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).OrderBy(Function(x) x).ToArray())
+        Assert.Equal(1, TestDatabase.Scalar("SELECT COUNT(*) FROM Ct WHERE so_ct = 'PT0001' AND ngay_ct = @p0", #2/10/2026#))
+    End Sub
+
+    <Fact>
+    Public Sub RoundingTakesTheMonthsAmountsToTheNearestMultipleAndRefusesZero()
+        Seed()
+        Using f As New AmountRoundingForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.ProcessButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.AmountEditor.Text = "1000"
+            f.ProcessButton.PerformClick()
+        End Using
+        Assert.Equal(2001000D, CDec(TestDatabase.Scalar("SELECT so_tien FROM Ct WHERE so_ct = 'PT0001'")))
+        Assert.Equal(1000400D, CDec(TestDatabase.Scalar("SELECT so_tien FROM Ct WHERE so_ct = 'PT0002'")))
+    End Sub
+
+    <Fact>
+    Public Sub ProductNormsAreKeptForTheMonthAndAProductIsNeeded()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('SP01', N'Bàn', N'cái'), ('SP02', N'Ghế', N'cái')")
+        TestDatabase.Exec("INSERT INTO timnguyenlieu (Ma_vt, ten_nguyenlieu, dvt) VALUES ('NL01', N'Gỗ', 'm3'), ('NL02', N'Đinh', 'kg')")
+        Using f As New ProductNormForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.ProductCodeLookup.EditValue = "SP01"
+            Assert.Equal("Bàn", f.ProductNameEdit.Text)
+            f.NormGridView.FocusedRowHandle = 1
+            PressKey(f.NormGridView.GridControl, Keys.Enter)
+            f.NormPerUnitEdit.Text = (0.5).ToString()
+            PressKey(f.NormPerUnitEdit, Keys.Enter)
+            f.SaveButton.PerformClick()
+            f.NextButton.PerformClick()
+            Assert.Equal("Ghế", f.ProductNameEdit.Text)
+        End Using
+        Dim r = TestDatabase.Table("SELECT giaidoan, ma_nl, dinhmuc_1_sp FROM ktmuahangck WHERE ma_tp = 'SP01'").Rows
+        Assert.Equal(1, r.Count)
+        Assert.Equal({"202603", "NL02", "0.5"}, {CStr(r(0)(0)), CStr(r(0)(1)), CDec(r(0)(2)).ToString("0.0", Globalization.CultureInfo.InvariantCulture)})
+    End Sub
+End Class
