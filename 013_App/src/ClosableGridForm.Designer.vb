@@ -16,4 +16,20 @@ Partial Class ClosableGridForm
     Friend WithEvents MainGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents MainGridView As DevExpress.XtraGrid.Views.Grid.GridView
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        MainGrid = New DevExpress.XtraGrid.GridControl()
+        MainGridView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        SuspendLayout()
+        MainGrid.Dock = DockStyle.Fill
+        MainGrid.MainView = MainGridView
+        MainGridView.OptionsBehavior.Editable = False
+        ClientSize = New Size(760, 480)
+        KeyPreview = True
+        Text = "Danh sách"
+        Controls.Add(MainGrid)
+        Name = "ClosableGridForm"
+        ResumeLayout(False)
+    End Sub
+
 End Class

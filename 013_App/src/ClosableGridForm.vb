@@ -27,4 +27,15 @@ Public NotInheritable Class ClosableGridForm
         End If
     End Sub
 
+
+    ''' <summary>The caption that the caller gives (_caption) titles the screen; the grid shows what it hands in.</summary>
+    Private Sub ClosableGridForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        If Not String.IsNullOrEmpty(_caption) Then Text = _caption
+        taoketnoi(cnn)
+    End Sub
+
+    Private Sub HandleFormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If cnn IsNot Nothing Then cnn.Dispose()
+        cnn = Nothing
+    End Sub
 End Class

@@ -12,4 +12,16 @@ Public Class CtuPcTuListForm
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    ''' <summary>The advance payments: payment vouchers (PC) whose debit is an advances account (141...).</summary>
+    Private Sub CtuPcTuListForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        taoketnoi(Sqlconnect)
+        Sqlcommand = New SqlCommand("SELECT ngay_ct, so_ct, dien_giai, tk_no, ma_dtpn_no, tk_co, so_tien FROM Ct WHERE ma_ct = @p0 AND tk_no LIKE @p1 ORDER BY ngay_ct, so_ct", Sqlconnect)
+        Sqlcommand.Parameters.AddWithValue("@p0", "PC")
+        Sqlcommand.Parameters.AddWithValue("@p1", "141%")
+        Dataadapter = New SqlDataAdapter(Sqlcommand)
+        Datatable = New DataTable
+        Dataadapter.Fill(Datatable)
+        Grid_Ctu_Pc_Tu.DataSource = Datatable
+    End Sub
 End Class

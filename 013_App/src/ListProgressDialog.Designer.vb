@@ -1,3 +1,4 @@
+Imports DevExpress.XtraEditors
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ListProgressDialog
     Inherits System.Windows.Forms.Form
@@ -19,4 +20,30 @@ Partial Class ListProgressDialog
     Friend WithEvents CaptionLabel As DevExpress.XtraEditors.LabelControl
     Friend WithEvents ProgressBar As DevExpress.XtraEditors.ProgressBarControl
     Friend WithEvents KtdmListBox As DevExpress.XtraEditors.ListBoxControl
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        CaptionLabel = New LabelControl()
+        KtdmListBox = New ListBoxControl()
+        ProgressBar = New ProgressBarControl()
+        OkButton = New SimpleButton()
+        ExitButton = New SimpleButton()
+        SuspendLayout()
+        CaptionLabel.Location = New Point(12, 10)
+        CaptionLabel.Text = "Chọn vật tư, hàng hóa"
+        KtdmListBox.Bounds = New Rectangle(12, 32, 336, 260)
+        KtdmListBox.SelectionMode = SelectionMode.MultiExtended
+        ProgressBar.Bounds = New Rectangle(12, 300, 336, 18)
+        OkButton.Bounds = New Rectangle(166, 328, 88, 26)
+        OkButton.Text = "Đồng ý"
+        ExitButton.Bounds = New Rectangle(260, 328, 88, 26)
+        ExitButton.Text = "Thoát"
+        ClientSize = New Size(360, 366)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Chọn danh mục"
+        Controls.AddRange(New Control() {CaptionLabel, KtdmListBox, ProgressBar, OkButton, ExitButton})
+        Name = "ListProgressDialog"
+        ResumeLayout(False)
+        PerformLayout()
+    End Sub
+
 End Class

@@ -16,4 +16,23 @@ Partial Class ProgressGridForm
     Friend WithEvents MainGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents MainGridView As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents ProgressBar As DevExpress.XtraEditors.ProgressBarControl
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        MainGrid = New DevExpress.XtraGrid.GridControl()
+        MainGridView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        ProgressBar = New DevExpress.XtraEditors.ProgressBarControl()
+        SuspendLayout()
+        MainGrid.Dock = DockStyle.Fill
+        MainGrid.MainView = MainGridView
+        MainGridView.OptionsBehavior.Editable = False
+        ProgressBar.Dock = DockStyle.Bottom
+        ProgressBar.Height = 18
+        ClientSize = New Size(760, 480)
+        KeyPreview = True
+        Text = "Danh sách"
+        Controls.AddRange(New Control() {MainGrid, ProgressBar})
+        Name = "ProgressGridForm"
+        ResumeLayout(False)
+    End Sub
+
 End Class

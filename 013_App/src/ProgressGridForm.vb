@@ -20,4 +20,11 @@ Public NotInheritable Class ProgressGridForm
         If e.KeyCode = Keys.F12 Then Me.Close()
     End Sub
   
+
+    ''' <summary>The session's connection and language for the caller's work; the bar starts empty.</summary>
+    Private Sub ProgressGridForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        taoketnoi(cnn)
+        EnglishLang = gNgonNgu
+        ProgressBar.Position = 0
+    End Sub
 End Class

@@ -201,7 +201,7 @@ Partial Public NotInheritable Class RibbonForm
         Wire(BarButtonItem134, "")
         Wire(BarButtonItem135, "")
         Wire(BarButtonItem141, "")
-        Wire(Bar_BaoCaoLuong_01, "")
+        Wire(Bar_BaoCaoLuong_01, "PayrollSourceDialog")
         Wire(Bar_BaoCaoLuong_02, "")
         Wire(Bar_BaoCaoLuong_03, "")
         Wire(Bar_BaoCaoLuong_04, "")

@@ -106,4 +106,73 @@ Public Class DialogFormsTests
             Assert.Equal("Đang xử lý: 25%", f.TitleLabel.Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub PayrollSourceDialogPrintsTheMonthsPayrollOfTheDepartmentsChosen()
+        TestDatabase.Create("dlg")
+        G.Von_bang_ngay = #3/15/2026#
+        TestDatabase.Exec("INSERT INTO dmbp (Ma_tt, Ma_tt_Ten) VALUES ('BP1', N'Xưởng'), ('BP2', N'Văn phòng')")
+        TestDatabase.Exec("INSERT INTO dmnv (Ma_nv, Ho_va_Ten, Ma_bp) VALUES ('NV01', N'Nguyễn An', 'BP1'), ('NV03', N'Lê Chi', 'BP2')")
+        TestDatabase.Exec("INSERT INTO Bang_luong (Loai_luong, Nam, Thang, Ma_nv, Luong) VALUES ('VP', 2026, 3, 'NV01', 4000000), ('VP', 2026, 3, 'NV03', 5000000), ('TV', 2026, 3, 'NV01', 1000000)")
+        Dim book = IO.Path.Combine(NewExcelFolder(), "Bang_luong_VP_2026_3.xls")
+        Using f As New PayrollSourceDialog(), boxes As New MessageBoxes()
+            f.Show()
+            f.SourceGridView.ClearSelection()
+            f.OkButton.PerformClick()
+            Assert.Equal("Chưa chọn bộ phận.", Assert.Single(boxes.Texts))
+            f.SourceGridView.FocusedRowHandle = 1
+            Raise(f.SourceGrid, "OnDoubleClick", EventArgs.Empty)
+            Assert.Contains("Lê Chi", WorkbookText(book)) : Assert.DoesNotContain("Nguyễn An", WorkbookText(book))
+            f.Opt_Chon_TatCa_BP.Checked = True
+            f.OkButton.PerformClick()
+            Assert.Contains("Nguyễn An", WorkbookText(book)) : Assert.Contains("5000000", WorkbookText(book))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SourceSelectionForm2ShowsTheSourceChosenAndPrintsItUnderItsTitle()
+        TestDatabase.Create("dlg")
+        TestDatabase.Exec("INSERT INTO dmbp (Ma_tt, Ma_tt_Ten) VALUES ('BP1', N'Xưởng'), ('BP2', N'Văn phòng')")
+        Dim folder = NewExcelFolder()
+        Using f As New SourceSelectionForm2()
+            f.Show()
+            f.SourceListBox.SelectedItem = "dmbp"
+            PressKey(f.SourceListBox, Keys.Enter)
+            Assert.Equal(2, f.SourceGridView.RowCount)
+            Assert.Equal("2 dòng", f.InvoiceCountLabel.Text)
+            f.TitleEdit.Text = "DANH MỤC BỘ PHẬN"
+            f.InButton.PerformClick()
+        End Using
+        Assert.Equal("DANH MỤC BỘ PHẬN|Ma_tt|Ma_tt_Ten|BP1|Xưởng|BP2|Văn phòng", WorkbookText(IO.Path.Combine(folder, "dmbp.xls")))
+    End Sub
+
+    <Fact>
+    Public Sub CtuPcTuListFormListsThePaymentVouchersOfAdvances()
+        TestDatabase.Create("dlg")
+        For Each v In {"PC|PC0001|1411|300", "PC|PC0002|331|200", "PK|PK0003|141|100", "PC|PC0004|141|500"}
+            Dim c = v.Split("|"c)
+            TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES (@p0, @p1, '2026-03-01', @p2, '111', @p3)", c(0), c(1), c(2), CDec(c(3)))
+        Next
+        Using f As New CtuPcTuListForm()
+            f.Show()
+            Dim v = f.Grid_Ctu_Pc_Tu_View
+            Assert.Equal({"PC0001", "PC0004"}, Enumerable.Range(0, v.RowCount).Select(Function(i) CStr(v.GetRowCellValue(i, "so_ct"))).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListProgressDialogHandsBackTheCodesSelected()
+        TestDatabase.Create("dlg")
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt) VALUES ('VT01', N'Thép'), ('VT02', N'Xi măng'), ('VT03', N'Cát')")
+        Using f As New ListProgressDialog(), boxes As New MessageBoxes()
+            f.Show()
+            Assert.Equal("VT02 - Xi măng", f.KtdmListBox.Items(1))
+            f.OkButton.PerformClick()
+            Assert.Equal("Chưa chọn vật tư, hàng hóa.", Assert.Single(boxes.Texts))
+            f.KtdmListBox.SetSelected(0, True) : f.KtdmListBox.SetSelected(2, True)
+            f.OkButton.PerformClick()
+            Assert.Equal("VT01,VT03", f.Tag)
+            Assert.Equal(DialogResult.OK, f.DialogResult)
+        End Using
+    End Sub
 End Class
