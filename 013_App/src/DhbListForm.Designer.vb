@@ -1,3 +1,5 @@
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class DhbListForm
     Inherits DevExpress.XtraEditors.XtraForm
@@ -12,6 +14,33 @@ Partial Class DhbListForm
     End Sub
 
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Grid_DHB = New GridControl()
+        Grid_DHB_View = New GridView()
+        SuspendLayout()
+        '
+        'Grid_DHB
+        '
+        Grid_DHB.Dock = DockStyle.Fill
+        '
+        'Grid_DHB_View
+        '
+        Grid_DHB.MainView = Grid_DHB_View
+        Grid_DHB_View.OptionsBehavior.Editable = False
+        '
+        'DhbListForm
+        '
+        ClientSize = New Size(600, 400)
+        KeyPreview = True
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Danh mục đơn hàng bán"
+        Controls.AddRange(New Control() {Grid_DHB})
+        Name = "DhbListForm"
+        ResumeLayout(False)
+        PerformLayout()
+    End Sub
 
     Friend WithEvents Grid_DHB As DevExpress.XtraGrid.GridControl
     Friend WithEvents Grid_DHB_View As DevExpress.XtraGrid.Views.Grid.GridView

@@ -1,3 +1,5 @@
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class InvoiceGridForm
     Inherits DevExpress.XtraEditors.XtraForm
@@ -13,6 +15,33 @@ Partial Class InvoiceGridForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        InvoiceGrid = New GridControl()
+        InvoiceGridView = New GridView()
+        SuspendLayout()
+        '
+        'InvoiceGrid
+        '
+        InvoiceGrid.Dock = DockStyle.Fill
+        '
+        'InvoiceGridView
+        '
+        InvoiceGrid.MainView = InvoiceGridView
+        InvoiceGridView.OptionsBehavior.Editable = False
+        '
+        'InvoiceGridForm
+        '
+        ClientSize = New Size(640, 420)
+        KeyPreview = True
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Danh mục hóa đơn"
+        Controls.AddRange(New Control() {InvoiceGrid})
+        Name = "InvoiceGridForm"
+        ResumeLayout(False)
+        PerformLayout()
+    End Sub
 
     Friend WithEvents InvoiceGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents InvoiceGridView As DevExpress.XtraGrid.Views.Grid.GridView

@@ -1,3 +1,6 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ItemDetailForm
     Inherits DevExpress.XtraEditors.XtraForm
@@ -13,6 +16,78 @@ Partial Class ItemDetailForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        ReceiptCodeLabel = New LabelControl()
+        ItemCodeValueLabel = New LabelControl()
+        ReceiptNameLabel = New LabelControl()
+        ItemNameLabel = New LabelControl()
+        Field6Label = New LabelControl()
+        Field7Label = New LabelControl()
+        AccountCodeLabel = New LabelControl()
+        UnitLabel = New LabelControl()
+        ItemGrid = New GridControl()
+        ItemGridView = New GridView()
+        SuspendLayout()
+        '
+        'ReceiptCodeLabel
+        '
+        ReceiptCodeLabel.Location = New Point(12, 12)
+        ReceiptCodeLabel.Text = "Số hóa đơn:"
+        '
+        'ItemCodeValueLabel
+        '
+        ItemCodeValueLabel.Location = New Point(90, 12)
+        '
+        'ReceiptNameLabel
+        '
+        ReceiptNameLabel.Location = New Point(220, 12)
+        ReceiptNameLabel.Text = "Đối tượng:"
+        '
+        'ItemNameLabel
+        '
+        ItemNameLabel.Location = New Point(290, 12)
+        '
+        'Field6Label
+        '
+        Field6Label.Location = New Point(12, 34)
+        Field6Label.Text = "Ngày:"
+        '
+        'Field7Label
+        '
+        Field7Label.Location = New Point(90, 34)
+        '
+        'AccountCodeLabel
+        '
+        AccountCodeLabel.Location = New Point(220, 34)
+        AccountCodeLabel.Text = "Tổng tiền:"
+        '
+        'UnitLabel
+        '
+        UnitLabel.Location = New Point(290, 34)
+        '
+        'ItemGrid
+        '
+        ItemGrid.Bounds = New Rectangle(12, 58, 576, 330)
+        ItemGrid.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
+        '
+        'ItemGridView
+        '
+        ItemGrid.MainView = ItemGridView
+        ItemGridView.OptionsBehavior.Editable = False
+        '
+        'ItemDetailForm
+        '
+        ClientSize = New Size(600, 400)
+        KeyPreview = True
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Chi tiết hóa đơn"
+        Controls.AddRange(New Control() {ReceiptCodeLabel, ItemCodeValueLabel, ReceiptNameLabel, ItemNameLabel, Field6Label, Field7Label, AccountCodeLabel, UnitLabel, ItemGrid})
+        Name = "ItemDetailForm"
+        ResumeLayout(False)
+        PerformLayout()
+    End Sub
 
     Friend WithEvents ItemGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents ItemGridView As DevExpress.XtraGrid.Views.Grid.GridView

@@ -297,3 +297,8 @@ ALTER TABLE Vc_hop_dong ADD Ngay_dao_han datetime NULL, Tk nvarchar(20) NULL
 CREATE TABLE So_du_dtpn (Ngay datetime NOT NULL, Tk nvarchar(20) NOT NULL, Ma_dtpn nvarchar(20) NOT NULL,
   Du_no decimal(18,2) NOT NULL DEFAULT 0, Du_co decimal(18,2) NOT NULL DEFAULT 0, PRIMARY KEY (Ngay, Tk, Ma_dtpn))
 GO
+-- Debt partners' group name, tax code, addresses, contact, discount, notes and bank (PartnerEditForm, BankAccountForm).
+ALTER TABLE dmdtpn ADD Ten_nhom nvarchar(200) NULL, Ma_so_thue nvarchar(30) NULL, Dien_thoai nvarchar(50) NULL, Dia_chi nvarchar(255) NULL,
+  Dia_chi_gh nvarchar(255) NULL, Nguoi_lh nvarchar(100) NULL, Pt_ck decimal(18, 2) NULL, Ghi_chu nvarchar(255) NULL, Ten_nh nvarchar(200) NULL,
+  So_tk_nh nvarchar(50) NULL, Ma_tham_chieu nvarchar(50) NULL, Chu_tk nvarchar(200) NULL
+GO
