@@ -1,3 +1,6 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class DebtPaymentForm
     Inherits DevExpress.XtraEditors.XtraForm
@@ -12,6 +15,36 @@ Partial Class DebtPaymentForm
     End Sub
 
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        GroupControl2 = New GroupControl() : LblMatk = New LabelControl() : AccountCodeLookUp = New GridLookUpEdit() : AccountCodeView = New GridView() : txt_Tentk = New TextEdit()
+        MadtpnLabel = New LabelControl() : PaymentCodeLookUp = New GridLookUpEdit() : PaymentCodeView = New GridView() : PaymentNameEdit = New TextEdit() : AddDtpnButton = New SimpleButton()
+        LblVndDuNo = New LabelControl() : VndDuNoEdit = New TextEdit() : LblVndDuCo = New LabelControl() : VndDuCoEdit = New TextEdit()
+        LblUsdDuNo = New LabelControl() : UsdDuNoEdit = New TextEdit() : LblUsdDuCo = New LabelControl() : txt_UsdDuCo = New TextEdit() : UsdAccountCheck = New CheckEdit()
+        LblSoHd = New LabelControl() : SoHdEdit = New TextEdit() : LblSrHd = New LabelControl() : SrHdEdit = New TextEdit()
+        LblNgayHd = New LabelControl() : NgayHdEdit = New TextEdit() : LblNgayDaoHan = New LabelControl() : NgayDaoHanEdit = New TextEdit()
+        InvoiceGrid = New GridControl() : InvoiceGridView = New GridView()
+        CmdListFres = New SimpleButton() : NextDtButton = New SimpleButton() : SaveButton = New SimpleButton() : CmdThoat = New SimpleButton()
+        SuspendLayout()
+        AccountCodeLookUp.Properties.View = AccountCodeView : PaymentCodeLookUp.Properties.View = PaymentCodeView
+        GroupControl2.Bounds = New Rectangle(8, 8, 684, 138) : GroupControl2.Text = "Phiếu thu theo hoá đơn"
+        Dim g = GroupControl2
+        VcRow(g, 10, 24, LblMatk, 80, "Tài khoản", AccountCodeLookUp, 90, Nothing, txt_Tentk, 300, Nothing, UsdAccountCheck, 160, "Tài khoản ngoại tệ")
+        VcRow(g, 10, 50, MadtpnLabel, 80, "Đối tượng", PaymentCodeLookUp, 90, Nothing, PaymentNameEdit, 300, Nothing, AddDtpnButton, 120, "Thêm đối tượng")
+        VcRow(g, 10, 78, LblVndDuNo, 80, "Dư nợ VND", VndDuNoEdit, 120, Nothing, LblVndDuCo, 70, "Dư có VND", VndDuCoEdit, 120, Nothing)
+        VcRow(g, 10, 104, LblUsdDuNo, 80, "Dư nợ USD", UsdDuNoEdit, 120, Nothing, LblUsdDuCo, 70, "Dư có USD", txt_UsdDuCo, 120, Nothing, CmdListFres, 120, "Lấy hoá đơn")
+        InvoiceGrid.MainView = InvoiceGridView : InvoiceGrid.Bounds = New Rectangle(8, 152, 684, 220)
+        VcRow(Me, 8, 380, LblSoHd, 45, "Số HĐ", SoHdEdit, 90, Nothing, LblSrHd, 45, "Ký hiệu", SrHdEdit, 70, Nothing, LblNgayHd, 55, "Ngày HĐ", NgayHdEdit, 80, Nothing,
+              LblNgayDaoHan, 80, "Ngày đáo hạn", NgayDaoHanEdit, 80, Nothing)
+        VcRow(Me, 410, 410, NextDtButton, 90, "Đối tượng sau", SaveButton, 90, "Lưu", CmdThoat, 90, "Thoát")
+        ClientSize = New Size(700, 444)
+        Controls.AddRange(New Control() {GroupControl2, InvoiceGrid})
+        StartPosition = FormStartPosition.CenterScreen
+        Name = "DebtPaymentForm"
+        Text = "Phiếu thu theo hoá đơn"
+        ResumeLayout(False)
+    End Sub
 
     Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents LblUsdDuNo As DevExpress.XtraEditors.LabelControl

@@ -22,17 +22,6 @@ Partial Class InvoiceEntryForm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>Places a row of controls at y from x on: (control, width, caption or Nothing) each, 4 pixels apart.</summary>
-    Private Shared Sub Row(ByVal parent As Control, ByVal x As Integer, ByVal y As Integer, ByVal ParamArray items() As Object)
-        For i = 0 To items.Length - 1 Step 3
-            Dim c = CType(items(i), Control), w = CInt(items(i + 1))
-            c.Bounds = New Rectangle(x, If(TypeOf c Is Label, y + 3, y), w, If(TypeOf c Is Button, 24, 20))
-            If items(i + 2) IsNot Nothing Then c.Text = CStr(items(i + 2))
-            parent.Controls.Add(c)
-            x += w + 4
-        Next
-    End Sub
-
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         components = New System.ComponentModel.Container()
@@ -105,42 +94,42 @@ Partial Class InvoiceEntryForm
         CommandTabs.Controls.AddRange(New Control() {SharedControlsPage, FirstTabPage, TabPage2, UltraTabPageControl3, UltraTabPageControl4})
         FirstTabPage.Text = "Chứng từ" : TabPage2.Text = "Số dư" : UltraTabPageControl3.Text = "Thông tin khác" : UltraTabPageControl4.Text = "Sao chép chứng từ"
         Dim p = FirstTabPage
-        Row(p, 8, 8, VoucherCodeLabel, 45, "Mã CT", TxtMa_CT, 70, Nothing, VoucherNumberLabel, 40, "Số CT", VoucherNumberEditor, 110, Nothing, VoucherDateLabel, 50, "Ngày CT", VoucherDateEditor, 100, Nothing,
+        VcRow(p, 8, 8, VoucherCodeLabel, 45, "Mã CT", TxtMa_CT, 70, Nothing, VoucherNumberLabel, 40, "Số CT", VoucherNumberEditor, 110, Nothing, VoucherDateLabel, 50, "Ngày CT", VoucherDateEditor, 100, Nothing,
             TransactionCodeLabel, 75, "Mã giao dịch", TransactionCodeCombo, 70, Nothing, LblMaNghiepVu, 80, "Mã nghiệp vụ", OperationCodeCombo, 80, Nothing, CategoryLabel, 250, "")
-        Row(p, 8, 34, InvoiceNumberLabel, 45, "Số HĐ", InvoiceEditor, 90, Nothing, LblSR_HD, 45, "Ký hiệu", InvoiceSerialEditor, 70, Nothing, LblNGAY_HD, 50, "Ngày HĐ", InvoiceDateEditor, 100, Nothing,
+        VcRow(p, 8, 34, InvoiceNumberLabel, 45, "Số HĐ", InvoiceEditor, 90, Nothing, LblSR_HD, 45, "Ký hiệu", InvoiceSerialEditor, 70, Nothing, LblNGAY_HD, 50, "Ngày HĐ", InvoiceDateEditor, 100, Nothing,
             InvoiceVatLabel, 50, "Loại HĐ", txtHDVAT, 90, Nothing, InvoiceLabel, 65, "Số phiếu giao", TxtSoPGH, 80, Nothing, ContractNumberLabel, 55, "Hợp đồng", ContractCombo, 90, Nothing, ContractNoCombo, 100, Nothing)
-        Row(p, 8, 60, CustomerCodeLabel, 65, "Khách hàng", CustomerCodeCombo, 90, Nothing, CustomerSubCodeLabel, 45, "Mã phụ", SubCustomerCodeCombo, 70, Nothing, CustomerNameLabel, 30, "Tên", TxtTENKH, 260, Nothing,
+        VcRow(p, 8, 60, CustomerCodeLabel, 65, "Khách hàng", CustomerCodeCombo, 90, Nothing, CustomerSubCodeLabel, 45, "Mã phụ", SubCustomerCodeCombo, 70, Nothing, CustomerNameLabel, 30, "Tên", TxtTENKH, 260, Nothing,
             LblMS_DN, 30, "MST", TaxCodeEditor, 110, Nothing)
-        Row(p, 8, 86, AddressLabel, 65, "Địa chỉ", AddressEditor, 429, Nothing, LblGhiChu, 50, "Ghi chú", TxtGHICHU, 270, Nothing)
-        Row(p, 8, 112, DescriptionLabel, 65, "Diễn giải", DescriptionCombo, 429, Nothing, HdKeyLabel, 50, "Tìm số", HdKeyEditor, 110, Nothing, ClearLabel, 50, "Xoá số", ClearTextEditor, 106, Nothing)
+        VcRow(p, 8, 86, AddressLabel, 65, "Địa chỉ", AddressEditor, 429, Nothing, LblGhiChu, 50, "Ghi chú", TxtGHICHU, 270, Nothing)
+        VcRow(p, 8, 112, DescriptionLabel, 65, "Diễn giải", DescriptionCombo, 429, Nothing, HdKeyLabel, 50, "Tìm số", HdKeyEditor, 110, Nothing, ClearLabel, 50, "Xoá số", ClearTextEditor, 106, Nothing)
         Group01.Bounds = New Rectangle(8, 138, 976, 74) : Group01.Text = "Định khoản (F2: thêm dòng)"
-        Row(Group01, 8, 18, NoAccountCodeLabel, 45, "TK nợ", DebitAccountCombo, 70, Nothing, NoAccountNameLabel, 120, "", NoDebtorCodeLabel, 40, "ĐT nợ", DebitPartnerCombo, 80, Nothing, NoDebtorNameLabel, 120, "",
+        VcRow(Group01, 8, 18, NoAccountCodeLabel, 45, "TK nợ", DebitAccountCombo, 70, Nothing, NoAccountNameLabel, 120, "", NoDebtorCodeLabel, 40, "ĐT nợ", DebitPartnerCombo, 80, Nothing, NoDebtorNameLabel, 120, "",
             NoPartnerCodeLabel, 40, "ĐTGT", txtMADTGT, 70, Nothing, NoPartnerNameLabel, 100, "", NoItemCodeLabel, 40, "Vật tư", txtMADMNO, 80, Nothing, NoItemNameLabel, 100, "")
-        Row(Group01, 8, 44, CoAccountCodeLabel, 45, "TK có", CreditAccountCombo, 70, Nothing, CoAccountNameLabel, 120, "", CoDebtorCodeLabel, 40, "ĐT có", CreditPartnerCombo, 80, Nothing, CoDebtorNameLabel, 120, "",
+        VcRow(Group01, 8, 44, CoAccountCodeLabel, 45, "TK có", CreditAccountCombo, 70, Nothing, CoAccountNameLabel, 120, "", CoDebtorCodeLabel, 40, "ĐT có", CreditPartnerCombo, 80, Nothing, CoDebtorNameLabel, 120, "",
             LblMAYTCPCO, 40, "YTCP", txtMAYTCPCO, 70, Nothing, CoPartnerNameLabel, 100, "", CoItemCodeLabel, 40, "VT có", ItemCreditCombo, 80, Nothing, CoItemNameLabel, 100, "")
         SecondaryGroup.Bounds = New Rectangle(8, 216, 976, 126) : SecondaryGroup.Text = "Dòng hàng"
-        Row(SecondaryGroup, 8, 18, SttLabel, 30, "STT", SttEditor, 35, Nothing, ItemNameLabel, 55, "Tên hàng", ItemNameEditor, 220, Nothing, UnitEditor, 60, Nothing, QuantityLabel, 55, "Số lượng", TxtLUONG, 70, Nothing,
+        VcRow(SecondaryGroup, 8, 18, SttLabel, 30, "STT", SttEditor, 35, Nothing, ItemNameLabel, 55, "Tên hàng", ItemNameEditor, 220, Nothing, UnitEditor, 60, Nothing, QuantityLabel, 55, "Số lượng", TxtLUONG, 70, Nothing,
             DongUnitPriceLabel, 50, "Đơn giá", DongUnitPriceEditor, 90, Nothing, DongTotalLabel, 60, "Thành tiền", DongTotalEditor, 110, Nothing)
-        Row(SecondaryGroup, 8, 44, VatRateLabel, 60, "Thuế suất", VatRateEditor, 40, Nothing, TaxDongLabel, 55, "Tiền thuế", TaxDongEditor, 90, Nothing, LblTKTHUE, 50, "TK thuế", TaxAccountEditor, 60, Nothing,
+        VcRow(SecondaryGroup, 8, 44, VatRateLabel, 60, "Thuế suất", VatRateEditor, 40, Nothing, TaxDongLabel, 55, "Tiền thuế", TaxDongEditor, 90, Nothing, LblTKTHUE, 50, "TK thuế", TaxAccountEditor, 60, Nothing,
             DiscountRateLabel, 40, "% CK", DiscountRateEditor, 40, Nothing, DiscountVndLabel, 50, "Tiền CK", DiscountVndEditor, 90, Nothing, DongSettledLabel, 65, "Thanh toán", TxtTTVND_TT, 110, Nothing)
-        Row(SecondaryGroup, 8, 70, UsdTotalLabel, 60, "Tiền USD", UsdTotalEditor, 80, Nothing, ExchangeRateLabel, 45, "Tỷ giá", ExchangeRateEditor, 70, Nothing, EurAmountLabel, 55, "Tiền EUR", EurAmountEditor, 70, Nothing,
+        VcRow(SecondaryGroup, 8, 70, UsdTotalLabel, 60, "Tiền USD", UsdTotalEditor, 80, Nothing, ExchangeRateLabel, 45, "Tỷ giá", ExchangeRateEditor, 70, Nothing, EurAmountLabel, 55, "Tiền EUR", EurAmountEditor, 70, Nothing,
             ImportRateLabel, 65, "Thuế NK %", ImportRateEditor, 40, Nothing, ImportTaxEditor, 90, Nothing, DiscountLabel, 280, "Enter ở ô Thanh toán: thêm dòng")
-        Row(SecondaryGroup, 8, 96, LblDG_VC, 70, "Đơn giá VC", VcUnitAmountEditor, 80, Nothing, VcTotalLabel, 50, "Tiền VC", VcTotalEditor, 90, Nothing, VcRateLabel, 40, "PTVC", txtPTVC, 120, Nothing,
+        VcRow(SecondaryGroup, 8, 96, LblDG_VC, 70, "Đơn giá VC", VcUnitAmountEditor, 80, Nothing, VcTotalLabel, 50, "Tiền VC", VcTotalEditor, 90, Nothing, VcRateLabel, 40, "PTVC", txtPTVC, 120, Nothing,
             VcPostButton, 150, "Phân bổ vận chuyển")
         ItemGrid.Bounds = New Rectangle(8, 348, 700, 236) : ItemGrid.AllowUserToAddRows = False : ItemSubformGrid.Bounds = New Rectangle(716, 348, 268, 236)
         TotalsGroup.Bounds = New Rectangle(8, 588, 700, 46) : TotalsGroup.Text = "Tổng cộng"
-        Row(TotalsGroup, 8, 18, TotalGoodsLabel, 55, "Tiền hàng", TotalGoodsEditor, 105, Nothing, TotalTaxLabel, 55, "Tiền thuế", TxtTongTienThue, 100, Nothing, TotalDiscountLabel, 50, "Chiết khấu", TotalDiscountEditor, 100, Nothing,
+        VcRow(TotalsGroup, 8, 18, TotalGoodsLabel, 55, "Tiền hàng", TotalGoodsEditor, 105, Nothing, TotalTaxLabel, 55, "Tiền thuế", TxtTongTienThue, 100, Nothing, TotalDiscountLabel, 50, "Chiết khấu", TotalDiscountEditor, 100, Nothing,
             TotalPayableLabel, 65, "Thanh toán", TotalPayableEditor, 110, Nothing)
-        Row(p, 716, 600, SaveButton, 90, "Lưu (F3)", CmdQuayLai, 90, "Quay lại", PreviousLabel, 35, "Năm", PreviousYearEditor, 45, Nothing)
+        VcRow(p, 716, 600, SaveButton, 90, "Lưu (F3)", CmdQuayLai, 90, "Quay lại", PreviousLabel, 35, "Năm", PreviousYearEditor, 45, Nothing)
         p.Controls.AddRange(New Control() {Group01, SecondaryGroup, ItemGrid, ItemSubformGrid, TotalsGroup})
         p = UltraTabPageControl3
-        Row(p, 8, 8, CustomerLabel, 90, "Người mua hàng", CustomerEditor, 250, Nothing, CustomerAddressLabel, 50, "Địa chỉ", CustomerAddressEditor, 350, Nothing)
-        Row(p, 8, 34, SalesStaffLabel, 90, "Nhân viên bán", CboNv_ban, 90, Nothing, SalesStaffEditor, 156, Nothing, LblHTTT, 50, "HTTT", PaymentMethodEditor, 120, Nothing, PaymentCodeLabel, 50, "Mã TT", PaymentCodeEditor, 80, Nothing,
+        VcRow(p, 8, 8, CustomerLabel, 90, "Người mua hàng", CustomerEditor, 250, Nothing, CustomerAddressLabel, 50, "Địa chỉ", CustomerAddressEditor, 350, Nothing)
+        VcRow(p, 8, 34, SalesStaffLabel, 90, "Nhân viên bán", CboNv_ban, 90, Nothing, SalesStaffEditor, 156, Nothing, LblHTTT, 50, "HTTT", PaymentMethodEditor, 120, Nothing, PaymentCodeLabel, 50, "Mã TT", PaymentCodeEditor, 80, Nothing,
             LoanLabel, 40, "Vay", LoanEditor, 80, Nothing)
-        Row(p, 8, 60, RegionCodeLabel, 90, "Khu vực", RegionCodeCombo, 90, Nothing, RegionNameEditor, 156, Nothing, SalesAgentCodeLabel, 50, "Đại lý", SalesAgentCodeCombo, 90, Nothing, SalesAgentNameEditor, 200, Nothing)
-        Row(p, 8, 86, ExportDealerLabel, 90, "Đơn vị giao", ExportDealerCombo, 90, Nothing, ExportDealerNameEditor, 156, Nothing, ImportDealerLabel, 50, "Đơn vị nhận", ImportDealerCombo, 90, Nothing, TxtTENDTNHAN, 200, Nothing)
-        Row(p, 8, 112, ImeiLabel, 90, "Serial / IMEI", SerialCombo, 90, Nothing, ImeiCombo, 156, Nothing)
-        Row(p, 8, 138, ParcelCountLabel, 90, "Chi tiết khác", WorkshopCombo, 80, Nothing, TxtLENHSX, 80, Nothing, DebitYtcpCombo, 80, Nothing, txtMa_tt, 80, Nothing, LcgtCombo, 80, Nothing, CreditAccountHhCombo, 80, Nothing)
+        VcRow(p, 8, 60, RegionCodeLabel, 90, "Khu vực", RegionCodeCombo, 90, Nothing, RegionNameEditor, 156, Nothing, SalesAgentCodeLabel, 50, "Đại lý", SalesAgentCodeCombo, 90, Nothing, SalesAgentNameEditor, 200, Nothing)
+        VcRow(p, 8, 86, ExportDealerLabel, 90, "Đơn vị giao", ExportDealerCombo, 90, Nothing, ExportDealerNameEditor, 156, Nothing, ImportDealerLabel, 50, "Đơn vị nhận", ImportDealerCombo, 90, Nothing, TxtTENDTNHAN, 200, Nothing)
+        VcRow(p, 8, 112, ImeiLabel, 90, "Serial / IMEI", SerialCombo, 90, Nothing, ImeiCombo, 156, Nothing)
+        VcRow(p, 8, 138, ParcelCountLabel, 90, "Chi tiết khác", WorkshopCombo, 80, Nothing, TxtLENHSX, 80, Nothing, DebitYtcpCombo, 80, Nothing, txtMa_tt, 80, Nothing, LcgtCombo, 80, Nothing, CreditAccountHhCombo, 80, Nothing)
         For Each t In {(WorkshopCombo, "Kho"), (TxtLENHSX, "Lệnh sản xuất"), (DebitYtcpCombo, "Vụ việc / yếu tố chi phí nợ"), (txtMa_tt, "Mã tiếp thị"), (LcgtCombo, "Loại chi phí giá thành"), (CreditAccountHhCombo, "TK có hàng hoá")}
             UltraToolTipManager1.SetToolTip(t.Item1, t.Item2)
         Next
@@ -157,9 +146,9 @@ Partial Class InvoiceEntryForm
         Next
         TabPage2.Controls.AddRange(New Control() {MonthBalanceGroup, Cmd_Sodu_Ngay})
         UltraGroupBox1.Bounds = New Rectangle(8, 8, 976, 76) : UltraGroupBox1.Text = "Chứng từ nguồn"
-        Row(UltraGroupBox1, 8, 18, CopyCaptionLabel, 45, "Mã CT", CopyTransactionCodeCombo, 70, Nothing, CopyHintLabel, 70, "Khách hàng", CopyCustomerCodeEditor, 90, Nothing, CopyCustomerNameEditor, 200, Nothing,
+        VcRow(UltraGroupBox1, 8, 18, CopyCaptionLabel, 45, "Mã CT", CopyTransactionCodeCombo, 70, Nothing, CopyHintLabel, 70, "Khách hàng", CopyCustomerCodeEditor, 90, Nothing, CopyCustomerNameEditor, 200, Nothing,
             CopySourceLabel, 45, "Số CT", CopyVoucherCombo, 120, Nothing, CopyLoadButton, 80, "Nạp", PreviewCopyButton, 80, "Xem")
-        Row(UltraGroupBox1, 8, 46, CopyTargetLabel, 115, "Ngày chứng từ mới", CopyDateEditor, 100, Nothing, CopyButton, 120, "Sao chép")
+        VcRow(UltraGroupBox1, 8, 46, CopyTargetLabel, 115, "Ngày chứng từ mới", CopyDateEditor, 100, Nothing, CopyButton, 120, "Sao chép")
         Grid_XemCtuCopy.MainView = Grid_XemCtuCopy_View : Grid_XemCtuCopy.Bounds = New Rectangle(8, 90, 976, 540)
         UltraTabPageControl4.Controls.AddRange(New Control() {UltraGroupBox1, Grid_XemCtuCopy})
         txtHDVAT.Items.AddRange(New Object() {"Hoá đơn GTGT", "Hoá đơn bán hàng", "Không hoá đơn"})

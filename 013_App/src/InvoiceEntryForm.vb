@@ -297,7 +297,7 @@ Public NotInheritable Class InvoiceEntryForm
 
     Private ReadOnly bs As New BindingSource, bound As New List(Of Control)
     Private maCt As String = "HD", soCt As String, loading, refreshing As Boolean
-    Private Const TaxKind As String = "Thuế GTGT"
+    Private Const TaxKind As String = VcTaxKind
     ''' <summary>The line columns: those of Ct, and the names, unit price, rates and settled amount worked out from them.</summary>
     Private Shared ReadOnly LineColumns As String() = {"ma_vt", "ten_vt", "dvt", "so_luong", "don_gia", "so_tien", "thue_suat", "tien_thue", "ty_le_ck", "chiet_khau",
         "ts_nk", "thue_nk", "tien_nt", "ty_gia", "thanh_toan", "tk_no", "ma_dtpn_no", "tk_co", "ma_dtpn_co"}
@@ -312,8 +312,7 @@ Public NotInheritable Class InvoiceEntryForm
     End Function
 
     Private Shared Function Lookup(ByVal sql As String, ByVal code As Object) As String
-        Dim t = AccQuery(sql, {If(code, "").ToString().Trim()})
-        Return If(t.Rows.Count = 0 OrElse IsDBNull(t.Rows(0)(0)), "", CStr(t.Rows(0)(0)))
+        Return VcText(sql, If(code, "").ToString().Trim())
     End Function
 
     Private Shared Sub Fill(ByVal c As Infragistics.Win.UltraWinGrid.UltraCombo, ByVal sql As String, ByVal ParamArray args() As Object)

@@ -127,4 +127,54 @@ Public Class VoucherFormsTests
         End Using
         Assert.Equal(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM Ct")))
     End Sub
+    ''' <summary>A sales invoice of KH01: 10 kg of VT01 at 50,000 with 10% VAT on 3331 and a 2% discount.</summary>
+    Private Shared Sub SalesInvoice()
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, ma_dtpn_no, tk_co, ma_vt, so_luong, so_tien, tien_thue, chiet_khau, so_hoadon, serial_hd) VALUES ('HD', 'HD0000000001', @p0, '131', 'KH01', '511', 'VT01', 10, 500000, 50000, 10000, '0000123', 'AA/26E')", #4/2/2026#)
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, kieu_ct, tk_no, ma_dtpn_no, tk_co, so_tien) VALUES ('HD', 'HD0000000001', @p0, @p1, '131', 'KH01', '3331', 50000)", #4/2/2026#, VcTaxKind)
+    End Sub
+
+    <Fact>
+    Public Sub ReturnedGoodsArePostedWithTheirVatAndDiscountAndMoreThanSoldIsRefused()
+        Seed()
+        SalesInvoice()
+        Using f As New VoucherForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.CustomerCodeLookup.EditValue = "KH01" : f.InvoiceNumberLookup.EditValue = "HD0000000001"
+            f.ViewButton.PerformClick()
+            Assert.Equal("0000123", f.InvoiceNumberEdit.Text)
+            f.DebitAccountEdit.Text = "5212" : f.CreditAccountEdit.Text = "131" : f.DiscountAccountEdit.Text = "5211"
+            f.DetailGridView.SetRowCellValue(0, "sl_tra", 12D)
+            f.AccountingButton.PerformClick()
+            f.DetailGridView.SetRowCellValue(0, "sl_tra", 2D)
+            f.AccountingButton.PerformClick()
+            Assert.Equal({"Số lượng trả lại của VT01 vượt số lượng bán.", "Đã hạch toán chứng từ TL0000000001."}, boxes.Texts)
+        End Using
+        Dim t = TestDatabase.Table("SELECT tk_no, ma_dtpn_no, tk_co, ma_dtpn_co, so_tien, so_luong FROM Ct WHERE ma_ct = 'TL' ORDER BY Id")
+        Assert.Equal({"5212||131|KH01|100000|2", "3331||131|KH01|10000|0", "131|KH01|5211||2000|0"},
+                     t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) If(TypeOf x Is Decimal, CDec(x).ToString("0"), Convert.ToString(x))))))
+    End Sub
+    <Fact>
+    Public Sub ReceiptTakesOpenInvoicesAndMoreThanOwedIsRefused()
+        Seed()
+        For Each v In {("HD1", "0000123", "131", "KH01", "511", "", 550000), ("HD2", "0000124", "131", "KH01", "511", "", 300000), ("PT0", "0000123", "111", "", "131", "KH01", 200000)}
+            TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, so_hoadon, tk_no, ma_dtpn_no, tk_co, ma_dtpn_co, so_tien) VALUES (LEFT(@p0, 2), @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)",
+                              v.Item1, #4/3/2026#, v.Item2, v.Item3, If(v.Item4 = "", Nothing, v.Item4), v.Item5, If(v.Item6 = "", Nothing, v.Item6), v.Item7)
+        Next
+        Using f As New DebtPaymentForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.AccountCodeLookUp.EditValue = "131" : f.PaymentCodeLookUp.EditValue = "KH01"
+            Assert.Equal("650000", f.VndDuNoEdit.Text)
+            Assert.Equal(2, f.InvoiceGridView.RowCount)
+            PressKey(f.InvoiceGrid, Keys.Enter)
+            f.InvoiceGridView.SetRowCellValue(1, "thu", 400000D)
+            f.SaveButton.PerformClick()
+            f.InvoiceGridView.SetRowCellValue(1, "thu", 100000D)
+            f.SaveButton.PerformClick()
+            Assert.Equal({"Số thu vượt số còn nợ của hoá đơn 0000124.", "Đã lưu phiếu thu PT0000000001."}, boxes.Texts)
+            Assert.Equal("200000", f.VndDuNoEdit.Text)
+        End Using
+        Dim t = TestDatabase.Table("SELECT tk_no, tk_co, ma_dtpn_co, so_hoadon, so_tien FROM Ct WHERE so_ct = 'PT0000000001' ORDER BY Id")
+        Assert.Equal({"111|131|KH01|0000123|350000", "111|131|KH01|0000124|100000"},
+                     t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) If(TypeOf x Is Decimal, CDec(x).ToString("0"), Convert.ToString(x))))))
+    End Sub
 End Class

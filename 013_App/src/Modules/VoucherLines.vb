@@ -5,6 +5,9 @@ Imports System.Data.SqlClient
 ''' ledger view v_so_cai read; numbers run per code on the AutoNumber counter "Ct" &amp; code.
 ''' </summary>
 Friend Module VoucherLines
+    ''' <summary>The voucher type of the VAT lines that an invoice's save adds.</summary>
+    Friend Const VcTaxKind As String = "Thuế GTGT"
+
     Friend Function VcNextNumber(ByVal maCt As String) As String
         Return maCt & Val_String(CStr(Val(Data_String_NameTable("Ct" & maCt)) + 1))
     End Function
@@ -60,8 +63,25 @@ Friend Module VoucherLines
         AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND so_ct = @p1", maCt, soCt)
     End Sub
 
+    ''' <summary>The first value of sql's first row as text, "" when there is none.</summary>
+    Friend Function VcText(ByVal sql As String, ByVal ParamArray args() As Object) As String
+        Dim t = AccQuery(sql, args)
+        Return If(t.Rows.Count = 0 OrElse IsDBNull(t.Rows(0)(0)), "", t.Rows(0)(0).ToString())
+    End Function
+
     Friend Function VcNum(ByVal editor As Control) As Decimal
         Dim d As Decimal
         Return If(Decimal.TryParse(editor.Text, Globalization.NumberStyles.Number, Globalization.CultureInfo.CurrentCulture, d), d, 0D)
     End Function
+
+    ''' <summary>The forms' layouts: places a row of controls at y from x on: (control, width, caption or Nothing) each, 4 pixels apart.</summary>
+    Friend Sub VcRow(ByVal parent As Control, ByVal x As Integer, ByVal y As Integer, ByVal ParamArray items() As Object)
+        For i = 0 To items.Length - 1 Step 3
+            Dim c = CType(items(i), Control), w = CInt(items(i + 1))
+            c.Bounds = New Rectangle(x, If(TypeOf c Is Label, y + 3, y), w, If(TypeOf c Is Button, 24, 20))
+            If items(i + 2) IsNot Nothing Then c.Text = CStr(items(i + 2))
+            parent.Controls.Add(c)
+            x += w + 4
+        Next
+    End Sub
 End Module
