@@ -65,4 +65,112 @@ Public NotInheritable Class PayableVoucherForm
     Dim daLMoi As SqlDataAdapter
     Dim dtFind As System.Data.DataTable
 #End Region
+
+    Private Sub PayableVoucherForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        cnndct = NewConnection()
+        sMa_ctCTu = "PC"
+        AccFill(CategoryLookup, AccountForms.SqlAccounts)
+        MonthCombo.EditValue = G.Von_bang_ngay.Month
+        UserCombo.Properties.Items.AddRange(AccQuery("SELECT DISTINCT nguoi_lap FROM Ct WHERE ma_ct = @p0 AND nguoi_lap <> @p1", {sMa_ctCTu, giaidieu.Ten_Nhan_Vien}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).Concat({giaidieu.Ten_Nhan_Vien}).ToArray())
+        UserCombo.EditValue = giaidieu.Ten_Nhan_Vien
+        LoadVoucher(VcNextNumber(sMa_ctCTu))
+    End Sub
+
+    ''' <summary>The lines of payment voucher so (none for a new number), editable in the grid.</summary>
+    Private Sub LoadVoucher(ByVal so As String)
+        sMa_KTCTu = so
+        HeaderLabel.Text = "Số " & so
+        daLMoi = New SqlDataAdapter("SELECT Id, ngay_ct, dien_giai, tk_no, ma_dtpn_no, so_tien, tk_co FROM Ct WHERE ma_ct = @p0 AND so_ct = @p1 ORDER BY Id", cnndct)
+        daLMoi.SelectCommand.Parameters.AddWithValue("@p0", sMa_ctCTu) : daLMoi.SelectCommand.Parameters.AddWithValue("@p1", so)
+        dtLMoi = New DataTable
+        daLMoi.Fill(dtLMoi)
+        For Each c As DataColumn In dtLMoi.Columns
+            c.ReadOnly = False : c.AllowDBNull = True
+        Next
+        If dtLMoi.Rows.Count > 0 Then CategoryLookup.EditValue = dtLMoi.Rows(0)("tk_co")
+        AddHandler dtLMoi.RowChanged, AddressOf ShowPending
+        AddHandler dtLMoi.RowDeleted, AddressOf ShowPending
+        DetailGridView.FocusedRowHandle = 0 ' Mono's grid fails to keep a position past the end of a shorter list
+        DetailGrid.DataSource = dtLMoi
+        For Each c In {"Id", "tk_co"}
+            DetailGridView.Columns(c).Visible = False
+        Next
+        ShowPending(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>The lines added, changed and deleted since the voucher was shown.</summary>
+    Private Sub ShowPending(ByVal sender As Object, ByVal e As DataRowChangeEventArgs)
+        Dim n = Function(s As DataRowState) dtLMoi.Rows.Cast(Of DataRow)().Count(Function(r) r.RowState = s)
+        AddWaitEdit.Text = n(DataRowState.Added).ToString() : EditWaitEdit.Text = n(DataRowState.Modified).ToString() : DeleteWaitEdit.Text = n(DataRowState.Deleted).ToString()
+    End Sub
+
+    ''' <summary>Insert adds a line dated and described as the one before (or the working date); Delete removes the line in focus.</summary>
+    Private Sub DetailGrid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Insert Then
+            Dim prev = dtLMoi.Rows.Cast(Of DataRow)().LastOrDefault(Function(r) r.RowState <> DataRowState.Deleted)
+            dtLMoi.Rows.Add(Nothing, If(prev Is Nothing, G.Von_bang_ngay.Date, prev("ngay_ct")), If(prev Is Nothing, Nothing, prev("dien_giai")), Nothing, Nothing, 0D)
+            DetailGridView.FocusedRowHandle = DetailGridView.RowCount - 1
+        ElseIf e.KeyCode = Keys.Delete AndAlso Not DetailGrid.IsCurrentCellInEditMode AndAlso DetailGridView.GetFocusedDataRow() IsNot Nothing Then
+            DetailGridView.GetFocusedDataRow().Delete()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Saves the payment (code PC): each line debits its account and partner, the cash or bank account
+    ''' chosen is credited. Refused: no credit account, no line, an amount not above 0, an unknown
+    ''' account, a line dated in a locked month or closed books.
+    ''' </summary>
+    Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        DetailGrid.EndEdit()
+        sTKCoCTu = AccValue(CategoryLookup)
+        Dim lines = dtLMoi.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
+        If VcRefused(If(sTKCoCTu = "", "Chọn tài khoản có (tiền).", If(lines.Count = 0, "Phiếu chi chưa có dòng nào.",
+            If(lines.Any(Function(r) IsDBNull(r("so_tien")) OrElse CDec(r("so_tien")) <= 0 OrElse IsDBNull(r("ngay_ct"))), "Mỗi dòng cần ngày và số tiền lớn hơn 0.", "")))) Then Return
+        For Each d In lines.Select(Function(r) CDate(r("ngay_ct")).Date).Distinct()
+            If VcLinesRefused(d, lines.Select(Function(r) If(r("tk_no"), "").ToString()).Concat({sTKCoCTu}).ToArray()) Then Return
+        Next
+        VcSave(sMa_ctCTu, sMa_KTCTu, lines.Select(Function(r) New Dictionary(Of String, Object) From {{"ngay_ct", r("ngay_ct")}, {"kieu_ct", Text}, {"dien_giai", r("dien_giai")},
+            {"tk_no", r("tk_no")}, {"ma_dtpn_no", r("ma_dtpn_no")}, {"tk_co", sTKCoCTu}, {"so_tien", r("so_tien")}}))
+        LoadVoucher(sMa_KTCTu)
+    End Sub
+
+    ''' <summary>The next saved payment voucher of the month and user chosen (any month, any user when checked); after the last, the first.</summary>
+    Private Sub NextButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim nums = AccQuery("SELECT DISTINCT so_ct FROM Ct WHERE ma_ct = @p0 AND (@p1 = 1 OR MONTH(ngay_ct) = @p2) AND (@p3 = 1 OR nguoi_lap = @p4) ORDER BY so_ct",
+            {sMa_ctCTu, If(AllDocumentsCheck.Checked, 1, 0), CInt(Val(MonthCombo.Text)), If(AllUsersCheck.Checked, 1, 0), UserCombo.Text}).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToList()
+        If nums.Count = 0 Then MsgBox("Không có phiếu chi nào.", MsgBoxStyle.Information) : Return
+        LoadVoucher(If(nums.FirstOrDefault(Function(x) String.CompareOrdinal(x, sMa_KTCTu) > 0), nums(0)))
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub PayableVoucherForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        If dtLMoi IsNot Nothing AndAlso dtLMoi.GetChanges() IsNot Nothing AndAlso MsgBox("Phiếu chi chưa lưu. Thoát?", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question) = MsgBoxResult.Cancel Then e.Cancel = True
+        If Not e.Cancel AndAlso cnndct IsNot Nothing Then cnndct.Dispose()
+    End Sub
+
+    Private Sub CategoryLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DeleteWaitEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub DeleteWaitEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub EditWaitEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub EditWaitEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, TextBox).SelectAll()
+    End Sub
+    Private Sub MonthCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+    Private Sub UserCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
 End Class

@@ -177,4 +177,27 @@ Public Class VoucherFormsTests
         Assert.Equal({"111|131|KH01|0000123|350000", "111|131|KH01|0000124|100000"},
                      t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) If(TypeOf x Is Decimal, CDec(x).ToString("0"), Convert.ToString(x))))))
     End Sub
+    <Fact>
+    Public Sub PaymentVoucherIsSavedBrowsedAndALineWithoutAmountIsRefused()
+        Seed()
+        Using f As New PayableVoucherForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.CategoryLookup.EditValue = "111"
+            PressKey(f.DetailGrid, Keys.Insert)
+            PressKey(f.DetailGrid, Keys.Insert)
+            Assert.Equal("2", f.AddWaitEdit.Text)
+            f.DetailGridView.SetRowCellValue(0, "tk_no", "331") : f.DetailGridView.SetRowCellValue(0, "ma_dtpn_no", "NCC1") : f.DetailGridView.SetRowCellValue(0, "so_tien", 700000D)
+            f.DetailGridView.SetRowCellValue(1, "tk_no", "331")
+            f.SaveButton.PerformClick()
+            f.DetailGridView.SetRowCellValue(1, "so_tien", 50000D)
+            f.SaveButton.PerformClick()
+            Assert.Equal("0", f.AddWaitEdit.Text)
+            f.NextButton.PerformClick()
+            Assert.Equal("Số PC0000000001", f.HeaderLabel.Text)
+            Assert.Equal({"Mỗi dòng cần ngày và số tiền lớn hơn 0."}, boxes.Texts)
+        End Using
+        Dim t = TestDatabase.Table("SELECT tk_no, ma_dtpn_no, tk_co, so_tien, ngay_ct FROM Ct WHERE so_ct = 'PC0000000001' ORDER BY Id")
+        Assert.Equal({"331|NCC1|111|700000", "331||111|50000"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Take(4).Select(Function(x) If(TypeOf x Is Decimal, CDec(x).ToString("0"), Convert.ToString(x))))))
+        Assert.Equal(#4/15/2026#, CDate(t.Rows(1)("ngay_ct")))
+    End Sub
 End Class
