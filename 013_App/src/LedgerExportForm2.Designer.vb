@@ -48,8 +48,8 @@ Partial Class LedgerExportForm2
         ExportSubItem.Caption = "Tệp" : ExportSubItem.AddItems(New BarItem() {OpenDeclarationItem, OpenCteItem, B1_Mo_cth, OpenFunItem, OpenReportXItem, B1_Mo_Xls, ChooseColumnsItem})
         OpenDeclarationItem.Caption = "Mở tờ khai" : OpenCteItem.Caption = "Mở chứng từ" : B1_Mo_cth.Caption = "Mở chi tiết" : OpenFunItem.Caption = "Mở chức năng"
         OpenReportXItem.Caption = "Mở báo cáo" : B1_Mo_Xls.Caption = "Mở Excel" : ChooseColumnsItem.Caption = "Chọn cột" : LargeButtonItem.Caption = "Báo cáo"
-        TitleLabel.Location = New Point(12, 34) : TitleLabel.Text = "SỐ DƯ CÔNG NỢ XUẤT EXCEL" : TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
-        FilterGroup.Bounds = New Rectangle(12, 58, 600, 184) : FilterGroup.Text = "Điều kiện"
+        TitleLabel.Location = New Point(12, 58) : TitleLabel.Text = "SỐ DƯ CÔNG NỢ XUẤT EXCEL" : TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        FilterGroup.Bounds = New Rectangle(12, 82, 600, 184) : FilterGroup.Text = "Điều kiện"
         FilterGroup.Controls.AddRange(New Control() {PeriodLabel, MonthCombo, lbl_tu_ngay, FromDateEdit, ToDateLabel, ToDateEdit, PrintDateLabel, PrintDateEdit, LabelControl9, Txt_MATK, LabelControl13, FirstTextEdit, DebtCodeLabel, DebtCodeLookup, SecondLabel, SecondTextEdit,
             ContractLabel, ContractNoLookup, ThirdLabel, ThirdTextEdit, VoucherLabel, VoucherCodeLookup, DocNoLabel, DocNoLookup, LabelControl2, BudgetCodeLookup, RowLabel, CostCodeLookup, BranchLabel, LotLookup, ContractKindLabel, ContractLookup})
         PeriodLabel.Location = New Point(10, 28) : PeriodLabel.Text = "Tháng" : MonthCombo.Bounds = New Rectangle(85, 25, 110, 20)
@@ -69,13 +69,13 @@ Partial Class LedgerExportForm2
         RowLabel.Location = New Point(10, 158) : RowLabel.Text = "Lệnh SX" : CostCodeLookup.Bounds = New Rectangle(85, 155, 110, 20) : CostCodeLookup.Properties.View = CostCodeView
         BranchLabel.Location = New Point(205, 158) : BranchLabel.Text = "Lô hàng" : LotLookup.Bounds = New Rectangle(280, 155, 110, 20) : LotLookup.Properties.View = LotLookupView
         ContractKindLabel.Location = New Point(400, 158) : ContractKindLabel.Text = "Loại HĐ" : ContractLookup.Bounds = New Rectangle(475, 155, 110, 20) : ContractLookup.Properties.View = ContractGridView
-        InputGroup.Bounds = New Rectangle(622, 58, 150, 70) : InputGroup.Text = "Loại tiền" : InputGroup.Controls.AddRange(New Control() {CashInRadio})
+        InputGroup.Bounds = New Rectangle(622, 82, 150, 70) : InputGroup.Text = "Loại tiền" : InputGroup.Controls.AddRange(New Control() {CashInRadio})
         CashInRadio.Bounds = New Rectangle(8, 22, 134, 42) : CashInRadio.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "VNĐ"), New RadioGroupItem(1, "Ngoại tệ")})
-        OkButton.Bounds = New Rectangle(622, 180, 150, 26) : OkButton.Text = "Xuất Excel"
-        ExitButton.Bounds = New Rectangle(622, 212, 150, 26) : ExitButton.Text = "Thoát"
-        ProgressBar.Bounds = New Rectangle(12, 248, 760, 14)
-        BalanceGrid.Bounds = New Rectangle(12, 268, 760, 250) : BalanceGrid.MainView = BalanceGridView
-        ClientSize = New Size(784, 550) : KeyPreview = True : StartPosition = FormStartPosition.CenterScreen : Text = "Số dư công nợ xuất Excel" : Name = "LedgerExportForm2"
+        OkButton.Bounds = New Rectangle(622, 204, 150, 26) : OkButton.Text = "Xuất Excel"
+        ExitButton.Bounds = New Rectangle(622, 236, 150, 26) : ExitButton.Text = "Thoát"
+        ProgressBar.Bounds = New Rectangle(12, 272, 760, 14)
+        BalanceGrid.Bounds = New Rectangle(12, 292, 760, 250) : BalanceGrid.MainView = BalanceGridView
+        ClientSize = New Size(784, 600) : KeyPreview = True : StartPosition = FormStartPosition.CenterScreen : Text = "Số dư công nợ xuất Excel" : Name = "LedgerExportForm2"
         Controls.AddRange(New Control() {TitleLabel, FilterGroup, InputGroup, OkButton, ExitButton, ProgressBar, BalanceGrid, barDockControlLeft, DockRight, DockBottom, DockTop})
         ResumeLayout(False) : PerformLayout()
     End Sub

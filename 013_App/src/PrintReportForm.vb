@@ -172,7 +172,7 @@ Public NotInheritable Class PrintReportForm
         Dim t = DebtBook(tungay, denngay, sTag_Name_Ma_Tk, If(chon_In = 0, {sTag_Name_Ma_Dt}, DebtPartners(sTag_Name_Ma_Tk, denngay)), OptLoaiTien.SelectedIndex = 1, ProgressBar)
         If t Is Nothing Then MsgBox("Không có số liệu.", MsgBoxStyle.Information) : Return
         duno_dauky = CDbl(t.Rows(0)("Du")) : duno_cuoiky = CDbl(t.Rows(t.Rows.Count - 1)("Du"))
-        Dim unit = TxtMaCtView.GetFocusedRowCellValue("TEN_DON_VI")
+        Dim unit = If(AccValue(TxtMaCt) = "", Nothing, TxtMaCtView.GetFocusedRowCellValue("TEN_DON_VI"))
         Dim cols As New List(Of String) From {"Ma_dtpn|Đối tượng|70", "ngay_ct|Ngày|70", "so_ct|Số CT|80", "dien_giai|Diễn giải|" & If(OptMauIn.SelectedIndex = 1, 160, 200), "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90"}
         If OptMauIn.SelectedIndex = 0 Then cols.Add("Du|Số dư|90")
         AccReport(If(OptNgonNgu.SelectedIndex = 1, "ACCOUNTS RECEIVABLE AND PAYABLE LEDGER", "SỔ CÔNG NỢ THEO TÀI KHOẢN"), AccPeriod(tungay, denngay, AccDate(TxtNgayIn), " - TK " & sTag_Name_Ma_Tk & If(unit Is Nothing, "", " - " & unit.ToString())), t, cols.ToArray())
