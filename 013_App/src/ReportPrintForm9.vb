@@ -254,7 +254,7 @@ Public NotInheritable Class ReportPrintForm9
         ' The default period runs from day 1 to today, in the current month and year.
         cls.tu_ngay = 1
         cls.den_ngay = Date.Now.Day
-        a = (DateTime.Now).ToString("MM/dd/yyyy")
+        a = (DateTime.Now).ToString("dd/MM/yyyy")
         cls.tu_thang = Month(CDate(a))
         cls.den_thang = Month(CDate(a))
         cls.tu_nam = Year(CDate(a))

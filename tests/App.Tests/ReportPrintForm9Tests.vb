@@ -1,6 +1,19 @@
 Imports App
 
 Public Class ReportPrintForm9Tests
+    Implements IDisposable
+    ' The form reads back its dates day first, in the culture that the program's start sets.
+    Private ReadOnly culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    Public Sub New()
+        App.My.MyApplication.UseCulture()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = culture
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
+    End Sub
+
     ''' <summary>What loadform's source grid offers: its filter, order and grouping.</summary>
     Public Class SourceGrid
         Public Property RowFilter As String
