@@ -1,3 +1,5 @@
+Imports Infragistics.Win.Misc
+Imports Infragistics.Win.UltraWinEditors
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MaturityDateForm
     Inherits System.Windows.Forms.Form
@@ -13,6 +15,27 @@ Partial Class MaturityDateForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        VoucherDateLabel = New Label() : VoucherDateEditor = New UltraDateTimeEditor() : UltraLabel2 = New UltraLabel() : MonthCountEditor = New UltraNumericEditor()
+        DayCountLabel = New UltraLabel() : DayCountEditor = New UltraNumericEditor() : DateLabel = New Label() : MaturityDateEditor = New UltraDateTimeEditor()
+        NoteLabel = New DevExpress.XtraEditors.LabelControl() : InButton = New Button()
+        SuspendLayout()
+        VoucherDateLabel.Bounds = New Rectangle(12, 14, 100, 20) : VoucherDateLabel.Text = "Ngày chứng từ" : VoucherDateEditor.Bounds = New Rectangle(120, 12, 110, 20)
+        UltraLabel2.Bounds = New Rectangle(12, 40, 100, 20) : UltraLabel2.Text = "Số tháng" : MonthCountEditor.Bounds = New Rectangle(120, 38, 60, 20)
+        DayCountLabel.Bounds = New Rectangle(12, 66, 100, 20) : DayCountLabel.Text = "Số ngày" : DayCountEditor.Bounds = New Rectangle(120, 64, 60, 20)
+        DateLabel.Bounds = New Rectangle(12, 92, 100, 20) : DateLabel.Text = "Ngày đáo hạn" : MaturityDateEditor.Bounds = New Rectangle(120, 90, 110, 20)
+        NoteLabel.Bounds = New Rectangle(12, 118, 300, 20)
+        InButton.Bounds = New Rectangle(240, 88, 72, 24) : InButton.Text = "Tính"
+        ClientSize = New Size(324, 146)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Ngày đáo hạn chứng từ"
+        Controls.AddRange(New Control() {VoucherDateLabel, VoucherDateEditor, UltraLabel2, MonthCountEditor, DayCountLabel, DayCountEditor, DateLabel, MaturityDateEditor, NoteLabel, InButton})
+        Name = "MaturityDateForm"
+        ResumeLayout(False)
+    End Sub
+
     Friend WithEvents InButton As System.Windows.Forms.Button
     Friend WithEvents DateLabel As System.Windows.Forms.Label
     Friend WithEvents MaturityDateEditor As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor

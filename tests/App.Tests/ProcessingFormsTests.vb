@@ -102,4 +102,73 @@ Public Class ProcessingFormsTests
         Assert.Equal(1, r.Count)
         Assert.Equal({"202603", "NL02", "0.5"}, {CStr(r(0)(0)), CStr(r(0)(1)), CDec(r(0)(2)).ToString("0.0", Globalization.CultureInfo.InvariantCulture)})
     End Sub
+
+    <Fact>
+    Public Sub MergeAddsTheSourceMonthsLinesAndRefusesNoSource()
+        Dim source = TestDatabase.Create("mrg")
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PT', 'CN0001', @p0, '111', '131', 700), ('PT', 'CN0002', @p1, '111', '131', 800)", #3/3/2026#, #4/3/2026#)
+        Seed()
+        Using f As New MergeProgressForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.OkButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.NameCombo.Value = source : f.MergeOptions.CheckedIndex = 1
+            f.OkButton.PerformClick()
+        End Using
+        Assert.Equal({"CN0001", "PT0002"}, TestDatabase.Table("SELECT so_ct FROM Ct ORDER BY so_ct").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub MaturityIsTheVoucherDatePlusMonthsAndDays()
+        Seed()
+        Using f As New MaturityDateForm()
+            f.Show()
+            f.VoucherDateEditor.DateTime = #3/15/2026# : f.MonthCountEditor.Text = "1" : f.DayCountEditor.Text = "10"
+            PressKey(f.DayCountEditor, Keys.Enter)
+            Assert.Equal(#4/25/2026#, f.MaturityDateEditor.DateTime.Date)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PaymentLeavesTheRestOwedAndIsCappedAtTheTotal()
+        Using f As New PaymentForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.TotalPaymentEditor.Text = "1000000" : f.PrepaymentEditor.Text = "300000"
+            Assert.Equal(700000D, CDec(f.RemainingDebtEditor.Value))
+            f.PrepaymentEditor.Text = "1200000"
+            f.Cmdok.PerformClick()
+            Assert.Single(boxes.Texts)
+            Assert.Equal(1000000D, CDec(f.Tag))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RepostingMovesTheMonthsLinesToTheNewAccountAndRefusesAnUnknownOne()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('1111', N'Tiền mặt VNĐ')")
+        Using f As New PeriodReportForm2(), boxes As New MessageBoxes()
+            f.Show()
+            f.DebitAccountEditor.Text = "111" : f.CreditAccountEditor.Text = "1119"
+            f.ProcessButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.CreditAccountEditor.Text = "1111"
+            f.ProcessButton.PerformClick()
+        End Using
+        Assert.Equal({"PT0002|111|131", "PT0001|1111|131", "PC0001|642|1111"}, TestDatabase.Table("SELECT so_ct, tk_no, tk_co FROM Ct WHERE ma_ct <> 'HD' ORDER BY ngay_ct").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & "|" & r(1) & "|" & r(2)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub WarehouseProcessingPricesTheMonthsIssuesAtTheAverageAndNeedsAnAccount()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, ma_vt, ma_kho, so_luong, so_tien) VALUES ('PN', 'PN01', @p0, '152', '331', 'VT01', 'K1', 10, 1000000), ('PN', 'PN02', @p1, '152', '331', 'VT01', 'K1', 10, 1400000), ('PX', 'PX01', @p2, '621', '152', 'VT01', 'K1', 5, 0)", #2/5/2026#, #3/5/2026#, #3/20/2026#)
+        Using f As New WarehouseProcessForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.SelectEachAccountButton.PerformClick()
+            f.ProcessButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.SelectButton152.PerformClick()
+            f.ProcessButton.PerformClick()
+        End Using
+        Assert.Equal(600000D, CDec(TestDatabase.Scalar("SELECT so_tien FROM Ct WHERE so_ct = 'PX01'")))
+    End Sub
 End Class
