@@ -175,4 +175,45 @@ Public Class DialogFormsTests
             Assert.Equal(DialogResult.OK, f.DialogResult)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub LedgerEntryFormAddsTheCostFactorTypedAndSavesTheLinesOpeningBalances()
+        TestDatabase.Create("dlg")
+        G.Von_bang_ngay = #3/31/2026#
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('154', N'Chi phí SXKD dở dang'), ('627', N'Chi phí sản xuất chung')")
+        TestDatabase.Exec("INSERT INTO dmct (ma_ct, ten_ct) VALUES ('PK', N'Phiếu kế toán')")
+        Using f As New LedgerEntryForm()
+            f.Show()
+            f.MaytcpLookUp.Text = "NVL"
+            f.TenytcpText.Text = "Nguyên vật liệu"
+            f.CreateYtcpButton.PerformClick()
+            f.MatkLookUp.EditValue = "627"
+            Assert.Equal("Chi phí sản xuất chung", f.txt_Tentk.Text)
+            f.MaCtLookUp.EditValue = "PK"
+            f.VndDuNoText.Text = "1500000" : f.UsdDuNoText.Text = "60"
+            f.CheckAnUsd.Checked = True
+            f.SaveButton.PerformClick()
+            Assert.Equal("Nguyên vật liệu", TestDatabase.Scalar("SELECT Ten_ytcp FROM dmytcp WHERE Ma_ytcp = 'NVL'"))
+            Assert.Equal("2026|627|NVL|PK|1500000|0|0", String.Join("|", TestDatabase.Table("SELECT Nam, Tk, Ma_ytcp, Ma_ct, CAST(Du_no AS int), CAST(Du_co AS int), CAST(Du_no_nt AS int) FROM ktcp").Rows(0).ItemArray))
+            Assert.Equal(1, f.KtcpGridView.RowCount)
+            f.NextDtButton.PerformClick()
+            Assert.Equal("NVL", f.MaytcpLookUp.Text)
+            Assert.Equal(1500000, CInt(Val(f.VndDuNoText.Text)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LedgerEntryFormRefusesAnAccountNotInTheChartAndALineWithoutBalances()
+        TestDatabase.Create("dlg")
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('627', N'Chi phí sản xuất chung')")
+        Using f As New LedgerEntryForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.MatkLookUp.Text = "999" : f.VndDuNoText.Text = "10"
+            f.SaveButton.PerformClick()
+            f.MatkLookUp.EditValue = "627" : f.VndDuNoText.Text = ""
+            f.SaveButton.PerformClick()
+            Assert.Equal({"Tài khoản 999 không có trong danh mục.", "Chưa nhập số dư."}, boxes.Texts)
+        End Using
+        Assert.Equal(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM ktcp")))
+    End Sub
 End Class

@@ -301,4 +301,11 @@ GO
 ALTER TABLE dmdtpn ADD Ten_nhom nvarchar(200) NULL, Ma_so_thue nvarchar(30) NULL, Dien_thoai nvarchar(50) NULL, Dia_chi nvarchar(255) NULL,
   Dia_chi_gh nvarchar(255) NULL, Nguoi_lh nvarchar(100) NULL, Pt_ck decimal(18, 2) NULL, Ghi_chu nvarchar(255) NULL, Ten_nh nvarchar(200) NULL,
   So_tk_nh nvarchar(50) NULL, Ma_tham_chieu nvarchar(50) NULL, Chu_tk nvarchar(200) NULL
+-- Shared dialogs (issue 17): LedgerEntryForm's opening cost balances of a year by account, cost factor and
+-- voucher code (ktcp), and the cost factors (dmytcp).
+CREATE TABLE dmytcp (Ma_ytcp nvarchar(20) NOT NULL PRIMARY KEY, Ten_ytcp nvarchar(255) NULL)
+GO
+CREATE TABLE ktcp (Nam int NOT NULL, Tk nvarchar(20) NOT NULL, Ma_ytcp nvarchar(20) NOT NULL, Ma_ct nvarchar(10) NOT NULL,
+  Du_no decimal(18,2) NOT NULL DEFAULT 0, Du_co decimal(18,2) NOT NULL DEFAULT 0, Du_no_nt decimal(18,2) NOT NULL DEFAULT 0,
+  Du_co_nt decimal(18,2) NOT NULL DEFAULT 0, PRIMARY KEY (Nam, Tk, Ma_ytcp, Ma_ct))
 GO
