@@ -38,4 +38,26 @@ Public Class LedgerExportForm
     Dim Sheet_Chung As Excel.Worksheet
     Dim Sheet_Taofilemau As Excel.Worksheet
     Dim Sheet_Taofilemau_Chung As Excel.Worksheet
+
+    Private Sub LedgerExportForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        AccInitPeriod(txt_thang, FromDateEdit, ToDateEdit, PrintDateEdit)
+    End Sub
+
+    Private Sub txt_thang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt_thang.SelectedIndexChanged
+        AccSetMonth(txt_thang, FromDateEdit, ToDateEdit)
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click
+        Close()
+    End Sub
+
+    ''' <summary>Print: each account's opening balance, debit, credit and closing balance of the period (a year earlier when asked) into a workbook.</summary>
+    Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, From_Date, To_Date, Ngay_Ky_Bao_Cao) Then Return
+        If PrintPriorYearCheck.Checked Then From_Date = From_Date.AddYears(-1) : To_Date = To_Date.AddYears(-1)
+        Dt_QLHMTC = AccBalances(From_Date, To_Date, "s.Tk", "k.Ten_tk", " LEFT JOIN dmtk k ON k.Tk = s.Tk", "", New List(Of Object), False)
+        For Each c In {"Sl_dau", "Sl_no", "Sl_co", "Sl_cuoi"} : Dt_QLHMTC.Columns.Remove(c) : Next
+        Dim xl As Excel.Application = Nothing
+        AccExcel(xl, Dt_QLHMTC, "So_cai")
+    End Sub
 End Class

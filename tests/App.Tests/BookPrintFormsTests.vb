@@ -159,4 +159,21 @@ Public Class BookPrintFormsTests
         End Using
         Assert.Null(AccountForms.AccLastReport)
     End Sub
+    <Fact>
+    Public Sub SelfSpendingLimitBookKeepsTheAccountsVouchersOfTheNumberGiven()
+        Dim f As New VoucherPrintForm()
+        Dim t = Print(f, f.PrintButton, f.CategoryLookUp, "111", f.VoucherNumberEdit, "PC")
+        Assert.Equal({"PC0004", ""}, Col(t, "so_ct"))
+        Assert.Equal({-400000D, -400000D}, Amounts(t, "Du"))
+    End Sub
+
+    <Fact>
+    Public Sub GeneralLedgerGoesToItsWorkbookWithEachAccountsBalances()
+        Dim folder = NewExcelFolder()
+        Dim f As New LedgerExportForm()
+        Print(f, f.PrintButton)
+        Dim text = WorkbookText(IO.Path.Combine(folder, "So_cai.xls"))
+        Assert.Contains("|111|Tiền mặt|0|0|3000000|400000|2600000|0|131|Phải thu của khách hàng|5000000|0|0|3000000|2000000|0|", text)
+        Assert.EndsWith("|Cộng|5000000|5000000|10400000|10400000|6000000|6000000", text)
+    End Sub
 End Class
