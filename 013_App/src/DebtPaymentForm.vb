@@ -59,7 +59,7 @@ Public NotInheritable Class DebtPaymentForm
     ''' <summary>A receipt is cash: its lines are debited here.</summary>
     Private Const TkTien As String = "111"
 
-    Private Sub DebtPaymentForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DebtPaymentForm_Load(sender As Object, e As EventArgs)
         Conn = NewConnection()
         ngaylam = G.Von_bang_ngay.Date
         AccFill(AccountCodeLookUp, AccountForms.SqlAccounts)
@@ -68,7 +68,7 @@ Public NotInheritable Class DebtPaymentForm
     End Sub
 
     ''' <summary>The account's and partner's names, the partner's balances on the account to the working date, and its open invoices.</summary>
-    Private Sub Choice_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles AccountCodeLookUp.EditValueChanged, PaymentCodeLookUp.EditValueChanged
+    Private Sub Choice_Changed(sender As Object, e As EventArgs) Handles AccountCodeLookUp.EditValueChanged, PaymentCodeLookUp.EditValueChanged
         Dim tk = AccValue(AccountCodeLookUp) : DM = AccValue(PaymentCodeLookUp)
         txt_Tentk.Text = VcText("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", tk) : PaymentNameEdit.Text = VcText("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", DM)
         Dim b = AccQuery("SELECT SUM(Ps_no - Ps_co), SUM(Ps_no_nt - Ps_co_nt) FROM v_so_cai WHERE Tk = @p0 AND Ma_dtpn = @p1 AND ngay_ct <= @p2", {tk, DM, ngaylam}).Rows(0)
@@ -78,7 +78,7 @@ Public NotInheritable Class DebtPaymentForm
     End Sub
 
     ''' <summary>The partner's invoices on the account still owed (debits less credits by invoice number); thu is what this receipt takes of each.</summary>
-    Private Sub CmdListFres_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CmdListFres_Click(sender As Object, e As EventArgs)
         dtDm = AccQuery("SELECT so_hoadon, MIN(ngay_ct) AS ngay_hd, SUM(Ps_no - Ps_co) AS con_no, SUM(Ps_no_nt - Ps_co_nt) AS con_no_nt FROM v_so_cai WHERE Tk = @p0 AND Ma_dtpn = @p1 " &
                         "AND so_hoadon IS NOT NULL AND so_hoadon <> '' GROUP BY so_hoadon HAVING SUM(Ps_no - Ps_co) > 0 ORDER BY MIN(ngay_ct)", {AccValue(AccountCodeLookUp), DM})
         dtDm.Columns.Add("thu", GetType(Decimal)).DefaultValue = 0D
@@ -89,7 +89,7 @@ Public NotInheritable Class DebtPaymentForm
         InvoiceGrid.DataSource = dtDm
     End Sub
 
-    Private Sub InvoiceGridView_FocusedRowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles InvoiceGridView.FocusedRowChanged
+    Private Sub InvoiceGridView_FocusedRowChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles InvoiceGridView.FocusedRowChanged
         Dim r = InvoiceGridView.GetFocusedDataRow()
         If r Is Nothing Then Return
         SoHdEdit.Text = CStr(r("so_hoadon")) : NgayHdEdit.Text = AccDateText(CDate(r("ngay_hd")))
@@ -97,7 +97,7 @@ Public NotInheritable Class DebtPaymentForm
     End Sub
 
     ''' <summary>Enter on an invoice takes all that is owed on it.</summary>
-    Private Sub InvoiceGrid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub InvoiceGrid_KeyDown(sender As Object, e As KeyEventArgs)
         Dim r = InvoiceGridView.GetFocusedDataRow()
         If e.KeyCode = Keys.Enter AndAlso r IsNot Nothing Then r("thu") = r(If(UsdAccountCheck.Checked, "con_no_nt", "con_no"))
     End Sub
@@ -107,7 +107,7 @@ Public NotInheritable Class DebtPaymentForm
     ''' partner's account credited (in USD on a currency account, its VND in proportion). Refused: no
     ''' account or partner, nothing taken, more than is owed, an unknown account, a locked date.
     ''' </summary>
-    Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveButton_Click(sender As Object, e As EventArgs)
         InvoiceGrid.EndEdit()
         Dim tk = AccValue(AccountCodeLookUp), usd = UsdAccountCheck.Checked
         Dim lines = If(dtDm Is Nothing, New List(Of DataRow), dtDm.Rows.Cast(Of DataRow)().Where(Function(r) CDec(r("thu")) > 0).ToList())
@@ -123,13 +123,13 @@ Public NotInheritable Class DebtPaymentForm
     End Sub
 
     ''' <summary>The next partner (by code) that still owes on the account.</summary>
-    Private Sub NextDtButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub NextDtButton_Click(sender As Object, e As EventArgs)
         Dim t = AccQuery("SELECT Ma_dtpn FROM v_so_cai WHERE Tk = @p0 AND Ma_dtpn > @p1 GROUP BY Ma_dtpn HAVING SUM(Ps_no - Ps_co) > 0 ORDER BY Ma_dtpn", {AccValue(AccountCodeLookUp), If(DM, "")})
         If t.Rows.Count = 0 Then MsgBox("Không còn đối tượng nào còn nợ.", MsgBoxStyle.Information) Else PaymentCodeLookUp.EditValue = t.Rows(0)(0)
     End Sub
 
     ''' <summary>Adds the partner typed (code and name) to the partners.</summary>
-    Private Sub AddDtpnButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub AddDtpnButton_Click(sender As Object, e As EventArgs)
         Dim code = PaymentCodeLookUp.Text.Trim()
         If VcRefused(If(code = "", "Nhập mã đối tượng.", If(AccQuery("SELECT Ma_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", {code}).Rows.Count > 0, "Đối tượng '" & code & "' đã có.", ""))) Then Return
         AccExec("INSERT INTO dmdtpn (Ma_dtpn, Ten_dtpn) VALUES (@p0, @p1)", code, PaymentNameEdit.Text.Trim())
@@ -137,59 +137,59 @@ Public NotInheritable Class DebtPaymentForm
         PaymentCodeLookUp.EditValue = code
     End Sub
 
-    Private Sub UsdAccountCheck_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UsdAccountCheck_CheckedChanged(sender As Object, e As EventArgs)
         Usd_vnd = If(UsdAccountCheck.Checked, "USD", "VND")
         CmdListFres.PerformClick()
     End Sub
 
-    Private Sub CmdThoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CmdThoat_Click(sender As Object, e As EventArgs)
         Close()
     End Sub
 
-    Private Sub DebtPaymentForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub DebtPaymentForm_FormClosing(sender As Object, e As FormClosingEventArgs)
         If Conn IsNot Nothing Then Conn.Dispose()
     End Sub
 
-    Private Sub UsdDuNoEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub UsdDuNoEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub UsdDuNoEdit_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UsdDuNoEdit_EditValueChanged(sender As Object, e As EventArgs)
         dbldunousd = VcNum(UsdDuNoEdit)
     End Sub
-    Private Sub PaymentCodeLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub PaymentCodeLookUp_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub txt_UsdDuCo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub txt_UsdDuCo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub txt_UsdDuCo_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txt_UsdDuCo_EditValueChanged(sender As Object, e As EventArgs)
         dblducosusd = VcNum(txt_UsdDuCo)
     End Sub
-    Private Sub AccountCodeLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub AccountCodeLookUp_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VndDuCoEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub VndDuCoEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VndDuCoEdit_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VndDuCoEdit_EditValueChanged(sender As Object, e As EventArgs)
         dblducosvnd = VcNum(VndDuCoEdit)
     End Sub
-    Private Sub VndDuNoEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub VndDuNoEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VndDuNoEdit_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VndDuNoEdit_EditValueChanged(sender As Object, e As EventArgs)
         dbldunovnd = VcNum(VndDuNoEdit)
     End Sub
-    Private Sub NgayHdEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub NgayHdEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub SrHdEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub SrHdEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub SoHdEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub SoHdEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub NgayDaoHanEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub NgayDaoHanEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
 

@@ -60,7 +60,7 @@ Partial Public NotInheritable Class DiscountVoucherForm
 
     Private busy As Boolean
 
-    Private Sub DiscountVoucherForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DiscountVoucherForm_Load(sender As Object, e As EventArgs)
         cnSmartPro = NewConnection()
         adapter = New System.Data.SqlClient.SqlDataAdapter(AccountForms.SqlAccounts, cnSmartPro)
         table = New System.Data.DataTable
@@ -77,7 +77,7 @@ Partial Public NotInheritable Class DiscountVoucherForm
     ''' tax is on the goods after discount; after tax: on the goods, and the discount comes off the
     ''' total. Total = goods + tax - discount.
     ''' </summary>
-    Private Sub Recalc(ByVal changed As Object)
+    Private Sub Recalc(changed As Object)
         If busy Then Return
         busy = True
         Try
@@ -100,7 +100,7 @@ Partial Public NotInheritable Class DiscountVoucherForm
     ''' Saves the discount (code CK, working date): the discount on the accounts chosen, with the tax
     ''' it takes off when it is given before tax. Refused: no discount, an unknown account, a locked date.
     ''' </summary>
-    Private Sub CmdOK_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CmdOK_Click(sender As Object, e As EventArgs)
         Recalc(Nothing)
         Dim ck = VcNum(Txt_TienChietKhau), ngay = G.Von_bang_ngay.Date
         If ck <= 0 Then MsgBox("Chưa có tiền chiết khấu.", MsgBoxStyle.Exclamation) : Txt_TienHang.Focus() : Return
@@ -116,83 +116,83 @@ Partial Public NotInheritable Class DiscountVoucherForm
         Recalc(Nothing)
     End Sub
 
-    Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Cmd_Thoat_Click(sender As Object, e As EventArgs)
         Close()
     End Sub
 
-    Private Sub _opt_TinhChietKhau_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub _opt_TinhChietKhau_SelectedIndexChanged(sender As Object, e As EventArgs)
         Recalc(Nothing)
     End Sub
-    Private Sub _txt_TKNO_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub _txt_TKNO_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub _txt_TKCO_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub _txt_TKCO_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub Txt_TienHang_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Txt_TienHang_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub Txt_TienHang_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TienHang_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub Txt_TienHang_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TienHang_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub Txt_PTCK_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Txt_PTCK_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub Txt_PTCK_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_PTCK_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub Txt_PTCK_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_PTCK_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub Txt_TienChietKhau_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Txt_TienChietKhau_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub Txt_TienChietKhau_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TienChietKhau_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub Txt_TienChietKhau_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TienChietKhau_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub Txt_TS_GTGT_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Txt_TS_GTGT_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub Txt_TS_GTGT_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TS_GTGT_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub Txt_TS_GTGT_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TS_GTGT_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub Txt_TongTienThue_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Txt_TongTienThue_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub Txt_TongTienThue_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TongTienThue_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub Txt_TongTienThue_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TongTienThue_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub Txt_TongThanhToan_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TongThanhToan_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub Txt_TongThanhToan_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TongThanhToan_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub Txt_TongThanhToan_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Txt_TongThanhToan_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub _txt_CoDienGiai_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub _txt_CoDienGiai_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub Txt_TienHangSau_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Txt_TienHangSau_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub Txt_TienHangSau_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TienHangSau_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub Txt_TienHangSau_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Txt_TienHangSau_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
 

@@ -91,7 +91,6 @@ Partial Class InvoiceEntryForm
         Next
         DockAreaLeft.Dock = DockStyle.Left : _NHAPPS_Toolbars_Dock_Area_Right.Dock = DockStyle.Right : DockAreaBottom.Dock = DockStyle.Bottom : _NHAPPS_Toolbars_Dock_Area_Top.Dock = DockStyle.Top
         CommandTabs.Dock = DockStyle.Fill
-        CommandTabs.Controls.AddRange(New Control() {SharedControlsPage, FirstTabPage, TabPage2, UltraTabPageControl3, UltraTabPageControl4})
         FirstTabPage.Text = "Chứng từ" : TabPage2.Text = "Số dư" : UltraTabPageControl3.Text = "Thông tin khác" : UltraTabPageControl4.Text = "Sao chép chứng từ"
         Dim p = FirstTabPage
         VcRow(p, 8, 8, VoucherCodeLabel, 45, "Mã CT", TxtMa_CT, 70, Nothing, VoucherNumberLabel, 40, "Số CT", VoucherNumberEditor, 110, Nothing, VoucherDateLabel, 50, "Ngày CT", VoucherDateEditor, 100, Nothing,
@@ -117,10 +116,11 @@ Partial Class InvoiceEntryForm
         VcRow(SecondaryGroup, 8, 96, LblDG_VC, 70, "Đơn giá VC", VcUnitAmountEditor, 80, Nothing, VcTotalLabel, 50, "Tiền VC", VcTotalEditor, 90, Nothing, VcRateLabel, 40, "PTVC", txtPTVC, 120, Nothing,
             VcPostButton, 150, "Phân bổ vận chuyển")
         ItemGrid.Bounds = New Rectangle(8, 348, 700, 236) : ItemGrid.AllowUserToAddRows = False : ItemSubformGrid.Bounds = New Rectangle(716, 348, 268, 236)
+        ItemSubformGrid.AllowUserToAddRows = False : ItemSubformGrid.ReadOnly = True
         TotalsGroup.Bounds = New Rectangle(8, 588, 700, 46) : TotalsGroup.Text = "Tổng cộng"
-        VcRow(TotalsGroup, 8, 18, TotalGoodsLabel, 55, "Tiền hàng", TotalGoodsEditor, 105, Nothing, TotalTaxLabel, 55, "Tiền thuế", TxtTongTienThue, 100, Nothing, TotalDiscountLabel, 50, "Chiết khấu", TotalDiscountEditor, 100, Nothing,
+        VcRow(TotalsGroup, 8, 18, TotalGoodsLabel, 55, "Tiền hàng", TotalGoodsEditor, 105, Nothing, TotalTaxLabel, 55, "Tiền thuế", TxtTongTienThue, 100, Nothing, TotalDiscountLabel, 60, "Chiết khấu", TotalDiscountEditor, 90, Nothing,
             TotalPayableLabel, 65, "Thanh toán", TotalPayableEditor, 110, Nothing)
-        VcRow(p, 716, 600, SaveButton, 90, "Lưu (F3)", CmdQuayLai, 90, "Quay lại", PreviousLabel, 35, "Năm", PreviousYearEditor, 45, Nothing)
+        VcRow(p, 716, 600, SaveButton, 85, "Lưu (F3)", CmdQuayLai, 85, "Quay lại", PreviousLabel, 30, "Năm", PreviousYearEditor, 40, Nothing)
         p.Controls.AddRange(New Control() {Group01, SecondaryGroup, ItemGrid, ItemSubformGrid, TotalsGroup})
         p = UltraTabPageControl3
         VcRow(p, 8, 8, CustomerLabel, 90, "Người mua hàng", CustomerEditor, 250, Nothing, CustomerAddressLabel, 50, "Địa chỉ", CustomerAddressEditor, 350, Nothing)
@@ -151,6 +151,7 @@ Partial Class InvoiceEntryForm
         VcRow(UltraGroupBox1, 8, 46, CopyTargetLabel, 115, "Ngày chứng từ mới", CopyDateEditor, 100, Nothing, CopyButton, 120, "Sao chép")
         Grid_XemCtuCopy.MainView = Grid_XemCtuCopy_View : Grid_XemCtuCopy.Bounds = New Rectangle(8, 90, 976, 540)
         UltraTabPageControl4.Controls.AddRange(New Control() {UltraGroupBox1, Grid_XemCtuCopy})
+        CommandTabs.Controls.AddRange(New Control() {SharedControlsPage, FirstTabPage, TabPage2, UltraTabPageControl3, UltraTabPageControl4}) ' the shared page goes under the pages' controls
         txtHDVAT.Items.AddRange(New Object() {"Hoá đơn GTGT", "Hoá đơn bán hàng", "Không hoá đơn"})
         ClientSize = New Size(1000, 690)
         Controls.AddRange(New Control() {CommandTabs, DockAreaLeft, _NHAPPS_Toolbars_Dock_Area_Right, DockAreaBottom, _NHAPPS_Toolbars_Dock_Area_Top})

@@ -303,7 +303,7 @@ Public NotInheritable Class InvoiceEntryForm
         "ts_nk", "thue_nk", "tien_nt", "ty_gia", "thanh_toan", "tk_no", "ma_dtpn_no", "tk_co", "ma_dtpn_co"}
     Private Shared ReadOnly SavedColumns As String() = {"ma_vt", "so_luong", "so_tien", "tien_thue", "chiet_khau", "tien_nt", "ty_gia", "tk_no", "ma_dtpn_no", "tk_co", "ma_dtpn_co"}
 
-    Private Shared Function Num(ByVal r As DataRow, ByVal c As String) As Decimal
+    Private Shared Function Num(r As DataRow, c As String) As Decimal
         Return If(IsDBNull(r(c)), 0D, CDec(r(c)))
     End Function
 
@@ -311,18 +311,18 @@ Public NotInheritable Class InvoiceEntryForm
         Return tbVcthdon.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
     End Function
 
-    Private Shared Function Lookup(ByVal sql As String, ByVal code As Object) As String
+    Private Shared Function Lookup(sql As String, code As Object) As String
         Return VcText(sql, If(code, "").ToString().Trim())
     End Function
 
-    Private Shared Sub Fill(ByVal c As Infragistics.Win.UltraWinGrid.UltraCombo, ByVal sql As String, ByVal ParamArray args() As Object)
+    Private Shared Sub Fill(c As Infragistics.Win.UltraWinGrid.UltraCombo, sql As String, ParamArray args() As Object)
         Dim t = AccQuery(sql, args)
         c.DataSource = t : c.DisplayMember = t.Columns(0).ColumnName : c.ValueMember = t.Columns(0).ColumnName
         c.SelectedIndex = -1
     End Sub
 
     ''' <summary>The catalogs in the combos, the lines' table bound to the grid and to the line fields, then a new invoice of code HD.</summary>
-    Private Sub InvoiceEntryForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub InvoiceEntryForm_Load(sender As Object, e As EventArgs)
         For Each c In {TxtMa_CT, TransactionCodeCombo, CopyTransactionCodeCombo}
             Fill(c, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
         Next
@@ -358,7 +358,7 @@ Public NotInheritable Class InvoiceEntryForm
     End Sub
 
     ''' <summary>A line's amount is quantity x unit price (or USD x rate); tax, discount and import tax follow their rates; settled = amount + tax - discount.</summary>
-    Private Sub Line_ColumnChanged(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
+    Private Sub Line_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs)
         If loading Then Return
         Dim r = e.Row, c = e.Column.ColumnName
         Dim setv = Sub(col As String, v As Decimal)
@@ -412,7 +412,7 @@ Public NotInheritable Class InvoiceEntryForm
         txtMADMNO.Focus()
     End Sub
 
-    Private Sub SetHeader(ByVal h As DataRow)
+    Private Sub SetHeader(h As DataRow)
         Dim v = Function(c As String) If(h Is Nothing OrElse IsDBNull(h(c)), "", h(c).ToString())
         VoucherNumberEditor.Text = soCt
         VoucherDateEditor.Value = If(h Is Nothing, G.Von_bang_ngay.Date, CDate(h("ngay_ct")))
@@ -436,7 +436,7 @@ Public NotInheritable Class InvoiceEntryForm
     End Sub
 
     ''' <summary>Shows voucher code/so: its goods lines, their unit prices and rates worked out, and the tax account of its VAT lines.</summary>
-    Private Function LoadVoucher(ByVal code As String, ByVal so As String) As Boolean
+    Private Function LoadVoucher(code As String, so As String) As Boolean
         Dim t = AccQuery("SELECT * FROM Ct WHERE ma_ct = @p0 AND so_ct = @p1 ORDER BY Id", {code, so})
         If t.Rows.Count = 0 Then MsgBox("Không có chứng từ " & so & ".", MsgBoxStyle.Exclamation) : Return False
         loading = True
@@ -471,12 +471,12 @@ Public NotInheritable Class InvoiceEntryForm
         ItemSubformGrid.DataSource = AccQuery("SELECT so_ct, MIN(ngay_ct) AS ngay_ct, SUM(so_tien) AS so_tien FROM Ct WHERE ma_ct = @p0 GROUP BY so_ct ORDER BY so_ct", {maCt})
     End Sub
 
-    Private Sub ItemSubformGrid_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles ItemSubformGrid.CellDoubleClick
+    Private Sub ItemSubformGrid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles ItemSubformGrid.CellDoubleClick
         If e.RowIndex >= 0 Then LoadVoucher(maCt, CStr(ItemSubformGrid.Rows(e.RowIndex).Cells("so_ct").Value))
     End Sub
 
     ''' <summary>The next (or previous) saved voucher of the code; past the last, the first.</summary>
-    Private Sub Browse(ByVal forward As Boolean)
+    Private Sub Browse(forward As Boolean)
         Dim nums = AccQuery("SELECT DISTINCT so_ct FROM Ct WHERE ma_ct = @p0 ORDER BY so_ct", {maCt}).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToList()
         If nums.Count = 0 Then MsgBox("Chưa có chứng từ nào.", MsgBoxStyle.Information) : Return
         Dim s = If(forward, nums.FirstOrDefault(Function(x) String.CompareOrdinal(x, soCt) > 0), nums.LastOrDefault(Function(x) String.CompareOrdinal(x, soCt) < 0))
@@ -488,7 +488,7 @@ Public NotInheritable Class InvoiceEntryForm
     ''' contract, and for each line's VAT a line on the tax account (debit when it is 133, else credit).
     ''' Refused: no line with an amount, tax without a tax account, an unknown account, a locked date.
     ''' </summary>
-    Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveButton_Click(sender As Object, e As EventArgs)
         ItemGrid.EndEdit() : bs.EndEdit()
         Dim ngay = VoucherDateEditor.Value.Date, taxAcc = TaxAccountEditor.Text.Trim(), goods = Lines().Where(Function(r) Num(r, "so_tien") <> 0).ToList()
         If goods.Count = 0 Then MsgBox("Hoá đơn chưa có dòng hàng nào có tiền.", MsgBoxStyle.Exclamation) : Return
@@ -521,7 +521,7 @@ Public NotInheritable Class InvoiceEntryForm
     End Sub
 
     ''' <summary>Deletes the voucher whose number is typed (after asking); refused in a locked month.</summary>
-    Private Sub DeleteVoucher(ByVal so As String)
+    Private Sub DeleteVoucher(so As String)
         Dim d = AccQuery("SELECT MIN(ngay_ct) FROM Ct WHERE ma_ct = @p0 AND so_ct = @p1", {maCt, so}).Rows(0)(0)
         If IsDBNull(d) Then MsgBox("Không có chứng từ " & so & ".", MsgBoxStyle.Exclamation) : Return
         If VcRefused(VcDateFault(CDate(d))) Then Return
@@ -540,12 +540,12 @@ Public NotInheritable Class InvoiceEntryForm
         If DescriptionCombo.Text = "" Then DescriptionCombo.Text = CStr(If(IsDBNull(t.Rows(0)(2)), "", t.Rows(0)(2)))
     End Sub
 
-    Private Sub OperationCodeCombo_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles OperationCodeCombo.SelectionChangeCommitted
+    Private Sub OperationCodeCombo_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles OperationCodeCombo.SelectionChangeCommitted
         BeginInvoke(New MethodInvoker(AddressOf ApplyOperation))
     End Sub
 
     ''' <summary>F2 adds a line, F3 saves, F4 shows the next voucher, F5 starts a new one, Escape closes.</summary>
-    Private Sub InvoiceEntryForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub InvoiceEntryForm_KeyDown(sender As Object, e As KeyEventArgs)
         Select Case e.KeyCode
             Case Keys.F2 : AddLine()
             Case Keys.F3 : SaveButton.PerformClick()
@@ -555,36 +555,36 @@ Public NotInheritable Class InvoiceEntryForm
         End Select
     End Sub
 
-    Private Sub InvoiceEntryForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub InvoiceEntryForm_FormClosing(sender As Object, e As FormClosingEventArgs)
         If Check_Sua AndAlso MsgBox("Chứng từ chưa lưu. Thoát?", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question) = MsgBoxResult.Cancel Then e.Cancel = True
     End Sub
 
-    Private Sub TxtMa_CT_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtMa_CT_ValueChanged(sender As Object, e As EventArgs)
         If loading OrElse tbVcthdon Is Nothing OrElse TxtMa_CT.Text.Trim() = "" Then Return
         maCt = TxtMa_CT.Text.Trim()
         CategoryLabel.Text = Lookup("SELECT ten_ct FROM dmct WHERE ma_ct = @p0", maCt)
         NewVoucher()
     End Sub
 
-    Private Sub HdKeyEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub HdKeyEditor_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter AndAlso HdKeyEditor.Text.Trim() <> "" Then LoadVoucher(maCt, HdKeyEditor.Text.Trim()) Else AccEnterTab(e)
     End Sub
 
-    Private Sub ClearTextEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ClearTextEditor_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter AndAlso ClearTextEditor.Text.Trim() <> "" Then DeleteVoucher(ClearTextEditor.Text.Trim()) Else AccEnterTab(e)
     End Sub
 
-    Private Sub TxtTTVND_TT_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TxtTTVND_TT_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then AddLine()
     End Sub
 
-    Private Sub OperationCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub OperationCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then ApplyOperation()
         AccEnterTab(e)
     End Sub
 
     ''' <summary>F2 in the contract adds one (VoucherEntryForm) and chooses it.</summary>
-    Private Sub ContractCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ContractCombo_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode <> Keys.F2 Then AccEnterTab(e) : Return
         Using f As New VoucherEntryForm()
             f.ContractNumberEdit.Text = ContractCombo.Text : f.VoucherCodeEdit.Text = CustomerCodeCombo.Text
@@ -595,55 +595,55 @@ Public NotInheritable Class InvoiceEntryForm
         e.Handled = True
     End Sub
 
-    Private Sub ContractCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ContractCombo_ValueChanged(sender As Object, e As EventArgs)
         If ContractNoCombo.Text <> ContractCombo.Text Then ContractNoCombo.Value = ContractCombo.Text
         Check_Sua = True
     End Sub
 
-    Private Sub ContractNoCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ContractNoCombo_ValueChanged(sender As Object, e As EventArgs)
         If ContractCombo.Text <> ContractNoCombo.Text Then ContractCombo.Value = ContractNoCombo.Text
     End Sub
 
-    Private Sub CustomerCodeCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CustomerCodeCombo_ValueChanged(sender As Object, e As EventArgs)
         Dim t = AccQuery("SELECT ten_kh, dia_chi, ma_so_thue FROM dmkh WHERE Ma_kh = @p0", {CustomerCodeCombo.Text.Trim()})
         If t.Rows.Count = 0 Then Return
         TxtTENKH.Text = If(t.Rows(0)(0), "").ToString() : AddressEditor.Text = If(t.Rows(0)(1), "").ToString() : TaxCodeEditor.Text = If(t.Rows(0)(2), "").ToString()
         Check_Sua = True
     End Sub
 
-    Private Sub VoucherDateEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VoucherDateEditor_ValueChanged(sender As Object, e As EventArgs)
         Vangay = VoucherDateEditor.Value.Date
         If Not Check_Sua_Ngay_hoa_HD_VAT Then InvoiceDateEditor.Value = VoucherDateEditor.Value
     End Sub
 
-    Private Sub InvoiceDateEditor_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub InvoiceDateEditor_Leave(sender As Object, e As EventArgs)
         Check_Sua_Ngay_hoa_HD_VAT = InvoiceDateEditor.Value.Date <> VoucherDateEditor.Value.Date
     End Sub
 
-    Private Sub InvoiceSerialEditor_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub InvoiceSerialEditor_Leave(sender As Object, e As EventArgs)
         InvoiceSerialEditor.Text = InvoiceSerialEditor.Text.Trim().ToUpper()
     End Sub
 
     ''' <summary>The previous saved voucher of the code.</summary>
-    Private Sub CmdQuayLai_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CmdQuayLai_Click(sender As Object, e As EventArgs)
         Browse(False)
     End Sub
 
-    Private Sub CmdQuayLai_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CmdQuayLai_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Escape Then Close()
     End Sub
 
-    Private Sub DescriptionCombo_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DescriptionCombo_Enter(sender As Object, e As EventArgs)
         DescriptionCombo.Items.Clear()
         DescriptionCombo.Items.AddRange(AccQuery("SELECT DISTINCT dien_giai FROM Ct WHERE ma_ct = @p0 AND dien_giai <> ''", {maCt}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
     End Sub
 
     ''' <summary>Transport: the cost per unit gives the total over the lines' quantity; Phân bổ adds the total to the lines' amounts by quantity.</summary>
-    Private Sub VcUnitAmountEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VcUnitAmountEditor_ValueChanged(sender As Object, e As EventArgs)
         If VcUnitAmountEditor.Focused Then VcTotalEditor.Value = VcNum(VcUnitAmountEditor) * Lines().Sum(Function(r) Num(r, "so_luong"))
     End Sub
 
-    Private Sub VcPostButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VcPostButton_Click(sender As Object, e As EventArgs)
         Dim total = VcNum(VcTotalEditor), q = Lines().Sum(Function(r) Num(r, "so_luong"))
         If total = 0 OrElse q = 0 Then MsgBox("Nhập tiền vận chuyển và số lượng hàng.", MsgBoxStyle.Exclamation) : Return
         For Each r In Lines()
@@ -654,7 +654,7 @@ Public NotInheritable Class InvoiceEntryForm
     End Sub
 
     ''' <summary>Enter in the source's code or customer lists that code's vouchers (of that customer).</summary>
-    Private Sub CopyTransactionCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CopyTransactionCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
             Fill(CopyVoucherCombo, "SELECT DISTINCT so_ct FROM Ct WHERE ma_ct = @p0 AND (@p1 = '' OR ma_kh = @p1) ORDER BY so_ct", CopyTransactionCodeCombo.Text.Trim(), CopyCustomerCodeEditor.Text.Trim())
             CopyCustomerNameEditor.Text = Lookup("SELECT ten_kh FROM dmkh WHERE Ma_kh = @p0", CopyCustomerCodeEditor.Text)
@@ -662,15 +662,15 @@ Public NotInheritable Class InvoiceEntryForm
         AccEnterTab(e)
     End Sub
 
-    Private Sub CopyCustomerCodeEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CopyCustomerCodeEditor_KeyDown(sender As Object, e As KeyEventArgs)
         CopyTransactionCodeCombo_KeyDown(sender, e)
     End Sub
 
-    Private Sub CopyVoucherCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CopyVoucherCombo_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then PreviewCopyButton.PerformClick()
     End Sub
 
-    Private Sub Grid_XemCtuCopy_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Grid_XemCtuCopy_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then CopyButton.PerformClick()
     End Sub
 
@@ -678,12 +678,12 @@ Public NotInheritable Class InvoiceEntryForm
         Return AccQuery("SELECT * FROM Ct WHERE ma_ct = @p0 AND so_ct = @p1 ORDER BY Id", {CopyTransactionCodeCombo.Text.Trim(), CopyVoucherCombo.Text.Trim()})
     End Function
 
-    Private Sub PreviewCopyButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PreviewCopyButton_Click(sender As Object, e As EventArgs)
         Grid_XemCtuCopy.DataSource = CopyQuery()
     End Sub
 
     ''' <summary>The source voucher's lines into a new voucher of this code, dated as chosen, to be saved as such.</summary>
-    Private Sub CopyButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CopyButton_Click(sender As Object, e As EventArgs)
         If Not LoadVoucher(CopyTransactionCodeCombo.Text.Trim(), CopyVoucherCombo.Text.Trim()) Then Return
         soCt = VcNextNumber(maCt) : VoucherNumberEditor.Text = soCt
         VoucherDateEditor.Value = CopyDateEditor.Value
@@ -692,368 +692,368 @@ Public NotInheritable Class InvoiceEntryForm
     End Sub
 
 
-    Private Sub HdKeyEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HdKeyEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub EurAmountEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub EurAmountEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VcUnitAmountEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub VcUnitAmountEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub txtPTVC_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub txtPTVC_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VcTotalEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub VcTotalEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VcTotalEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VcTotalEditor_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub UnitEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub UnitEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub UnitEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UnitEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub TaxAccountEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TaxAccountEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VatRateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub VatRateEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VatRateEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VatRateEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub DongTotalEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DongTotalEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DongTotalEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DongTotalEditor_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub ImportTaxEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ImportTaxEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub ImportTaxEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ImportTaxEditor_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub UsdTotalEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub UsdTotalEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub UsdTotalEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UsdTotalEditor_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub ExchangeRateEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ExchangeRateEditor_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub ExchangeRateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ExchangeRateEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtTTVND_TT_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtTTVND_TT_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub TaxDongEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TaxDongEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TaxDongEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TaxDongEditor_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub DongUnitPriceEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DongUnitPriceEditor_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub DongUnitPriceEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DongUnitPriceEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtLUONG_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TxtLUONG_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtLUONG_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtLUONG_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub VoucherDateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub VoucherDateEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub InvoiceDateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub InvoiceDateEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub InvoiceDateEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub InvoiceDateEditor_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True
     End Sub
-    Private Sub InvoiceSerialEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub InvoiceSerialEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub InvoiceSerialEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub InvoiceSerialEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub VoucherNumberEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub VoucherNumberEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VoucherNumberEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VoucherNumberEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub AddressEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub AddressEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub AddressEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub AddressEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub TaxCodeEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TaxCodeEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TaxCodeEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TaxCodeEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub TxtTENKH_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TxtTENKH_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtTENKH_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtTENKH_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub CboNv_ban_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CboNv_ban_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TransactionCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TransactionCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtGHICHU_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TxtGHICHU_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtGHICHU_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtGHICHU_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub SalesStaffEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub SalesStaffEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub SalesStaffEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SalesStaffEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub CustomerAddressEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CustomerAddressEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub CustomerAddressEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CustomerAddressEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub CustomerEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CustomerEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub InvoiceEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub InvoiceEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub PaymentMethodEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub PaymentMethodEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub PaymentCodeEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub PaymentCodeEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub LoanEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub LoanEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub ItemNameEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ItemNameEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub ItemNameEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ItemNameEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub RegionCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub RegionCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub RegionNameEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub RegionNameEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub RegionNameEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RegionNameEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub SalesAgentCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub SalesAgentCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub SalesAgentNameEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub SalesAgentNameEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub SalesAgentNameEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SalesAgentNameEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub ExportDealerCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ExportDealerCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub ImportDealerCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ImportDealerCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub ExportDealerNameEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ExportDealerNameEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub ExportDealerNameEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ExportDealerNameEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub TxtTENDTNHAN_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TxtTENDTNHAN_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtTENDTNHAN_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtTENDTNHAN_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub SaveButton_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveButton_Leave(sender As Object, e As EventArgs)
         SaveButton.BackColor = SystemColors.Control
     End Sub
-    Private Sub SaveButton_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveButton_Enter(sender As Object, e As EventArgs)
         SaveButton.BackColor = SystemColors.Highlight
     End Sub
-    Private Sub CmdQuayLai_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CmdQuayLai_Leave(sender As Object, e As EventArgs)
         CmdQuayLai.BackColor = SystemColors.Control
     End Sub
-    Private Sub CmdQuayLai_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CmdQuayLai_Enter(sender As Object, e As EventArgs)
         CmdQuayLai.BackColor = SystemColors.Highlight
     End Sub
-    Private Sub DiscountVndEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DiscountVndEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DiscountVndEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DiscountVndEditor_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub DescriptionCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DescriptionCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DescriptionCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DescriptionCombo_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub DiscountRateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DiscountRateEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DiscountRateEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DiscountRateEditor_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub ImportRateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ImportRateEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub ImportRateEditor_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ImportRateEditor_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub CopyDateEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CopyDateEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub PreviousYearEditor_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub PreviousYearEditor_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub PreviousYearEditor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PreviousYearEditor_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub DebitAccountCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DebitAccountCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DebitAccountCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DebitAccountCombo_ValueChanged(sender As Object, e As EventArgs)
         NoAccountNameLabel.Text = Lookup("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", DebitAccountCombo.Text)
     End Sub
-    Private Sub txtMADTGT_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub txtMADTGT_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub txtMADTGT_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtMADTGT_ValueChanged(sender As Object, e As EventArgs)
         NoPartnerNameLabel.Text = Lookup("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", txtMADTGT.Text)
     End Sub
-    Private Sub DebitYtcpCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DebitYtcpCombo_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub DebitYtcpCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DebitYtcpCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DebitPartnerCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DebitPartnerCombo_ValueChanged(sender As Object, e As EventArgs)
         NoDebtorNameLabel.Text = Lookup("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", DebitPartnerCombo.Text)
     End Sub
-    Private Sub DebitPartnerCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DebitPartnerCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub ContractNoCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ContractNoCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtMa_CT_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TxtMa_CT_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtLENHSX_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TxtLENHSX_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtLENHSX_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtLENHSX_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub ItemCreditCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ItemCreditCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub ItemCreditCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ItemCreditCombo_ValueChanged(sender As Object, e As EventArgs)
         CoItemNameLabel.Text = Lookup("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", ItemCreditCombo.Text)
     End Sub
-    Private Sub WorkshopCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub WorkshopCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub WorkshopCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub WorkshopCombo_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub txtMAYTCPCO_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub txtMAYTCPCO_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub txtMAYTCPCO_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtMAYTCPCO_ValueChanged(sender As Object, e As EventArgs)
         CoPartnerNameLabel.Text = txtMAYTCPCO.Text
     End Sub
-    Private Sub SerialCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub SerialCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub SerialCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SerialCombo_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub CreditPartnerCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CreditPartnerCombo_ValueChanged(sender As Object, e As EventArgs)
         CoDebtorNameLabel.Text = Lookup("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", CreditPartnerCombo.Text)
     End Sub
-    Private Sub CreditPartnerCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CreditPartnerCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub CreditAccountHhCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CreditAccountHhCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub CreditAccountHhCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CreditAccountHhCombo_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub CreditAccountCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CreditAccountCombo_ValueChanged(sender As Object, e As EventArgs)
         CoAccountNameLabel.Text = Lookup("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", CreditAccountCombo.Text)
     End Sub
-    Private Sub CreditAccountCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CreditAccountCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub txtMADMNO_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub txtMADMNO_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub txtMADMNO_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtMADMNO_ValueChanged(sender As Object, e As EventArgs)
         NoItemNameLabel.Text = Lookup("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", txtMADMNO.Text)
         ShowTotals()
     End Sub
-    Private Sub txtMADMNO_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtMADMNO_Click(sender As Object, e As EventArgs)
         txtMADMNO.DroppedDown = True
     End Sub
-    Private Sub ImeiCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ImeiCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub ImeiCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ImeiCombo_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub LcgtCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub LcgtCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub LcgtCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub LcgtCombo_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub txtHDVAT_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub txtHDVAT_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub txtHDVAT_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtHDVAT_Enter(sender As Object, e As EventArgs)
         sender.SelectAll()
     End Sub
-    Private Sub txtMa_tt_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub txtMa_tt_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub txtMa_tt_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtMa_tt_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub TxtSoPGH_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtSoPGH_ValueChanged(sender As Object, e As EventArgs)
         Check_Sua = True : ShowTotals()
     End Sub
-    Private Sub CustomerCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CustomerCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub SubCustomerCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub SubCustomerCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
 End Class

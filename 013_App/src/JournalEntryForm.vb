@@ -18,7 +18,7 @@ Partial Public NotInheritable Class JournalEntryForm
     ''' Adds the entry to the catalog of entries (Dm_nghiep_vu) that the invoice form offers by
     ''' operation code. Refused: no code, a code taken, an account not in the chart.
     ''' </summary>
-    Private Sub AddButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddButton.Click
+    Private Sub AddButton_Click(sender As Object, e As EventArgs) Handles AddButton.Click
         Dim code = OperationCodeEditor.Text.Trim(), tk = VcUnknownAccount(DebitAccountEditor.Text, CreditAccountEditor.Text)
         If code = "" Then MsgBox("Nhập mã nghiệp vụ.", MsgBoxStyle.Exclamation) : OperationCodeEditor.Focus() : Return
         If tk IsNot Nothing Then MsgBox("Tài khoản '" & tk & "' không có trong danh mục.", MsgBoxStyle.Exclamation) : Return
@@ -37,11 +37,11 @@ Partial Public NotInheritable Class JournalEntryForm
         OperationCodeEditor.Focus()
     End Sub
 
-    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click
+    Private Sub ExitButton_Click(sender As Object, e As EventArgs) Handles ExitButton.Click
         Close()
     End Sub
 
-    Private Sub JournalEntryForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub JournalEntryForm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then Close() Else If TypeOf ActiveControl Is Infragistics.Win.UltraWinEditors.UltraTextEditor Then AccEnterTab(e)
     End Sub
 

@@ -66,7 +66,7 @@ Public NotInheritable Class PayableVoucherForm
     Dim dtFind As System.Data.DataTable
 #End Region
 
-    Private Sub PayableVoucherForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PayableVoucherForm_Load(sender As Object, e As EventArgs)
         cnndct = NewConnection()
         sMa_ctCTu = "PC"
         AccFill(CategoryLookup, AccountForms.SqlAccounts)
@@ -77,7 +77,7 @@ Public NotInheritable Class PayableVoucherForm
     End Sub
 
     ''' <summary>The lines of payment voucher so (none for a new number), editable in the grid.</summary>
-    Private Sub LoadVoucher(ByVal so As String)
+    Private Sub LoadVoucher(so As String)
         sMa_KTCTu = so
         HeaderLabel.Text = "Số " & so
         daLMoi = New SqlDataAdapter("SELECT Id, ngay_ct, dien_giai, tk_no, ma_dtpn_no, so_tien, tk_co FROM Ct WHERE ma_ct = @p0 AND so_ct = @p1 ORDER BY Id", cnndct)
@@ -99,13 +99,13 @@ Public NotInheritable Class PayableVoucherForm
     End Sub
 
     ''' <summary>The lines added, changed and deleted since the voucher was shown.</summary>
-    Private Sub ShowPending(ByVal sender As Object, ByVal e As DataRowChangeEventArgs)
+    Private Sub ShowPending(sender As Object, e As DataRowChangeEventArgs)
         Dim n = Function(s As DataRowState) dtLMoi.Rows.Cast(Of DataRow)().Count(Function(r) r.RowState = s)
         AddWaitEdit.Text = n(DataRowState.Added).ToString() : EditWaitEdit.Text = n(DataRowState.Modified).ToString() : DeleteWaitEdit.Text = n(DataRowState.Deleted).ToString()
     End Sub
 
     ''' <summary>Insert adds a line dated and described as the one before (or the working date); Delete removes the line in focus.</summary>
-    Private Sub DetailGrid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DetailGrid_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Insert Then
             Dim prev = dtLMoi.Rows.Cast(Of DataRow)().LastOrDefault(Function(r) r.RowState <> DataRowState.Deleted)
             dtLMoi.Rows.Add(Nothing, If(prev Is Nothing, G.Von_bang_ngay.Date, prev("ngay_ct")), If(prev Is Nothing, Nothing, prev("dien_giai")), Nothing, Nothing, 0D)
@@ -120,7 +120,7 @@ Public NotInheritable Class PayableVoucherForm
     ''' chosen is credited. Refused: no credit account, no line, an amount not above 0, an unknown
     ''' account, a line dated in a locked month or closed books.
     ''' </summary>
-    Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveButton_Click(sender As Object, e As EventArgs)
         DetailGrid.EndEdit()
         sTKCoCTu = AccValue(CategoryLookup)
         Dim lines = dtLMoi.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
@@ -135,41 +135,41 @@ Public NotInheritable Class PayableVoucherForm
     End Sub
 
     ''' <summary>The next saved payment voucher of the month and user chosen (any month, any user when checked); after the last, the first.</summary>
-    Private Sub NextButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub NextButton_Click(sender As Object, e As EventArgs)
         Dim nums = AccQuery("SELECT DISTINCT so_ct FROM Ct WHERE ma_ct = @p0 AND (@p1 = 1 OR MONTH(ngay_ct) = @p2) AND (@p3 = 1 OR nguoi_lap = @p4) ORDER BY so_ct",
             {sMa_ctCTu, If(AllDocumentsCheck.Checked, 1, 0), CInt(Val(MonthCombo.Text)), If(AllUsersCheck.Checked, 1, 0), UserCombo.Text}).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToList()
         If nums.Count = 0 Then MsgBox("Không có phiếu chi nào.", MsgBoxStyle.Information) : Return
         LoadVoucher(If(nums.FirstOrDefault(Function(x) String.CompareOrdinal(x, sMa_KTCTu) > 0), nums(0)))
     End Sub
 
-    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ExitButton_Click(sender As Object, e As EventArgs)
         Close()
     End Sub
 
-    Private Sub PayableVoucherForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub PayableVoucherForm_FormClosing(sender As Object, e As FormClosingEventArgs)
         If dtLMoi IsNot Nothing AndAlso dtLMoi.GetChanges() IsNot Nothing AndAlso MsgBox("Phiếu chi chưa lưu. Thoát?", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question) = MsgBoxResult.Cancel Then e.Cancel = True
         If Not e.Cancel AndAlso cnndct IsNot Nothing Then cnndct.Dispose()
     End Sub
 
-    Private Sub CategoryLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CategoryLookup_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DeleteWaitEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DeleteWaitEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DeleteWaitEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DeleteWaitEdit_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub EditWaitEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub EditWaitEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub EditWaitEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub EditWaitEdit_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub MonthCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub MonthCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub UserCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub UserCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
 

@@ -7,7 +7,7 @@ Partial Public NotInheritable Class VoucherEntryForm
         InitializeComponent()
     End Sub
 
-    Private Sub Dddk_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Dddk621Edit.TextChanged, Dddk622Edit.TextChanged, Dddk623Edit.TextChanged, Dddk627Edit.TextChanged
+    Private Sub Dddk_TextChanged(sender As Object, e As EventArgs) Handles Dddk621Edit.TextChanged, Dddk622Edit.TextChanged, Dddk623Edit.TextChanged, Dddk627Edit.TextChanged
         TotalDddkEdit.Text = (VcNum(Dddk621Edit) + VcNum(Dddk622Edit) + VcNum(Dddk623Edit) + VcNum(Dddk627Edit)).ToString("N0")
     End Sub
 
@@ -15,7 +15,7 @@ Partial Public NotInheritable Class VoucherEntryForm
     ''' Adds the contract to Vc_hop_dong (the contracts the invoice form offers), with its opening
     ''' work in progress. Refused: no number, a number taken, a date not dd/MM/yyyy.
     ''' </summary>
-    Private Sub AddButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddButton.Click
+    Private Sub AddButton_Click(sender As Object, e As EventArgs) Handles AddButton.Click
         Dim so = ContractNumberEdit.Text.Trim(), ngay As Date, ngay632 As Date
         Dim fmt = Function(t As Control, ByRef d As Date) t.Text.Trim() = "" OrElse Date.TryParseExact(t.Text.Trim(), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, d)
         Dim fault = If(so = "", "Nhập số hợp đồng.", If(CInt(AccQuery("SELECT COUNT(*) FROM Vc_hop_dong WHERE So_hop_dong = @p0", {so}).Rows(0)(0)) > 0, "Hợp đồng '" & so & "' đã có.",
@@ -31,7 +31,7 @@ Partial Public NotInheritable Class VoucherEntryForm
         If Not Modal Then Close()
     End Sub
 
-    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click
+    Private Sub ExitButton_Click(sender As Object, e As EventArgs) Handles ExitButton.Click
         Close()
     End Sub
 End Class

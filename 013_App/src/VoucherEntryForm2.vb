@@ -52,7 +52,7 @@ Public NotInheritable Class VoucherEntryForm2
 
     Private busy As Boolean
 
-    Private Sub VoucherEntryForm2_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VoucherEntryForm2_Load(sender As Object, e As EventArgs)
         taoketnoi(cnnc)
         da = New SqlDataAdapter(AccountForms.SqlAccounts, cnnc)
         dt = New DataTable
@@ -68,7 +68,7 @@ Public NotInheritable Class VoucherEntryForm2
     ''' tax = both lines after discount x VAT rate (or as typed); total = goods after discount + tax
     ''' (a total typed leaves the difference as another amount).
     ''' </summary>
-    Private Sub Recalc(ByVal changed As Object)
+    Private Sub Recalc(changed As Object)
         If busy Then Return
         busy = True
         Try
@@ -92,7 +92,7 @@ Public NotInheritable Class VoucherEntryForm2
     End Sub
 
     ''' <summary>Saves the invoice's lines (code GT, working date) with their share of the tax. Refused: no goods amount, an unknown account, a locked date.</summary>
-    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OkButton_Click(sender As Object, e As EventArgs)
         Recalc(Nothing)
         If Tien_Hang_Truoc_KC1 <= 0 Then MsgBox("Nhập tiền hàng.", MsgBoxStyle.Exclamation) : TxtTienhang1.Focus() : Return
         Dim two = Tien_Hang_Truoc_KC2 > 0, ngay = G.Von_bang_ngay.Date
@@ -113,100 +113,100 @@ Public NotInheritable Class VoucherEntryForm2
         Recalc(Nothing)
     End Sub
 
-    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ExitButton_Click(sender As Object, e As EventArgs)
         Close()
     End Sub
-    Private Sub DebitAccountLookup1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DebitAccountLookup1_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub CreditAccountLookup1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CreditAccountLookup1_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtTienhang1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TxtTienhang1_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TxtTienhang1_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtTienhang1_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub TxtTienhang1_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TxtTienhang1_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub DiscountRate1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DiscountRate1_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DiscountRate1_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DiscountRate1_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub DiscountRate1_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DiscountRate1_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub DiscountAmount1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DiscountAmount1_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DiscountAmount1_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DiscountAmount1_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub DiscountAmount1_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DiscountAmount1_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub GoodsAfterDiscount1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub GoodsAfterDiscount1_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub GoodsAfterDiscount1_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub GoodsAfterDiscount1_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub GoodsAfterDiscount1_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub GoodsAfterDiscount1_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub VatRate_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub VatRate_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VatRate_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VatRate_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub VatRate_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VatRate_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub TotalTax_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub TotalTax_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub TotalTax_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TotalTax_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub TotalTax_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TotalTax_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub GrandTotal_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub GrandTotal_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub GrandTotal_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub GrandTotal_EditValueChanged(sender As Object, e As EventArgs)
         Recalc(sender)
     End Sub
-    Private Sub GrandTotal_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub GrandTotal_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub DescriptionEdit1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DescriptionEdit1_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DescriptionEdit2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DescriptionEdit2_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub GoodsAfterDiscountEdit2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub GoodsAfterDiscountEdit2_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DiscountAmountEdit2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DiscountAmountEdit2_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DiscountRateEdit2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DiscountRateEdit2_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub GoodsAmountEdit2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub GoodsAmountEdit2_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub CreditAccountLookup2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CreditAccountLookup2_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DebitAccountLookup2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DebitAccountLookup2_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
 End Class

@@ -57,7 +57,7 @@ Public Class VoucherForm
         AddHandler SerialInvoiceEdit.Enter, AddressOf SerialInvoiceEdit_Enter
     End Sub
 
-    Private Sub VoucherForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VoucherForm_Load(sender As Object, e As EventArgs)
         cnStr = NewConnection()
         db_Name = tenDB
         AccFill(CustomerCodeLookup, AccountForms.SqlPartners)
@@ -83,7 +83,7 @@ Public Class VoucherForm
     End Sub
 
     ''' <summary>The customer's sales vouchers (goods lines on the partner's debit) to return against.</summary>
-    Private Sub CustomerCodeLookup_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CustomerCodeLookup.EditValueChanged
+    Private Sub CustomerCodeLookup_EditValueChanged(sender As Object, e As EventArgs) Handles CustomerCodeLookup.EditValueChanged
         Ma_Kh_Hd_Pass = AccValue(CustomerCodeLookup)
         CustomerNameEdit.Text = VcText("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", Ma_Kh_Hd_Pass)
         InvoiceNumberLookup.Properties.ValueMember = "so_ct" : InvoiceNumberLookup.Properties.DisplayMember = "so_ct"
@@ -91,7 +91,7 @@ Public Class VoucherForm
     End Sub
 
     ''' <summary>The goods lines of the sales voucher chosen, with their unit price and rates.</summary>
-    Private Sub ViewButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ViewButton_Click(sender As Object, e As EventArgs)
         Id_ChungTu_Hd = AccValue(InvoiceNumberLookup)
         If Id_ChungTu_Hd = "" Then MsgBox("Chọn chứng từ bán.", MsgBoxStyle.Exclamation) : Return
         Dim t = AccQuery("SELECT ma_vt, so_luong, so_tien, tien_thue, chiet_khau, so_hoadon, serial_hd, ngay_ct FROM Ct WHERE so_ct = @p0 AND ma_vt IS NOT NULL ORDER BY Id", {Id_ChungTu_Hd})
@@ -110,7 +110,7 @@ Public Class VoucherForm
     ''' account when one is given. Refused: no customer, nothing returned, more than was sold, an
     ''' unknown account, a date not dd/MM/yyyy or locked.
     ''' </summary>
-    Private Sub AccountingButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub AccountingButton_Click(sender As Object, e As EventArgs)
         DetailGrid.EndEdit()
         Dim lines = Dt_Ct.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted AndAlso CDec(r("sl_tra")) > 0).ToList()
         Dim over = lines.FirstOrDefault(Function(r) OptKhongTheoHD = 0 AndAlso CDec(r("sl_tra")) > CDec(r("so_luong")))
@@ -139,13 +139,13 @@ Public Class VoucherForm
     End Sub
 
     ''' <summary>Without an invoice the lines are typed in (Insert adds one) and may return any quantity.</summary>
-    Private Sub NoInvoiceCheck_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub NoInvoiceCheck_CheckedChanged(sender As Object, e As EventArgs)
         OptKhongTheoHD = If(NoInvoiceCheck.Checked, 1, 0)
         InvoiceNumberLookup.Enabled = Not NoInvoiceCheck.Checked : ViewButton.Enabled = Not NoInvoiceCheck.Checked
         NewVoucher()
     End Sub
 
-    Private Sub DetailGrid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DetailGrid_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Insert AndAlso OptKhongTheoHD = 1 Then
             Dt_Ct.Rows.Add(Dt_Ct.NewRow())
         ElseIf e.KeyCode = Keys.Delete AndAlso Not DetailGrid.IsCurrentCellInEditMode AndAlso DetailGridView.GetFocusedDataRow() IsNot Nothing Then
@@ -153,72 +153,72 @@ Public Class VoucherForm
         End If
     End Sub
 
-    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ExitButton_Click(sender As Object, e As EventArgs)
         Close()
     End Sub
 
-    Private Sub VoucherForm_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+    Private Sub VoucherForm_FormClosed(sender As Object, e As FormClosedEventArgs)
         If cnStr IsNot Nothing Then cnStr.Dispose()
     End Sub
 
-    Private Sub VoucherDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub VoucherDateEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VoucherDateEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VoucherDateEdit_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub VoucherNumberEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub VoucherNumberEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VoucherNumberEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VoucherNumberEdit_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub VoucherTypeEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub VoucherTypeEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub VoucherTypeEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub VoucherTypeEdit_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub InvoiceDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub InvoiceDateEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub InvoiceDateEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub InvoiceDateEdit_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub InvoiceNumberEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub InvoiceNumberEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub InvoiceNumberEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub InvoiceNumberEdit_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
-    Private Sub CustomerNameEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CustomerNameEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub PaymentDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub PaymentDateEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub InvoiceNumberLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub InvoiceNumberLookup_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DatabaseCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DatabaseCombo_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub CustomerCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CustomerCodeLookup_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DebitAccountEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DebitAccountEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub CreditAccountEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub CreditAccountEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub DiscountAccountEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DiscountAccountEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub SerialInvoiceEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub SerialInvoiceEdit_KeyDown(sender As Object, e As KeyEventArgs)
         AccEnterTab(e)
     End Sub
-    Private Sub SerialInvoiceEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SerialInvoiceEdit_Enter(sender As Object, e As EventArgs)
         CType(sender, TextBox).SelectAll()
     End Sub
 
