@@ -45,6 +45,7 @@ Public NotInheritable Class ReportPrintForm6
     Private Sub ReportPrintForm6_Load(ByVal sender As Object, ByVal e As EventArgs)
         ft.Lookup(ComboAccount, SqlAccounts) : ft.Lookup(ComboDealer, SqlPartners)
         ft.Lookup(ComboContract, "SELECT So_hop_dong FROM Vc_hop_dong UNION SELECT so_hop_dong FROM Ct WHERE so_hop_dong <> '' ORDER BY 1")
+        ComboAccount.SelectedIndex = -1 : ComboDealer.SelectedIndex = -1 : ComboContract.SelectedIndex = -1
         OptionSetMultiple.CheckedIndex = 1 : OptionSetLanguage.CheckedIndex = 0 : OptionSetCurrency.CheckedIndex = 0
         ComboMonth.SelectedIndex = G.Von_bang_ngay.Month - 1
         DateTimePrintDate.Value = Today

@@ -92,4 +92,51 @@ Public Class DebtBookTests
         Assert.Equal({"HD-01", ""}, Col(t, "Ma"))
         Assert.Equal({2000000D, 2000000D}, Amounts(t, "Dn_cuoi"))
     End Sub
+
+    <Fact>
+    Public Sub ForeignCurrencyBookShowsTheOriginalCurrencyBesideVnd()
+        Dim f As New ReportPrintForm7()
+        Dim t = Shown(f, Sub(x)
+                             TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, ma_dtpn_no, tk_co, so_tien, tien_nt) VALUES ('HD', 'HD0006', @p0, '131', 'KH01', '511', 2500000, 100)", #3/20/2026#)
+                             x.AccountLookup.EditValue = "131" : x.PartnerLookup.EditValue = "KH01"
+                             x.PrintButton.PerformClick()
+                         End Sub)
+        Assert.Equal({"", "HD0002", "PT0003", "HD0006", ""}, Col(t, "so_ct"))
+        Assert.Equal({0D, 0D, 0D, 100D, 100D}, Amounts(t, "Du"))
+        Assert.Equal({5000000D, 7000000D, 4000000D, 6500000D, 6500000D}, Amounts(t, "Du_vnd"))
+    End Sub
+
+    <Fact>
+    Public Sub MonthlyDebtsGiveEachPartnersBalanceAtEachMonthsEnd()
+        Dim t = Shown(New ReportPrintForm13(), Sub(f)
+                                                   f.AccountCombo.Value = "131" : f.MonthTypeOptions.CheckedIndex = 1 : f.FromMonthCombo.SelectedIndex = 1
+                                                   f.PrintButton.PerformClick()
+                                               End Sub)
+        Assert.Equal({"KH01", "KH02", ""}, Col(t, "Ma"))
+        Assert.Equal({5000000D, 0D, 5000000D}, Amounts(t, "T02"))
+        Assert.Equal({4000000D, 1000000D, 5000000D}, Amounts(t, "T03"))
+    End Sub
+
+    <Fact>
+    Public Sub DebtListGoesGroupByGroupWithTheirTotals()
+        Dim f As New ReportPrintForm14()
+        Dim t = Print(f, f.PrintButton, f.AllAccountsCheck, True)
+        Assert.Equal({"N1", "N1", "N2", "N2", ""}, Col(t, "Nhom"))
+        Assert.Equal({"KH01", "", "KH02", "", ""}, Col(t, "Ma"))
+        Assert.Equal({4000000D, 4000000D, 0D, 0D, 4000000D}, Amounts(t, "Dn_cuoi"))
+        Assert.Equal({0D, 0D, 3000000D, 3000000D, 3000000D}, Amounts(t, "Dc_cuoi"))
+    End Sub
+
+    <Fact>
+    Public Sub BookWithoutAccountIsRefused()
+        AccountFormsTests.Seed()
+        AccountForms.AccLastReport = Nothing
+        Using f As New ReportPrintForm10(), boxes As New MessageBoxes()
+            f.Show()
+            f.TxtMadtpnNoTp.EditValue = "KH01"
+            f.CmdIn.PerformClick()
+            Assert.Equal({"Chưa chọn tài khoản."}, boxes.Texts)
+        End Using
+        Assert.Null(AccountForms.AccLastReport)
+    End Sub
 End Class
