@@ -71,252 +71,96 @@ Partial Class CustomerReportForm
         PrintButton = New SimpleButton()
         ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'LabelControl5
-        '
         LabelControl5.Location = New Point(12, 10)
         LabelControl5.Text = "CÔNG NỢ THEO KHÁCH HÀNG"
         LabelControl5.Font = New Font("Tahoma", 10!, FontStyle.Bold)
-        '
-        'DatabaseListLabel
-        '
         DatabaseListLabel.Location = New Point(300, 12)
         DatabaseListLabel.Text = ""
-        '
-        'DateGroup
-        '
         DateGroup.Bounds = New Rectangle(12, 36, 536, 84)
         DateGroup.Text = "Thời gian"
         DateGroup.Controls.AddRange(New Control() {MonthLabel, MonthCombo, PeriodLabel, FromDateText, lbl_NgayCT, ToDateText, DateCaptionLabel, PrintDateText})
-        '
-        'MonthLabel
-        '
         MonthLabel.Location = New Point(10, 28)
         MonthLabel.Text = "Tháng"
-        '
-        'MonthCombo
-        '
         MonthCombo.Bounds = New Rectangle(70, 25, 60, 20)
         MonthCombo.Properties.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        '
-        'PeriodLabel
-        '
         PeriodLabel.Location = New Point(145, 28)
         PeriodLabel.Text = "Từ ngày"
-        '
-        'FromDateText
-        '
         FromDateText.Bounds = New Rectangle(200, 25, 90, 20)
-        '
-        'lbl_NgayCT
-        '
         lbl_NgayCT.Location = New Point(305, 28)
         lbl_NgayCT.Text = "Đến ngày"
-        '
-        'ToDateText
-        '
         ToDateText.Bounds = New Rectangle(365, 25, 90, 20)
-        '
-        'DateCaptionLabel
-        '
         DateCaptionLabel.Location = New Point(10, 56)
         DateCaptionLabel.Text = "Ngày in"
-        '
-        'PrintDateText
-        '
         PrintDateText.Bounds = New Rectangle(70, 53, 90, 20)
-        '
-        'FilterGroup
-        '
         FilterGroup.Bounds = New Rectangle(12, 126, 536, 110)
         FilterGroup.Text = "Khách hàng"
         FilterGroup.Controls.AddRange(New Control() {CustomerCodeLabel, CustomerCodeLookup, CustomerCodeCaption, CustomerGroupText, LabelControl4, GroupCodeLookup, LabelControl8, GroupCodeMainLookup, LabelControl7, InvoiceNumberLookup})
-        '
-        'CustomerCodeLabel
-        '
         CustomerCodeLabel.Location = New Point(10, 28)
         CustomerCodeLabel.Text = "Khách hàng"
-        '
-        'CustomerCodeLookup
-        '
         CustomerCodeLookup.Bounds = New Rectangle(95, 25, 170, 20)
-        '
-        'CustomerCodeGridView
-        '
         CustomerCodeLookup.Properties.View = CustomerCodeGridView
-        '
-        'CustomerCodeCaption
-        '
         CustomerCodeCaption.Location = New Point(280, 28)
         CustomerCodeCaption.Text = "Mã bắt đầu bằng"
-        '
-        'CustomerGroupText
-        '
         CustomerGroupText.Bounds = New Rectangle(380, 25, 140, 20)
-        '
-        'LabelControl4
-        '
         LabelControl4.Location = New Point(10, 54)
         LabelControl4.Text = "Nhóm"
-        '
-        'GroupCodeLookup
-        '
         GroupCodeLookup.Bounds = New Rectangle(95, 51, 170, 20)
-        '
-        'GroupCodeGridView
-        '
         GroupCodeLookup.Properties.View = GroupCodeGridView
-        '
-        'LabelControl8
-        '
         LabelControl8.Location = New Point(280, 54)
         LabelControl8.Text = "Nhóm chính"
-        '
-        'GroupCodeMainLookup
-        '
         GroupCodeMainLookup.Bounds = New Rectangle(380, 51, 140, 20)
-        '
-        'GroupCodeMainGridView
-        '
         GroupCodeMainLookup.Properties.View = GroupCodeMainGridView
-        '
-        'LabelControl7
-        '
         LabelControl7.Location = New Point(10, 80)
         LabelControl7.Text = "Số hoá đơn"
-        '
-        'InvoiceNumberLookup
-        '
         InvoiceNumberLookup.Bounds = New Rectangle(95, 77, 170, 20)
-        '
-        'InvoiceNumberGridView
-        '
         InvoiceNumberLookup.Properties.View = InvoiceNumberGridView
-        '
-        'SalesAgentGroup
-        '
         SalesAgentGroup.Bounds = New Rectangle(12, 242, 536, 50)
         SalesAgentGroup.Text = "Nhân viên tiếp thị"
         SalesAgentGroup.Controls.AddRange(New Control() {SalesAgentLookup})
-        '
-        'SalesAgentLookup
-        '
         SalesAgentLookup.Bounds = New Rectangle(95, 22, 170, 20)
-        '
-        'SalesAgentGridView
-        '
         SalesAgentLookup.Properties.View = SalesAgentGridView
-        '
-        'AccountGroupControl
-        '
         AccountGroupControl.Bounds = New Rectangle(12, 298, 536, 150)
         AccountGroupControl.Text = "Tài khoản"
         AccountGroupControl.Controls.AddRange(New Control() {AccountCodeCaptionLabel, AccountCodeLookupEdit, AccountListLabel, AccountListText, SelectAccountsButton, InterestByAccountCheck, PrintAllAccountsCheck, PrintSubAccountsCheck, DeductReceivableCheck, Opt_XuLyBuTruKH, SyncOffsetCheck, Opt_GopTheoMadtpn})
-        '
-        'AccountCodeCaptionLabel
-        '
         AccountCodeCaptionLabel.Location = New Point(10, 28)
         AccountCodeCaptionLabel.Text = "Tài khoản"
-        '
-        'AccountCodeLookupEdit
-        '
         AccountCodeLookupEdit.Bounds = New Rectangle(95, 25, 170, 20)
-        '
-        'AccountCodeGridView
-        '
         AccountCodeLookupEdit.Properties.View = AccountCodeGridView
-        '
-        'AccountListLabel
-        '
         AccountListLabel.Location = New Point(10, 54)
         AccountListLabel.Text = "Tài khoản in"
-        '
-        'AccountListText
-        '
         AccountListText.Bounds = New Rectangle(95, 51, 320, 20)
-        '
-        'SelectAccountsButton
-        '
         SelectAccountsButton.Bounds = New Rectangle(425, 49, 100, 24)
         SelectAccountsButton.Text = "Chọn TK"
-        '
-        'InterestByAccountCheck
-        '
         InterestByAccountCheck.Bounds = New Rectangle(10, 78, 250, 20)
         InterestByAccountCheck.Text = "In theo danh sách tài khoản"
-        '
-        'PrintAllAccountsCheck
-        '
         PrintAllAccountsCheck.Bounds = New Rectangle(270, 78, 250, 20)
         PrintAllAccountsCheck.Text = "In tất cả tài khoản công nợ"
-        '
-        'PrintSubAccountsCheck
-        '
         PrintSubAccountsCheck.Bounds = New Rectangle(10, 100, 250, 20)
         PrintSubAccountsCheck.Text = "Gồm tài khoản con"
-        '
-        'DeductReceivableCheck
-        '
         DeductReceivableCheck.Bounds = New Rectangle(270, 100, 250, 20)
         DeductReceivableCheck.Text = "Trừ chiết khấu vào phải thu"
-        '
-        'Opt_XuLyBuTruKH
-        '
         Opt_XuLyBuTruKH.Bounds = New Rectangle(10, 122, 170, 20)
         Opt_XuLyBuTruKH.Text = "Bù trừ khách hàng"
-        '
-        'SyncOffsetCheck
-        '
         SyncOffsetCheck.Bounds = New Rectangle(185, 122, 170, 20)
         SyncOffsetCheck.Text = "Bù trừ đồng thời"
-        '
-        'Opt_GopTheoMadtpn
-        '
         Opt_GopTheoMadtpn.Bounds = New Rectangle(360, 122, 170, 20)
         Opt_GopTheoMadtpn.Text = "Gộp theo mã đối tượng"
-        '
-        'OptionsGroup
-        '
         OptionsGroup.Bounds = New Rectangle(12, 454, 536, 70)
         OptionsGroup.Text = "Tuỳ chọn"
         OptionsGroup.Controls.AddRange(New Control() {CurrencyRadio, LanguageRadio, PrintTemplateRadio})
-        '
-        'CurrencyRadio
-        '
         CurrencyRadio.Bounds = New Rectangle(8, 22, 170, 42)
         CurrencyRadio.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "VNĐ"), New RadioGroupItem(1, "Ngoại tệ")})
-        '
-        'LanguageRadio
-        '
         LanguageRadio.Bounds = New Rectangle(183, 22, 170, 42)
         LanguageRadio.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Tiếng Việt"), New RadioGroupItem(1, "Tiếng Anh")})
-        '
-        'PrintTemplateRadio
-        '
         PrintTemplateRadio.Bounds = New Rectangle(358, 22, 170, 42)
         PrintTemplateRadio.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Tổng hợp"), New RadioGroupItem(1, "Chi tiết")})
-        '
-        'ProgressBar
-        '
         ProgressBar.Bounds = New Rectangle(12, 532, 536, 14)
-        '
-        'LoadAllComboButton
-        '
         LoadAllComboButton.Bounds = New Rectangle(12, 560, 110, 26)
         LoadAllComboButton.Text = "Nạp danh mục"
-        '
-        'PrintButton
-        '
         PrintButton.Bounds = New Rectangle(378, 560, 80, 26)
         PrintButton.Text = "In"
-        '
-        'ExitButton
-        '
         ExitButton.Bounds = New Rectangle(468, 560, 80, 26)
         ExitButton.Text = "Thoát"
-        '
-        'CustomerReportForm
-        '
         ClientSize = New Size(560, 610)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -50,142 +50,55 @@ Partial Class OpeningBalanceForm
         ProgressBar = New ProgressBarControl()
         ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'TabControl
-        '
         TabControl.Bounds = New Rectangle(12, 12, 536, 490)
         TabControl.Controls.AddRange(New Control() {FirstTabPage, SecondTabPage})
-        '
-        'FirstTabPage
-        '
         FirstTabPage.Text = "Số dư"
         FirstTabPage.Controls.AddRange(New Control() {FilterGroupBox, ProcessBalanceButton, LoadGridButton, ImportButton, DeleteOldButton, InfoLabel, Grid})
-        '
-        'FilterGroupBox
-        '
         FilterGroupBox.Bounds = New Rectangle(8, 8, 512, 134)
         FilterGroupBox.Text = "Điều kiện"
         FilterGroupBox.Controls.AddRange(New Control() {DatabaseListLabel, txt_thang, VoucherDateLabel, FromDateEdit, AccountLabel, ToDateEdit, AccountCodeLabel, AccountCodeLookup, lbl_Madtpn, PartnerCodeLookup})
-        '
-        'DatabaseListLabel
-        '
         DatabaseListLabel.Location = New Point(10, 24)
         DatabaseListLabel.Text = "Tháng"
-        '
-        'txt_thang
-        '
         txt_thang.Bounds = New Rectangle(90, 21, 60, 20)
         txt_thang.Properties.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        '
-        'VoucherDateLabel
-        '
         VoucherDateLabel.Location = New Point(10, 50)
         VoucherDateLabel.Text = "Từ ngày"
-        '
-        'FromDateEdit
-        '
         FromDateEdit.Bounds = New Rectangle(90, 47, 90, 20)
-        '
-        'AccountLabel
-        '
         AccountLabel.Location = New Point(200, 50)
         AccountLabel.Text = "Đến ngày"
-        '
-        'ToDateEdit
-        '
         ToDateEdit.Bounds = New Rectangle(260, 47, 90, 20)
-        '
-        'AccountCodeLabel
-        '
         AccountCodeLabel.Location = New Point(10, 76)
         AccountCodeLabel.Text = "Tài khoản"
-        '
-        'AccountCodeLookup
-        '
         AccountCodeLookup.Bounds = New Rectangle(90, 73, 150, 20)
-        '
-        'AccountCodeView
-        '
         AccountCodeLookup.Properties.View = AccountCodeView
-        '
-        'lbl_Madtpn
-        '
         lbl_Madtpn.Location = New Point(10, 102)
         lbl_Madtpn.Text = "Đối tượng"
-        '
-        'PartnerCodeLookup
-        '
         PartnerCodeLookup.Bounds = New Rectangle(90, 99, 250, 20)
-        '
-        'PartnerCodeView
-        '
         PartnerCodeLookup.Properties.View = PartnerCodeView
-        '
-        'ProcessBalanceButton
-        '
         ProcessBalanceButton.Bounds = New Rectangle(8, 150, 120, 26)
         ProcessBalanceButton.Text = "Tính số dư"
-        '
-        'LoadGridButton
-        '
         LoadGridButton.Bounds = New Rectangle(136, 150, 120, 26)
         LoadGridButton.Text = "Xem số dư đã ghi"
-        '
-        'ImportButton
-        '
         ImportButton.Bounds = New Rectangle(264, 150, 120, 26)
         ImportButton.Text = "Ghi số dư"
-        '
-        'DeleteOldButton
-        '
         DeleteOldButton.Bounds = New Rectangle(392, 150, 120, 26)
         DeleteOldButton.Text = "Xoá số dư đã ghi"
-        '
-        'InfoLabel
-        '
         InfoLabel.Location = New Point(8, 186)
         InfoLabel.Text = ""
-        '
-        'Grid
-        '
         Grid.Bounds = New Rectangle(8, 206, 512, 250)
-        '
-        'DataGridView
-        '
         Grid.MainView = DataGridView
-        '
-        'SecondTabPage
-        '
         SecondTabPage.Text = "Tuỳ chọn"
         SecondTabPage.Controls.AddRange(New Control() {OptionsGroup, Cmd_LuuToTable})
-        '
-        'OptionsGroup
-        '
         OptionsGroup.Bounds = New Rectangle(8, 8, 512, 70)
         OptionsGroup.Text = "Số dư lấy"
         OptionsGroup.Controls.AddRange(New Control() {BalanceOptions})
-        '
-        'BalanceOptions
-        '
         BalanceOptions.Bounds = New Rectangle(8, 22, 300, 42)
         BalanceOptions.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Cuối kỳ (đầu kỳ sau)"), New RadioGroupItem(1, "Đầu kỳ")})
-        '
-        'Cmd_LuuToTable
-        '
         Cmd_LuuToTable.Bounds = New Rectangle(8, 90, 120, 26)
         Cmd_LuuToTable.Text = "Lưu vào bảng"
-        '
-        'ProgressBar
-        '
         ProgressBar.Bounds = New Rectangle(12, 516, 356, 14)
-        '
-        'ExitButton
-        '
         ExitButton.Bounds = New Rectangle(468, 510, 80, 26)
         ExitButton.Text = "Thoát"
-        '
-        'OpeningBalanceForm
-        '
         ClientSize = New Size(560, 560)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

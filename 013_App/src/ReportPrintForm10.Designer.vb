@@ -62,209 +62,77 @@ Partial Class ReportPrintForm10
         CmdIn = New SimpleButton()
         CmdThoat = New SimpleButton()
         SuspendLayout()
-        '
-        'GroupControl2
-        '
         GroupControl2.Bounds = New Rectangle(12, 12, 536, 84)
         GroupControl2.Text = "Thời gian"
         GroupControl2.Controls.AddRange(New Control() {LabelControl8, TxtThang, LabelControl1, TxtTuNgay, LblNgayCt, TxtDenNgay, LabelControl2, TxtNgayIn, LblListDatabase})
-        '
-        'LabelControl8
-        '
         LabelControl8.Location = New Point(10, 28)
         LabelControl8.Text = "Tháng"
-        '
-        'TxtThang
-        '
         TxtThang.Bounds = New Rectangle(70, 25, 60, 20)
         TxtThang.Properties.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        '
-        'LabelControl1
-        '
         LabelControl1.Location = New Point(145, 28)
         LabelControl1.Text = "Từ ngày"
-        '
-        'TxtTuNgay
-        '
         TxtTuNgay.Bounds = New Rectangle(200, 25, 90, 20)
-        '
-        'LblNgayCt
-        '
         LblNgayCt.Location = New Point(305, 28)
         LblNgayCt.Text = "Đến ngày"
-        '
-        'TxtDenNgay
-        '
         TxtDenNgay.Bounds = New Rectangle(365, 25, 90, 20)
-        '
-        'LabelControl2
-        '
         LabelControl2.Location = New Point(10, 56)
         LabelControl2.Text = "Ngày in"
-        '
-        'TxtNgayIn
-        '
         TxtNgayIn.Bounds = New Rectangle(70, 53, 90, 20)
-        '
-        'LblListDatabase
-        '
         LblListDatabase.Location = New Point(200, 56)
         LblListDatabase.Text = ""
-        '
-        'GroupControl3
-        '
         GroupControl3.Bounds = New Rectangle(12, 102, 536, 80)
         GroupControl3.Text = "Thành phẩm (bán cho đối tượng)"
         GroupControl3.Controls.AddRange(New Control() {LabelControl6, TxtTknoTp, LabelControl5, TxtMadtpnNoTp, LabelControl4, TxtTkcoTp, LabelControl3, TxtMadtpnCoTp})
-        '
-        'LabelControl6
-        '
         LabelControl6.Location = New Point(10, 28)
         LabelControl6.Text = "TK nợ"
-        '
-        'TxtTknoTp
-        '
         TxtTknoTp.Bounds = New Rectangle(90, 25, 120, 20)
-        '
-        'TxtTknoTpView
-        '
         TxtTknoTp.Properties.View = TxtTknoTpView
-        '
-        'LabelControl5
-        '
         LabelControl5.Location = New Point(260, 28)
         LabelControl5.Text = "Đối tượng nợ"
-        '
-        'TxtMadtpnNoTp
-        '
         TxtMadtpnNoTp.Bounds = New Rectangle(350, 25, 170, 20)
-        '
-        'TxtMadtpnNoTpView
-        '
         TxtMadtpnNoTp.Properties.View = TxtMadtpnNoTpView
-        '
-        'LabelControl4
-        '
         LabelControl4.Location = New Point(10, 54)
         LabelControl4.Text = "TK có"
-        '
-        'TxtTkcoTp
-        '
         TxtTkcoTp.Bounds = New Rectangle(90, 51, 120, 20)
-        '
-        'TxtTkcoTpView
-        '
         TxtTkcoTp.Properties.View = TxtTkcoTpView
-        '
-        'LabelControl3
-        '
         LabelControl3.Location = New Point(260, 54)
         LabelControl3.Text = "Đối tượng có"
-        '
-        'TxtMadtpnCoTp
-        '
         TxtMadtpnCoTp.Bounds = New Rectangle(350, 51, 170, 20)
-        '
-        'TxtMadtpnCoTpView
-        '
         TxtMadtpnCoTp.Properties.View = TxtMadtpnCoTpView
-        '
-        'GroupControl1
-        '
         GroupControl1.Bounds = New Rectangle(12, 188, 536, 80)
         GroupControl1.Text = "Nguyên liệu (mua của đối tượng)"
         GroupControl1.Controls.AddRange(New Control() {LabelControl12, TxtTknoNl, LabelControl9, TxtMadtpnNoNl, LabelControl10, TxtTkcoNl, LabelControl7, TxtMadtpnCoNl})
-        '
-        'LabelControl12
-        '
         LabelControl12.Location = New Point(10, 28)
         LabelControl12.Text = "TK nợ"
-        '
-        'TxtTknoNl
-        '
         TxtTknoNl.Bounds = New Rectangle(90, 25, 120, 20)
-        '
-        'TxtTknoNlView
-        '
         TxtTknoNl.Properties.View = TxtTknoNlView
-        '
-        'LabelControl9
-        '
         LabelControl9.Location = New Point(260, 28)
         LabelControl9.Text = "Đối tượng nợ"
-        '
-        'TxtMadtpnNoNl
-        '
         TxtMadtpnNoNl.Bounds = New Rectangle(350, 25, 170, 20)
-        '
-        'TxtMadtpnNoNlView
-        '
         TxtMadtpnNoNl.Properties.View = TxtMadtpnNoNlView
-        '
-        'LabelControl10
-        '
         LabelControl10.Location = New Point(10, 54)
         LabelControl10.Text = "TK có"
-        '
-        'TxtTkcoNl
-        '
         TxtTkcoNl.Bounds = New Rectangle(90, 51, 120, 20)
-        '
-        'TxtTkcoNlView
-        '
         TxtTkcoNl.Properties.View = TxtTkcoNlView
-        '
-        'LabelControl7
-        '
         LabelControl7.Location = New Point(260, 54)
         LabelControl7.Text = "Đối tượng có"
-        '
-        'TxtMadtpnCoNl
-        '
         TxtMadtpnCoNl.Bounds = New Rectangle(350, 51, 170, 20)
-        '
-        'TxtMadtpnCoNlView
-        '
         TxtMadtpnCoNl.Properties.View = TxtMadtpnCoNlView
-        '
-        'GroupControl5
-        '
         GroupControl5.Bounds = New Rectangle(12, 274, 260, 70)
         GroupControl5.Text = "Mẫu in"
         GroupControl5.Controls.AddRange(New Control() {OptMauIn})
-        '
-        'OptMauIn
-        '
         OptMauIn.Bounds = New Rectangle(8, 22, 244, 42)
         OptMauIn.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Chi tiết"), New RadioGroupItem(1, "Tổng hợp")})
-        '
-        'GroupControl8
-        '
         GroupControl8.Bounds = New Rectangle(288, 274, 260, 70)
         GroupControl8.Text = "Tài khoản"
         GroupControl8.Controls.AddRange(New Control() {CmdListTk})
-        '
-        'CmdListTk
-        '
         CmdListTk.Bounds = New Rectangle(10, 28, 150, 26)
         CmdListTk.Text = "Danh sách tài khoản"
-        '
-        'Prg
-        '
         Prg.Bounds = New Rectangle(12, 356, 536, 14)
-        '
-        'CmdIn
-        '
         CmdIn.Bounds = New Rectangle(378, 380, 80, 26)
         CmdIn.Text = "In"
-        '
-        'CmdThoat
-        '
         CmdThoat.Bounds = New Rectangle(468, 380, 80, 26)
         CmdThoat.Text = "Thoát"
-        '
-        'ReportPrintForm10
-        '
         ClientSize = New Size(560, 470)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -49,152 +49,62 @@ Partial Class ReportPrintForm11
         PrintButton = New SimpleButton()
         ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'CaptionLabel
-        '
         CaptionLabel.Location = New Point(12, 10)
         CaptionLabel.Text = "SỔ CHI TIẾT CÔNG NỢ"
         CaptionLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
-        '
-        'GroupControl1
-        '
         GroupControl1.Bounds = New Rectangle(12, 36, 536, 84)
         GroupControl1.Text = "Thời gian"
         GroupControl1.Controls.AddRange(New Control() {DatabaseListLabel, MonthComboBox, VoucherDateLabel, FromDateEdit, DateRangeLabel, ToDateEdit, FooterLabel, txt_ngay_in})
-        '
-        'DatabaseListLabel
-        '
         DatabaseListLabel.Location = New Point(10, 28)
         DatabaseListLabel.Text = "Tháng"
-        '
-        'MonthComboBox
-        '
         MonthComboBox.Bounds = New Rectangle(70, 25, 60, 20)
         MonthComboBox.Properties.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        '
-        'VoucherDateLabel
-        '
         VoucherDateLabel.Location = New Point(145, 28)
         VoucherDateLabel.Text = "Từ ngày"
-        '
-        'FromDateEdit
-        '
         FromDateEdit.Bounds = New Rectangle(200, 25, 90, 20)
-        '
-        'DateRangeLabel
-        '
         DateRangeLabel.Location = New Point(305, 28)
         DateRangeLabel.Text = "Đến ngày"
-        '
-        'ToDateEdit
-        '
         ToDateEdit.Bounds = New Rectangle(365, 25, 90, 20)
-        '
-        'FooterLabel
-        '
         FooterLabel.Location = New Point(10, 56)
         FooterLabel.Text = "Ngày in"
-        '
-        'txt_ngay_in
-        '
         txt_ngay_in.Bounds = New Rectangle(70, 53, 90, 20)
-        '
-        'AccountLabel
-        '
         AccountLabel.Location = New Point(22, 132)
         AccountLabel.Text = "Tài khoản"
-        '
-        'AccountLookup
-        '
         AccountLookup.Bounds = New Rectangle(110, 129, 150, 20)
-        '
-        'AccountLookupView
-        '
         AccountLookup.Properties.View = AccountLookupView
-        '
-        'SignatureLabel
-        '
         SignatureLabel.Location = New Point(22, 158)
         SignatureLabel.Text = "Đối tượng"
-        '
-        'txt_Madtpn
-        '
         txt_Madtpn.Bounds = New Rectangle(110, 155, 250, 20)
-        '
-        'PartnerLookupView
-        '
         txt_Madtpn.Properties.View = PartnerLookupView
-        '
-        'CheckOptionsGroup
-        '
         CheckOptionsGroup.Bounds = New Rectangle(12, 184, 536, 50)
         CheckOptionsGroup.Text = "Tuỳ chọn"
         CheckOptionsGroup.Controls.AddRange(New Control() {BalanceCheck, CategoryCheck, PreparerCheck})
-        '
-        'BalanceCheck
-        '
         BalanceCheck.Bounds = New Rectangle(10, 24, 170, 20)
         BalanceCheck.Text = "In số dư từng dòng"
-        '
-        'CategoryCheck
-        '
         CategoryCheck.Bounds = New Rectangle(185, 24, 170, 20)
         CategoryCheck.Text = "In loại chứng từ"
-        '
-        'PreparerCheck
-        '
         PreparerCheck.Bounds = New Rectangle(360, 24, 170, 20)
         PreparerCheck.Text = "In người lập"
-        '
-        'CurrencyGroup
-        '
         CurrencyGroup.Bounds = New Rectangle(12, 242, 170, 70)
         CurrencyGroup.Text = "Loại tiền"
         CurrencyGroup.Controls.AddRange(New Control() {CurrencyRadio})
-        '
-        'CurrencyRadio
-        '
         CurrencyRadio.Bounds = New Rectangle(8, 22, 154, 42)
         CurrencyRadio.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "VNĐ"), New RadioGroupItem(1, "Ngoại tệ")})
-        '
-        'LanguageGroup
-        '
         LanguageGroup.Bounds = New Rectangle(195, 242, 170, 70)
         LanguageGroup.Text = "Ngôn ngữ"
         LanguageGroup.Controls.AddRange(New Control() {LanguageRadio})
-        '
-        'LanguageRadio
-        '
         LanguageRadio.Bounds = New Rectangle(8, 22, 154, 42)
         LanguageRadio.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Tiếng Việt"), New RadioGroupItem(1, "Tiếng Anh")})
-        '
-        'PrintStyleGroup
-        '
         PrintStyleGroup.Bounds = New Rectangle(378, 242, 170, 70)
         PrintStyleGroup.Text = "Mẫu in"
         PrintStyleGroup.Controls.AddRange(New Control() {PrintStyleRadio})
-        '
-        'PrintStyleRadio
-        '
         PrintStyleRadio.Bounds = New Rectangle(8, 22, 154, 42)
         PrintStyleRadio.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Theo ngày"), New RadioGroupItem(1, "Theo đối tượng")})
-        '
-        'ProgressBar
-        '
         ProgressBar.Bounds = New Rectangle(12, 320, 536, 14)
-        '
-        'PrintButton
-        '
         PrintButton.Bounds = New Rectangle(378, 350, 80, 26)
         PrintButton.Text = "In"
-        '
-        'ExitButton
-        '
         ExitButton.Bounds = New Rectangle(468, 350, 80, 26)
         ExitButton.Text = "Thoát"
-        '
-        'ReportPrintForm11
-        '
         ClientSize = New Size(560, 392)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -72,259 +72,100 @@ Partial Class ReportPrintForm12
         PrintButton = New SimpleButton()
         ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'TitleLabel
-        '
         TitleLabel.Location = New Point(12, 10)
         TitleLabel.Text = "TỔNG HỢP CÔNG NỢ"
         TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
-        '
-        'MainGroup
-        '
         MainGroup.Bounds = New Rectangle(12, 36, 536, 84)
         MainGroup.Text = "Thời gian"
         MainGroup.Controls.AddRange(New Control() {DatabaseListLabel, MonthComboBox, DateLabel, FromDateEdit, VoucherDateLabel, ToDateEdit, HeaderLabel, PrintDateEdit})
-        '
-        'DatabaseListLabel
-        '
         DatabaseListLabel.Location = New Point(10, 28)
         DatabaseListLabel.Text = "Tháng"
-        '
-        'MonthComboBox
-        '
         MonthComboBox.Bounds = New Rectangle(70, 25, 60, 20)
         MonthComboBox.Properties.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        '
-        'DateLabel
-        '
         DateLabel.Location = New Point(145, 28)
         DateLabel.Text = "Từ ngày"
-        '
-        'FromDateEdit
-        '
         FromDateEdit.Bounds = New Rectangle(200, 25, 90, 20)
-        '
-        'VoucherDateLabel
-        '
         VoucherDateLabel.Location = New Point(305, 28)
         VoucherDateLabel.Text = "Đến ngày"
-        '
-        'ToDateEdit
-        '
         ToDateEdit.Bounds = New Rectangle(365, 25, 90, 20)
-        '
-        'HeaderLabel
-        '
         HeaderLabel.Location = New Point(10, 56)
         HeaderLabel.Text = "Ngày in"
-        '
-        'PrintDateEdit
-        '
         PrintDateEdit.Bounds = New Rectangle(70, 53, 90, 20)
-        '
-        'AccountCodeLabel
-        '
         AccountCodeLabel.Location = New Point(22, 132)
         AccountCodeLabel.Text = "Tài khoản"
-        '
-        'AccountCodeLookUp
-        '
         AccountCodeLookUp.Bounds = New Rectangle(110, 129, 150, 20)
-        '
-        'AccountCodeView
-        '
         AccountCodeLookUp.Properties.View = AccountCodeView
-        '
-        'FilterLabel
-        '
         FilterLabel.Location = New Point(22, 158)
         FilterLabel.Text = "Đối tượng"
-        '
-        'MadmLookUp
-        '
         MadmLookUp.Bounds = New Rectangle(110, 155, 250, 20)
-        '
-        'MadmView
-        '
         MadmLookUp.Properties.View = MadmView
-        '
-        'ItemCodeLabel
-        '
         ItemCodeLabel.Location = New Point(22, 184)
         ItemCodeLabel.Text = "Mã nhóm"
-        '
-        'txt_MaNhom
-        '
         txt_MaNhom.Bounds = New Rectangle(110, 181, 150, 20)
-        '
-        'GroupCodeView
-        '
         txt_MaNhom.Properties.View = GroupCodeView
-        '
-        'GroupLabel
-        '
         GroupLabel.Location = New Point(270, 184)
         GroupLabel.Text = "(để trống: tất cả)"
-        '
-        'AccountListLabel
-        '
         AccountListLabel.Location = New Point(22, 210)
         AccountListLabel.Text = "Tài khoản in"
-        '
-        'AccountListEdit
-        '
         AccountListEdit.Bounds = New Rectangle(110, 207, 250, 20)
-        '
-        'ChooseAccountsButton
-        '
         ChooseAccountsButton.Bounds = New Rectangle(368, 205, 85, 24)
         ChooseAccountsButton.Text = "Chọn TK"
-        '
-        'ListAccountsButton
-        '
         ListAccountsButton.Bounds = New Rectangle(463, 205, 85, 24)
         ListAccountsButton.Text = "Tất cả TK"
-        '
-        'PrintByListCheck
-        '
         PrintByListCheck.Bounds = New Rectangle(108, 233, 220, 20)
         PrintByListCheck.Text = "In theo danh sách tài khoản"
-        '
-        'Opt_Intatcatkcn
-        '
         Opt_Intatcatkcn.Bounds = New Rectangle(330, 233, 220, 20)
         Opt_Intatcatkcn.Text = "In cả đối tượng không phát sinh"
-        '
-        'LabelControl16
-        '
         LabelControl16.Location = New Point(22, 262)
         LabelControl16.Text = "Loại tiền"
-        '
-        'CurrencyComboBox
-        '
         CurrencyComboBox.Bounds = New Rectangle(110, 259, 100, 20)
         CurrencyComboBox.Properties.Items.AddRange(New Object() {"VNĐ", "Ngoại tệ"})
-        '
-        'ModelComboBox
-        '
         ModelComboBox.Bounds = New Rectangle(220, 259, 140, 20)
         ModelComboBox.Properties.Items.AddRange(New Object() {"Mẫu chuẩn"})
-        '
-        'Grp_ChonCatKyTu
-        '
         Grp_ChonCatKyTu.Bounds = New Rectangle(12, 288, 536, 52)
         Grp_ChonCatKyTu.Text = "Chọn theo ký tự của mã đối tượng"
         Grp_ChonCatKyTu.Controls.AddRange(New Control() {CharRangeLabel, FromCharEdit, CharLabel, ToCharEdit, CodeGroupLabel, CodeGroupEdit, SymbolLabel, SymbolEdit})
-        '
-        'CharRangeLabel
-        '
         CharRangeLabel.Location = New Point(10, 27)
         CharRangeLabel.Text = "Từ ký tự"
-        '
-        'FromCharEdit
-        '
         FromCharEdit.Bounds = New Rectangle(65, 24, 35, 20)
-        '
-        'CharLabel
-        '
         CharLabel.Location = New Point(108, 27)
         CharLabel.Text = "đến"
-        '
-        'ToCharEdit
-        '
         ToCharEdit.Bounds = New Rectangle(135, 24, 35, 20)
-        '
-        'CodeGroupLabel
-        '
         CodeGroupLabel.Location = New Point(185, 27)
         CodeGroupLabel.Text = "Bằng"
-        '
-        'CodeGroupEdit
-        '
         CodeGroupEdit.Bounds = New Rectangle(220, 24, 90, 20)
-        '
-        'SymbolLabel
-        '
         SymbolLabel.Location = New Point(325, 27)
         SymbolLabel.Text = "Bắt đầu bằng"
-        '
-        'SymbolEdit
-        '
         SymbolEdit.Bounds = New Rectangle(405, 24, 90, 20)
-        '
-        'ReportGroup
-        '
         ReportGroup.Bounds = New Rectangle(12, 346, 360, 118)
         ReportGroup.Text = "Tuỳ chọn"
         ReportGroup.Controls.AddRange(New Control() {TotalByGroupCheck, Opt_InTheoNhom, TotalByAccountCheck, TotalByParentCodeCheck, PrintQuantityCheck, RecalculateValueCheck, UseReportCheck, TransferPrintCheck})
-        '
-        'TotalByGroupCheck
-        '
         TotalByGroupCheck.Bounds = New Rectangle(10, 24, 170, 20)
         TotalByGroupCheck.Text = "Cộng theo nhóm"
-        '
-        'Opt_InTheoNhom
-        '
         Opt_InTheoNhom.Bounds = New Rectangle(185, 24, 170, 20)
         Opt_InTheoNhom.Text = "In theo nhóm"
-        '
-        'TotalByAccountCheck
-        '
         TotalByAccountCheck.Bounds = New Rectangle(10, 46, 170, 20)
         TotalByAccountCheck.Text = "Cộng theo tài khoản"
-        '
-        'TotalByParentCodeCheck
-        '
         TotalByParentCodeCheck.Bounds = New Rectangle(185, 46, 170, 20)
         TotalByParentCodeCheck.Text = "Cộng theo mã mẹ"
-        '
-        'PrintQuantityCheck
-        '
         PrintQuantityCheck.Bounds = New Rectangle(10, 68, 170, 20)
         PrintQuantityCheck.Text = "In số lượng"
-        '
-        'RecalculateValueCheck
-        '
         RecalculateValueCheck.Bounds = New Rectangle(185, 68, 170, 20)
         RecalculateValueCheck.Text = "Tính lại giá trị"
-        '
-        'UseReportCheck
-        '
         UseReportCheck.Bounds = New Rectangle(10, 90, 170, 20)
         UseReportCheck.Text = "Dùng mẫu báo cáo"
-        '
-        'TransferPrintCheck
-        '
         TransferPrintCheck.Bounds = New Rectangle(185, 90, 170, 20)
         TransferPrintCheck.Text = "In chuyển trang"
-        '
-        'GroupControl5
-        '
         GroupControl5.Bounds = New Rectangle(378, 346, 170, 118)
         GroupControl5.Text = "Mẫu in"
         GroupControl5.Controls.AddRange(New Control() {PrintStyleRadio})
-        '
-        'PrintStyleRadio
-        '
         PrintStyleRadio.Bounds = New Rectangle(8, 22, 154, 60)
         PrintStyleRadio.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Theo đối tượng"), New RadioGroupItem(1, "Theo nhóm")})
-        '
-        'Prg
-        '
         Prg.Bounds = New Rectangle(12, 474, 536, 14)
-        '
-        'PrintButton
-        '
         PrintButton.Bounds = New Rectangle(378, 500, 80, 26)
         PrintButton.Text = "In"
-        '
-        'ExitButton
-        '
         ExitButton.Bounds = New Rectangle(468, 500, 80, 26)
         ExitButton.Text = "Thoát"
-        '
-        'ReportPrintForm12
-        '
         ClientSize = New Size(560, 560)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -49,143 +49,59 @@ Partial NotInheritable Class ReportPrintForm13
         PrintButton = New UltraButton()
         ExitButton = New UltraButton()
         SuspendLayout()
-        '
-        'Label1
-        '
         Label1.Bounds = New Rectangle(12, 8, 400, 24)
         Label1.Text = "CÔNG NỢ THEO THÁNG"
         Label1.Font = New Font("Tahoma", 10!, FontStyle.Bold)
-        '
-        'GroupBox4
-        '
         GroupBox4.Bounds = New Rectangle(12, 36, 536, 52)
         GroupBox4.Text = "Kiểu"
         GroupBox4.Controls.AddRange(New Control() {MonthTypeOptions})
-        '
-        'MonthTypeOptions
-        '
         MonthTypeOptions.Bounds = New Rectangle(8, 20, 400, 26)
         MonthTypeOptions.Items.AddRange(New ValueListItem() {New ValueListItem(0, "Một tháng"), New ValueListItem(1, "Nhiều tháng")})
-        '
-        'GroupBox2
-        '
         GroupBox2.Bounds = New Rectangle(12, 94, 536, 84)
         GroupBox2.Text = "Tháng"
         GroupBox2.Controls.AddRange(New Control() {Label6, MonthCombo, FromMonthLabel, FromMonthCombo, ToMonthLabel, ToMonthCombo, Label4, PrintDateEditor})
-        '
-        'Label6
-        '
         Label6.Bounds = New Rectangle(10, 26, 60, 20)
         Label6.Text = "Tháng"
-        '
-        'MonthCombo
-        '
         MonthCombo.Bounds = New Rectangle(80, 24, 60, 20)
         MonthCombo.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        '
-        'FromMonthLabel
-        '
         FromMonthLabel.Bounds = New Rectangle(165, 26, 60, 20)
         FromMonthLabel.Text = "Từ tháng"
-        '
-        'FromMonthCombo
-        '
         FromMonthCombo.Bounds = New Rectangle(230, 24, 60, 20)
         FromMonthCombo.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        '
-        'ToMonthLabel
-        '
         ToMonthLabel.Bounds = New Rectangle(310, 26, 60, 20)
         ToMonthLabel.Text = "Đến tháng"
-        '
-        'ToMonthCombo
-        '
         ToMonthCombo.Bounds = New Rectangle(375, 24, 60, 20)
         ToMonthCombo.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        '
-        'Label4
-        '
         Label4.Bounds = New Rectangle(10, 54, 60, 20)
         Label4.Text = "Ngày in"
-        '
-        'PrintDateEditor
-        '
         PrintDateEditor.Bounds = New Rectangle(80, 52, 110, 20)
-        '
-        'Label2
-        '
         Label2.Bounds = New Rectangle(22, 190, 80, 20)
         Label2.Text = "Tài khoản"
-        '
-        'AccountCombo
-        '
         AccountCombo.Bounds = New Rectangle(110, 188, 150, 20)
-        '
-        'Label12
-        '
         Label12.Bounds = New Rectangle(280, 190, 80, 20)
         Label12.Text = "TK đối ứng"
-        '
-        'AssetAccountCombo
-        '
         AssetAccountCombo.Bounds = New Rectangle(370, 188, 150, 20)
-        '
-        'Label3
-        '
         Label3.Bounds = New Rectangle(22, 218, 80, 20)
         Label3.Text = "Nhóm"
-        '
-        'GroupCodeCombo
-        '
         GroupCodeCombo.Bounds = New Rectangle(110, 216, 150, 20)
-        '
-        'Label5
-        '
         Label5.Bounds = New Rectangle(280, 218, 80, 20)
         Label5.Text = "Nhóm chính"
-        '
-        'GroupCodeCombo1
-        '
         GroupCodeCombo1.Bounds = New Rectangle(370, 216, 150, 20)
-        '
-        'GroupBox1
-        '
         GroupBox1.Bounds = New Rectangle(12, 250, 536, 52)
         GroupBox1.Text = "Mẫu in"
         GroupBox1.Controls.AddRange(New Control() {TemplateOptions})
-        '
-        'TemplateOptions
-        '
         TemplateOptions.Bounds = New Rectangle(8, 20, 500, 26)
         TemplateOptions.Items.AddRange(New ValueListItem() {New ValueListItem(0, "Số dư cuối tháng"), New ValueListItem(1, "Phát sinh trong tháng")})
-        '
-        'GroupBox3
-        '
         GroupBox3.Bounds = New Rectangle(12, 308, 536, 52)
         GroupBox3.Text = "Tuỳ chọn"
         GroupBox3.Controls.AddRange(New Control() {NextMonthCheck})
-        '
-        'NextMonthCheck
-        '
         NextMonthCheck.Bounds = New Rectangle(10, 22, 300, 20)
         NextMonthCheck.Text = "Gồm cả tháng sau"
-        '
-        'ProgressBar
-        '
         ProgressBar.Bounds = New Rectangle(12, 370, 536, 14)
-        '
-        'PrintButton
-        '
         PrintButton.Bounds = New Rectangle(378, 400, 80, 26)
         PrintButton.Text = "In"
-        '
-        'ExitButton
-        '
         ExitButton.Bounds = New Rectangle(468, 400, 80, 26)
         ExitButton.Text = "Thoát"
-        '
-        'ReportPrintForm13
-        '
         ClientSize = New Size(560, 470)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

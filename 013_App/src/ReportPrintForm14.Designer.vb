@@ -50,150 +50,57 @@ Partial Class ReportPrintForm14
         PrintButton = New SimpleButton()
         ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'ParametersGroup
-        '
         ParametersGroup.Bounds = New Rectangle(12, 12, 536, 84)
         ParametersGroup.Text = "Thời gian"
         ParametersGroup.Controls.AddRange(New Control() {DatabaseListLabel, MonthComboBox, VoucherDateLabel, FromDateLabel, FromDateEdit, EndLabel, ToDateEdit, PrintDateLabel, PrintDateEdit})
-        '
-        'DatabaseListLabel
-        '
         DatabaseListLabel.Location = New Point(10, 28)
         DatabaseListLabel.Text = "Tháng"
-        '
-        'MonthComboBox
-        '
         MonthComboBox.Bounds = New Rectangle(60, 25, 50, 20)
         MonthComboBox.Properties.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        '
-        'VoucherDateLabel
-        '
         VoucherDateLabel.Location = New Point(125, 28)
         VoucherDateLabel.Text = "Ngày chứng từ"
-        '
-        'FromDateLabel
-        '
         FromDateLabel.Location = New Point(215, 28)
         FromDateLabel.Text = "từ"
-        '
-        'FromDateEdit
-        '
         FromDateEdit.Bounds = New Rectangle(235, 25, 90, 20)
-        '
-        'EndLabel
-        '
         EndLabel.Location = New Point(340, 28)
         EndLabel.Text = "đến"
-        '
-        'ToDateEdit
-        '
         ToDateEdit.Bounds = New Rectangle(365, 25, 90, 20)
-        '
-        'PrintDateLabel
-        '
         PrintDateLabel.Location = New Point(10, 56)
         PrintDateLabel.Text = "Ngày in"
-        '
-        'PrintDateEdit
-        '
         PrintDateEdit.Bounds = New Rectangle(60, 53, 90, 20)
-        '
-        'AccountCodeLabel
-        '
         AccountCodeLabel.Location = New Point(22, 108)
         AccountCodeLabel.Text = "Tài khoản"
-        '
-        'AccountCodeEdit
-        '
         AccountCodeEdit.Bounds = New Rectangle(120, 105, 150, 20)
-        '
-        'AccountCodeView
-        '
         AccountCodeEdit.Properties.View = AccountCodeView
-        '
-        'ObjectCodeLabel
-        '
         ObjectCodeLabel.Location = New Point(22, 134)
         ObjectCodeLabel.Text = "Nhóm đối tượng"
-        '
-        'GroupCodeEdit
-        '
         GroupCodeEdit.Bounds = New Rectangle(120, 131, 150, 20)
-        '
-        'GroupCodeView
-        '
         GroupCodeEdit.Properties.View = GroupCodeView
-        '
-        'BranchLabel
-        '
         BranchLabel.Location = New Point(290, 134)
         BranchLabel.Text = "Nhóm chính"
-        '
-        'BranchCodeEdit
-        '
         BranchCodeEdit.Bounds = New Rectangle(370, 131, 150, 20)
-        '
-        'MainGridView
-        '
         BranchCodeEdit.Properties.View = MainGridView
-        '
-        'AccountListLabel
-        '
         AccountListLabel.Location = New Point(22, 160)
         AccountListLabel.Text = "Đối tượng"
-        '
-        'ObjectCodeEdit
-        '
         ObjectCodeEdit.Bounds = New Rectangle(120, 157, 250, 20)
-        '
-        'ObjectCodeView
-        '
         ObjectCodeEdit.Properties.View = ObjectCodeView
-        '
-        'OptionsGroup
-        '
         OptionsGroup.Bounds = New Rectangle(12, 188, 536, 56)
         OptionsGroup.Text = "Tuỳ chọn"
         OptionsGroup.Controls.AddRange(New Control() {AllAccountsCheck, ListAccountsButton})
-        '
-        'AllAccountsCheck
-        '
         AllAccountsCheck.Bounds = New Rectangle(10, 26, 250, 20)
         AllAccountsCheck.Text = "Tất cả tài khoản công nợ"
-        '
-        'ListAccountsButton
-        '
         ListAccountsButton.Bounds = New Rectangle(380, 23, 140, 24)
         ListAccountsButton.Text = "Danh sách tài khoản"
-        '
-        'TemplateGroup
-        '
         TemplateGroup.Bounds = New Rectangle(12, 250, 536, 70)
         TemplateGroup.Text = "Mẫu in"
         TemplateGroup.Controls.AddRange(New Control() {TemplateRadio})
-        '
-        'TemplateRadio
-        '
         TemplateRadio.Bounds = New Rectangle(8, 22, 400, 42)
         TemplateRadio.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Đối tượng theo nhóm"), New RadioGroupItem(1, "Cộng theo nhóm")})
-        '
-        'ProgressBar
-        '
         ProgressBar.Bounds = New Rectangle(12, 330, 536, 14)
-        '
-        'PrintButton
-        '
         PrintButton.Bounds = New Rectangle(378, 360, 80, 26)
         PrintButton.Text = "In"
-        '
-        'ExitButton
-        '
         ExitButton.Bounds = New Rectangle(468, 360, 80, 26)
         ExitButton.Text = "Thoát"
-        '
-        'ReportPrintForm14
-        '
         ClientSize = New Size(560, 440)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

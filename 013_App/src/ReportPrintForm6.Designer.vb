@@ -48,138 +48,57 @@ Partial Class ReportPrintForm6
         ButtonPrint = New UltraButton()
         ButtonExit = New UltraButton()
         SuspendLayout()
-        '
-        'LabelTitle
-        '
         LabelTitle.Location = New Point(12, 10)
         LabelTitle.Text = "TỔNG HỢP CÔNG NỢ THEO HỢP ĐỒNG"
         LabelTitle.Font = New Font("Tahoma", 10!, FontStyle.Bold)
         LabelTitle.AutoSize = True
-        '
-        'GroupBoxMain
-        '
         GroupBoxMain.Bounds = New Rectangle(12, 36, 536, 200)
         GroupBoxMain.Text = "Điều kiện"
         GroupBoxMain.Controls.AddRange(New Control() {LabelFive, ComboMonth, LabelTwo, DateTimeFromDate, LabelThree, DateTimeToDate, LabelFour, DateTimePrintDate, LabelOne, ComboAccount, LabelSix, ComboDealer, LabelSeven, ComboContract, CheckExportExcel})
-        '
-        'LabelFive
-        '
         LabelFive.Location = New Point(10, 28)
         LabelFive.Text = "Tháng"
-        '
-        'ComboMonth
-        '
         ComboMonth.Bounds = New Rectangle(90, 25, 60, 20)
         ComboMonth.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        '
-        'LabelTwo
-        '
         LabelTwo.Location = New Point(165, 28)
         LabelTwo.Text = "Từ ngày"
-        '
-        'DateTimeFromDate
-        '
         DateTimeFromDate.Bounds = New Rectangle(225, 25, 100, 20)
-        '
-        'LabelThree
-        '
         LabelThree.Location = New Point(340, 28)
         LabelThree.Text = "Đến ngày"
-        '
-        'DateTimeToDate
-        '
         DateTimeToDate.Bounds = New Rectangle(410, 25, 100, 20)
-        '
-        'LabelFour
-        '
         LabelFour.Location = New Point(10, 56)
         LabelFour.Text = "Ngày in"
-        '
-        'DateTimePrintDate
-        '
         DateTimePrintDate.Bounds = New Rectangle(90, 53, 100, 20)
-        '
-        'LabelOne
-        '
         LabelOne.Location = New Point(10, 90)
         LabelOne.Text = "Tài khoản"
-        '
-        'ComboAccount
-        '
         ComboAccount.Bounds = New Rectangle(90, 87, 150, 20)
-        '
-        'LabelSix
-        '
         LabelSix.Location = New Point(10, 118)
         LabelSix.Text = "Đối tượng"
-        '
-        'ComboDealer
-        '
         ComboDealer.Bounds = New Rectangle(90, 115, 250, 20)
-        '
-        'LabelSeven
-        '
         LabelSeven.Location = New Point(10, 146)
         LabelSeven.Text = "Hợp đồng"
-        '
-        'ComboContract
-        '
         ComboContract.Bounds = New Rectangle(90, 143, 250, 20)
-        '
-        'CheckExportExcel
-        '
         CheckExportExcel.Bounds = New Rectangle(90, 172, 200, 20)
         CheckExportExcel.Text = "Xuất ra Excel"
-        '
-        'GroupBoxThree
-        '
         GroupBoxThree.Bounds = New Rectangle(12, 244, 170, 80)
         GroupBoxThree.Text = "In"
         GroupBoxThree.Controls.AddRange(New Control() {OptionSetMultiple})
-        '
-        'OptionSetMultiple
-        '
         OptionSetMultiple.Bounds = New Rectangle(8, 22, 154, 50)
         OptionSetMultiple.Items.AddRange(New ValueListItem() {New ValueListItem(0, "Một hợp đồng"), New ValueListItem(1, "Tất cả hợp đồng")})
-        '
-        'GroupBoxFour
-        '
         GroupBoxFour.Bounds = New Rectangle(195, 244, 170, 80)
         GroupBoxFour.Text = "Ngôn ngữ"
         GroupBoxFour.Controls.AddRange(New Control() {OptionSetLanguage})
-        '
-        'OptionSetLanguage
-        '
         OptionSetLanguage.Bounds = New Rectangle(8, 22, 154, 50)
         OptionSetLanguage.Items.AddRange(New ValueListItem() {New ValueListItem(0, "Tiếng Việt"), New ValueListItem(1, "Tiếng Anh")})
-        '
-        'GroupBoxFive
-        '
         GroupBoxFive.Bounds = New Rectangle(378, 244, 170, 80)
         GroupBoxFive.Text = "Loại tiền"
         GroupBoxFive.Controls.AddRange(New Control() {OptionSetCurrency})
-        '
-        'OptionSetCurrency
-        '
         OptionSetCurrency.Bounds = New Rectangle(8, 22, 154, 50)
         OptionSetCurrency.Items.AddRange(New ValueListItem() {New ValueListItem(0, "VNĐ"), New ValueListItem(1, "Ngoại tệ")})
-        '
-        'ProgressBar
-        '
         ProgressBar.Bounds = New Rectangle(12, 334, 536, 14)
-        '
-        'ButtonPrint
-        '
         ButtonPrint.Bounds = New Rectangle(378, 370, 80, 26)
         ButtonPrint.Text = "In"
-        '
-        'ButtonExit
-        '
         ButtonExit.Bounds = New Rectangle(468, 370, 80, 26)
         ButtonExit.Text = "Thoát"
-        '
-        'ReportPrintForm6
-        '
         ClientSize = New Size(560, 420)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -60,206 +60,83 @@ Partial Class ReportPrintForm7
         PrintButton = New SimpleButton()
         ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'PeriodGroup
-        '
         PeriodGroup.Bounds = New Rectangle(12, 12, 536, 84)
         PeriodGroup.Text = "Thời gian"
         PeriodGroup.Controls.AddRange(New Control() {lbl_List_Database, MonthCombo, PeriodLabel, FromDateEdit, VoucherDateLabel, ToDateEdit, NoteLabel, PrintDateEdit})
-        '
-        'lbl_List_Database
-        '
         lbl_List_Database.Location = New Point(10, 28)
         lbl_List_Database.Text = "Tháng"
-        '
-        'MonthCombo
-        '
         MonthCombo.Bounds = New Rectangle(70, 25, 60, 20)
         MonthCombo.Properties.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        '
-        'PeriodLabel
-        '
         PeriodLabel.Location = New Point(145, 28)
         PeriodLabel.Text = "Từ ngày"
-        '
-        'FromDateEdit
-        '
         FromDateEdit.Bounds = New Rectangle(200, 25, 90, 20)
-        '
-        'VoucherDateLabel
-        '
         VoucherDateLabel.Location = New Point(305, 28)
         VoucherDateLabel.Text = "Đến ngày"
-        '
-        'ToDateEdit
-        '
         ToDateEdit.Bounds = New Rectangle(365, 25, 90, 20)
-        '
-        'NoteLabel
-        '
         NoteLabel.Location = New Point(10, 56)
         NoteLabel.Text = "Ngày in"
-        '
-        'PrintDateEdit
-        '
         PrintDateEdit.Bounds = New Rectangle(70, 53, 90, 20)
-        '
-        'lbl_Matk
-        '
         lbl_Matk.Location = New Point(22, 108)
         lbl_Matk.Text = "Tài khoản"
-        '
-        'AccountLookup
-        '
         AccountLookup.Bounds = New Rectangle(110, 105, 150, 20)
-        '
-        'AccountLookupView
-        '
         AccountLookup.Properties.View = AccountLookupView
-        '
-        'CompanyLabel
-        '
         CompanyLabel.Location = New Point(290, 108)
         CompanyLabel.Text = "Mã công ty"
-        '
-        'txt_MaCongTy
-        '
         txt_MaCongTy.Bounds = New Rectangle(370, 105, 100, 20)
-        '
-        'PartnerLabel
-        '
         PartnerLabel.Location = New Point(22, 134)
         PartnerLabel.Text = "Đối tượng"
-        '
-        'PartnerLookup
-        '
         PartnerLookup.Bounds = New Rectangle(110, 131, 250, 20)
-        '
-        'PartnerLookupView
-        '
         PartnerLookup.Properties.View = PartnerLookupView
-        '
-        'MergeGroup
-        '
         MergeGroup.Bounds = New Rectangle(12, 160, 536, 80)
         MergeGroup.Text = "Gộp tài khoản"
         MergeGroup.Controls.AddRange(New Control() {MergeOptions, ColumnsLabel, MergeColumnsEdit, ChooseMergeColumnsButton, MarkButton})
-        '
-        'MergeOptions
-        '
         MergeOptions.Bounds = New Rectangle(8, 22, 160, 50)
         MergeOptions.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Không gộp"), New RadioGroupItem(1, "Gộp các tài khoản")})
-        '
-        'ColumnsLabel
-        '
         ColumnsLabel.Location = New Point(180, 26)
         ColumnsLabel.Text = "Tài khoản gộp"
-        '
-        'MergeColumnsEdit
-        '
         MergeColumnsEdit.Bounds = New Rectangle(260, 23, 266, 20)
-        '
-        'ChooseMergeColumnsButton
-        '
         ChooseMergeColumnsButton.Bounds = New Rectangle(260, 48, 100, 24)
         ChooseMergeColumnsButton.Text = "Chọn TK"
-        '
-        'MarkButton
-        '
         MarkButton.Bounds = New Rectangle(370, 48, 156, 24)
         MarkButton.Text = "Tất cả TK công nợ"
-        '
-        'InPlaceGroup
-        '
         InPlaceGroup.Bounds = New Rectangle(12, 246, 260, 70)
         InPlaceGroup.Text = "In"
         InPlaceGroup.Controls.AddRange(New Control() {MultiPrintOptions})
-        '
-        'MultiPrintOptions
-        '
         MultiPrintOptions.Bounds = New Rectangle(8, 22, 244, 42)
         MultiPrintOptions.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Một đối tượng"), New RadioGroupItem(1, "Nhiều đối tượng")})
-        '
-        'TemplateGroup
-        '
         TemplateGroup.Bounds = New Rectangle(288, 246, 260, 70)
         TemplateGroup.Text = "Mẫu in"
         TemplateGroup.Controls.AddRange(New Control() {opt_chon_mau_in})
-        '
-        'opt_chon_mau_in
-        '
         opt_chon_mau_in.Bounds = New Rectangle(8, 22, 244, 42)
         opt_chon_mau_in.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Theo ngày"), New RadioGroupItem(1, "Theo đối tượng")})
-        '
-        'OptionsGroup
-        '
         OptionsGroup.Bounds = New Rectangle(12, 322, 260, 70)
         OptionsGroup.Text = "Loại tiền"
         OptionsGroup.Controls.AddRange(New Control() {CurrencyOptions})
-        '
-        'CurrencyOptions
-        '
         CurrencyOptions.Bounds = New Rectangle(8, 22, 244, 42)
         CurrencyOptions.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Nguyên tệ và VNĐ"), New RadioGroupItem(1, "Nguyên tệ")})
-        '
-        'FormatGroup
-        '
         FormatGroup.Bounds = New Rectangle(288, 322, 260, 70)
         FormatGroup.Text = "Ngôn ngữ"
         FormatGroup.Controls.AddRange(New Control() {LanguageOptions})
-        '
-        'LanguageOptions
-        '
         LanguageOptions.Bounds = New Rectangle(8, 22, 244, 42)
         LanguageOptions.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Tiếng Việt"), New RadioGroupItem(1, "Tiếng Anh")})
-        '
-        'CheckGroup
-        '
         CheckGroup.Bounds = New Rectangle(12, 398, 536, 50)
         CheckGroup.Text = "Tuỳ chọn"
         CheckGroup.Controls.AddRange(New Control() {ExportExcelCheck, UnprintedCheck})
-        '
-        'ExportExcelCheck
-        '
         ExportExcelCheck.Bounds = New Rectangle(10, 24, 200, 20)
         ExportExcelCheck.Text = "Xuất ra Excel"
-        '
-        'UnprintedCheck
-        '
         UnprintedCheck.Bounds = New Rectangle(270, 24, 200, 20)
         UnprintedCheck.Text = "Chưa in"
-        '
-        'LabelControl1
-        '
         LabelControl1.Location = New Point(12, 456)
         LabelControl1.Text = "Số dư nguyên tệ và VNĐ tính theo từng chứng từ."
-        '
-        'ProgressBar
-        '
         ProgressBar.Bounds = New Rectangle(12, 476, 536, 14)
-        '
-        'OpenTemplateButton
-        '
         OpenTemplateButton.Bounds = New Rectangle(12, 510, 120, 26)
         OpenTemplateButton.Text = "Thư mục Excel"
-        '
-        'ListButton
-        '
         ListButton.Bounds = New Rectangle(140, 510, 120, 26)
         ListButton.Text = "Bảng kê số dư"
-        '
-        'PrintButton
-        '
         PrintButton.Bounds = New Rectangle(378, 510, 80, 26)
         PrintButton.Text = "In"
-        '
-        'ExitButton
-        '
         ExitButton.Bounds = New Rectangle(468, 510, 80, 26)
         ExitButton.Text = "Thoát"
-        '
-        'ReportPrintForm7
-        '
         ClientSize = New Size(560, 560)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -1,19 +1,8 @@
 Imports App
+Imports App.Tests.AccountFormsTests
 
 ''' <summary>The debt books (issue 22) on the account forms' data: vouchers of February and March 2026 on 131, 1311 and 331.</summary>
 Public Class DebtBookTests
-    Private Shared Function Print(f As Form, button As Button, ParamArray sets() As Object) As DataTable
-        Return AccountFormsTests.Print(f, button, sets)
-    End Function
-
-    Private Shared Function Col(t As DataTable, name As String) As String()
-        Return AccountFormsTests.Col(t, name)
-    End Function
-
-    Private Shared Function Amounts(t As DataTable, name As String) As Decimal()
-        Return AccountFormsTests.Amounts(t, name)
-    End Function
-
     ''' <summary>Shows the form as the menu does, sets its fields and clicks as asked, and gives the rows of the report shown (its preview closed).</summary>
     Private Shared Function Shown(Of T As Form)(f As T, act As Action(Of T)) As DataTable
         AccountFormsTests.Seed()
