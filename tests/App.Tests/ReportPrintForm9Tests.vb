@@ -54,6 +54,7 @@ Public Class ReportPrintForm9Tests
             TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien, so_hop_dong) VALUES ('HD', @p0, @p1, '131', '511', 100, @p2)", v(0), New Date(Today.Year, CInt(v(1)), CInt(v(2))), If(v(3) = "", Nothing, v(3)))
         Next
         TestDatabase.Exec("INSERT INTO Vc_hop_dong (So_hop_dong) VALUES ('C1'), ('C2')")
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('111', N'Tiền mặt')")
         Dim m = MainMenuAlias.f_L_Menu, before = Application.OpenForms.Cast(Of Form)().ToList()
         Try
             m.Show()

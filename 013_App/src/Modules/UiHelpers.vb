@@ -122,10 +122,10 @@ Public NotInheritable Class ft
                 da.Fill(t)
             End Using
         Catch ex As SqlException
-            combo.DataSource = Nothing
+            combo.DataSource = Nothing : combo.Text = ""
             Return
         End Try
-        combo.DataSource = Nothing
+        combo.DataSource = Nothing : combo.Text = ""
         combo.DisplayMember = t.Columns(0).ColumnName
         combo.ValueMember = t.Columns(0).ColumnName
         combo.DataSource = t
