@@ -171,4 +171,30 @@ Public Class ProcessingFormsTests
         End Using
         Assert.Equal(600000D, CDec(TestDatabase.Scalar("SELECT so_tien FROM Ct WHERE so_ct = 'PX01'")))
     End Sub
+
+    <Fact>
+    Public Sub MonthEndClosesProductionCostsToWorkInProgressAndThenToFinishedGoods()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PX', 'PX01', @p0, '621', '152', 800), ('PC', 'PC09', @p0, '627', '111', 200)", #3/10/2026#)
+        Using f As New MonthlyProcessForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.ProcessButton.PerformClick()
+        End Using
+        Assert.Equal({"621|154|800", "627|154|200", "154|155|1000"}, TestDatabase.Table("SELECT tk_co, tk_no, so_tien FROM Ct WHERE ma_ct = 'KC' ORDER BY Id").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & "|" & r(1) & "|" & CDec(r(2)).ToString("0")).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseCostIsSharedOverTheReceiptsByValueAndNeedsACreditAccount()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, ma_dtpn_co, ma_vt, so_luong, so_tien) VALUES ('PN', 'PN01', @p0, '152', '331', 'NCC1', 'VT01', 10, 3000), ('PN', 'PN02', @p0, '156', '331', 'NCC1', 'VT02', 1, 1000)", #3/12/2026#)
+        Using f As New VoucherProcessingForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.TxtTTVND.Text = "100"
+            f.CmdXuLy.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.TxtTkco.Text = "111"
+            f.CmdXuLy.PerformClick()
+        End Using
+        Assert.Equal({"152|VT01|75", "156|VT02|25"}, TestDatabase.Table("SELECT tk_no, ma_vt, so_tien FROM Ct WHERE ma_ct = 'PB' ORDER BY Id").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & "|" & r(1) & "|" & CDec(r(2)).ToString("0")).ToArray())
+    End Sub
 End Class
