@@ -60,4 +60,85 @@ Partial Public NotInheritable Class SalesReportForm
         AddHandler DmcoCombo.KeyDown, AddressOf DmcoCombo_KeyDown
         AddHandler OutletCombo.KeyDown, AddressOf OutletCombo_KeyDown
     End Sub
+    Private Sub SalesReportForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        SbInitPeriod(MonthCombo, FromDateEditor, TxtDenNgay, PrintDateEditor)
+        SbFill(CustomerCombo, "SELECT Ma_kh, ten_kh FROM dmkh ORDER BY Ma_kh")
+        SbFill(Cbo_So_hopdong, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong")
+        SbFill(VoucherCodeCombo, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
+        RevenueListCombo.Items.AddRange(AccQuery(SqlRevenueAccounts, {}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
+        PrintTemplateOptions.CheckedIndex = 0
+    End Sub
+
+    Private Sub SalesReportForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        If connection IsNot Nothing AndAlso connection.State <> 0 Then connection.Close()
+    End Sub
+
+    Private Sub SalesReportForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Key_F(Me, e)
+    End Sub
+
+    Private Sub MonthCombo_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
+        SbSetMonth(MonthCombo, FromDateEditor, TxtDenNgay)
+    End Sub
+
+    ''' <summary>Every customer, contract, voucher code and revenue account: the filters are cleared.</summary>
+    Private Sub ListAllButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        For Each c As ComboBox In {CustomerCombo, Cbo_So_hopdong, VoucherCodeCombo, RevenueListCombo}
+            c.SelectedIndex = -1 : c.Text = ""
+        Next
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>The sales of the period (invoices' goods lines) for the filters chosen: line by line, or totalled by customer or by item.</summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim d1, d2 As Date
+        If Not SbPeriod(FromDateEditor, TxtDenNgay, d1, d2) Then Return
+        Dim a = SbArgs(d1, d2), code = VoucherCodeCombo.Text.Trim()
+        Dim w = SbEq("c.ma_kh", CustomerCombo.Text, a) & SbEq("c.so_hop_dong", Cbo_So_hopdong.Text, a) & SbEq("c.tk_co", RevenueListCombo.Text, a, True)
+        Dim period = AccPeriod(d1, d2, PrintDateEditor.Value)
+        Select Case PrintTemplateOptions.CheckedIndex
+            Case 1 : AccReport("DOANH SỐ BÁN HÀNG THEO KHÁCH HÀNG", period, SbTotals(code, "c.ma_kh", "k.ten_kh", w, a), SbTotalColumns)
+            Case 2 : AccReport("DOANH SỐ BÁN HÀNG THEO MẶT HÀNG", period, SbTotals(code, "c.ma_vt", "v.Ten_vt", w, a), SbTotalColumns)
+            Case Else : AccReport("BẢNG KÊ BÁN HÀNG", period, SbLines(code, w, a), SbLineColumns)
+        End Select
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        OkButton.Focus()
+    End Sub
+
+    Private Sub RegionCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub SalesRepCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VoucherCodeCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub Cbo_So_hopdong_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CustomerCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub Cbo_nhom_hh_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub DmcoCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub OutletCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
 End Class

@@ -46,4 +46,82 @@ Public NotInheritable Class SalesReportForm2
         AddHandler Cbo_ma_tiep_thi.KeyDown, AddressOf Cbo_ma_tiep_thi_KeyDown
     End Sub
 
+    Private Sub SalesReportForm2_Load(ByVal sender As Object, ByVal e As EventArgs)
+        SbInitPeriod(MonthComboEditor, FromDateEditor, TxtDenNgay, PrintDateEditor)
+        SbFill(CustomerCombo, "SELECT Ma_kh, ten_kh FROM dmkh ORDER BY Ma_kh")
+        SbFill(ContractCombo, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong")
+        SbFill(VoucherCombo, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
+        RevenueListEditor.Items.AddRange(AccQuery(SqlRevenueAccounts, {}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
+        PrintTemplateOptions.CheckedIndex = 0
+    End Sub
+
+    Private Sub SalesReportForm2_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        If cnn IsNot Nothing AndAlso cnn.State <> 0 Then cnn.Close()
+    End Sub
+
+    Private Sub SalesReportForm2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Key_F(Me, e)
+    End Sub
+
+    Private Sub MonthComboEditor_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
+        SbSetMonth(MonthComboEditor, FromDateEditor, TxtDenNgay)
+    End Sub
+
+    ''' <summary>Every customer, contract, voucher code and revenue account: the filters are cleared.</summary>
+    Private Sub ListAllButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        For Each c As ComboBox In {CustomerCombo, ContractCombo, VoucherCombo, RevenueListEditor}
+            c.SelectedIndex = -1 : c.Text = ""
+        Next
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>The sales of the period totalled by account: by revenue account (credit) or by the account debited (receivable, cash).</summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim d1, d2 As Date
+        If Not SbPeriod(FromDateEditor, TxtDenNgay, d1, d2) Then Return
+        Dim a = SbArgs(d1, d2), byDebit = PrintTemplateOptions.CheckedIndex = 1, key = If(byDebit, "c.tk_no", "c.tk_co")
+        Dim w = SbEq("c.ma_kh", CustomerCombo.Text, a) & SbEq("c.so_hop_dong", ContractCombo.Text, a) & SbEq("c.tk_co", RevenueListEditor.Text, a, True)
+        Dim t = SbTotals(VoucherCombo.Text.Trim(), key, "t.Ten_tk", w, a)
+        AccReport("DOANH SỐ BÁN HÀNG THEO " & If(byDebit, "TÀI KHOẢN NỢ", "TÀI KHOẢN DOANH THU"), AccPeriod(d1, d2, PrintDateEditor.Value), t, SbTotalColumns)
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        OkButton.Focus()
+    End Sub
+
+    Private Sub RegionCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub SalesStaffCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VoucherCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ContractCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CustomerCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub Cbo_nhom_hh_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CompanyCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub Cbo_ma_tiep_thi_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
 End Class

@@ -1,0 +1,82 @@
+''' <summary>
+''' The invoice and sales books (issue 24) read the invoices that InvoiceEntryForm saves in Ct: goods lines of
+''' code HD (amount, discount, VAT of the line), and a line per VAT amount (kieu_ct "Thuế GTGT") that they leave out.
+''' </summary>
+Friend Module SalesBooks
+    Friend Const SbTaxKind As String = "Thuế GTGT"
+    Friend ReadOnly SbLineColumns As String() = {"ngay_ct|Ngày|65", "so_ct|Số CT|85", "so_hoadon|Số HĐ|60", "ma_kh|Mã KH|55", "ten_kh|Khách hàng|130", "ma_vt|Mã hàng|55", "so_luong|SL|45", "so_tien|Tiền hàng|80", "chiet_khau|Chiết khấu|70", "tien_thue|Thuế GTGT|70", "thanh_toan|Thanh toán|85"}
+    Friend ReadOnly SbTotalColumns As String() = {"Ma|Mã|80", "Ten|Tên|170", "so_luong|SL|50", "so_tien|Tiền hàng|90", "chiet_khau|Chiết khấu|80", "tien_thue|Thuế GTGT|80", "thanh_toan|Thanh toán|95"}
+    Private Const Lines As String = " FROM Ct c LEFT JOIN dmkh k ON k.Ma_kh = c.ma_kh LEFT JOIN dmvt v ON v.Ma_vt = c.ma_vt LEFT JOIN dmtk t ON t.Tk = {0} WHERE ISNULL(c.kieu_ct, '') <> @p0 AND c.ngay_ct >= @p1 AND c.ngay_ct <= @p2"
+
+    ''' <summary>The parameters of the sales lines from d1 to d2 (@p0..@p2), to which the conditions add theirs.</summary>
+    Friend Function SbArgs(ByVal d1 As Date, ByVal d2 As Date) As List(Of Object)
+        Return New List(Of Object) From {SbTaxKind, d1, d2}
+    End Function
+
+    ''' <summary>" AND column = value" (or LIKE value% when prefix) when a value is given, else nothing.</summary>
+    Friend Function SbEq(ByVal column As String, ByVal value As Object, ByVal args As List(Of Object), Optional ByVal prefix As Boolean = False) As String
+        Dim v = If(value, "").ToString().Trim()
+        If v = "" Then Return ""
+        Return " AND " & column & If(prefix, " LIKE ", " = ") & AccArg(args, If(prefix, v & "%", v))
+    End Function
+
+    ''' <summary>The goods lines of the invoices (code maCt, HD when empty) under the conditions, with the customer's, the item's and the account's (t) names, and a total row.</summary>
+    Friend Function SbLines(ByVal maCt As String, ByVal where As String, ByVal args As List(Of Object)) As DataTable
+        Dim t = AccQuery("SELECT c.ngay_ct, c.so_ct, c.so_hoadon, c.serial_hd, c.ma_kh, k.ten_kh, c.so_hop_dong, c.ma_vt, v.Ten_vt, c.dien_giai, c.tk_no, c.tk_co, c.so_luong, c.so_tien, c.chiet_khau, c.tien_thue," &
+            " c.so_tien - c.chiet_khau + c.tien_thue AS thanh_toan" & String.Format(Lines, "c.tk_co") & SbEq("c.ma_ct", If(maCt = "", "HD", maCt), args) & where & " ORDER BY c.ngay_ct, c.so_ct, c.Id", args)
+        Return SbTotalRow(t, "dien_giai")
+    End Function
+
+    ''' <summary>The goods lines summed by key (name beside it) under the conditions, and a total row.</summary>
+    Friend Function SbTotals(ByVal maCt As String, ByVal key As String, ByVal name As String, ByVal where As String, ByVal args As List(Of Object)) As DataTable
+        Dim t = AccQuery("SELECT " & key & " AS Ma, MAX(" & name & ") AS Ten, SUM(c.so_luong) AS so_luong, SUM(c.so_tien) AS so_tien, SUM(c.chiet_khau) AS chiet_khau, SUM(c.tien_thue) AS tien_thue," &
+            " SUM(c.so_tien - c.chiet_khau + c.tien_thue) AS thanh_toan" & String.Format(Lines, If(key.StartsWith("c.tk_"), key, "c.tk_co")) & SbEq("c.ma_ct", If(maCt = "", "HD", maCt), args) & where & " GROUP BY " & key & " ORDER BY " & key, args)
+        Return SbTotalRow(t, "Ten")
+    End Function
+
+    Private Function SbTotalRow(ByVal t As DataTable, ByVal caption As String) As DataTable
+        For Each c As DataColumn In t.Columns
+            c.ReadOnly = False : c.AllowDBNull = True
+        Next
+        Dim total = t.NewRow()
+        total(caption) = "Cộng"
+        For Each c In {"so_luong", "so_tien", "chiet_khau", "tien_thue", "thanh_toan"}
+            total(c) = t.Rows.Cast(Of DataRow)().Sum(Function(r) If(IsDBNull(r(c)), 0D, CDec(r(c))))
+        Next
+        t.Rows.Add(total)
+        Return t
+    End Function
+
+    ''' <summary>The period of two date editors; refused (after the message) when it ends before it starts.</summary>
+    Friend Function SbPeriod(ByVal fromBox As DateTimePicker, ByVal toBox As DateTimePicker, ByRef d1 As Date, ByRef d2 As Date) As Boolean
+        d1 = fromBox.Value.Date : d2 = toBox.Value.Date
+        If d1 <= d2 Then Return True
+        VBMsg.Msg.Msg("Từ ngày phải trước đến ngày", "FF")
+        Return False
+    End Function
+
+    ''' <summary>The month chosen (items 01..12) sets the two date editors to its first and last day in the working year.</summary>
+    Friend Sub SbSetMonth(ByVal month As ComboBox, ByVal fromBox As DateTimePicker, ByVal toBox As DateTimePicker)
+        If month.SelectedIndex < 0 Then Return
+        fromBox.Value = New Date(G.Von_bang_ngay.Year, month.SelectedIndex + 1, 1)
+        toBox.Value = fromBox.Value.AddMonths(1).AddDays(-1)
+    End Sub
+
+    ''' <summary>Months in the combo, the working month chosen, today as print date.</summary>
+    Friend Sub SbInitPeriod(ByVal month As ComboBox, ByVal fromBox As DateTimePicker, ByVal toBox As DateTimePicker, ByVal printBox As DateTimePicker)
+        If month.Items.Count = 0 Then month.Items.AddRange(Enumerable.Range(1, 12).Select(Function(i) CObj(i.ToString("00"))).ToArray())
+        month.SelectedIndex = G.Von_bang_ngay.Month - 1
+        SbSetMonth(month, fromBox, toBox)
+        If printBox IsNot Nothing Then printBox.Value = Today
+    End Sub
+
+    ''' <summary>A combo filled with the rows of sql: the first column is its value.</summary>
+    Friend Sub SbFill(ByVal c As ComboBox, ByVal sql As String)
+        Dim t = AccQuery(sql, {})
+        c.DataSource = t : c.DisplayMember = t.Columns(0).ColumnName : c.ValueMember = t.Columns(0).ColumnName
+        c.SelectedIndex = -1
+    End Sub
+
+    ''' <summary>The revenue accounts (511...) of the chart.</summary>
+    Friend Const SqlRevenueAccounts As String = "SELECT Tk, Ten_tk FROM dmtk WHERE Tk LIKE '511%' ORDER BY Tk"
+End Module

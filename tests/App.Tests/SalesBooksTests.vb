@@ -1,0 +1,76 @@
+Imports App
+
+''' <summary>The invoice and sales books (issue 24) on a database of their own: three invoices saved as InvoiceEntryForm saves them (goods lines and VAT lines in Ct), two in March 2026.</summary>
+Public Class SalesBooksTests
+    Friend Shared Sub Seed()
+        TestDatabase.Create("sales")
+        G.Von_bang_ngay = #3/31/2026#
+        For Each a In {"111|Tiền mặt", "131|Phải thu của khách hàng", "3331|Thuế GTGT phải nộp", "511|Doanh thu bán hàng", "5111|Doanh thu hàng hoá", "5211|Chiết khấu thương mại"}
+            TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES (@p0, @p1)", a.Split("|"c))
+        Next
+        TestDatabase.Exec("INSERT INTO dmkh (Ma_kh, ten_kh) VALUES ('KH01', N'Công ty An'), ('KH02', N'Công ty Bình')")
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('VT01', N'Thép', 'kg'), ('VT02', N'Xi măng', 'bao')")
+        TestDatabase.Exec("INSERT INTO Vc_hop_dong (So_hop_dong, Ma_kh) VALUES ('HĐ-01', 'KH01'), ('HĐ-02', 'KH02')")
+        Invoice("HD0001", #3/2/2026#, "KH01", "HĐ-01", "0000101", "VT01", 10, 500000, 50000, "511")
+        Invoice("HD0002", #3/15/2026#, "KH02", "HĐ-02", "0000102", "VT02", 4, 100000, 10000, "5111")
+        Invoice("HD0003", #4/10/2026#, "KH01", "HĐ-01", "0000103", "VT01", 1, 200000, 0, "511")
+    End Sub
+
+    Private Shared Sub Invoice(so As String, ngay As Date, kh As String, hd As String, soHd As String, vt As String, sl As Decimal, tien As Decimal, thue As Decimal, tk As String)
+        Const Ins = "INSERT INTO Ct (ma_ct, so_ct, ngay_ct, kieu_ct, dien_giai, tk_no, ma_dtpn_no, tk_co, ma_kh, so_hop_dong, so_hoadon, serial_hd, ma_vt, so_luong, so_tien, tien_thue) VALUES ('HD', @p0, @p1, @p2, N'Bán hàng', '131', @p3, @p4, @p3, @p5, @p6, 'AA/26E', @p7, @p8, @p9, @p10)"
+        TestDatabase.Exec(Ins, so, ngay, "Hoá đơn", kh, tk, hd, soHd, vt, sl, tien, thue)
+        If thue <> 0 Then TestDatabase.Exec(Ins, so, ngay, "Thuế GTGT", kh, "3331", hd, soHd, Nothing, 0, thue, 0)
+    End Sub
+
+    ''' <summary>Shows the form as the menu does, sets its fields, clicks the button and gives the rows of the report shown (its preview closed).</summary>
+    Friend Shared Function Print(f As Form, button As Button, Optional setFields As Action = Nothing) As DataTable
+        AccountForms.AccLastReport = Nothing
+        Using f
+            f.Show()
+            If setFields IsNot Nothing Then setFields()
+            button.PerformClick()
+        End Using
+        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+            p.Close()
+        Next
+        Return If(AccountForms.AccLastReport Is Nothing, Nothing, CType(AccountForms.AccLastReport.DataSource, DataTable))
+    End Function
+
+    Friend Shared Function Col(t As DataTable, name As String) As String()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), "", If(TypeOf r(name) Is Decimal, CDec(r(name)).ToString("0"), Convert.ToString(r(name))))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub SalesReportListsTheMonthsGoodsLinesOrTotalsThemByCustomer()
+        Seed()
+        Dim f As New SalesReportForm()
+        Dim t = Print(f, f.OkButton)
+        Assert.Equal({"HD0001", "HD0002", ""}, Col(t, "so_ct"))
+        Assert.Equal({"550000", "110000", "660000"}, Col(t, "thanh_toan"))
+        f = New SalesReportForm()
+        t = Print(f, f.OkButton, Sub() f.PrintTemplateOptions.CheckedIndex = 1)
+        Assert.Equal({"KH01|Công ty An|500000", "KH02|Công ty Bình|100000", "|Cộng|600000"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("Ma").ToString() & "|" & r("Ten").ToString() & "|" & CDec(r("so_tien")).ToString("0")))
+    End Sub
+
+    <Fact>
+    Public Sub SalesByAccountTotalsEachRevenueAccountOfTheFilter()
+        Seed()
+        Dim f As New SalesReportForm2()
+        Dim t = Print(f, f.OkButton, Sub() f.MonthComboEditor.SelectedIndex = 3)
+        Assert.Equal({"511", ""}, Col(t, "Ma"))
+        Assert.Equal({"200000", "200000"}, Col(t, "so_tien"))
+        f = New SalesReportForm2()
+        t = Print(f, f.OkButton, Sub() f.RevenueListEditor.Text = "5111")
+        Assert.Equal({"5111|Doanh thu hàng hoá|100000", "|Cộng|100000"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("Ma").ToString() & "|" & r("Ten").ToString() & "|" & CDec(r("so_tien")).ToString("0")))
+    End Sub
+
+    <Fact>
+    Public Sub ASalesReportWhosePeriodEndsBeforeItStartsIsRefused()
+        Seed()
+        Using boxes As New MessageBoxes()
+            Dim f As New SalesReportForm()
+            Assert.Null(Print(f, f.OkButton, Sub() f.FromDateEditor.Value = #4/1/2026#))
+            Assert.Equal({"Từ ngày phải trước đến ngày"}, boxes.Texts)
+        End Using
+    End Sub
+End Class
