@@ -83,12 +83,17 @@ Public Class VoucherFormsTests
     <Fact>
     Public Sub ContractIsAddedWithItsOpeningWorkInProgressAndATakenNumberIsRefused()
         Seed()
-        Using f As New VoucherEntryForm(), boxes As New MessageBoxes()
-            f.Show()
-            f.ContractNumberEdit.Text = "HD01" : f.ContractDateEdit.Text = "01/04/2026" : f.VoucherCodeEdit.Text = "KH01" : f.ValueVndEdit.Text = "50000000"
-            f.Dddk621Edit.Text = "1000" : f.Dddk627Edit.Text = "500"
-            Assert.Equal("1,500", f.TotalDddkEdit.Text)
-            f.AddButton.PerformClick()
+        Using inv As New InvoiceEntryForm(), boxes As New MessageBoxes()
+            inv.Show()
+            inv.ContractCombo.Text = "HD01" : inv.CustomerCodeCombo.Text = "KH01"
+            WhenShown(Of VoucherEntryForm)(Sub(f)
+                                               f.ContractDateEdit.Text = "01/04/2026" : f.ValueVndEdit.Text = "50000000"
+                                               f.Dddk621Edit.Text = "1000" : f.Dddk627Edit.Text = "500"
+                                               Assert.Equal("1,500", f.TotalDddkEdit.Text)
+                                               f.AddButton.PerformClick()
+                                           End Sub)
+            PressKey(inv.ContractCombo, Keys.F2)
+            Assert.Equal("HD01", inv.ContractCombo.Text)
             Assert.Empty(boxes.Texts)
         End Using
         Using f As New VoucherEntryForm(), boxes As New MessageBoxes()
