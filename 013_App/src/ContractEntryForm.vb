@@ -8,11 +8,19 @@ Public NotInheritable Class ContractEntryForm
         TxtTendtpn.Text = CatName("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", TxtMadtpn.Text.Trim())
     End Sub
 
-    ''' <summary>Adds the contract (Vc_hop_dong); an empty number or one already there is refused.</summary>
+    ''' <summary>Adds the contract (Vc_hop_dong); an empty number is refused, one already there is not added again but opened to be changed (ContractEditForm).</summary>
     Private Sub Cmd_Them_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_Them.Click
         Dim so = TxtSoHopdong.Text.Trim()
-        Dim fault = CatFault(so = "", so <> "" AndAlso CatHas("Vc_hop_dong", "So_hop_dong = @p0", so))
-        If fault <> "" Then CatRefuse(fault) : TxtSoHopdong.Focus() : Return
+        If so <> "" AndAlso CatHas("Vc_hop_dong", "So_hop_dong = @p0", so) Then
+            If MsgBox("Hợp đồng " & so & " đã có. Sửa hợp đồng này?", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question) = MsgBoxResult.Ok Then
+                Using f As New ContractEditForm() With {.Tag = so}
+                    f.ShowDialog(Me)
+                End Using
+            End If
+            TxtSoHopdong.Focus()
+            Return
+        End If
+        If so = "" Then CatRefuse(CatFault(True, False)) : TxtSoHopdong.Focus() : Return
         AccExec("INSERT INTO Vc_hop_dong (So_hop_dong, Ngay_hop_dong, Ngay_dao_han, Ma_kh, Tk, Noi_dung, Gia_tri, Gia_tri_usd) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)",
                 so, CatDate(TxtNgayHopDong), CatDate(TxtNgayDaoHan), TxtMadtpn.Text.Trim(), TxtMatk.Text.Trim(), TxtNoidung.Text.Trim(), CatNum(TxtGiatri_Vnd), CatNum(TxtGiaTri_Usd))
         For Each b In {TxtSoHopdong, TxtMadtpn, TxtTendtpn, TxtNoidung, TxtGiatri_Vnd, TxtGiaTri_Usd}

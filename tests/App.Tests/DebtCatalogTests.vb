@@ -85,4 +85,60 @@ Public Class DebtCatalogTests
             Assert.Equal(15D, CDec(Rows(f.Grid_DHB, "so_luong")(0)))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub OpeningBalanceIsWrittenForThePartnerAndAccountAndAnUnknownPartnerIsRefused()
+        Seed()
+        Using f As New DebtBalanceForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.PartnerLookUp.EditValue = "KH01" : f.AccountLookUp.EditValue = "131"
+            f.VndDebtEdit.Text = "4000000" : f.UsdDebtEdit.Text = "160"
+            f.SaveButton.PerformClick()
+            Assert.Equal({"KH01"}, Rows(f.CheckGrid, "Ma_dtpn"))
+            f.PartnerLookUp.EditValue = "XX" : f.AccountLookUp.EditValue = "131"
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+        End Using
+        Dim r = TestDatabase.Table("SELECT Ngay, Du_no, Du_no_nt FROM So_du_dtpn WHERE Ma_dtpn = 'KH01' AND Tk = '131'").Rows(0)
+        Assert.Equal({#1/1/2026#, 4000000D, 160D}, {r(0), r(1), r(2)})
+    End Sub
+
+    <Fact>
+    Public Sub ReconciliationShowsEachContractsOpeningMovementsAndClosingBalance()
+        Seed()
+        Using f As New DebtMatchForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.PartnerCodeLookUp.EditValue = "KH01" : f.AccountCodeLookUp.EditValue = "131" : f.DocumentCodeLookUp.EditValue = "HD-01"
+            f.VendorDebtNoEdit.Text = "1000000"
+            f.SaveButton.PerformClick()
+            f.DocumentCodeLookUp.EditValue = "XX"
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.PartnerCodeLookUp.EditValue = "KH01" : f.AccountCodeLookUp.EditValue = "131"
+            f.ListButton.PerformClick()
+            Assert.Equal({"HD-01"}, Rows(f.DetailGrid, "So_hop_dong"))
+            Assert.Equal(4000000D, CDec(Rows(f.DetailGrid, "Du_cuoi")(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ContractTakenIsOpenedFromTheContractCatalogAndChangedThere()
+        Seed()
+        Using f As New ContractEntryForm(), boxes As New MessageBoxes()
+            f.Show()
+            Dim shown = ""
+            WhenShown(Of ContractEditForm)(Sub(d)
+                                               shown = d.ContractValueVndEdit.Text
+                                               d.ContractNameEdit.Text = "Cung cấp thép" : d.PaymentDateEdit.Text = "15/04/2026" : d.Limit621Edit.Text = "300" : d.Limit622Edit.Text = "200"
+                                               d.UpdateButton.PerformClick()
+                                               shown &= " " & d.LimitTotalEdit.Text
+                                               d.Close()
+                                           End Sub)
+            f.TxtSoHopdong.Text = "HD-01"
+            f.Cmd_Them.PerformClick()
+            Assert.Equal("9000000.00 500", shown)
+        End Using
+        Dim r = TestDatabase.Table("SELECT Ten_hop_dong, Ngay_tt, Han_muc_621, Gia_tri FROM Vc_hop_dong WHERE So_hop_dong = 'HD-01'").Rows(0)
+        Assert.Equal({"Cung cấp thép", #4/15/2026#, 300D, 9000000D}, {r(0), r(1), r(2), r(3)})
+    End Sub
 End Class

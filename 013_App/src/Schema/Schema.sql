@@ -309,3 +309,15 @@ CREATE TABLE ktcp (Nam int NOT NULL, Tk nvarchar(20) NOT NULL, Ma_ytcp nvarchar(
   Du_no decimal(18,2) NOT NULL DEFAULT 0, Du_co decimal(18,2) NOT NULL DEFAULT 0, Du_no_nt decimal(18,2) NOT NULL DEFAULT 0,
   Du_co_nt decimal(18,2) NOT NULL DEFAULT 0, PRIMARY KEY (Nam, Tk, Ma_ytcp, Ma_ct))
 GO
+-- Opening balances of the year per partner in USD (DebtBalanceForm), per partner and contract (DebtMatchForm); the contract's
+-- other terms (ContractEditForm).
+ALTER TABLE So_du_dtpn ADD Du_no_nt decimal(18, 2) NOT NULL DEFAULT 0, Du_co_nt decimal(18, 2) NOT NULL DEFAULT 0
+GO
+CREATE TABLE So_du_hd (Ngay datetime NOT NULL, Tk nvarchar(20) NOT NULL, Ma_dtpn nvarchar(20) NOT NULL, So_hop_dong nvarchar(30) NOT NULL,
+  Du_no decimal(18, 2) NOT NULL DEFAULT 0, Du_co decimal(18, 2) NOT NULL DEFAULT 0, Du_no_nt decimal(18, 2) NOT NULL DEFAULT 0,
+  Du_co_nt decimal(18, 2) NOT NULL DEFAULT 0, PRIMARY KEY (Ngay, Tk, Ma_dtpn, So_hop_dong))
+GO
+ALTER TABLE Vc_hop_dong ADD So_hd nvarchar(30) NULL, Ds_hoa_don nvarchar(255) NULL, Dk_vat nvarchar(50) NULL, Dk_doanh_thu nvarchar(50) NULL,
+  Ngay_hoan_thanh datetime NULL, Ngay_tt datetime NULL, Gia_tri_tl decimal(18, 2) NULL, Gia_tri_tl_usd decimal(18, 2) NULL, So_ngay int NULL,
+  Han_muc_621 decimal(18, 2) NULL, Han_muc_622 decimal(18, 2) NULL, Han_muc_623 decimal(18, 2) NULL, Han_muc_627 decimal(18, 2) NULL
+GO
