@@ -321,3 +321,15 @@ ALTER TABLE Vc_hop_dong ADD So_hd nvarchar(30) NULL, Ds_hoa_don nvarchar(255) NU
   Ngay_hoan_thanh datetime NULL, Ngay_tt datetime NULL, Gia_tri_tl decimal(18, 2) NULL, Gia_tri_tl_usd decimal(18, 2) NULL, So_ngay int NULL,
   Han_muc_621 decimal(18, 2) NULL, Han_muc_622 decimal(18, 2) NULL, Han_muc_623 decimal(18, 2) NULL, Han_muc_627 decimal(18, 2) NULL
 GO
+-- Materials and goods (ProductEditForm): the item's other attributes, accounts, sale prices, units of conversion and opening stock.
+ALTER TABLE dmvt ADD Ky_hieu nvarchar(50) NULL, Chi_tiet nvarchar(255) NULL, Tk nvarchar(20) NULL, Ma_vt_me nvarchar(30) NULL, Ma_nhom nvarchar(20) NULL,
+  Nha_sx nvarchar(200) NULL, Nha_cc nvarchar(200) NULL, Lo_nhap nvarchar(30) NULL, Tk_dt nvarchar(20) NULL, Tk_gv nvarchar(20) NULL, Tk_ck nvarchar(20) NULL,
+  Tk_tl nvarchar(20) NULL, Dvt1 nvarchar(20) NULL, Dvt2 nvarchar(20) NULL, Dvt3 nvarchar(20) NULL, Ton_dau decimal(18, 3) NULL, Tien_dau decimal(18, 2) NULL,
+  Gia_ban decimal(18, 2) NULL, Gia_ban1 decimal(18, 2) NULL, Gia_ban2 decimal(18, 2) NULL, Gia_ban3 decimal(18, 2) NULL, Gia_ban4 decimal(18, 2) NULL,
+  Hsqd1 decimal(18, 6) NULL, Hsqd2 decimal(18, 6) NULL, Hsqd3 decimal(18, 6) NULL, Thue_suat decimal(18, 2) NULL, Pt_ck decimal(18, 2) NULL,
+  Han_sd datetime NULL, Ngay_lo datetime NULL
+GO
+-- Unit conversions (ProductUnitForm): how many of the child item one parent item holds, and the decimal places.
+CREATE TABLE Quy_doi_dvt (Ma_vt_me nvarchar(30) NOT NULL, Ma_vt_con nvarchar(30) NOT NULL, He_so decimal(18, 6) NOT NULL, So_le int NOT NULL DEFAULT 0,
+  PRIMARY KEY (Ma_vt_me, Ma_vt_con))
+GO

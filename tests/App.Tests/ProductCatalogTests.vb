@@ -1,0 +1,78 @@
+Imports App
+
+''' <summary>The item catalogs of issue 18: materials and goods, unit conversions, material norms, cost factor ratios, price groups, warranties, deductions.</summary>
+Public Class ProductCatalogTests
+    Private Shared Sub Seed()
+        TestDatabase.Create("prod")
+        G.Von_bang_ngay = #3/31/2026#
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('152', N'Nguyên liệu'), ('511', N'Doanh thu'), ('521', N'Giảm trừ doanh thu'), ('5211', N'Chiết khấu thương mại')")
+        TestDatabase.Exec("INSERT INTO dmnhomvt (Ma_nhom, Ten_nhom) VALUES ('N1', N'Thép')")
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('VT0001', N'Thép tấm', 'kg'), ('TP01', N'Khung', N'cái'), ('TH01', N'Thùng', N'thùng')")
+        TestDatabase.Exec("INSERT INTO timnguyenlieu (Ma_vt, ten_nguyenlieu, dvt) VALUES ('NL01', N'Sơn', N'lít')")
+        TestDatabase.Exec("INSERT INTO dmdtpn (Ma_dtpn, Ten_dtpn) VALUES ('KH01', N'Công ty A')")
+    End Sub
+
+    Private Shared Function Rows(grid As DevExpress.XtraGrid.GridControl, column As String) As String()
+        Return CType(grid.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) Convert.ToString(r(column))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ItemGetsTheNextFreeCodeAndItsAttributesAndAnEmptyNameIsRefused()
+        Seed()
+        Using f As New ProductEditForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.TxtMadm.Text = "VT"
+            f.CmdAuto.PerformClick()
+            Assert.Equal("VT0002", f.TxtMadm.Text)
+            f.CmdCapNhat.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.TxtTendm.Text = "Thép cuộn" : f.TxtDonVi.Text = "kg" : f.TxtMaNhom.Text = "N1" : f.TxtTaiKhoan.Text = "152"
+            Raise(f.TxtMaNhom, "OnLeave", EventArgs.Empty)
+            Assert.Equal("Thép", f.TxtTenNhom.Text)
+            f.TxtDgban.Text = "15000" : f.TxtHanSuDung.Value = #12/31/2027#
+            f.CmdCapNhat.PerformClick()
+            f.TxtMadm.Text = "VT0002"
+            Raise(f.TxtMadm, "OnLeave", EventArgs.Empty)
+            Assert.Equal("Thép cuộn", f.TxtTendm.Text)
+        End Using
+        Dim r = TestDatabase.Table("SELECT Ten_vt, Ma_nhom, Tk, Gia_ban, Han_sd FROM dmvt WHERE Ma_vt = 'VT0002'").Rows(0)
+        Assert.Equal({"Thép cuộn", "N1", "152", 15000D, #12/31/2027#}, {r(0), r(1), r(2), r(3), r(4)})
+    End Sub
+
+    <Fact>
+    Public Sub UnitConversionIsWrittenForTheParentAndChildAndTheSameItemTwiceIsRefused()
+        Seed()
+        Using f As New ProductUnitForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.ParentCodeLookUp.EditValue = "TH01"
+            PressKey(f.ParentCodeLookUp, Keys.Enter)
+            Assert.Equal("thùng", f.ParentUnitCodeLabel.Text)
+            f.ChildCodeLookUp.EditValue = "TH01" : f.txt_dinhmuc_1_sp.Text = "24"
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.ChildCodeLookUp.EditValue = "TP01"
+            f.SaveButton.PerformClick()
+            Assert.Equal({"TH01"}, Rows(f.UnitGrid, "Ma_vt_me"))
+        End Using
+        Assert.Equal(24D, CDec(TestDatabase.Scalar("SELECT He_so FROM Quy_doi_dvt WHERE Ma_vt_me = 'TH01' AND Ma_vt_con = 'TP01'")))
+    End Sub
+
+    <Fact>
+    Public Sub MaterialNormIsWrittenForTheMonthAndShownForTheProduct()
+        Seed()
+        Using f As New MaterialNormForm(), boxes As New MessageBoxes()
+            f.Show()
+            Raise(f.MonthCombo, "OnEnter", EventArgs.Empty)
+            Assert.Equal("202603", f.MonthCombo.Text)
+            f.ProductCodeLookup.EditValue = "TP01"
+            Assert.Equal("Khung", f.ProductNameLookup.Text)
+            f.MaterialCodeLookup.EditValue = "NL01" : f.NormPerUnitEdit.Text = "0.25"
+            f.SaveButton.PerformClick()
+            Assert.Equal({"NL01"}, Rows(f.NormGrid, "ma_nl"))
+            f.MaterialCodeLookup.EditValue = "XX"
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+        End Using
+        Assert.Equal(0.25D, CDec(TestDatabase.Scalar("SELECT dinhmuc_1_sp FROM ktmuahangck WHERE giaidoan = '202603' AND ma_tp = 'TP01' AND ma_nl = 'NL01'")))
+    End Sub
+End Class
