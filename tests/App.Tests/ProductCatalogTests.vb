@@ -75,4 +75,41 @@ Public Class ProductCatalogTests
         End Using
         Assert.Equal(0.25D, CDec(TestDatabase.Scalar("SELECT dinhmuc_1_sp FROM ktmuahangck WHERE giaidoan = '202603' AND ma_tp = 'TP01' AND ma_nl = 'NL01'")))
     End Sub
+
+    <Fact>
+    Public Sub CostFactorRatioIsWrittenFromItsPercentageAndARatioOverOneIsRefused()
+        Seed()
+        Using f As New DebtRatioForm(), boxes As New MessageBoxes()
+            f.Show()
+            Assert.Equal("202603", f.MonthBox.Text)
+            f.SupplierLookup.EditValue = "KH01" : f.MachineLookup.EditValue = "TP01"
+            f.RatioPercentBox.Text = "150"
+            PressKey(f.RatioPercentBox, Keys.Enter)
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.RatioPercentBox.Text = "40"
+            PressKey(f.RatioPercentBox, Keys.Enter)
+            f.SaveButton.PerformClick()
+            Assert.Equal({"TP01"}, Rows(f.ItemGrid, "Ma_vt"))
+        End Using
+        Assert.Equal(0.4D, CDec(TestDatabase.Scalar("SELECT Ty_le FROM Ty_le_ytcp WHERE Thang = '202603' AND Ma_dtpn = 'KH01' AND Ma_vt = 'TP01'")))
+    End Sub
+
+    <Fact>
+    Public Sub PriceGroupIsSavedAndCopiedToANewGroupButNotOverAGroupThatHasPrices()
+        Seed()
+        Using f As New ContractGroupForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.GroupCodeLookUp.EditValue = "G1" : f.ItemCodeLookUp.EditValue = "TP01" : f.Price1Edit.Text = "100000" : f.Price2Edit.Text = "95000"
+            f.SaveButton.PerformClick()
+            f.GroupCodeLookUp.EditValue = "G2"
+            f.CopyGroupButton.PerformClick()
+            Assert.Equal({"G1", "G2"}, Rows(f.GroupGrid, "Ma_nhom"))
+            f.GroupGridView.FocusedRowHandle = 0
+            f.GroupCodeLookUp.EditValue = "G2"
+            f.CopyGroupButton.PerformClick()
+            Assert.Single(boxes.Texts)
+        End Using
+        Assert.Equal(95000D, CDec(TestDatabase.Scalar("SELECT Gia2 FROM Nhom_dg WHERE Ma_nhom = 'G2' AND Ma_vt = 'TP01'")))
+    End Sub
 End Class

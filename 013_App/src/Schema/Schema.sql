@@ -333,3 +333,10 @@ GO
 CREATE TABLE Quy_doi_dvt (Ma_vt_me nvarchar(30) NOT NULL, Ma_vt_con nvarchar(30) NOT NULL, He_so decimal(18, 6) NOT NULL, So_le int NOT NULL DEFAULT 0,
   PRIMARY KEY (Ma_vt_me, Ma_vt_con))
 GO
+-- Cost factor ratios of a month per partner and product (DebtRatioForm); price groups: five prices per item with the group's contract and account (ContractGroupForm).
+CREATE TABLE Ty_le_ytcp (Thang nvarchar(6) NOT NULL, Ma_dtpn nvarchar(20) NOT NULL, Ma_vt nvarchar(30) NOT NULL, Ty_le decimal(18, 6) NOT NULL,
+  PRIMARY KEY (Thang, Ma_dtpn, Ma_vt))
+GO
+CREATE TABLE Nhom_dg (Ma_nhom nvarchar(20) NOT NULL, Ma_vt nvarchar(30) NOT NULL, Gia1 decimal(18, 2) NULL, Gia2 decimal(18, 2) NULL, Gia3 decimal(18, 2) NULL,
+  Gia4 decimal(18, 2) NULL, Gia5 decimal(18, 2) NULL, So_hop_dong nvarchar(30) NULL, Tk nvarchar(20) NULL, PRIMARY KEY (Ma_nhom, Ma_vt))
+GO
