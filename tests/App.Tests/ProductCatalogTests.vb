@@ -112,4 +112,23 @@ Public Class ProductCatalogTests
         End Using
         Assert.Equal(95000D, CDec(TestDatabase.Scalar("SELECT Gia2 FROM Nhom_dg WHERE Ma_nhom = 'G2' AND Ma_vt = 'TP01'")))
     End Sub
+
+    <Fact>
+    Public Sub WarrantyIsWrittenByImeiAndTheImeiTypedAgainShowsItStillHolds()
+        Seed()
+        Using f As New WarrantyEntryForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.CatalogCodeLookup.EditValue = "TP01"
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.ImeiEdit.Text = "35000001" : f.InvoiceNumberEdit.Text = "0001" : f.ExportDateEdit.Text = "10/03/2026"
+            Assert.Equal("10/03/2027", f.WarrantyExpiryEdit.Text)
+            f.SaveButton.PerformClick()
+            Assert.Equal({"35000001"}, Rows(f.WarrantyGrid, "Imei"))
+            f.ImeiEdit.Text = "35000001"
+            Assert.Equal("0001", f.InvoiceNumberEdit.Text)
+            Assert.StartsWith("Còn bảo hành", f.QuantityLabel.Text)
+        End Using
+        Assert.Equal(#3/10/2027#, TestDatabase.Scalar("SELECT Han_bh FROM Bao_hanh WHERE Imei = '35000001' AND Ma_vt = 'TP01'"))
+    End Sub
 End Class

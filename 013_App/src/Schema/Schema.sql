@@ -340,3 +340,8 @@ GO
 CREATE TABLE Nhom_dg (Ma_nhom nvarchar(20) NOT NULL, Ma_vt nvarchar(30) NOT NULL, Gia1 decimal(18, 2) NULL, Gia2 decimal(18, 2) NULL, Gia3 decimal(18, 2) NULL,
   Gia4 decimal(18, 2) NULL, Gia5 decimal(18, 2) NULL, So_hop_dong nvarchar(30) NULL, Tk nvarchar(20) NULL, PRIMARY KEY (Ma_nhom, Ma_vt))
 GO
+-- Warranties by IMEI (WarrantyEntryForm): the item, store, account, dates, invoice, customer and what the warranty covers.
+CREATE TABLE Bao_hanh (Imei nvarchar(50) NOT NULL PRIMARY KEY, Ma_vt nvarchar(30) NOT NULL, So_luong decimal(18, 3) NULL, Ma_kho nvarchar(20) NULL,
+  Tk nvarchar(20) NULL, So_hd nvarchar(20) NULL, Ma_kh nvarchar(20) NULL, Noi_dung nvarchar(500) NULL, Ghi_chu nvarchar(255) NULL, Ngay_nhap datetime NULL,
+  Ngay_xuat datetime NULL, Ngay_ban datetime NULL, Han_bh datetime NULL)
+GO
