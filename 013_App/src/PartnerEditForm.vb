@@ -35,4 +35,11 @@ Public NotInheritable Class PartnerEditForm
     Private Sub PartnerEditForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Escape Then Close() Else If TypeOf ActiveControl Is TextBox Then AccEnterTab(e)
     End Sub
+
+    ''' <summary>A double click on the discount opens the discount calculation (DiscountEntryForm); its percentage comes back here.</summary>
+    Private Sub TxtPT_CK_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles TxtPT_CK.DoubleClick
+        Using f As New DiscountEntryForm() With {.Tag = PartnerCodeEditor.Text.Trim()}
+            If f.ShowDialog(Me) = DialogResult.OK Then TxtPT_CK.Value = f.Tag
+        End Using
+    End Sub
 End Class

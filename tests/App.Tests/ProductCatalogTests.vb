@@ -131,4 +131,40 @@ Public Class ProductCatalogTests
         End Using
         Assert.Equal(#3/10/2027#, TestDatabase.Scalar("SELECT Han_bh FROM Bao_hanh WHERE Imei = '35000001' AND Ma_vt = 'TP01'"))
     End Sub
+
+    <Fact>
+    Public Sub DeductionsAreSavedAsTheUnitsSettingsAndAnUnknownAccountIsRefused()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Khoan_muc_cp (Ma_kmcp, Ten_kmcp) VALUES ('CP01', N'Điện'), ('CP02', N'Nước')")
+        Using f As New DeductionSelectionForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.ButtonLoadCostDeductions.PerformClick()
+            f.ButtonLoadRevenueDeductions.PerformClick()
+            Assert.Equal("2 khoản mục", f.LabelCostAmount.Text)
+            f.TextCostAccountDeduction.Text = "999"
+            f.ButtonSave.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.TextCostAccountDeduction.Text = "152" : f.CheckCompanyCost.Checked = True
+            f.ButtonSave.PerformClick()
+        End Using
+        Assert.Equal("CP01,CP02|521,5211|152|1", String.Join("|", TestDatabase.Table("SELECT Gia_Tri FROM HT_ThietLap WHERE Ma_Thiet_Lap IN ('GIAM_TRU_CHI_PHI', 'GIAM_TRU_DOANH_THU', 'GIAM_TRU_TK_CHI_PHI', 'GIAM_TRU_CP_CONG_TY') ORDER BY CASE Ma_Thiet_Lap WHEN 'GIAM_TRU_CHI_PHI' THEN 1 WHEN 'GIAM_TRU_DOANH_THU' THEN 2 WHEN 'GIAM_TRU_TK_CHI_PHI' THEN 3 ELSE 4 END").Rows.Cast(Of DataRow)().Select(Function(r) r(0))))
+    End Sub
+
+    <Fact>
+    Public Sub DiscountWorkedOutFromThePartnerEditFormComesBackAsItsPercentage()
+        Seed()
+        TestDatabase.Exec("UPDATE dmvt SET Gia_ban = 20000 WHERE Ma_vt = 'TP01'")
+        Using f As New PartnerEditForm()
+            f.Show()
+            Dim shown = ""
+            WhenShown(Of DiscountEntryForm)(Sub(d)
+                                                d.FirstCombo.Text = "TP01" : d.FirstEditor.Text = "10" : d.FourthEditor.Text = "5"
+                                                shown = d.SecondEditor.Text & " " & d.FifthEditor.Text & " " & d.UltraNumericEditor6.Text
+                                                d.OpenButton.PerformClick()
+                                            End Sub)
+            Raise(f.TxtPT_CK, "OnDoubleClick", EventArgs.Empty)
+            Assert.Equal("20000 10000 190000", shown)
+            Assert.Equal(5D, f.TxtPT_CK.Value)
+        End Using
+    End Sub
 End Class
