@@ -293,6 +293,7 @@ GO
 CREATE TABLE Lenh_sx (Ma_lenh nvarchar(30) NOT NULL PRIMARY KEY, Ten_lenh nvarchar(200) NULL, Ngay datetime NULL, Ma_kh nvarchar(20) NULL, Noi_dung nvarchar(255) NULL)
 GO
 ALTER TABLE Vc_hop_dong ADD Ngay_dao_han datetime NULL, Tk nvarchar(20) NULL
+GO
 -- OpeningBalanceForm (issue 22): partners' balances on an account at the start of a day.
 CREATE TABLE So_du_dtpn (Ngay datetime NOT NULL, Tk nvarchar(20) NOT NULL, Ma_dtpn nvarchar(20) NOT NULL,
   Du_no decimal(18,2) NOT NULL DEFAULT 0, Du_co decimal(18,2) NOT NULL DEFAULT 0, PRIMARY KEY (Ngay, Tk, Ma_dtpn))
