@@ -19,111 +19,31 @@ Partial Class BankAccountForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        BankGroupBox = New UltraGroupBox()
-        UnitCodeLabel = New Label()
-        UnitCodeCombo = New UltraCombo()
-        UnitNameLabel = New Label()
-        UnitNameTextBox = New UltraTextEditor()
-        BankNameLabel = New Label()
-        TxtTenNHNO = New UltraTextEditor()
-        BankAccountLabel = New Label()
-        BankAccountTextBox = New UltraTextEditor()
-        UnitCodeNtLabel = New Label()
-        UnitCodeNtCombo = New UltraCombo()
-        UnitNameNtLabel = New Label()
-        UnitNameNtTextBox = New UltraTextEditor()
-        Lbltennh_Co = New Label()
-        BankNameCoTextBox = New UltraTextEditor()
-        BankAccountCoLabel = New Label()
-        TxtTKNHCO = New UltraTextEditor()
-        SaveButton = New UltraButton()
+        BankGroupBox = New UltraGroupBox() : UnitCodeLabel = New Label() : UnitCodeCombo = New UltraCombo() : UnitNameLabel = New Label()
+        UnitNameTextBox = New UltraTextEditor() : BankNameLabel = New Label() : TxtTenNHNO = New UltraTextEditor() : BankAccountLabel = New Label()
+        BankAccountTextBox = New UltraTextEditor() : UnitCodeNtLabel = New Label() : UnitCodeNtCombo = New UltraCombo() : UnitNameNtLabel = New Label()
+        UnitNameNtTextBox = New UltraTextEditor() : Lbltennh_Co = New Label() : BankNameCoTextBox = New UltraTextEditor() : BankAccountCoLabel = New Label()
+        TxtTKNHCO = New UltraTextEditor() : SaveButton = New UltraButton()
         SuspendLayout()
-        '
-        'BankGroupBox
-        '
-        BankGroupBox.Bounds = New Rectangle(10, 10, 540, 195)
-        BankGroupBox.Text = "Tài khoản ngân hàng"
+        BankGroupBox.Bounds = New Rectangle(10, 10, 540, 195) : BankGroupBox.Text = "Tài khoản ngân hàng"
         BankGroupBox.Controls.AddRange(New Control() {UnitCodeLabel, UnitCodeCombo, UnitNameLabel, UnitNameTextBox, BankNameLabel, TxtTenNHNO, BankAccountLabel, BankAccountTextBox, UnitCodeNtLabel, UnitCodeNtCombo, UnitNameNtLabel, UnitNameNtTextBox, Lbltennh_Co, BankNameCoTextBox, BankAccountCoLabel, TxtTKNHCO})
-        '
-        'UnitCodeLabel
-        '
-        UnitCodeLabel.Bounds = New Rectangle(12, 25, 110, 18)
-        UnitCodeLabel.Text = "Đơn vị trả tiền"
-        '
-        'UnitCodeCombo
-        '
+        UnitCodeLabel.Bounds = New Rectangle(12, 25, 110, 18) : UnitCodeLabel.Text = "Đơn vị trả tiền"
         UnitCodeCombo.Bounds = New Rectangle(125, 22, 120, 20)
-        '
-        'UnitNameLabel
-        '
-        UnitNameLabel.Bounds = New Rectangle(255, 25, 40, 18)
-        UnitNameLabel.Text = "Tên"
-        '
-        'UnitNameTextBox
-        '
+        UnitNameLabel.Bounds = New Rectangle(255, 25, 40, 18) : UnitNameLabel.Text = "Tên"
         UnitNameTextBox.Bounds = New Rectangle(300, 22, 225, 20)
-        '
-        'BankNameLabel
-        '
-        BankNameLabel.Bounds = New Rectangle(12, 50, 110, 18)
-        BankNameLabel.Text = "Ngân hàng"
-        '
-        'TxtTenNHNO
-        '
+        BankNameLabel.Bounds = New Rectangle(12, 50, 110, 18) : BankNameLabel.Text = "Ngân hàng"
         TxtTenNHNO.Bounds = New Rectangle(125, 47, 400, 20)
-        '
-        'BankAccountLabel
-        '
-        BankAccountLabel.Bounds = New Rectangle(12, 75, 110, 18)
-        BankAccountLabel.Text = "Số tài khoản"
-        '
-        'BankAccountTextBox
-        '
+        BankAccountLabel.Bounds = New Rectangle(12, 75, 110, 18) : BankAccountLabel.Text = "Số tài khoản"
         BankAccountTextBox.Bounds = New Rectangle(125, 72, 200, 20)
-        '
-        'UnitCodeNtLabel
-        '
-        UnitCodeNtLabel.Bounds = New Rectangle(12, 110, 110, 18)
-        UnitCodeNtLabel.Text = "Đơn vị nhận tiền"
-        '
-        'UnitCodeNtCombo
-        '
+        UnitCodeNtLabel.Bounds = New Rectangle(12, 110, 110, 18) : UnitCodeNtLabel.Text = "Đơn vị nhận tiền"
         UnitCodeNtCombo.Bounds = New Rectangle(125, 107, 120, 20)
-        '
-        'UnitNameNtLabel
-        '
-        UnitNameNtLabel.Bounds = New Rectangle(255, 110, 40, 18)
-        UnitNameNtLabel.Text = "Tên"
-        '
-        'UnitNameNtTextBox
-        '
+        UnitNameNtLabel.Bounds = New Rectangle(255, 110, 40, 18) : UnitNameNtLabel.Text = "Tên"
         UnitNameNtTextBox.Bounds = New Rectangle(300, 107, 225, 20)
-        '
-        'Lbltennh_Co
-        '
-        Lbltennh_Co.Bounds = New Rectangle(12, 135, 110, 18)
-        Lbltennh_Co.Text = "Ngân hàng"
-        '
-        'BankNameCoTextBox
-        '
+        Lbltennh_Co.Bounds = New Rectangle(12, 135, 110, 18) : Lbltennh_Co.Text = "Ngân hàng"
         BankNameCoTextBox.Bounds = New Rectangle(125, 132, 400, 20)
-        '
-        'BankAccountCoLabel
-        '
-        BankAccountCoLabel.Bounds = New Rectangle(12, 160, 110, 18)
-        BankAccountCoLabel.Text = "Số tài khoản"
-        '
-        'TxtTKNHCO
-        '
+        BankAccountCoLabel.Bounds = New Rectangle(12, 160, 110, 18) : BankAccountCoLabel.Text = "Số tài khoản"
         TxtTKNHCO.Bounds = New Rectangle(125, 157, 200, 20)
-        '
-        'SaveButton
-        '
-        SaveButton.Bounds = New Rectangle(470, 214, 80, 26)
-        SaveButton.Text = "Lưu"
-        '
-        'BankAccountForm
-        '
+        SaveButton.Bounds = New Rectangle(470, 214, 80, 26) : SaveButton.Text = "Lưu"
         ClientSize = New Size(560, 250)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -19,179 +19,46 @@ Partial Class ContractGroupForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        FormTitleLabel = New LabelControl()
-        InfoGroupControl = New GroupControl()
-        GroupNameLabel = New LabelControl()
-        GroupCodeLookUp = New GridLookUpEdit()
-        GroupCodeView = New GridView()
-        ContractNumberLabel = New LabelControl()
-        ContractNumberEdit = New TextEdit()
-        ExpiryDateLabel = New LabelControl()
-        AccountCodeEdit = New TextEdit()
-        ItemNameLabel = New LabelControl()
-        ItemCodeLookUp = New GridLookUpEdit()
-        ItemCodeView = New GridView()
-        UnitLabel = New LabelControl()
-        TotalLabel = New LabelControl()
-        OpeningLabel = New LabelControl()
-        Price1Edit = New TextEdit()
-        Label621 = New LabelControl()
-        Price2Edit = New TextEdit()
-        Label622 = New LabelControl()
-        Price3Edit = New TextEdit()
-        Label623 = New LabelControl()
-        Price4Edit = New TextEdit()
-        Label627 = New LabelControl()
-        Price5Edit = New TextEdit()
-        GroupGrid = New GridControl()
-        GroupGridView = New GridView()
-        CopyGroupButton = New SimpleButton()
-        AddButton = New SimpleButton()
-        SaveButton = New SimpleButton()
-        ExitButton = New SimpleButton()
+        FormTitleLabel = New LabelControl() : InfoGroupControl = New GroupControl() : GroupNameLabel = New LabelControl()
+        GroupCodeLookUp = New GridLookUpEdit() : GroupCodeView = New GridView() : ContractNumberLabel = New LabelControl()
+        ContractNumberEdit = New TextEdit() : ExpiryDateLabel = New LabelControl() : AccountCodeEdit = New TextEdit() : ItemNameLabel = New LabelControl()
+        ItemCodeLookUp = New GridLookUpEdit() : ItemCodeView = New GridView() : UnitLabel = New LabelControl() : TotalLabel = New LabelControl()
+        OpeningLabel = New LabelControl() : Price1Edit = New TextEdit() : Label621 = New LabelControl() : Price2Edit = New TextEdit()
+        Label622 = New LabelControl() : Price3Edit = New TextEdit() : Label623 = New LabelControl() : Price4Edit = New TextEdit()
+        Label627 = New LabelControl() : Price5Edit = New TextEdit() : GroupGrid = New GridControl() : GroupGridView = New GridView()
+        CopyGroupButton = New SimpleButton() : AddButton = New SimpleButton() : SaveButton = New SimpleButton() : ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'FormTitleLabel
-        '
-        FormTitleLabel.Location = New Point(12, 8)
-        FormTitleLabel.Text = "NHÓM HỢP ĐỒNG VÀ BẢNG GIÁ"
-        FormTitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
-        '
-        'InfoGroupControl
-        '
-        InfoGroupControl.Bounds = New Rectangle(10, 34, 620, 140)
-        InfoGroupControl.Text = "Bảng giá của nhóm"
+        FormTitleLabel.Location = New Point(12, 8) : FormTitleLabel.Text = "NHÓM HỢP ĐỒNG VÀ BẢNG GIÁ" : FormTitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        InfoGroupControl.Bounds = New Rectangle(10, 34, 620, 140) : InfoGroupControl.Text = "Bảng giá của nhóm"
         InfoGroupControl.Controls.AddRange(New Control() {GroupNameLabel, GroupCodeLookUp, ContractNumberLabel, ContractNumberEdit, ExpiryDateLabel, AccountCodeEdit, ItemNameLabel, ItemCodeLookUp, UnitLabel, TotalLabel, OpeningLabel, Price1Edit, Label621, Price2Edit, Label622, Price3Edit, Label623, Price4Edit, Label627, Price5Edit})
-        '
-        'GroupNameLabel
-        '
-        GroupNameLabel.Location = New Point(15, 30)
-        GroupNameLabel.Text = "Mã nhóm"
-        '
-        'GroupCodeLookUp
-        '
+        GroupNameLabel.Location = New Point(15, 30) : GroupNameLabel.Text = "Mã nhóm"
         GroupCodeLookUp.Bounds = New Rectangle(100, 27, 110, 20)
-        '
-        'GroupCodeView
-        '
         GroupCodeLookUp.Properties.View = GroupCodeView
-        '
-        'ContractNumberLabel
-        '
-        ContractNumberLabel.Location = New Point(225, 30)
-        ContractNumberLabel.Text = "Số hợp đồng"
-        '
-        'ContractNumberEdit
-        '
+        ContractNumberLabel.Location = New Point(225, 30) : ContractNumberLabel.Text = "Số hợp đồng"
         ContractNumberEdit.Bounds = New Rectangle(305, 27, 110, 20)
-        '
-        'ExpiryDateLabel
-        '
-        ExpiryDateLabel.Location = New Point(430, 30)
-        ExpiryDateLabel.Text = "Tài khoản"
-        '
-        'AccountCodeEdit
-        '
+        ExpiryDateLabel.Location = New Point(430, 30) : ExpiryDateLabel.Text = "Tài khoản"
         AccountCodeEdit.Bounds = New Rectangle(495, 27, 110, 20)
-        '
-        'ItemNameLabel
-        '
-        ItemNameLabel.Location = New Point(15, 56)
-        ItemNameLabel.Text = "Mặt hàng"
-        '
-        'ItemCodeLookUp
-        '
+        ItemNameLabel.Location = New Point(15, 56) : ItemNameLabel.Text = "Mặt hàng"
         ItemCodeLookUp.Bounds = New Rectangle(100, 53, 110, 20)
-        '
-        'ItemCodeView
-        '
         ItemCodeLookUp.Properties.View = ItemCodeView
-        '
-        'UnitLabel
-        '
         UnitLabel.Location = New Point(225, 56)
-        '
-        'TotalLabel
-        '
-        TotalLabel.Location = New Point(15, 84)
-        TotalLabel.Text = "Đơn giá"
-        '
-        'OpeningLabel
-        '
-        OpeningLabel.Location = New Point(100, 84)
-        OpeningLabel.Text = "Giá 1"
-        '
-        'Price1Edit
-        '
+        TotalLabel.Location = New Point(15, 84) : TotalLabel.Text = "Đơn giá"
+        OpeningLabel.Location = New Point(100, 84) : OpeningLabel.Text = "Giá 1"
         Price1Edit.Bounds = New Rectangle(100, 102, 95, 20)
-        '
-        'Label621
-        '
-        Label621.Location = New Point(200, 84)
-        Label621.Text = "Giá 2"
-        '
-        'Price2Edit
-        '
+        Label621.Location = New Point(200, 84) : Label621.Text = "Giá 2"
         Price2Edit.Bounds = New Rectangle(200, 102, 95, 20)
-        '
-        'Label622
-        '
-        Label622.Location = New Point(300, 84)
-        Label622.Text = "Giá 3"
-        '
-        'Price3Edit
-        '
+        Label622.Location = New Point(300, 84) : Label622.Text = "Giá 3"
         Price3Edit.Bounds = New Rectangle(300, 102, 95, 20)
-        '
-        'Label623
-        '
-        Label623.Location = New Point(400, 84)
-        Label623.Text = "Giá 4"
-        '
-        'Price4Edit
-        '
+        Label623.Location = New Point(400, 84) : Label623.Text = "Giá 4"
         Price4Edit.Bounds = New Rectangle(400, 102, 95, 20)
-        '
-        'Label627
-        '
-        Label627.Location = New Point(500, 84)
-        Label627.Text = "Giá 5"
-        '
-        'Price5Edit
-        '
+        Label627.Location = New Point(500, 84) : Label627.Text = "Giá 5"
         Price5Edit.Bounds = New Rectangle(500, 102, 95, 20)
-        '
-        'GroupGrid
-        '
         GroupGrid.Bounds = New Rectangle(10, 180, 620, 240)
-        '
-        'GroupGridView
-        '
-        GroupGrid.MainView = GroupGridView
-        GroupGridView.OptionsBehavior.Editable = False
-        '
-        'CopyGroupButton
-        '
-        CopyGroupButton.Bounds = New Rectangle(190, 432, 110, 26)
-        CopyGroupButton.Text = "Chép sang nhóm"
-        '
-        'AddButton
-        '
-        AddButton.Bounds = New Rectangle(310, 432, 100, 26)
-        AddButton.Text = "Thêm nhóm"
-        '
-        'SaveButton
-        '
-        SaveButton.Bounds = New Rectangle(420, 432, 100, 26)
-        SaveButton.Text = "Lưu"
-        '
-        'ExitButton
-        '
-        ExitButton.Bounds = New Rectangle(530, 432, 100, 26)
-        ExitButton.Text = "Thoát"
-        '
-        'ContractGroupForm
-        '
+        GroupGrid.MainView = GroupGridView : GroupGridView.OptionsBehavior.Editable = False
+        CopyGroupButton.Bounds = New Rectangle(190, 432, 110, 26) : CopyGroupButton.Text = "Chép sang nhóm"
+        AddButton.Bounds = New Rectangle(310, 432, 100, 26) : AddButton.Text = "Thêm nhóm"
+        SaveButton.Bounds = New Rectangle(420, 432, 100, 26) : SaveButton.Text = "Lưu"
+        ExitButton.Bounds = New Rectangle(530, 432, 100, 26) : ExitButton.Text = "Thoát"
         ClientSize = New Size(640, 470)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

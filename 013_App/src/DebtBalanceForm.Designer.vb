@@ -18,152 +18,40 @@ Partial Class DebtBalanceForm
     Private components As System.ComponentModel.IContainer
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        GroupDetail = New GroupControl()
-        PartnerLabel = New LabelControl()
-        PartnerLookUp = New GridLookUpEdit()
-        PartnerLookUpView = New GridView()
-        PartnerNameEdit = New TextEdit()
-        AddPartnerButton = New SimpleButton()
-        AccountLabel = New LabelControl()
-        AccountLookUp = New GridLookUpEdit()
-        AccountLookUpView = New GridView()
-        txt_Tentk = New TextEdit()
-        VndDebtLabel = New LabelControl()
-        VndDebtEdit = New TextEdit()
-        VndCreditLabel = New LabelControl()
-        VndCreditEdit = New TextEdit()
-        UsdDebtLabel = New LabelControl()
-        UsdDebtEdit = New TextEdit()
-        UsdCreditLabel = New LabelControl()
-        txt_UsdDuCo = New TextEdit()
-        HideUsdCheck = New CheckEdit()
-        CheckGrid = New GridControl()
-        CheckGridView = New GridView()
-        RefreshButton = New SimpleButton()
-        NextButton = New SimpleButton()
-        SaveButton = New SimpleButton()
+        GroupDetail = New GroupControl() : PartnerLabel = New LabelControl() : PartnerLookUp = New GridLookUpEdit() : PartnerLookUpView = New GridView()
+        PartnerNameEdit = New TextEdit() : AddPartnerButton = New SimpleButton() : AccountLabel = New LabelControl() : AccountLookUp = New GridLookUpEdit()
+        AccountLookUpView = New GridView() : txt_Tentk = New TextEdit() : VndDebtLabel = New LabelControl() : VndDebtEdit = New TextEdit()
+        VndCreditLabel = New LabelControl() : VndCreditEdit = New TextEdit() : UsdDebtLabel = New LabelControl() : UsdDebtEdit = New TextEdit()
+        UsdCreditLabel = New LabelControl() : txt_UsdDuCo = New TextEdit() : HideUsdCheck = New CheckEdit() : CheckGrid = New GridControl()
+        CheckGridView = New GridView() : RefreshButton = New SimpleButton() : NextButton = New SimpleButton() : SaveButton = New SimpleButton()
         CmdThoat = New SimpleButton()
         SuspendLayout()
-        '
-        'GroupDetail
-        '
-        GroupDetail.Bounds = New Rectangle(10, 10, 620, 140)
-        GroupDetail.Text = "Số dư đầu năm"
+        GroupDetail.Bounds = New Rectangle(10, 10, 620, 140) : GroupDetail.Text = "Số dư đầu năm"
         GroupDetail.Controls.AddRange(New Control() {PartnerLabel, PartnerLookUp, PartnerNameEdit, AddPartnerButton, AccountLabel, AccountLookUp, txt_Tentk, VndDebtLabel, VndDebtEdit, VndCreditLabel, VndCreditEdit, UsdDebtLabel, UsdDebtEdit, UsdCreditLabel, txt_UsdDuCo, HideUsdCheck})
-        '
-        'PartnerLabel
-        '
-        PartnerLabel.Location = New Point(15, 30)
-        PartnerLabel.Text = "Đối tượng"
-        '
-        'PartnerLookUp
-        '
+        PartnerLabel.Location = New Point(15, 30) : PartnerLabel.Text = "Đối tượng"
         PartnerLookUp.Bounds = New Rectangle(110, 27, 120, 20)
-        '
-        'PartnerLookUpView
-        '
         PartnerLookUp.Properties.View = PartnerLookUpView
-        '
-        'PartnerNameEdit
-        '
-        PartnerNameEdit.Bounds = New Rectangle(235, 27, 260, 20)
-        PartnerNameEdit.ReadOnly = True
-        '
-        'AddPartnerButton
-        '
-        AddPartnerButton.Bounds = New Rectangle(505, 25, 100, 24)
-        AddPartnerButton.Text = "Thêm đối tượng"
-        '
-        'AccountLabel
-        '
-        AccountLabel.Location = New Point(15, 56)
-        AccountLabel.Text = "Tài khoản"
-        '
-        'AccountLookUp
-        '
+        PartnerNameEdit.Bounds = New Rectangle(235, 27, 260, 20) : PartnerNameEdit.ReadOnly = True
+        AddPartnerButton.Bounds = New Rectangle(505, 25, 100, 24) : AddPartnerButton.Text = "Thêm đối tượng"
+        AccountLabel.Location = New Point(15, 56) : AccountLabel.Text = "Tài khoản"
         AccountLookUp.Bounds = New Rectangle(110, 53, 120, 20)
-        '
-        'AccountLookUpView
-        '
         AccountLookUp.Properties.View = AccountLookUpView
-        '
-        'txt_Tentk
-        '
-        txt_Tentk.Bounds = New Rectangle(235, 53, 260, 20)
-        txt_Tentk.ReadOnly = True
-        '
-        'VndDebtLabel
-        '
-        VndDebtLabel.Location = New Point(15, 82)
-        VndDebtLabel.Text = "Dư nợ VND"
-        '
-        'VndDebtEdit
-        '
+        txt_Tentk.Bounds = New Rectangle(235, 53, 260, 20) : txt_Tentk.ReadOnly = True
+        VndDebtLabel.Location = New Point(15, 82) : VndDebtLabel.Text = "Dư nợ VND"
         VndDebtEdit.Bounds = New Rectangle(110, 79, 120, 20)
-        '
-        'VndCreditLabel
-        '
-        VndCreditLabel.Location = New Point(250, 82)
-        VndCreditLabel.Text = "Dư có VND"
-        '
-        'VndCreditEdit
-        '
+        VndCreditLabel.Location = New Point(250, 82) : VndCreditLabel.Text = "Dư có VND"
         VndCreditEdit.Bounds = New Rectangle(330, 79, 120, 20)
-        '
-        'UsdDebtLabel
-        '
-        UsdDebtLabel.Location = New Point(15, 108)
-        UsdDebtLabel.Text = "Dư nợ USD"
-        '
-        'UsdDebtEdit
-        '
+        UsdDebtLabel.Location = New Point(15, 108) : UsdDebtLabel.Text = "Dư nợ USD"
         UsdDebtEdit.Bounds = New Rectangle(110, 105, 120, 20)
-        '
-        'UsdCreditLabel
-        '
-        UsdCreditLabel.Location = New Point(250, 108)
-        UsdCreditLabel.Text = "Dư có USD"
-        '
-        'txt_UsdDuCo
-        '
+        UsdCreditLabel.Location = New Point(250, 108) : UsdCreditLabel.Text = "Dư có USD"
         txt_UsdDuCo.Bounds = New Rectangle(330, 105, 120, 20)
-        '
-        'HideUsdCheck
-        '
-        HideUsdCheck.Bounds = New Rectangle(465, 105, 140, 20)
-        HideUsdCheck.Text = "Ẩn ngoại tệ"
-        '
-        'CheckGrid
-        '
+        HideUsdCheck.Bounds = New Rectangle(465, 105, 140, 20) : HideUsdCheck.Text = "Ẩn ngoại tệ"
         CheckGrid.Bounds = New Rectangle(10, 156, 620, 254)
-        '
-        'CheckGridView
-        '
-        CheckGrid.MainView = CheckGridView
-        CheckGridView.OptionsBehavior.Editable = False
-        '
-        'RefreshButton
-        '
-        RefreshButton.Bounds = New Rectangle(280, 422, 80, 26)
-        RefreshButton.Text = "Nạp lại"
-        '
-        'NextButton
-        '
-        NextButton.Bounds = New Rectangle(370, 422, 80, 26)
-        NextButton.Text = "Tiếp"
-        '
-        'SaveButton
-        '
-        SaveButton.Bounds = New Rectangle(460, 422, 80, 26)
-        SaveButton.Text = "Lưu"
-        '
-        'CmdThoat
-        '
-        CmdThoat.Bounds = New Rectangle(550, 422, 80, 26)
-        CmdThoat.Text = "Thoát"
-        '
-        'DebtBalanceForm
-        '
+        CheckGrid.MainView = CheckGridView : CheckGridView.OptionsBehavior.Editable = False
+        RefreshButton.Bounds = New Rectangle(280, 422, 80, 26) : RefreshButton.Text = "Nạp lại"
+        NextButton.Bounds = New Rectangle(370, 422, 80, 26) : NextButton.Text = "Tiếp"
+        SaveButton.Bounds = New Rectangle(460, 422, 80, 26) : SaveButton.Text = "Lưu"
+        CmdThoat.Bounds = New Rectangle(550, 422, 80, 26) : CmdThoat.Text = "Thoát"
         ClientSize = New Size(640, 460)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -19,134 +19,36 @@ Partial Class DebtRatioForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        MainGroup = New GroupControl()
-        MonthLabel = New LabelControl()
-        MonthBox = New TextEdit()
-        LabelControl1 = New LabelControl()
-        MadtpnLabel = New LabelControl()
-        SupplierLookup = New GridLookUpEdit()
-        SupplierLookupView = New GridView()
-        SupplierNameBox = New TextEdit()
-        SecondLabel = New LabelControl()
-        MachineLookup = New GridLookUpEdit()
-        MachineLookupView = New GridView()
-        MachineNameBox = New TextEdit()
-        DebtLabel = New LabelControl()
-        RatioBox = New TextEdit()
-        txt_dvt_tp = New LabelControl()
-        RatioPercentLabel = New LabelControl()
-        RatioPercentBox = New TextEdit()
-        ItemGrid = New GridControl()
-        Grid_KTTYLE_YTCP_View = New GridView()
-        NextButton = New SimpleButton()
-        SaveButton = New SimpleButton()
-        ExitButton = New SimpleButton()
+        MainGroup = New GroupControl() : MonthLabel = New LabelControl() : MonthBox = New TextEdit() : LabelControl1 = New LabelControl()
+        MadtpnLabel = New LabelControl() : SupplierLookup = New GridLookUpEdit() : SupplierLookupView = New GridView() : SupplierNameBox = New TextEdit()
+        SecondLabel = New LabelControl() : MachineLookup = New GridLookUpEdit() : MachineLookupView = New GridView() : MachineNameBox = New TextEdit()
+        DebtLabel = New LabelControl() : RatioBox = New TextEdit() : txt_dvt_tp = New LabelControl() : RatioPercentLabel = New LabelControl()
+        RatioPercentBox = New TextEdit() : ItemGrid = New GridControl() : Grid_KTTYLE_YTCP_View = New GridView() : NextButton = New SimpleButton()
+        SaveButton = New SimpleButton() : ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'MainGroup
-        '
-        MainGroup.Bounds = New Rectangle(10, 10, 580, 140)
-        MainGroup.Text = "Tỷ lệ yếu tố chi phí"
+        MainGroup.Bounds = New Rectangle(10, 10, 580, 140) : MainGroup.Text = "Tỷ lệ yếu tố chi phí"
         MainGroup.Controls.AddRange(New Control() {MonthLabel, MonthBox, LabelControl1, MadtpnLabel, SupplierLookup, SupplierNameBox, SecondLabel, MachineLookup, MachineNameBox, DebtLabel, RatioBox, txt_dvt_tp, RatioPercentLabel, RatioPercentBox})
-        '
-        'MonthLabel
-        '
-        MonthLabel.Location = New Point(15, 30)
-        MonthLabel.Text = "Tháng"
-        '
-        'MonthBox
-        '
+        MonthLabel.Location = New Point(15, 30) : MonthLabel.Text = "Tháng"
         MonthBox.Bounds = New Rectangle(130, 27, 80, 20)
-        '
-        'LabelControl1
-        '
-        LabelControl1.Location = New Point(220, 30)
-        LabelControl1.Text = "(yyyyMM)"
-        '
-        'MadtpnLabel
-        '
-        MadtpnLabel.Location = New Point(15, 56)
-        MadtpnLabel.Text = "Đối tượng"
-        '
-        'SupplierLookup
-        '
+        LabelControl1.Location = New Point(220, 30) : LabelControl1.Text = "(yyyyMM)"
+        MadtpnLabel.Location = New Point(15, 56) : MadtpnLabel.Text = "Đối tượng"
         SupplierLookup.Bounds = New Rectangle(130, 53, 110, 20)
-        '
-        'SupplierLookupView
-        '
         SupplierLookup.Properties.View = SupplierLookupView
-        '
-        'SupplierNameBox
-        '
-        SupplierNameBox.Bounds = New Rectangle(245, 53, 310, 20)
-        SupplierNameBox.ReadOnly = True
-        '
-        'SecondLabel
-        '
-        SecondLabel.Location = New Point(15, 82)
-        SecondLabel.Text = "Sản phẩm"
-        '
-        'MachineLookup
-        '
+        SupplierNameBox.Bounds = New Rectangle(245, 53, 310, 20) : SupplierNameBox.ReadOnly = True
+        SecondLabel.Location = New Point(15, 82) : SecondLabel.Text = "Sản phẩm"
         MachineLookup.Bounds = New Rectangle(130, 79, 110, 20)
-        '
-        'MachineLookupView
-        '
         MachineLookup.Properties.View = MachineLookupView
-        '
-        'MachineNameBox
-        '
-        MachineNameBox.Bounds = New Rectangle(245, 79, 310, 20)
-        MachineNameBox.ReadOnly = True
-        '
-        'DebtLabel
-        '
-        DebtLabel.Location = New Point(15, 108)
-        DebtLabel.Text = "Tỷ lệ"
-        '
-        'RatioBox
-        '
+        MachineNameBox.Bounds = New Rectangle(245, 79, 310, 20) : MachineNameBox.ReadOnly = True
+        DebtLabel.Location = New Point(15, 108) : DebtLabel.Text = "Tỷ lệ"
         RatioBox.Bounds = New Rectangle(130, 105, 80, 20)
-        '
-        'txt_dvt_tp
-        '
         txt_dvt_tp.Location = New Point(215, 108)
-        '
-        'RatioPercentLabel
-        '
-        RatioPercentLabel.Location = New Point(300, 108)
-        RatioPercentLabel.Text = "Tỷ lệ %"
-        '
-        'RatioPercentBox
-        '
+        RatioPercentLabel.Location = New Point(300, 108) : RatioPercentLabel.Text = "Tỷ lệ %"
         RatioPercentBox.Bounds = New Rectangle(360, 105, 80, 20)
-        '
-        'ItemGrid
-        '
         ItemGrid.Bounds = New Rectangle(10, 156, 580, 220)
-        '
-        'Grid_KTTYLE_YTCP_View
-        '
-        ItemGrid.MainView = Grid_KTTYLE_YTCP_View
-        Grid_KTTYLE_YTCP_View.OptionsBehavior.Editable = False
-        '
-        'NextButton
-        '
-        NextButton.Bounds = New Rectangle(330, 388, 80, 26)
-        NextButton.Text = "Tiếp"
-        '
-        'SaveButton
-        '
-        SaveButton.Bounds = New Rectangle(420, 388, 80, 26)
-        SaveButton.Text = "Lưu"
-        '
-        'ExitButton
-        '
-        ExitButton.Bounds = New Rectangle(510, 388, 80, 26)
-        ExitButton.Text = "Thoát"
-        '
-        'DebtRatioForm
-        '
+        ItemGrid.MainView = Grid_KTTYLE_YTCP_View : Grid_KTTYLE_YTCP_View.OptionsBehavior.Editable = False
+        NextButton.Bounds = New Rectangle(330, 388, 80, 26) : NextButton.Text = "Tiếp"
+        SaveButton.Bounds = New Rectangle(420, 388, 80, 26) : SaveButton.Text = "Lưu"
+        ExitButton.Bounds = New Rectangle(510, 388, 80, 26) : ExitButton.Text = "Thoát"
         ClientSize = New Size(600, 424)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -20,84 +20,24 @@ Partial Class DeductionSelectionForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        LabelCostCode = New LabelControl()
-        TextCostDeduction = New TextEdit()
-        ButtonLoadCostDeductions = New SimpleButton()
-        LabelCostAmount = New LabelControl()
-        LabelRevenueCode = New LabelControl()
-        TextRevenueDeduction = New TextEdit()
-        ButtonLoadRevenueDeductions = New SimpleButton()
-        LabelCostAccount = New LabelControl()
-        TextCostAccountDeduction = New TextEdit()
-        ButtonPickCostAccount = New SimpleButton()
-        CheckCompanyCost = New CheckEdit()
-        ButtonSave = New SimpleButton()
-        ButtonExit = New SimpleButton()
+        LabelCostCode = New LabelControl() : TextCostDeduction = New TextEdit() : ButtonLoadCostDeductions = New SimpleButton()
+        LabelCostAmount = New LabelControl() : LabelRevenueCode = New LabelControl() : TextRevenueDeduction = New TextEdit()
+        ButtonLoadRevenueDeductions = New SimpleButton() : LabelCostAccount = New LabelControl() : TextCostAccountDeduction = New TextEdit()
+        ButtonPickCostAccount = New SimpleButton() : CheckCompanyCost = New CheckEdit() : ButtonSave = New SimpleButton() : ButtonExit = New SimpleButton()
         SuspendLayout()
-        '
-        'LabelCostCode
-        '
-        LabelCostCode.Location = New Point(12, 15)
-        LabelCostCode.Text = "Khoản mục chi phí giảm trừ"
-        '
-        'TextCostDeduction
-        '
+        LabelCostCode.Location = New Point(12, 15) : LabelCostCode.Text = "Khoản mục chi phí giảm trừ"
         TextCostDeduction.Bounds = New Rectangle(170, 12, 260, 20)
-        '
-        'ButtonLoadCostDeductions
-        '
-        ButtonLoadCostDeductions.Bounds = New Rectangle(435, 10, 75, 24)
-        ButtonLoadCostDeductions.Text = "Lấy tất cả"
-        '
-        'LabelCostAmount
-        '
+        ButtonLoadCostDeductions.Bounds = New Rectangle(435, 10, 75, 24) : ButtonLoadCostDeductions.Text = "Lấy tất cả"
         LabelCostAmount.Location = New Point(170, 36)
-        '
-        'LabelRevenueCode
-        '
-        LabelRevenueCode.Location = New Point(12, 63)
-        LabelRevenueCode.Text = "TK giảm trừ doanh thu"
-        '
-        'TextRevenueDeduction
-        '
+        LabelRevenueCode.Location = New Point(12, 63) : LabelRevenueCode.Text = "TK giảm trừ doanh thu"
         TextRevenueDeduction.Bounds = New Rectangle(170, 60, 260, 20)
-        '
-        'ButtonLoadRevenueDeductions
-        '
-        ButtonLoadRevenueDeductions.Bounds = New Rectangle(435, 58, 75, 24)
-        ButtonLoadRevenueDeductions.Text = "Lấy tất cả"
-        '
-        'LabelCostAccount
-        '
-        LabelCostAccount.Location = New Point(12, 93)
-        LabelCostAccount.Text = "TK chi phí giảm trừ"
-        '
-        'TextCostAccountDeduction
-        '
+        ButtonLoadRevenueDeductions.Bounds = New Rectangle(435, 58, 75, 24) : ButtonLoadRevenueDeductions.Text = "Lấy tất cả"
+        LabelCostAccount.Location = New Point(12, 93) : LabelCostAccount.Text = "TK chi phí giảm trừ"
         TextCostAccountDeduction.Bounds = New Rectangle(170, 90, 260, 20)
-        '
-        'ButtonPickCostAccount
-        '
-        ButtonPickCostAccount.Bounds = New Rectangle(435, 88, 75, 24)
-        ButtonPickCostAccount.Text = "Chọn TK"
-        '
-        'CheckCompanyCost
-        '
-        CheckCompanyCost.Bounds = New Rectangle(170, 118, 300, 20)
-        CheckCompanyCost.Text = "Giảm trừ cả chi phí chung của công ty"
-        '
-        'ButtonSave
-        '
-        ButtonSave.Bounds = New Rectangle(340, 178, 80, 26)
-        ButtonSave.Text = "Lưu"
-        '
-        'ButtonExit
-        '
-        ButtonExit.Bounds = New Rectangle(430, 178, 80, 26)
-        ButtonExit.Text = "Thoát"
-        '
-        'DeductionSelectionForm
-        '
+        ButtonPickCostAccount.Bounds = New Rectangle(435, 88, 75, 24) : ButtonPickCostAccount.Text = "Chọn TK"
+        CheckCompanyCost.Bounds = New Rectangle(170, 118, 300, 20) : CheckCompanyCost.Text = "Giảm trừ cả chi phí chung của công ty"
+        ButtonSave.Bounds = New Rectangle(340, 178, 80, 26) : ButtonSave.Text = "Lưu"
+        ButtonExit.Bounds = New Rectangle(430, 178, 80, 26) : ButtonExit.Text = "Thoát"
         ClientSize = New Size(520, 216)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

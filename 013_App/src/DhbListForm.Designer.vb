@@ -17,21 +17,10 @@ Partial Class DhbListForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Grid_DHB = New GridControl()
-        Grid_DHB_View = New GridView()
+        Grid_DHB = New GridControl() : Grid_DHB_View = New GridView()
         SuspendLayout()
-        '
-        'Grid_DHB
-        '
         Grid_DHB.Dock = DockStyle.Fill
-        '
-        'Grid_DHB_View
-        '
-        Grid_DHB.MainView = Grid_DHB_View
-        Grid_DHB_View.OptionsBehavior.Editable = False
-        '
-        'DhbListForm
-        '
+        Grid_DHB.MainView = Grid_DHB_View : Grid_DHB_View.OptionsBehavior.Editable = False
         ClientSize = New Size(600, 400)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -22,124 +22,32 @@ Partial Class DiscountEntryForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        FirstLabel = New UltraLabel()
-        DiscountCombo = New UltraCombo()
-        SecondLabel = New UltraLabel()
-        FirstCombo = New UltraCombo()
-        ThirdLabel = New UltraLabel()
-        SecondCombo = New UltraCombo()
-        UltraLabel4 = New UltraLabel()
-        FirstEditor = New UltraNumericEditor()
-        FifthLabel = New UltraLabel()
-        SecondEditor = New UltraNumericEditor()
-        SixthLabel = New UltraLabel()
-        ThirdEditor = New UltraNumericEditor()
-        SeventhLabel = New UltraLabel()
-        FourthEditor = New UltraNumericEditor()
-        UltraLabel8 = New UltraLabel()
-        FifthEditor = New UltraNumericEditor()
-        NinthLabel = New UltraLabel()
-        UltraNumericEditor6 = New UltraNumericEditor()
-        TenthLabel = New UltraLabel()
-        OpenButton = New UltraButton()
+        FirstLabel = New UltraLabel() : DiscountCombo = New UltraCombo() : SecondLabel = New UltraLabel() : FirstCombo = New UltraCombo()
+        ThirdLabel = New UltraLabel() : SecondCombo = New UltraCombo() : UltraLabel4 = New UltraLabel() : FirstEditor = New UltraNumericEditor()
+        FifthLabel = New UltraLabel() : SecondEditor = New UltraNumericEditor() : SixthLabel = New UltraLabel() : ThirdEditor = New UltraNumericEditor()
+        SeventhLabel = New UltraLabel() : FourthEditor = New UltraNumericEditor() : UltraLabel8 = New UltraLabel() : FifthEditor = New UltraNumericEditor()
+        NinthLabel = New UltraLabel() : UltraNumericEditor6 = New UltraNumericEditor() : TenthLabel = New UltraLabel() : OpenButton = New UltraButton()
         SuspendLayout()
-        '
-        'FirstLabel
-        '
-        FirstLabel.Bounds = New Rectangle(12, 15, 100, 18)
-        FirstLabel.Text = "Đối tượng"
-        '
-        'DiscountCombo
-        '
+        FirstLabel.Bounds = New Rectangle(12, 15, 100, 18) : FirstLabel.Text = "Đối tượng"
         DiscountCombo.Bounds = New Rectangle(120, 12, 120, 20)
-        '
-        'SecondLabel
-        '
-        SecondLabel.Bounds = New Rectangle(12, 41, 100, 18)
-        SecondLabel.Text = "Mặt hàng"
-        '
-        'FirstCombo
-        '
+        SecondLabel.Bounds = New Rectangle(12, 41, 100, 18) : SecondLabel.Text = "Mặt hàng"
         FirstCombo.Bounds = New Rectangle(120, 38, 120, 20)
-        '
-        'ThirdLabel
-        '
-        ThirdLabel.Bounds = New Rectangle(12, 67, 100, 18)
-        ThirdLabel.Text = "Nhóm giá"
-        '
-        'SecondCombo
-        '
+        ThirdLabel.Bounds = New Rectangle(12, 67, 100, 18) : ThirdLabel.Text = "Nhóm giá"
         SecondCombo.Bounds = New Rectangle(120, 64, 120, 20)
-        '
-        'UltraLabel4
-        '
-        UltraLabel4.Bounds = New Rectangle(12, 97, 100, 18)
-        UltraLabel4.Text = "Số lượng"
-        '
-        'FirstEditor
-        '
+        UltraLabel4.Bounds = New Rectangle(12, 97, 100, 18) : UltraLabel4.Text = "Số lượng"
         FirstEditor.Bounds = New Rectangle(120, 94, 100, 20)
-        '
-        'FifthLabel
-        '
-        FifthLabel.Bounds = New Rectangle(230, 97, 80, 18)
-        FifthLabel.Text = "Đơn giá"
-        '
-        'SecondEditor
-        '
+        FifthLabel.Bounds = New Rectangle(230, 97, 80, 18) : FifthLabel.Text = "Đơn giá"
         SecondEditor.Bounds = New Rectangle(315, 94, 110, 20)
-        '
-        'SixthLabel
-        '
-        SixthLabel.Bounds = New Rectangle(12, 123, 100, 18)
-        SixthLabel.Text = "Thành tiền"
-        '
-        'ThirdEditor
-        '
-        ThirdEditor.Bounds = New Rectangle(120, 120, 100, 20)
-        ThirdEditor.ReadOnly = True
-        '
-        'SeventhLabel
-        '
-        SeventhLabel.Bounds = New Rectangle(230, 123, 80, 18)
-        SeventhLabel.Text = "% chiết khấu"
-        '
-        'FourthEditor
-        '
+        SixthLabel.Bounds = New Rectangle(12, 123, 100, 18) : SixthLabel.Text = "Thành tiền"
+        ThirdEditor.Bounds = New Rectangle(120, 120, 100, 20) : ThirdEditor.ReadOnly = True
+        SeventhLabel.Bounds = New Rectangle(230, 123, 80, 18) : SeventhLabel.Text = "% chiết khấu"
         FourthEditor.Bounds = New Rectangle(315, 120, 110, 20)
-        '
-        'UltraLabel8
-        '
-        UltraLabel8.Bounds = New Rectangle(12, 149, 100, 18)
-        UltraLabel8.Text = "Tiền chiết khấu"
-        '
-        'FifthEditor
-        '
-        FifthEditor.Bounds = New Rectangle(120, 146, 100, 20)
-        FifthEditor.ReadOnly = True
-        '
-        'NinthLabel
-        '
-        NinthLabel.Bounds = New Rectangle(230, 149, 80, 18)
-        NinthLabel.Text = "Còn phải trả"
-        '
-        'UltraNumericEditor6
-        '
-        UltraNumericEditor6.Bounds = New Rectangle(315, 146, 110, 20)
-        UltraNumericEditor6.ReadOnly = True
-        '
-        'TenthLabel
-        '
-        TenthLabel.Bounds = New Rectangle(12, 180, 410, 36)
-        TenthLabel.Text = "Chọn đối tượng, mặt hàng, nhóm giá; Đồng ý đưa % chiết khấu về đối tượng."
-        '
-        'OpenButton
-        '
-        OpenButton.Bounds = New Rectangle(345, 230, 80, 26)
-        OpenButton.Text = "Đồng ý"
-        '
-        'DiscountEntryForm
-        '
+        UltraLabel8.Bounds = New Rectangle(12, 149, 100, 18) : UltraLabel8.Text = "Tiền chiết khấu"
+        FifthEditor.Bounds = New Rectangle(120, 146, 100, 20) : FifthEditor.ReadOnly = True
+        NinthLabel.Bounds = New Rectangle(230, 149, 80, 18) : NinthLabel.Text = "Còn phải trả"
+        UltraNumericEditor6.Bounds = New Rectangle(315, 146, 110, 20) : UltraNumericEditor6.ReadOnly = True
+        TenthLabel.Bounds = New Rectangle(12, 180, 410, 36) : TenthLabel.Text = "Chọn đối tượng, mặt hàng, nhóm giá; Đồng ý đưa % chiết khấu về đối tượng."
+        OpenButton.Bounds = New Rectangle(345, 230, 80, 26) : OpenButton.Text = "Đồng ý"
         ClientSize = New Size(440, 270)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

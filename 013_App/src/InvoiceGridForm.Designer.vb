@@ -18,21 +18,10 @@ Partial Class InvoiceGridForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        InvoiceGrid = New GridControl()
-        InvoiceGridView = New GridView()
+        InvoiceGrid = New GridControl() : InvoiceGridView = New GridView()
         SuspendLayout()
-        '
-        'InvoiceGrid
-        '
         InvoiceGrid.Dock = DockStyle.Fill
-        '
-        'InvoiceGridView
-        '
-        InvoiceGrid.MainView = InvoiceGridView
-        InvoiceGridView.OptionsBehavior.Editable = False
-        '
-        'InvoiceGridForm
-        '
+        InvoiceGrid.MainView = InvoiceGridView : InvoiceGridView.OptionsBehavior.Editable = False
         ClientSize = New Size(640, 420)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

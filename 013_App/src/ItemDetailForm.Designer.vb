@@ -19,66 +19,20 @@ Partial Class ItemDetailForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        ReceiptCodeLabel = New LabelControl()
-        ItemCodeValueLabel = New LabelControl()
-        ReceiptNameLabel = New LabelControl()
-        ItemNameLabel = New LabelControl()
-        Field6Label = New LabelControl()
-        Field7Label = New LabelControl()
-        AccountCodeLabel = New LabelControl()
-        UnitLabel = New LabelControl()
-        ItemGrid = New GridControl()
-        ItemGridView = New GridView()
+        ReceiptCodeLabel = New LabelControl() : ItemCodeValueLabel = New LabelControl() : ReceiptNameLabel = New LabelControl()
+        ItemNameLabel = New LabelControl() : Field6Label = New LabelControl() : Field7Label = New LabelControl() : AccountCodeLabel = New LabelControl()
+        UnitLabel = New LabelControl() : ItemGrid = New GridControl() : ItemGridView = New GridView()
         SuspendLayout()
-        '
-        'ReceiptCodeLabel
-        '
-        ReceiptCodeLabel.Location = New Point(12, 12)
-        ReceiptCodeLabel.Text = "Số hóa đơn:"
-        '
-        'ItemCodeValueLabel
-        '
+        ReceiptCodeLabel.Location = New Point(12, 12) : ReceiptCodeLabel.Text = "Số hóa đơn:"
         ItemCodeValueLabel.Location = New Point(90, 12)
-        '
-        'ReceiptNameLabel
-        '
-        ReceiptNameLabel.Location = New Point(220, 12)
-        ReceiptNameLabel.Text = "Đối tượng:"
-        '
-        'ItemNameLabel
-        '
+        ReceiptNameLabel.Location = New Point(220, 12) : ReceiptNameLabel.Text = "Đối tượng:"
         ItemNameLabel.Location = New Point(290, 12)
-        '
-        'Field6Label
-        '
-        Field6Label.Location = New Point(12, 34)
-        Field6Label.Text = "Ngày:"
-        '
-        'Field7Label
-        '
+        Field6Label.Location = New Point(12, 34) : Field6Label.Text = "Ngày:"
         Field7Label.Location = New Point(90, 34)
-        '
-        'AccountCodeLabel
-        '
-        AccountCodeLabel.Location = New Point(220, 34)
-        AccountCodeLabel.Text = "Tổng tiền:"
-        '
-        'UnitLabel
-        '
+        AccountCodeLabel.Location = New Point(220, 34) : AccountCodeLabel.Text = "Tổng tiền:"
         UnitLabel.Location = New Point(290, 34)
-        '
-        'ItemGrid
-        '
-        ItemGrid.Bounds = New Rectangle(12, 58, 576, 330)
-        ItemGrid.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
-        '
-        'ItemGridView
-        '
-        ItemGrid.MainView = ItemGridView
-        ItemGridView.OptionsBehavior.Editable = False
-        '
-        'ItemDetailForm
-        '
+        ItemGrid.Bounds = New Rectangle(12, 58, 576, 330) : ItemGrid.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
+        ItemGrid.MainView = ItemGridView : ItemGridView.OptionsBehavior.Editable = False
         ClientSize = New Size(600, 400)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -19,136 +19,38 @@ Partial Class MaterialNormForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        TitleLabel = New LabelControl()
-        MainGroup = New GroupControl()
-        MonthLabel = New LabelControl()
-        MonthCombo = New ComboBoxEdit()
-        InputModeGroup = New RadioGroup()
-        InputGroup = New GroupControl()
-        ProductCodeLabel = New LabelControl()
-        ProductCodeLookup = New LookUpEdit()
-        ProductNameLookup = New LookUpEdit()
-        ProductUnitLabel = New LabelControl()
-        MaterialCodeLabel = New LabelControl()
-        MaterialCodeLookup = New LookUpEdit()
-        MaterialNameLookup = New LookUpEdit()
-        MaterialUnitLabel = New LabelControl()
-        NormPerUnitLabel = New LabelControl()
-        NormPerUnitEdit = New TextEdit()
-        NormUnitLabel = New LabelControl()
-        NormGrid = New GridControl()
-        NormGridView = New GridView()
-        NextMaterialButton = New SimpleButton()
-        SaveButton = New SimpleButton()
-        ExitButton = New SimpleButton()
+        TitleLabel = New LabelControl() : MainGroup = New GroupControl() : MonthLabel = New LabelControl() : MonthCombo = New ComboBoxEdit()
+        InputModeGroup = New RadioGroup() : InputGroup = New GroupControl() : ProductCodeLabel = New LabelControl() : ProductCodeLookup = New LookUpEdit()
+        ProductNameLookup = New LookUpEdit() : ProductUnitLabel = New LabelControl() : MaterialCodeLabel = New LabelControl()
+        MaterialCodeLookup = New LookUpEdit() : MaterialNameLookup = New LookUpEdit() : MaterialUnitLabel = New LabelControl()
+        NormPerUnitLabel = New LabelControl() : NormPerUnitEdit = New TextEdit() : NormUnitLabel = New LabelControl() : NormGrid = New GridControl()
+        NormGridView = New GridView() : NextMaterialButton = New SimpleButton() : SaveButton = New SimpleButton() : ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'TitleLabel
-        '
-        TitleLabel.Location = New Point(12, 8)
-        TitleLabel.Text = "ĐỊNH MỨC VẬT TƯ"
-        TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
-        '
-        'MainGroup
-        '
-        MainGroup.Bounds = New Rectangle(10, 34, 620, 60)
-        MainGroup.Text = "Kỳ"
-        MainGroup.Controls.AddRange(New Control() {MonthLabel, MonthCombo, InputModeGroup})
-        '
-        'MonthLabel
-        '
-        MonthLabel.Location = New Point(15, 30)
-        MonthLabel.Text = "Tháng (yyyyMM)"
-        '
-        'MonthCombo
-        '
+        TitleLabel.Location = New Point(12, 8) : TitleLabel.Text = "ĐỊNH MỨC VẬT TƯ" : TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        MainGroup.Bounds = New Rectangle(10, 34, 620, 60) : MainGroup.Text = "Kỳ" : MainGroup.Controls.AddRange(New Control() {MonthLabel, MonthCombo, InputModeGroup})
+        MonthLabel.Location = New Point(15, 30) : MonthLabel.Text = "Tháng (yyyyMM)"
         MonthCombo.Bounds = New Rectangle(120, 27, 100, 20)
-        '
-        'InputModeGroup
-        '
         InputModeGroup.Bounds = New Rectangle(260, 22, 340, 28)
         InputModeGroup.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Nhập theo mã"), New RadioGroupItem(1, "Nhập theo tên")})
         InputModeGroup.SelectedIndex = 0
-        '
-        'InputGroup
-        '
-        InputGroup.Bounds = New Rectangle(10, 100, 620, 110)
-        InputGroup.Text = "Định mức"
+        InputGroup.Bounds = New Rectangle(10, 100, 620, 110) : InputGroup.Text = "Định mức"
         InputGroup.Controls.AddRange(New Control() {ProductCodeLabel, ProductCodeLookup, ProductNameLookup, ProductUnitLabel, MaterialCodeLabel, MaterialCodeLookup, MaterialNameLookup, MaterialUnitLabel, NormPerUnitLabel, NormPerUnitEdit, NormUnitLabel})
-        '
-        'ProductCodeLabel
-        '
-        ProductCodeLabel.Location = New Point(15, 30)
-        ProductCodeLabel.Text = "Thành phẩm"
-        '
-        'ProductCodeLookup
-        '
+        ProductCodeLabel.Location = New Point(15, 30) : ProductCodeLabel.Text = "Thành phẩm"
         ProductCodeLookup.Bounds = New Rectangle(120, 27, 110, 20)
-        '
-        'ProductNameLookup
-        '
         ProductNameLookup.Bounds = New Rectangle(235, 27, 280, 20)
-        '
-        'ProductUnitLabel
-        '
         ProductUnitLabel.Location = New Point(525, 30)
-        '
-        'MaterialCodeLabel
-        '
-        MaterialCodeLabel.Location = New Point(15, 56)
-        MaterialCodeLabel.Text = "Nguyên liệu"
-        '
-        'MaterialCodeLookup
-        '
+        MaterialCodeLabel.Location = New Point(15, 56) : MaterialCodeLabel.Text = "Nguyên liệu"
         MaterialCodeLookup.Bounds = New Rectangle(120, 53, 110, 20)
-        '
-        'MaterialNameLookup
-        '
         MaterialNameLookup.Bounds = New Rectangle(235, 53, 280, 20)
-        '
-        'MaterialUnitLabel
-        '
         MaterialUnitLabel.Location = New Point(525, 56)
-        '
-        'NormPerUnitLabel
-        '
-        NormPerUnitLabel.Location = New Point(15, 82)
-        NormPerUnitLabel.Text = "Định mức / 1 SP"
-        '
-        'NormPerUnitEdit
-        '
+        NormPerUnitLabel.Location = New Point(15, 82) : NormPerUnitLabel.Text = "Định mức / 1 SP"
         NormPerUnitEdit.Bounds = New Rectangle(120, 79, 110, 20)
-        '
-        'NormUnitLabel
-        '
         NormUnitLabel.Location = New Point(240, 82)
-        '
-        'NormGrid
-        '
         NormGrid.Bounds = New Rectangle(10, 216, 620, 220)
-        '
-        'NormGridView
-        '
-        NormGrid.MainView = NormGridView
-        NormGridView.OptionsBehavior.Editable = False
-        '
-        'NextMaterialButton
-        '
-        NextMaterialButton.Bounds = New Rectangle(370, 446, 80, 26)
-        NextMaterialButton.Text = "Tiếp"
-        '
-        'SaveButton
-        '
-        SaveButton.Bounds = New Rectangle(460, 446, 80, 26)
-        SaveButton.Text = "Lưu"
-        '
-        'ExitButton
-        '
-        ExitButton.Bounds = New Rectangle(550, 446, 80, 26)
-        ExitButton.Text = "Thoát"
-        '
-        'MaterialNormForm
-        '
+        NormGrid.MainView = NormGridView : NormGridView.OptionsBehavior.Editable = False
+        NextMaterialButton.Bounds = New Rectangle(370, 446, 80, 26) : NextMaterialButton.Text = "Tiếp"
+        SaveButton.Bounds = New Rectangle(460, 446, 80, 26) : SaveButton.Text = "Lưu"
+        ExitButton.Bounds = New Rectangle(550, 446, 80, 26) : ExitButton.Text = "Thoát"
         ClientSize = New Size(640, 482)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -18,27 +18,11 @@ Partial Class NoteEditForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        UltraLabel1 = New UltraLabel()
-        TxtDienGiai2 = New UltraTextEditor()
-        CmdSave = New Button()
+        UltraLabel1 = New UltraLabel() : TxtDienGiai2 = New UltraTextEditor() : CmdSave = New Button()
         SuspendLayout()
-        '
-        'UltraLabel1
-        '
-        UltraLabel1.Bounds = New Rectangle(12, 15, 80, 20)
-        UltraLabel1.Text = "Diễn giải"
-        '
-        'TxtDienGiai2
-        '
+        UltraLabel1.Bounds = New Rectangle(12, 15, 80, 20) : UltraLabel1.Text = "Diễn giải"
         TxtDienGiai2.Bounds = New Rectangle(95, 12, 310, 20)
-        '
-        'CmdSave
-        '
-        CmdSave.Bounds = New Rectangle(325, 46, 80, 26)
-        CmdSave.Text = "Lưu"
-        '
-        'NoteEditForm
-        '
+        CmdSave.Bounds = New Rectangle(325, 46, 80, 26) : CmdSave.Text = "Lưu"
         AcceptButton = CmdSave
         ClientSize = New Size(420, 84)
         KeyPreview = True

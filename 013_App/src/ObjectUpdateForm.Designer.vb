@@ -21,79 +21,23 @@ Partial Public NotInheritable Class ObjectUpdateForm
     
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        MainGroupBox = New UltraGroupBox()
-        FirstLabel = New UltraLabel()
-        TxtMADTGT = New UltraTextEditor()
-        SecondLabel = New UltraLabel()
-        ObjectNameEditor = New UltraTextEditor()
-        ThirdLabel = New UltraLabel()
-        AccountEditor = New UltraTextEditor()
-        FourthLabel = New UltraLabel()
-        PostingDateEditor = New UltraDateTimeEditor()
-        FifthLabel = New UltraLabel()
-        UpdateButton = New UltraButton()
-        ExitButton = New UltraButton()
+        MainGroupBox = New UltraGroupBox() : FirstLabel = New UltraLabel() : TxtMADTGT = New UltraTextEditor() : SecondLabel = New UltraLabel()
+        ObjectNameEditor = New UltraTextEditor() : ThirdLabel = New UltraLabel() : AccountEditor = New UltraTextEditor() : FourthLabel = New UltraLabel()
+        PostingDateEditor = New UltraDateTimeEditor() : FifthLabel = New UltraLabel() : UpdateButton = New UltraButton() : ExitButton = New UltraButton()
         SuspendLayout()
-        '
-        'MainGroupBox
-        '
-        MainGroupBox.Bounds = New Rectangle(10, 10, 380, 130)
-        MainGroupBox.Text = "Đối tượng giá thành"
+        MainGroupBox.Bounds = New Rectangle(10, 10, 380, 130) : MainGroupBox.Text = "Đối tượng giá thành"
         MainGroupBox.Controls.AddRange(New Control() {FirstLabel, TxtMADTGT, SecondLabel, ObjectNameEditor, ThirdLabel, AccountEditor, FourthLabel, PostingDateEditor})
-        '
-        'FirstLabel
-        '
-        FirstLabel.Bounds = New Rectangle(12, 25, 100, 18)
-        FirstLabel.Text = "Mã đối tượng"
-        '
-        'TxtMADTGT
-        '
+        FirstLabel.Bounds = New Rectangle(12, 25, 100, 18) : FirstLabel.Text = "Mã đối tượng"
         TxtMADTGT.Bounds = New Rectangle(120, 22, 120, 20)
-        '
-        'SecondLabel
-        '
-        SecondLabel.Bounds = New Rectangle(12, 50, 100, 18)
-        SecondLabel.Text = "Tên đối tượng"
-        '
-        'ObjectNameEditor
-        '
+        SecondLabel.Bounds = New Rectangle(12, 50, 100, 18) : SecondLabel.Text = "Tên đối tượng"
         ObjectNameEditor.Bounds = New Rectangle(120, 47, 245, 20)
-        '
-        'ThirdLabel
-        '
-        ThirdLabel.Bounds = New Rectangle(12, 75, 100, 18)
-        ThirdLabel.Text = "Tài khoản"
-        '
-        'AccountEditor
-        '
+        ThirdLabel.Bounds = New Rectangle(12, 75, 100, 18) : ThirdLabel.Text = "Tài khoản"
         AccountEditor.Bounds = New Rectangle(120, 72, 120, 20)
-        '
-        'FourthLabel
-        '
-        FourthLabel.Bounds = New Rectangle(12, 100, 100, 18)
-        FourthLabel.Text = "Ngày"
-        '
-        'PostingDateEditor
-        '
+        FourthLabel.Bounds = New Rectangle(12, 100, 100, 18) : FourthLabel.Text = "Ngày"
         PostingDateEditor.Bounds = New Rectangle(120, 97, 120, 20)
-        '
-        'FifthLabel
-        '
-        FifthLabel.Bounds = New Rectangle(12, 152, 200, 18)
-        FifthLabel.Text = "Mã đã có thì sửa, chưa có thì thêm"
-        '
-        'UpdateButton
-        '
-        UpdateButton.Bounds = New Rectangle(220, 150, 80, 26)
-        UpdateButton.Text = "Cập nhật"
-        '
-        'ExitButton
-        '
-        ExitButton.Bounds = New Rectangle(310, 150, 80, 26)
-        ExitButton.Text = "Thoát"
-        '
-        'ObjectUpdateForm
-        '
+        FifthLabel.Bounds = New Rectangle(12, 152, 200, 18) : FifthLabel.Text = "Mã đã có thì sửa, chưa có thì thêm"
+        UpdateButton.Bounds = New Rectangle(220, 150, 80, 26) : UpdateButton.Text = "Cập nhật"
+        ExitButton.Bounds = New Rectangle(310, 150, 80, 26) : ExitButton.Text = "Thoát"
         ClientSize = New Size(400, 190)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

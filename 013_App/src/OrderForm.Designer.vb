@@ -18,107 +18,30 @@ Partial Class OrderForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        FirstLabel = New LabelControl()
-        MainGroup = New GroupControl()
-        lbl_MaLenh = New LabelControl()
-        CommandCodeBox = New TextEdit()
-        CommandNameLabel = New LabelControl()
-        CommandNameBox = New TextEdit()
-        DateLabel = New LabelControl()
-        DateBox = New TextEdit()
-        CustomerCodeLabel = New LabelControl()
-        CustomerLookup = New GridLookUpEdit()
-        CustomerLookupView = New GridView()
-        CustomerNameLabel = New LabelControl()
-        Txt_TenKH = New TextEdit()
-        ContentLabel = New LabelControl()
-        ContentBox = New TextEdit()
-        AddButton = New SimpleButton()
-        ExitButton = New SimpleButton()
+        FirstLabel = New LabelControl() : MainGroup = New GroupControl() : lbl_MaLenh = New LabelControl() : CommandCodeBox = New TextEdit()
+        CommandNameLabel = New LabelControl() : CommandNameBox = New TextEdit() : DateLabel = New LabelControl() : DateBox = New TextEdit()
+        CustomerCodeLabel = New LabelControl() : CustomerLookup = New GridLookUpEdit() : CustomerLookupView = New GridView()
+        CustomerNameLabel = New LabelControl() : Txt_TenKH = New TextEdit() : ContentLabel = New LabelControl() : ContentBox = New TextEdit()
+        AddButton = New SimpleButton() : ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'FirstLabel
-        '
-        FirstLabel.Location = New Point(12, 10)
-        FirstLabel.Text = "LỆNH SẢN XUẤT"
-        FirstLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
-        '
-        'MainGroup
-        '
-        MainGroup.Bounds = New Rectangle(10, 34, 440, 170)
-        MainGroup.Text = "Thông tin lệnh"
+        FirstLabel.Location = New Point(12, 10) : FirstLabel.Text = "LỆNH SẢN XUẤT" : FirstLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        MainGroup.Bounds = New Rectangle(10, 34, 440, 170) : MainGroup.Text = "Thông tin lệnh"
         MainGroup.Controls.AddRange(New Control() {lbl_MaLenh, CommandCodeBox, CommandNameLabel, CommandNameBox, DateLabel, DateBox, CustomerCodeLabel, CustomerLookup, CustomerNameLabel, Txt_TenKH, ContentLabel, ContentBox})
-        '
-        'lbl_MaLenh
-        '
-        lbl_MaLenh.Location = New Point(15, 30)
-        lbl_MaLenh.Text = "Mã lệnh"
-        '
-        'CommandCodeBox
-        '
+        lbl_MaLenh.Location = New Point(15, 30) : lbl_MaLenh.Text = "Mã lệnh"
         CommandCodeBox.Bounds = New Rectangle(110, 27, 120, 20)
-        '
-        'CommandNameLabel
-        '
-        CommandNameLabel.Location = New Point(15, 56)
-        CommandNameLabel.Text = "Tên lệnh"
-        '
-        'CommandNameBox
-        '
+        CommandNameLabel.Location = New Point(15, 56) : CommandNameLabel.Text = "Tên lệnh"
         CommandNameBox.Bounds = New Rectangle(110, 53, 315, 20)
-        '
-        'DateLabel
-        '
-        DateLabel.Location = New Point(15, 82)
-        DateLabel.Text = "Ngày"
-        '
-        'DateBox
-        '
+        DateLabel.Location = New Point(15, 82) : DateLabel.Text = "Ngày"
         DateBox.Bounds = New Rectangle(110, 79, 120, 20)
-        '
-        'CustomerCodeLabel
-        '
-        CustomerCodeLabel.Location = New Point(15, 108)
-        CustomerCodeLabel.Text = "Khách hàng"
-        '
-        'CustomerLookup
-        '
+        CustomerCodeLabel.Location = New Point(15, 108) : CustomerCodeLabel.Text = "Khách hàng"
         CustomerLookup.Bounds = New Rectangle(110, 105, 120, 20)
-        '
-        'CustomerLookupView
-        '
         CustomerLookup.Properties.View = CustomerLookupView
-        '
-        'CustomerNameLabel
-        '
-        CustomerNameLabel.Location = New Point(240, 82)
-        CustomerNameLabel.Text = "Tên khách hàng"
-        '
-        'Txt_TenKH
-        '
+        CustomerNameLabel.Location = New Point(240, 82) : CustomerNameLabel.Text = "Tên khách hàng"
         Txt_TenKH.Bounds = New Rectangle(235, 105, 190, 20)
-        '
-        'ContentLabel
-        '
-        ContentLabel.Location = New Point(15, 134)
-        ContentLabel.Text = "Nội dung"
-        '
-        'ContentBox
-        '
+        ContentLabel.Location = New Point(15, 134) : ContentLabel.Text = "Nội dung"
         ContentBox.Bounds = New Rectangle(110, 131, 315, 20)
-        '
-        'AddButton
-        '
-        AddButton.Bounds = New Rectangle(280, 214, 80, 26)
-        AddButton.Text = "Thêm"
-        '
-        'ExitButton
-        '
-        ExitButton.Bounds = New Rectangle(370, 214, 80, 26)
-        ExitButton.Text = "Thoát"
-        '
-        'OrderForm
-        '
+        AddButton.Bounds = New Rectangle(280, 214, 80, 26) : AddButton.Text = "Thêm"
+        ExitButton.Bounds = New Rectangle(370, 214, 80, 26) : ExitButton.Text = "Thoát"
         ClientSize = New Size(460, 250)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -20,202 +20,52 @@ Partial Class PartnerEditForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        TitleLabel = New UltraLabel()
-        DetailsGroupBox = New UltraGroupBox()
-        PartnerCodeLabel = New UltraLabel()
-        PartnerCodeEditor = New UltraTextEditor()
-        GroupCodeLabel = New Label()
-        GroupCodeCombo = New UltraCombo()
-        PartnerNameLabel = New UltraLabel()
-        TxtTendtpn = New UltraTextEditor()
-        GroupNameLabel = New Label()
-        TxtTenNhom = New UltraTextEditor()
-        TaxCodeLabel = New UltraLabel()
-        TaxCodeEditor = New UltraTextEditor()
-        PhoneLabel = New UltraLabel()
-        PhoneEditor = New UltraTextEditor()
-        AddressLabel = New UltraLabel()
-        AddressEditor = New UltraTextEditor()
-        lblDiachi_GH = New Label()
-        DeliveryAddressEditor = New UltraTextEditor()
-        ContactLabel = New Label()
-        ContactEditor = New UltraTextEditor()
-        DiscountLabel = New Label()
-        TxtPT_CK = New UltraNumericEditor()
-        NotesEditor = New UltraTextEditor()
-        BankGroupBox = New UltraGroupBox()
-        BankNameLabel = New Label()
-        BankNameEditor = New UltraTextEditor()
-        BankAccountLabel = New Label()
-        BankAccountEditor = New UltraTextEditor()
-        ReferenceCodeLabel = New Label()
-        ReferenceCodeEditor = New UltraTextEditor()
-        AccountHolderLabel = New Label()
-        AccountHolderEditor = New UltraTextEditor()
-        AddButton = New UltraButton()
-        CmdThoat = New UltraButton()
+        TitleLabel = New UltraLabel() : DetailsGroupBox = New UltraGroupBox() : PartnerCodeLabel = New UltraLabel()
+        PartnerCodeEditor = New UltraTextEditor() : GroupCodeLabel = New Label() : GroupCodeCombo = New UltraCombo() : PartnerNameLabel = New UltraLabel()
+        TxtTendtpn = New UltraTextEditor() : GroupNameLabel = New Label() : TxtTenNhom = New UltraTextEditor() : TaxCodeLabel = New UltraLabel()
+        TaxCodeEditor = New UltraTextEditor() : PhoneLabel = New UltraLabel() : PhoneEditor = New UltraTextEditor() : AddressLabel = New UltraLabel()
+        AddressEditor = New UltraTextEditor() : lblDiachi_GH = New Label() : DeliveryAddressEditor = New UltraTextEditor() : ContactLabel = New Label()
+        ContactEditor = New UltraTextEditor() : DiscountLabel = New Label() : TxtPT_CK = New UltraNumericEditor() : NotesEditor = New UltraTextEditor()
+        BankGroupBox = New UltraGroupBox() : BankNameLabel = New Label() : BankNameEditor = New UltraTextEditor() : BankAccountLabel = New Label()
+        BankAccountEditor = New UltraTextEditor() : ReferenceCodeLabel = New Label() : ReferenceCodeEditor = New UltraTextEditor()
+        AccountHolderLabel = New Label() : AccountHolderEditor = New UltraTextEditor() : AddButton = New UltraButton() : CmdThoat = New UltraButton()
         SuspendLayout()
-        '
-        'TitleLabel
-        '
-        TitleLabel.Bounds = New Rectangle(12, 8, 400, 22)
-        TitleLabel.Text = "THÊM ĐỐI TƯỢNG CÔNG NỢ"
-        TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
-        '
-        'DetailsGroupBox
-        '
-        DetailsGroupBox.Bounds = New Rectangle(10, 34, 540, 230)
-        DetailsGroupBox.Text = "Thông tin"
+        TitleLabel.Bounds = New Rectangle(12, 8, 400, 22) : TitleLabel.Text = "THÊM ĐỐI TƯỢNG CÔNG NỢ" : TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        DetailsGroupBox.Bounds = New Rectangle(10, 34, 540, 230) : DetailsGroupBox.Text = "Thông tin"
         DetailsGroupBox.Controls.AddRange(New Control() {PartnerCodeLabel, PartnerCodeEditor, GroupCodeLabel, GroupCodeCombo, PartnerNameLabel, TxtTendtpn, GroupNameLabel, TxtTenNhom, TaxCodeLabel, TaxCodeEditor, PhoneLabel, PhoneEditor, AddressLabel, AddressEditor, lblDiachi_GH, DeliveryAddressEditor, ContactLabel, ContactEditor, DiscountLabel, TxtPT_CK, NotesEditor})
-        '
-        'PartnerCodeLabel
-        '
-        PartnerCodeLabel.Bounds = New Rectangle(12, 25, 110, 18)
-        PartnerCodeLabel.Text = "Mã đối tượng"
-        '
-        'PartnerCodeEditor
-        '
+        PartnerCodeLabel.Bounds = New Rectangle(12, 25, 110, 18) : PartnerCodeLabel.Text = "Mã đối tượng"
         PartnerCodeEditor.Bounds = New Rectangle(125, 22, 120, 20)
-        '
-        'GroupCodeLabel
-        '
-        GroupCodeLabel.Bounds = New Rectangle(260, 25, 60, 18)
-        GroupCodeLabel.Text = "Mã nhóm"
-        '
-        'GroupCodeCombo
-        '
+        GroupCodeLabel.Bounds = New Rectangle(260, 25, 60, 18) : GroupCodeLabel.Text = "Mã nhóm"
         GroupCodeCombo.Bounds = New Rectangle(325, 22, 100, 20)
-        '
-        'PartnerNameLabel
-        '
-        PartnerNameLabel.Bounds = New Rectangle(12, 50, 110, 18)
-        PartnerNameLabel.Text = "Tên đối tượng"
-        '
-        'TxtTendtpn
-        '
+        PartnerNameLabel.Bounds = New Rectangle(12, 50, 110, 18) : PartnerNameLabel.Text = "Tên đối tượng"
         TxtTendtpn.Bounds = New Rectangle(125, 47, 400, 20)
-        '
-        'GroupNameLabel
-        '
-        GroupNameLabel.Bounds = New Rectangle(12, 75, 110, 18)
-        GroupNameLabel.Text = "Tên nhóm"
-        '
-        'TxtTenNhom
-        '
+        GroupNameLabel.Bounds = New Rectangle(12, 75, 110, 18) : GroupNameLabel.Text = "Tên nhóm"
         TxtTenNhom.Bounds = New Rectangle(125, 72, 400, 20)
-        '
-        'TaxCodeLabel
-        '
-        TaxCodeLabel.Bounds = New Rectangle(12, 100, 110, 18)
-        TaxCodeLabel.Text = "Mã số thuế"
-        '
-        'TaxCodeEditor
-        '
+        TaxCodeLabel.Bounds = New Rectangle(12, 100, 110, 18) : TaxCodeLabel.Text = "Mã số thuế"
         TaxCodeEditor.Bounds = New Rectangle(125, 97, 150, 20)
-        '
-        'PhoneLabel
-        '
-        PhoneLabel.Bounds = New Rectangle(290, 100, 70, 18)
-        PhoneLabel.Text = "Điện thoại"
-        '
-        'PhoneEditor
-        '
+        PhoneLabel.Bounds = New Rectangle(290, 100, 70, 18) : PhoneLabel.Text = "Điện thoại"
         PhoneEditor.Bounds = New Rectangle(365, 97, 160, 20)
-        '
-        'AddressLabel
-        '
-        AddressLabel.Bounds = New Rectangle(12, 125, 110, 18)
-        AddressLabel.Text = "Địa chỉ"
-        '
-        'AddressEditor
-        '
+        AddressLabel.Bounds = New Rectangle(12, 125, 110, 18) : AddressLabel.Text = "Địa chỉ"
         AddressEditor.Bounds = New Rectangle(125, 122, 400, 20)
-        '
-        'lblDiachi_GH
-        '
-        lblDiachi_GH.Bounds = New Rectangle(12, 150, 110, 18)
-        lblDiachi_GH.Text = "Địa chỉ giao hàng"
-        '
-        'DeliveryAddressEditor
-        '
+        lblDiachi_GH.Bounds = New Rectangle(12, 150, 110, 18) : lblDiachi_GH.Text = "Địa chỉ giao hàng"
         DeliveryAddressEditor.Bounds = New Rectangle(125, 147, 400, 20)
-        '
-        'ContactLabel
-        '
-        ContactLabel.Bounds = New Rectangle(12, 175, 110, 18)
-        ContactLabel.Text = "Người liên hệ"
-        '
-        'ContactEditor
-        '
+        ContactLabel.Bounds = New Rectangle(12, 175, 110, 18) : ContactLabel.Text = "Người liên hệ"
         ContactEditor.Bounds = New Rectangle(125, 172, 150, 20)
-        '
-        'DiscountLabel
-        '
-        DiscountLabel.Bounds = New Rectangle(290, 175, 70, 18)
-        DiscountLabel.Text = "% chiết khấu"
-        '
-        'TxtPT_CK
-        '
+        DiscountLabel.Bounds = New Rectangle(290, 175, 70, 18) : DiscountLabel.Text = "% chiết khấu"
         TxtPT_CK.Bounds = New Rectangle(365, 172, 80, 20)
-        '
-        'NotesEditor
-        '
         NotesEditor.Bounds = New Rectangle(125, 197, 400, 20)
-        '
-        'BankGroupBox
-        '
-        BankGroupBox.Bounds = New Rectangle(10, 270, 540, 105)
-        BankGroupBox.Text = "Ngân hàng"
+        BankGroupBox.Bounds = New Rectangle(10, 270, 540, 105) : BankGroupBox.Text = "Ngân hàng"
         BankGroupBox.Controls.AddRange(New Control() {BankNameLabel, BankNameEditor, BankAccountLabel, BankAccountEditor, ReferenceCodeLabel, ReferenceCodeEditor, AccountHolderLabel, AccountHolderEditor})
-        '
-        'BankNameLabel
-        '
-        BankNameLabel.Bounds = New Rectangle(12, 25, 110, 18)
-        BankNameLabel.Text = "Tên ngân hàng"
-        '
-        'BankNameEditor
-        '
+        BankNameLabel.Bounds = New Rectangle(12, 25, 110, 18) : BankNameLabel.Text = "Tên ngân hàng"
         BankNameEditor.Bounds = New Rectangle(125, 22, 400, 20)
-        '
-        'BankAccountLabel
-        '
-        BankAccountLabel.Bounds = New Rectangle(12, 50, 110, 18)
-        BankAccountLabel.Text = "Số tài khoản"
-        '
-        'BankAccountEditor
-        '
+        BankAccountLabel.Bounds = New Rectangle(12, 50, 110, 18) : BankAccountLabel.Text = "Số tài khoản"
         BankAccountEditor.Bounds = New Rectangle(125, 47, 150, 20)
-        '
-        'ReferenceCodeLabel
-        '
-        ReferenceCodeLabel.Bounds = New Rectangle(290, 50, 70, 18)
-        ReferenceCodeLabel.Text = "Mã tham chiếu"
-        '
-        'ReferenceCodeEditor
-        '
+        ReferenceCodeLabel.Bounds = New Rectangle(290, 50, 70, 18) : ReferenceCodeLabel.Text = "Mã tham chiếu"
         ReferenceCodeEditor.Bounds = New Rectangle(365, 47, 160, 20)
-        '
-        'AccountHolderLabel
-        '
-        AccountHolderLabel.Bounds = New Rectangle(12, 75, 110, 18)
-        AccountHolderLabel.Text = "Chủ tài khoản"
-        '
-        'AccountHolderEditor
-        '
+        AccountHolderLabel.Bounds = New Rectangle(12, 75, 110, 18) : AccountHolderLabel.Text = "Chủ tài khoản"
         AccountHolderEditor.Bounds = New Rectangle(125, 72, 400, 20)
-        '
-        'AddButton
-        '
-        AddButton.Bounds = New Rectangle(380, 384, 80, 26)
-        AddButton.Text = "Thêm"
-        '
-        'CmdThoat
-        '
-        CmdThoat.Bounds = New Rectangle(470, 384, 80, 26)
-        CmdThoat.Text = "Thoát"
-        '
-        'PartnerEditForm
-        '
+        AddButton.Bounds = New Rectangle(380, 384, 80, 26) : AddButton.Text = "Thêm"
+        CmdThoat.Bounds = New Rectangle(470, 384, 80, 26) : CmdThoat.Text = "Thoát"
         ClientSize = New Size(560, 420)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

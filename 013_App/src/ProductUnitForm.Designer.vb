@@ -19,135 +19,36 @@ Partial Class ProductUnitForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        TitleLabel = New LabelControl()
-        MainGroup = New GroupControl()
-        ParentCodeLabel = New LabelControl()
-        ParentCodeLookUp = New GridLookUpEdit()
-        Cbo_Madm_me_View = New GridView()
-        ParentNameEdit = New TextEdit()
-        ParentUnitCodeLabel = New LabelControl()
-        ChildCodeLabel = New LabelControl()
-        ChildCodeLookUp = New GridLookUpEdit()
-        ChildCodeLookUpView = New GridView()
-        ChildNameEdit = New TextEdit()
-        ChildUnitCodeLabel = New LabelControl()
-        QuantityLabel = New LabelControl()
-        txt_dinhmuc_1_sp = New TextEdit()
-        PrecisionLabel = New LabelControl()
-        DecimalPlacesEdit = New TextEdit()
-        ShortcutListLabel = New LabelControl()
-        UnitGrid = New GridControl()
-        Grid_ktdmcum_View = New GridView()
-        NextButton = New SimpleButton()
-        SaveButton = New SimpleButton()
-        ExitButton = New SimpleButton()
+        TitleLabel = New LabelControl() : MainGroup = New GroupControl() : ParentCodeLabel = New LabelControl() : ParentCodeLookUp = New GridLookUpEdit()
+        Cbo_Madm_me_View = New GridView() : ParentNameEdit = New TextEdit() : ParentUnitCodeLabel = New LabelControl() : ChildCodeLabel = New LabelControl()
+        ChildCodeLookUp = New GridLookUpEdit() : ChildCodeLookUpView = New GridView() : ChildNameEdit = New TextEdit()
+        ChildUnitCodeLabel = New LabelControl() : QuantityLabel = New LabelControl() : txt_dinhmuc_1_sp = New TextEdit() : PrecisionLabel = New LabelControl()
+        DecimalPlacesEdit = New TextEdit() : ShortcutListLabel = New LabelControl() : UnitGrid = New GridControl() : Grid_ktdmcum_View = New GridView()
+        NextButton = New SimpleButton() : SaveButton = New SimpleButton() : ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'TitleLabel
-        '
-        TitleLabel.Location = New Point(12, 8)
-        TitleLabel.Text = "ĐƠN VỊ TÍNH QUY ĐỔI"
-        TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
-        '
-        'MainGroup
-        '
-        MainGroup.Bounds = New Rectangle(10, 34, 580, 140)
-        MainGroup.Text = "Quy đổi"
+        TitleLabel.Location = New Point(12, 8) : TitleLabel.Text = "ĐƠN VỊ TÍNH QUY ĐỔI" : TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        MainGroup.Bounds = New Rectangle(10, 34, 580, 140) : MainGroup.Text = "Quy đổi"
         MainGroup.Controls.AddRange(New Control() {ParentCodeLabel, ParentCodeLookUp, ParentNameEdit, ParentUnitCodeLabel, ChildCodeLabel, ChildCodeLookUp, ChildNameEdit, ChildUnitCodeLabel, QuantityLabel, txt_dinhmuc_1_sp, PrecisionLabel, DecimalPlacesEdit, ShortcutListLabel})
-        '
-        'ParentCodeLabel
-        '
-        ParentCodeLabel.Location = New Point(15, 30)
-        ParentCodeLabel.Text = "Mã hàng mẹ"
-        '
-        'ParentCodeLookUp
-        '
+        ParentCodeLabel.Location = New Point(15, 30) : ParentCodeLabel.Text = "Mã hàng mẹ"
         ParentCodeLookUp.Bounds = New Rectangle(135, 27, 110, 20)
-        '
-        'Cbo_Madm_me_View
-        '
         ParentCodeLookUp.Properties.View = Cbo_Madm_me_View
-        '
-        'ParentNameEdit
-        '
-        ParentNameEdit.Bounds = New Rectangle(250, 27, 240, 20)
-        ParentNameEdit.ReadOnly = True
-        '
-        'ParentUnitCodeLabel
-        '
+        ParentNameEdit.Bounds = New Rectangle(250, 27, 240, 20) : ParentNameEdit.ReadOnly = True
         ParentUnitCodeLabel.Location = New Point(500, 30)
-        '
-        'ChildCodeLabel
-        '
-        ChildCodeLabel.Location = New Point(15, 56)
-        ChildCodeLabel.Text = "Mã hàng con"
-        '
-        'ChildCodeLookUp
-        '
+        ChildCodeLabel.Location = New Point(15, 56) : ChildCodeLabel.Text = "Mã hàng con"
         ChildCodeLookUp.Bounds = New Rectangle(135, 53, 110, 20)
-        '
-        'ChildCodeLookUpView
-        '
         ChildCodeLookUp.Properties.View = ChildCodeLookUpView
-        '
-        'ChildNameEdit
-        '
-        ChildNameEdit.Bounds = New Rectangle(250, 53, 240, 20)
-        ChildNameEdit.ReadOnly = True
-        '
-        'ChildUnitCodeLabel
-        '
+        ChildNameEdit.Bounds = New Rectangle(250, 53, 240, 20) : ChildNameEdit.ReadOnly = True
         ChildUnitCodeLabel.Location = New Point(500, 56)
-        '
-        'QuantityLabel
-        '
-        QuantityLabel.Location = New Point(15, 82)
-        QuantityLabel.Text = "Số lượng con / 1 mẹ"
-        '
-        'txt_dinhmuc_1_sp
-        '
+        QuantityLabel.Location = New Point(15, 82) : QuantityLabel.Text = "Số lượng con / 1 mẹ"
         txt_dinhmuc_1_sp.Bounds = New Rectangle(135, 79, 110, 20)
-        '
-        'PrecisionLabel
-        '
-        PrecisionLabel.Location = New Point(260, 82)
-        PrecisionLabel.Text = "Số lẻ"
-        '
-        'DecimalPlacesEdit
-        '
+        PrecisionLabel.Location = New Point(260, 82) : PrecisionLabel.Text = "Số lẻ"
         DecimalPlacesEdit.Bounds = New Rectangle(300, 79, 50, 20)
-        '
-        'ShortcutListLabel
-        '
-        ShortcutListLabel.Location = New Point(15, 112)
-        ShortcutListLabel.Text = "Trên lưới: Enter sửa dòng, Delete xóa dòng"
-        '
-        'UnitGrid
-        '
+        ShortcutListLabel.Location = New Point(15, 112) : ShortcutListLabel.Text = "Trên lưới: Enter sửa dòng, Delete xóa dòng"
         UnitGrid.Bounds = New Rectangle(10, 180, 580, 210)
-        '
-        'Grid_ktdmcum_View
-        '
-        UnitGrid.MainView = Grid_ktdmcum_View
-        Grid_ktdmcum_View.OptionsBehavior.Editable = False
-        '
-        'NextButton
-        '
-        NextButton.Bounds = New Rectangle(330, 400, 80, 26)
-        NextButton.Text = "Tiếp"
-        '
-        'SaveButton
-        '
-        SaveButton.Bounds = New Rectangle(420, 400, 80, 26)
-        SaveButton.Text = "Lưu"
-        '
-        'ExitButton
-        '
-        ExitButton.Bounds = New Rectangle(510, 400, 80, 26)
-        ExitButton.Text = "Thoát"
-        '
-        'ProductUnitForm
-        '
+        UnitGrid.MainView = Grid_ktdmcum_View : Grid_ktdmcum_View.OptionsBehavior.Editable = False
+        NextButton.Bounds = New Rectangle(330, 400, 80, 26) : NextButton.Text = "Tiếp"
+        SaveButton.Bounds = New Rectangle(420, 400, 80, 26) : SaveButton.Text = "Lưu"
+        ExitButton.Bounds = New Rectangle(510, 400, 80, 26) : ExitButton.Text = "Thoát"
         ClientSize = New Size(600, 436)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

@@ -18,18 +18,9 @@ Partial Class StockGroupForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        GridControl = New GridControl()
-        GridView = New GridView()
+        GridControl = New GridControl() : GridView = New GridView()
         SuspendLayout()
-        '
-        'GridControl
-        '
-        GridControl.Dock = DockStyle.Fill
-        GridControl.AllowUserToAddRows = True
-        GridControl.MainView = GridView
-        '
-        'StockGroupForm
-        '
+        GridControl.Dock = DockStyle.Fill : GridControl.AllowUserToAddRows = True : GridControl.MainView = GridView
         ClientSize = New Size(480, 400)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen

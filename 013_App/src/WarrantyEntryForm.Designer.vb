@@ -19,255 +19,64 @@ Partial NotInheritable Class WarrantyEntryForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        GroupHeader = New GroupControl()
-        CatalogCodeLabel = New LabelControl()
-        CatalogCodeLookup = New GridLookUpEdit()
-        CatalogCodeLookupView = New GridView()
-        CatalogNameEdit = New TextEdit()
-        UnitLabel = New LabelControl()
-        AddItemCodeButton = New SimpleButton()
-        Label5 = New LabelControl()
-        ImeiEdit = New TextEdit()
-        Label1 = New LabelControl()
-        OpeningStockEdit = New TextEdit()
-        Label7 = New LabelControl()
-        BranchCodeLookup = New GridLookUpEdit()
-        BranchCodeLookupView = New GridView()
-        BranchNameEdit = New TextEdit()
-        AccountCodeLabel = New LabelControl()
-        AccountCodeLookup = New GridLookUpEdit()
-        AccountCodeLookupView = New GridView()
-        AccountNameEdit = New TextEdit()
-        ReceiptCodeLabel = New LabelControl()
-        EntryDateEdit = New TextEdit()
-        ExportPriceLabel = New LabelControl()
-        ExportDateEdit = New TextEdit()
-        Label3 = New LabelControl()
-        SaleDateEdit = New TextEdit()
-        Label2 = New LabelControl()
-        InvoiceNumberEdit = New TextEdit()
-        Label4 = New LabelControl()
-        WarrantyExpiryEdit = New TextEdit()
-        Label6 = New LabelControl()
-        CustomerCodeLookup = New GridLookUpEdit()
-        CustomerCodeLookupView = New GridView()
-        CustomerNameEdit = New TextEdit()
-        Label8 = New LabelControl()
-        WarrantyContentMemo = New MemoEdit()
-        AddFormLabel = New LabelControl()
-        NoteEdit = New TextEdit()
-        ShortcutLabel = New LabelControl()
-        QuantityLabel = New LabelControl()
-        WarrantyGrid = New GridControl()
-        WarrantyGridView = New GridView()
-        NextItemButton = New SimpleButton()
-        SaveButton = New SimpleButton()
-        ExitButton = New SimpleButton()
+        GroupHeader = New GroupControl() : CatalogCodeLabel = New LabelControl() : CatalogCodeLookup = New GridLookUpEdit()
+        CatalogCodeLookupView = New GridView() : CatalogNameEdit = New TextEdit() : UnitLabel = New LabelControl() : AddItemCodeButton = New SimpleButton()
+        Label5 = New LabelControl() : ImeiEdit = New TextEdit() : Label1 = New LabelControl() : OpeningStockEdit = New TextEdit()
+        Label7 = New LabelControl() : BranchCodeLookup = New GridLookUpEdit() : BranchCodeLookupView = New GridView() : BranchNameEdit = New TextEdit()
+        AccountCodeLabel = New LabelControl() : AccountCodeLookup = New GridLookUpEdit() : AccountCodeLookupView = New GridView()
+        AccountNameEdit = New TextEdit() : ReceiptCodeLabel = New LabelControl() : EntryDateEdit = New TextEdit() : ExportPriceLabel = New LabelControl()
+        ExportDateEdit = New TextEdit() : Label3 = New LabelControl() : SaleDateEdit = New TextEdit() : Label2 = New LabelControl()
+        InvoiceNumberEdit = New TextEdit() : Label4 = New LabelControl() : WarrantyExpiryEdit = New TextEdit() : Label6 = New LabelControl()
+        CustomerCodeLookup = New GridLookUpEdit() : CustomerCodeLookupView = New GridView() : CustomerNameEdit = New TextEdit() : Label8 = New LabelControl()
+        WarrantyContentMemo = New MemoEdit() : AddFormLabel = New LabelControl() : NoteEdit = New TextEdit() : ShortcutLabel = New LabelControl()
+        QuantityLabel = New LabelControl() : WarrantyGrid = New GridControl() : WarrantyGridView = New GridView() : NextItemButton = New SimpleButton()
+        SaveButton = New SimpleButton() : ExitButton = New SimpleButton()
         SuspendLayout()
-        '
-        'GroupHeader
-        '
-        GroupHeader.Bounds = New Rectangle(10, 10, 740, 252)
-        GroupHeader.Text = "Thông tin bảo hành"
+        GroupHeader.Bounds = New Rectangle(10, 10, 740, 252) : GroupHeader.Text = "Thông tin bảo hành"
         GroupHeader.Controls.AddRange(New Control() {CatalogCodeLabel, CatalogCodeLookup, CatalogNameEdit, UnitLabel, AddItemCodeButton, Label5, ImeiEdit, Label1, OpeningStockEdit, Label7, BranchCodeLookup, BranchNameEdit, AccountCodeLabel, AccountCodeLookup, AccountNameEdit, ReceiptCodeLabel, EntryDateEdit, ExportPriceLabel, ExportDateEdit, Label3, SaleDateEdit, Label2, InvoiceNumberEdit, Label4, WarrantyExpiryEdit, Label6, CustomerCodeLookup, CustomerNameEdit, Label8, WarrantyContentMemo, AddFormLabel, NoteEdit})
-        '
-        'CatalogCodeLabel
-        '
-        CatalogCodeLabel.Location = New Point(15, 28)
-        CatalogCodeLabel.Text = "Mã hàng"
-        '
-        'CatalogCodeLookup
-        '
+        CatalogCodeLabel.Location = New Point(15, 28) : CatalogCodeLabel.Text = "Mã hàng"
         CatalogCodeLookup.Bounds = New Rectangle(110, 25, 110, 20)
-        '
-        'CatalogCodeLookupView
-        '
         CatalogCodeLookup.Properties.View = CatalogCodeLookupView
-        '
-        'CatalogNameEdit
-        '
-        CatalogNameEdit.Bounds = New Rectangle(225, 25, 250, 20)
-        CatalogNameEdit.ReadOnly = True
-        '
-        'UnitLabel
-        '
+        CatalogNameEdit.Bounds = New Rectangle(225, 25, 250, 20) : CatalogNameEdit.ReadOnly = True
         UnitLabel.Location = New Point(480, 28)
-        '
-        'AddItemCodeButton
-        '
-        AddItemCodeButton.Bounds = New Rectangle(600, 23, 120, 24)
-        AddItemCodeButton.Text = "Thêm mã hàng"
-        '
-        'Label5
-        '
-        Label5.Location = New Point(15, 54)
-        Label5.Text = "Số IMEI"
-        '
-        'ImeiEdit
-        '
+        AddItemCodeButton.Bounds = New Rectangle(600, 23, 120, 24) : AddItemCodeButton.Text = "Thêm mã hàng"
+        Label5.Location = New Point(15, 54) : Label5.Text = "Số IMEI"
         ImeiEdit.Bounds = New Rectangle(110, 51, 200, 20)
-        '
-        'Label1
-        '
-        Label1.Location = New Point(400, 54)
-        Label1.Text = "Số lượng"
-        '
-        'OpeningStockEdit
-        '
+        Label1.Location = New Point(400, 54) : Label1.Text = "Số lượng"
         OpeningStockEdit.Bounds = New Rectangle(475, 51, 90, 20)
-        '
-        'Label7
-        '
-        Label7.Location = New Point(15, 80)
-        Label7.Text = "Kho"
-        '
-        'BranchCodeLookup
-        '
+        Label7.Location = New Point(15, 80) : Label7.Text = "Kho"
         BranchCodeLookup.Bounds = New Rectangle(110, 77, 110, 20)
-        '
-        'BranchCodeLookupView
-        '
         BranchCodeLookup.Properties.View = BranchCodeLookupView
-        '
-        'BranchNameEdit
-        '
-        BranchNameEdit.Bounds = New Rectangle(225, 77, 250, 20)
-        BranchNameEdit.ReadOnly = True
-        '
-        'AccountCodeLabel
-        '
-        AccountCodeLabel.Location = New Point(15, 106)
-        AccountCodeLabel.Text = "Tài khoản"
-        '
-        'AccountCodeLookup
-        '
+        BranchNameEdit.Bounds = New Rectangle(225, 77, 250, 20) : BranchNameEdit.ReadOnly = True
+        AccountCodeLabel.Location = New Point(15, 106) : AccountCodeLabel.Text = "Tài khoản"
         AccountCodeLookup.Bounds = New Rectangle(110, 103, 110, 20)
-        '
-        'AccountCodeLookupView
-        '
         AccountCodeLookup.Properties.View = AccountCodeLookupView
-        '
-        'AccountNameEdit
-        '
-        AccountNameEdit.Bounds = New Rectangle(225, 103, 250, 20)
-        AccountNameEdit.ReadOnly = True
-        '
-        'ReceiptCodeLabel
-        '
-        ReceiptCodeLabel.Location = New Point(15, 132)
-        ReceiptCodeLabel.Text = "Ngày nhập"
-        '
-        'EntryDateEdit
-        '
+        AccountNameEdit.Bounds = New Rectangle(225, 103, 250, 20) : AccountNameEdit.ReadOnly = True
+        ReceiptCodeLabel.Location = New Point(15, 132) : ReceiptCodeLabel.Text = "Ngày nhập"
         EntryDateEdit.Bounds = New Rectangle(110, 129, 90, 20)
-        '
-        'ExportPriceLabel
-        '
-        ExportPriceLabel.Location = New Point(220, 132)
-        ExportPriceLabel.Text = "Ngày xuất"
-        '
-        'ExportDateEdit
-        '
+        ExportPriceLabel.Location = New Point(220, 132) : ExportPriceLabel.Text = "Ngày xuất"
         ExportDateEdit.Bounds = New Rectangle(290, 129, 90, 20)
-        '
-        'Label3
-        '
-        Label3.Location = New Point(400, 132)
-        Label3.Text = "Ngày bán"
-        '
-        'SaleDateEdit
-        '
+        Label3.Location = New Point(400, 132) : Label3.Text = "Ngày bán"
         SaleDateEdit.Bounds = New Rectangle(475, 129, 90, 20)
-        '
-        'Label2
-        '
-        Label2.Location = New Point(15, 158)
-        Label2.Text = "Số hóa đơn"
-        '
-        'InvoiceNumberEdit
-        '
+        Label2.Location = New Point(15, 158) : Label2.Text = "Số hóa đơn"
         InvoiceNumberEdit.Bounds = New Rectangle(110, 155, 110, 20)
-        '
-        'Label4
-        '
-        Label4.Location = New Point(400, 158)
-        Label4.Text = "Hạn bảo hành"
-        '
-        'WarrantyExpiryEdit
-        '
+        Label4.Location = New Point(400, 158) : Label4.Text = "Hạn bảo hành"
         WarrantyExpiryEdit.Bounds = New Rectangle(475, 155, 90, 20)
-        '
-        'Label6
-        '
-        Label6.Location = New Point(15, 184)
-        Label6.Text = "Khách hàng"
-        '
-        'CustomerCodeLookup
-        '
+        Label6.Location = New Point(15, 184) : Label6.Text = "Khách hàng"
         CustomerCodeLookup.Bounds = New Rectangle(110, 181, 110, 20)
-        '
-        'CustomerCodeLookupView
-        '
         CustomerCodeLookup.Properties.View = CustomerCodeLookupView
-        '
-        'CustomerNameEdit
-        '
-        CustomerNameEdit.Bounds = New Rectangle(225, 181, 250, 20)
-        CustomerNameEdit.ReadOnly = True
-        '
-        'Label8
-        '
-        Label8.Location = New Point(15, 210)
-        Label8.Text = "Nội dung"
-        '
-        'WarrantyContentMemo
-        '
+        CustomerNameEdit.Bounds = New Rectangle(225, 181, 250, 20) : CustomerNameEdit.ReadOnly = True
+        Label8.Location = New Point(15, 210) : Label8.Text = "Nội dung"
         WarrantyContentMemo.Bounds = New Rectangle(110, 207, 355, 36)
-        '
-        'AddFormLabel
-        '
-        AddFormLabel.Location = New Point(480, 210)
-        AddFormLabel.Text = "Ghi chú"
-        '
-        'NoteEdit
-        '
+        AddFormLabel.Location = New Point(480, 210) : AddFormLabel.Text = "Ghi chú"
         NoteEdit.Bounds = New Rectangle(530, 207, 190, 20)
-        '
-        'ShortcutLabel
-        '
-        ShortcutLabel.Location = New Point(12, 270)
-        ShortcutLabel.Text = "Trên lưới: Enter sửa dòng, Delete xóa dòng"
-        '
-        'QuantityLabel
-        '
+        ShortcutLabel.Location = New Point(12, 270) : ShortcutLabel.Text = "Trên lưới: Enter sửa dòng, Delete xóa dòng"
         QuantityLabel.Location = New Point(400, 270)
-        '
-        'WarrantyGrid
-        '
         WarrantyGrid.Bounds = New Rectangle(10, 290, 740, 220)
-        '
-        'WarrantyGridView
-        '
-        WarrantyGrid.MainView = WarrantyGridView
-        WarrantyGridView.OptionsBehavior.Editable = False
-        '
-        'NextItemButton
-        '
-        NextItemButton.Bounds = New Rectangle(490, 520, 80, 26)
-        NextItemButton.Text = "Tiếp"
-        '
-        'SaveButton
-        '
-        SaveButton.Bounds = New Rectangle(580, 520, 80, 26)
-        SaveButton.Text = "Lưu"
-        '
-        'ExitButton
-        '
-        ExitButton.Bounds = New Rectangle(670, 520, 80, 26)
-        ExitButton.Text = "Thoát"
-        '
-        'WarrantyEntryForm
-        '
+        WarrantyGrid.MainView = WarrantyGridView : WarrantyGridView.OptionsBehavior.Editable = False
+        NextItemButton.Bounds = New Rectangle(490, 520, 80, 26) : NextItemButton.Text = "Tiếp"
+        SaveButton.Bounds = New Rectangle(580, 520, 80, 26) : SaveButton.Text = "Lưu"
+        ExitButton.Bounds = New Rectangle(670, 520, 80, 26) : ExitButton.Text = "Thoát"
         ClientSize = New Size(760, 556)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen
