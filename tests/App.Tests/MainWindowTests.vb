@@ -92,11 +92,11 @@ Public Class MainWindowTests
                 Assert.False(m.Bar_CongCu_ChonExcel.Enabled)
                 Assert.Null(MenuForms.Find("InputDialog"))
                 ' The list views show each menu's items, a disabled one grey; activating that opens nothing.
-                Dim grey = m.ulv_DanhMuc.Items.Cast(Of ListViewItem)().First(Function(i) Not CType(i.Tag, DevExpress.XtraBars.BarItem).Enabled)
+                Dim grey = {m.ulv_DanhMuc, m.ulv_SoKeToan, m.ulv_SoCongNo, m.ulvSoHangTonKho, m.ulv_XuLyCuoiThang}.SelectMany(Function(l) l.Items.Cast(Of ListViewItem)()).First(Function(i) Not CType(i.Tag, DevExpress.XtraBars.BarItem).Enabled)
                 Assert.Equal(Drawing.SystemColors.GrayText, grey.ForeColor)
                 Dim count = Application.OpenForms.Count
                 grey.Selected = True
-                m.ulv_DanhMuc.GetType().GetMethod("OnItemActivate", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m.ulv_DanhMuc, {EventArgs.Empty})
+                grey.ListView.GetType().GetMethod("OnItemActivate", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grey.ListView, {EventArgs.Empty})
                 Assert.Equal(count, Application.OpenForms.Count)
                 Assert.Equal(m.Bar_Soketoan.ItemLinks.Where(Function(l) Not TypeOf l.Item Is DevExpress.XtraBars.BarStaticItem).Count() + m.BarSubItem7.ItemLinks.Count, m.ulv_SoKeToan.Items.Count)
             End Sub)
