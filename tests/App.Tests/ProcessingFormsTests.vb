@@ -197,4 +197,20 @@ Public Class ProcessingFormsTests
         End Using
         Assert.Equal({"152|VT01|75", "156|VT02|25"}, TestDatabase.Table("SELECT tk_no, ma_vt, so_tien FROM Ct WHERE ma_ct = 'PB' ORDER BY Id").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & "|" & r(1) & "|" & CDec(r(2)).ToString("0")).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub MatchingMergesItemCodesIntoOneAndNeedsASource()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('THEP1', N'Thép A', 'kg'), ('THEP2', N'Thép B', 'kg')")
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, ma_vt, so_luong, so_tien) VALUES ('PN', 'PN01', @p0, '152', '331', 'THEP1', 1, 10), ('PX', 'PX01', @p0, '621', '152', 'THEP2', 1, 10)", #3/12/2026#)
+        Using f As New MaterialMatchForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.CmdOK.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.CboMadm1.Text = "THEP1" : f.CboMadm2.Text = "THEP2" : f.CboMadmGom.Text = "THEP" : f.TxtTendm_Gom.Text = "Thép" : f.txtDvt_Gom.Text = "kg"
+            f.CmdOK.PerformClick()
+        End Using
+        Assert.Equal(2, TestDatabase.Scalar("SELECT COUNT(*) FROM Ct WHERE ma_vt = 'THEP'"))
+        Assert.Equal({"THEP"}, TestDatabase.Table("SELECT Ma_vt FROM dmvt WHERE Ma_vt LIKE 'THEP%'").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+    End Sub
 End Class
