@@ -80,6 +80,7 @@ Public NotInheritable Class OpeningBalanceForm
     Private Sub ShowBalances(ByVal t As DataTable)
         dt_Matk = t
         Grid.DataSource = t
+        AccGridColumns(DataGridView, {"Ma_dtpn|Mã đối tượng|0", "Ten_dtpn|Tên đối tượng|0", "Du_no|Dư nợ|0", "Du_co|Dư có|0"})
         InfoLabel.Text = t.Rows.Count & " đối tượng, số dư ngày " & AccDateText(BalanceDate)
     End Sub
 
