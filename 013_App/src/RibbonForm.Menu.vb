@@ -342,7 +342,7 @@ Partial Public NotInheritable Class RibbonForm
     ' The contract ledger: a window over its grid (ReportGrid), and ReportPrintForm9 over it, handed
     ' that window and grid as the source that its choices filter.
     Private Sub OpenContractLedger()
-        Dim grid As New ReportGrid With {.Dock = DockStyle.Fill, .ReadOnly = True}, report As New Form With {.Text = Bar_So_kthd_07.Caption, .Size = New Size(900, 500)}
+        Dim grid As New ReportGrid With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}, report As New Form With {.Text = Bar_So_kthd_07.Caption, .Size = New Size(900, 500)}
         report.Controls.Add(grid)
         report.Show()
         Call New ReportPrintForm9().loadform("so_cai_chi_tiet_doanh_thu", report, grid)
