@@ -44,4 +44,39 @@ Public NotInheritable Class DetailedExportForm
     End Sub
 #End Region
 
+
+    Private Sub DetailedExportForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        MonthEditor.Items.AddRange(Enumerable.Range(1, 12).Cast(Of Object)().ToArray())
+        MonthEditor.SelectedIndex = G.Von_bang_ngay.Month - 1
+        AccountNumberEdit.Text = "511" : DetailCheckBox.Checked = True
+    End Sub
+
+    Private Sub DetailedExportForm_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If Conn IsNot Nothing Then Conn.Dispose()
+    End Sub
+
+    Private Sub DetailedExportForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Key_F(Me, e)
+    End Sub
+
+    Private Sub MonthEditor_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
+        RevSetMonth(MonthEditor.SelectedIndex + 1, StartDateEditor, EndDateEditor)
+    End Sub
+
+    Private Sub ProgressBar_Click(ByVal sender As Object, ByVal e As EventArgs)
+        OkButton.Focus()
+    End Sub
+
+    ''' <summary>The revenue of the period to Excel: line by line, or one row per voucher; without the lines of no amount when asked.</summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        StartDate = StartDateEditor.Value : EndDate = EndDateEditor.Value
+        Dim a As New List(Of Object), w = If(ClearCheckBox.Checked, " AND s.so_tien <> 0", "")
+        ResultTable = If(DetailCheckBox.Checked, RevLines(StartDate, EndDate, AccountNumberEdit.Text, w, a), RevGroup(StartDate, EndDate, AccountNumberEdit.Text, "s.so_ct", "k.ten_kh", w, a))
+        RevExcel(Nothing, ResultTable, "doanh_thu_chi_tiet", "DOANH THU CHI TIẾT TỪ " & AccDateText(StartDate) & " ĐẾN " & AccDateText(EndDate))
+        ProgressBar.Value = ProgressBar.Maximum
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
 End Class

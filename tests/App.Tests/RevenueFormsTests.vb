@@ -1,0 +1,117 @@
+Imports App
+
+''' <summary>The revenue analysis forms (issue 25), on sales of February and March 2026: invoices to KH01 and KH02 (with their VAT lines) and an interest receipt.</summary>
+Public Class RevenueFormsTests
+    Private Shared Sub Seed()
+        TestDatabase.Create("rev")
+        G.Von_bang_ngay = #3/31/2026#
+        For Each a In {"111", "131", "3331", "511", "5111", "515"}
+            TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES (@p0, @p0)", a)
+        Next
+        TestDatabase.Exec("INSERT INTO dmkh (Ma_kh, ten_kh, Nhom_Kh_char01) VALUES ('KH01', N'Công ty A', 'N1'), ('KH02', N'Công ty B', 'N2')")
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('VT01', N'Thép', 'kg'), ('VT02', N'Xi măng', 'bao')")
+        Line("HD0001", #2/10/2026#, "131", "511", 1000000, "KH01", "VT01", 2, 0, 100000)
+        Line("HD0002", #3/5/2026#, "131", "511", 2000000, "KH01", "VT02", 1, 200000, 180000)
+        Line("HD0002", #3/5/2026#, "131", "3331", 180000, "KH01", Nothing, 0, 0, 0)
+        Line("HD0003", #3/20/2026#, "131", "5111", 3000000, "KH02", "VT01", 3, 0, 300000, 120)
+        Line("BC0004", #3/25/2026#, "111", "515", 50000, Nothing, Nothing, 0, 0, 0)
+    End Sub
+
+    Private Shared Sub Line(soCt As String, ngay As Date, tkNo As String, tkCo As String, amount As Decimal, kh As String, vt As String, qty As Decimal, ck As Decimal, thue As Decimal, Optional nt As Decimal = 0)
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, so_tien, ma_kh, ma_vt, so_luong, chiet_khau, tien_thue, tien_nt, so_hoadon) VALUES (LEFT(@p0, 2), @p0, @p1, @p0, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, RIGHT(@p0, 3))",
+                          soCt, ngay, tkNo, tkCo, amount, kh, vt, qty, ck, thue, nt)
+    End Sub
+
+    ''' <summary>The messages of the last Run.</summary>
+    Private Shared Refusals As List(Of String)
+
+    ''' <summary>Seeds, shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the rows of the report shown (Nothing for none).</summary>
+    Private Shared Function Run(f As Form, button As Button, ParamArray sets() As Object) As DataTable
+        Seed()
+        AccountForms.AccLastReport = Nothing
+        Using boxes As New MessageBoxes(), shown = f
+            f.Show()
+            For i = 0 To sets.Length - 1 Step 2
+                Dim c = sets(i), v = sets(i + 1)
+                If TypeOf c Is CheckBox Then
+                    c.Checked = v
+                ElseIf TypeOf v Is Integer AndAlso (TypeOf c Is ComboBox OrElse TypeOf c Is DevExpress.XtraEditors.RadioGroup) Then
+                    c.SelectedIndex = v
+                ElseIf TypeOf c Is Infragistics.Win.UltraWinEditors.UltraOptionSet Then
+                    c.CheckedIndex = v
+                Else
+                    c.Text = v
+                End If
+            Next
+            button.PerformClick()
+            Refusals = boxes.Texts
+        End Using
+        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+            p.Close()
+        Next
+        Return If(AccountForms.AccLastReport Is Nothing, Nothing, CType(AccountForms.AccLastReport.DataSource, DataTable))
+    End Function
+
+    Private Shared Function Col(t As DataTable, name As String) As String()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), "", Convert.ToString(r(name)))).ToArray()
+    End Function
+
+    Private Shared Function Amounts(t As DataTable, name As String) As Decimal()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), 0D, CDec(r(name)))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub RevenueByMonthSumsEachMonthsSales()
+        Dim f As New MonthlyReportForm()
+        Dim t = Run(f, f.CmdPrint, f.FromMonthCombo, 0, f.ToMonthCombo, 2)
+        Assert.Equal({"2", "3", ""}, Col(t, "Ma"))
+        Assert.Equal({1000000D, 5000000D, 6000000D}, Amounts(t, "Doanh_thu"))
+        Assert.Equal({1100000D, 5280000D, 6380000D}, Amounts(t, "Tong"))
+    End Sub
+
+    <Fact>
+    Public Sub RevenueByPeriodGoesCustomerByCustomer()
+        Dim f As New MonthlyReportForm2()
+        Dim t = Run(f, f.PrintButton, f.FromDateEdit, "01/02/2026", f.txt_den_ngay, "31/03/2026")
+        Assert.Equal({"KH01", "KH02", ""}, Col(t, "Ma"))
+        Assert.Equal({3000000D, 3000000D, 6000000D}, Amounts(t, "Doanh_thu"))
+        Assert.Equal({200000D, 0D, 200000D}, Amounts(t, "Chiet_khau"))
+    End Sub
+
+    <Fact>
+    Public Sub FinancialIncomeKeepsTheIncomeAccountsLines()
+        Dim f As New MonthlyReportForm3()
+        Dim t = Run(f, f.ProcessButton, f.MonthEditor, 2)
+        Assert.Equal({"BC0004", ""}, Col(t, "so_ct"))
+        Assert.Equal("1 dòng", f.CountLabel.Text)
+    End Sub
+
+    <Fact>
+    Public Sub RevenueByCategoryGoesItemByItem()
+        Dim f As New CategoryReportForm()
+        Dim t = Run(f, f.OkButton, f.MonthEditor, 2)
+        Assert.Equal({"VT01", "VT02", ""}, Col(t, "Ma"))
+        Assert.Equal({3D, 1D, 4D}, Amounts(t, "So_luong"))
+        Assert.Equal({3000000D, 2000000D, 5000000D}, Amounts(t, "Doanh_thu"))
+    End Sub
+
+    <Fact>
+    Public Sub DetailedRevenueGoesToExcelLineByLine()
+        Dim folder = NewExcelFolder()
+        Dim f As New DetailedExportForm()
+        Run(f, f.OkButton, f.MonthEditor, 2)
+        Dim text = WorkbookText(IO.Path.Combine(folder, "doanh_thu_chi_tiet.xls"))
+        Assert.Contains("DOANH THU CHI TIẾT TỪ 01/03/2026 ĐẾN 31/03/2026", text)
+        Assert.Contains("|HD0002|", text)
+        Assert.Contains("|HD0003|", text)
+        Assert.DoesNotContain("3331", text)
+        Assert.DoesNotContain("BC0004", text)
+    End Sub
+
+    <Fact>
+    Public Sub APeriodWithADateThatDoesNotReadIsRefused()
+        Dim f As New MonthlyReportForm2()
+        Assert.Null(Run(f, f.PrintButton, f.FromDateEdit, "32/03/2026"))
+        Assert.Equal({"Ngày phải ghi dạng dd/MM/yyyy"}, Refusals)
+    End Sub
+End Class
