@@ -57,27 +57,27 @@ Partial Class LanguagePrintForm
         PrintDateLabel.Location = New Point(10, 56)
         PrintDateLabel.Text = "Ngày in"
         PrintDateEdit.Bounds = New Rectangle(70, 53, 90, 20)
-        CurrencyGroup.Bounds = New Rectangle(12, 126, 150, 86)
+        CurrencyGroup.Bounds = New Rectangle(12, 126, 150, 92)
         CurrencyGroup.Text = "Loại tiền"
         CurrencyGroup.Controls.Add(CurrencyRadio)
-        CurrencyRadio.Bounds = New Rectangle(8, 20, 134, 44)
+        CurrencyRadio.Bounds = New Rectangle(8, 20, 134, 68)
         CurrencyRadio.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "VNĐ"), New RadioGroupItem(1, "Ngoại tệ")})
-        LanguageGroup.Bounds = New Rectangle(170, 126, 150, 86)
+        LanguageGroup.Bounds = New Rectangle(170, 126, 150, 92)
         LanguageGroup.Text = "Ngôn ngữ"
         LanguageGroup.Controls.Add(LanguageRadio)
-        LanguageRadio.Bounds = New Rectangle(8, 20, 134, 60)
+        LanguageRadio.Bounds = New Rectangle(8, 20, 134, 68)
         LanguageRadio.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Tiếng Việt"), New RadioGroupItem(1, "Tiếng Anh"), New RadioGroupItem(2, "Song ngữ")})
-        GroupControl5.Bounds = New Rectangle(328, 126, 154, 86)
+        GroupControl5.Bounds = New Rectangle(328, 126, 154, 92)
         GroupControl5.Text = "Mẫu in"
         GroupControl5.Controls.Add(PrintStyleGroup)
-        PrintStyleGroup.Bounds = New Rectangle(8, 20, 138, 44)
+        PrintStyleGroup.Bounds = New Rectangle(8, 20, 134, 68)
         PrintStyleGroup.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Nợ, có một dòng"), New RadioGroupItem(1, "Mỗi tài khoản một dòng")})
-        ProgressBar.Bounds = New Rectangle(12, 220, 470, 14)
-        PrintButton.Bounds = New Rectangle(312, 242, 80, 26)
+        ProgressBar.Bounds = New Rectangle(12, 226, 470, 14)
+        PrintButton.Bounds = New Rectangle(312, 248, 80, 26)
         PrintButton.Text = "In"
-        ExitButton.Bounds = New Rectangle(402, 242, 80, 26)
+        ExitButton.Bounds = New Rectangle(402, 248, 80, 26)
         ExitButton.Text = "Thoát"
-        ClientSize = New Size(494, 280)
+        ClientSize = New Size(494, 286)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen
         Text = "Sổ kế toán song ngữ"

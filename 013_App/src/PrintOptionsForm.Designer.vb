@@ -77,29 +77,29 @@ Partial Class PrintOptionsForm
         PartnerLabel.Text = "Đối tượng"
         PartnerLookUp.Bounds = New Rectangle(310, 25, 145, 20)
         PartnerLookUp.Properties.View = PartnerLookUpView
-        OptionsGroup.Bounds = New Rectangle(12, 188, 234, 70)
+        OptionsGroup.Bounds = New Rectangle(12, 188, 234, 82)
         OptionsGroup.Text = "Loại tiền, ngôn ngữ"
         OptionsGroup.Controls.AddRange(New Control() {CurrencyOptions, LanguageOptions})
-        CurrencyOptions.Bounds = New Rectangle(8, 20, 105, 44)
+        CurrencyOptions.Bounds = New Rectangle(8, 20, 105, 56)
         CurrencyOptions.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "VNĐ"), New RadioGroupItem(1, "Ngoại tệ")})
-        LanguageOptions.Bounds = New Rectangle(120, 20, 105, 44)
+        LanguageOptions.Bounds = New Rectangle(120, 20, 105, 56)
         LanguageOptions.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Tiếng Việt"), New RadioGroupItem(1, "Tiếng Anh")})
-        MultiPrintGroup.Bounds = New Rectangle(252, 188, 230, 70)
+        MultiPrintGroup.Bounds = New Rectangle(252, 188, 230, 82)
         MultiPrintGroup.Text = "In"
         MultiPrintGroup.Controls.Add(MultiPrintOptions)
         MultiPrintOptions.Bounds = New Rectangle(8, 20, 214, 44)
-        MultiPrintOptions.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Tài khoản đã chọn"), New RadioGroupItem(1, "Tất cả tài khoản")})
-        DebtGroup.Bounds = New Rectangle(12, 264, 470, 48)
+        MultiPrintOptions.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Một tài khoản"), New RadioGroupItem(1, "Tất cả")})
+        DebtGroup.Bounds = New Rectangle(12, 276, 470, 48)
         DebtGroup.Text = "Công nợ"
         DebtGroup.Controls.Add(DebtOnlyCheck)
         DebtOnlyCheck.Bounds = New Rectangle(10, 22, 300, 20)
         DebtOnlyCheck.Text = "Chỉ in các dòng có đối tượng"
-        ProgressBar.Bounds = New Rectangle(12, 320, 470, 14)
-        PrintButton.Bounds = New Rectangle(312, 342, 80, 26)
+        ProgressBar.Bounds = New Rectangle(12, 332, 470, 14)
+        PrintButton.Bounds = New Rectangle(312, 354, 80, 26)
         PrintButton.Text = "In"
-        ExitButton.Bounds = New Rectangle(402, 342, 80, 26)
+        ExitButton.Bounds = New Rectangle(402, 354, 80, 26)
         ExitButton.Text = "Thoát"
-        ClientSize = New Size(494, 380)
+        ClientSize = New Size(494, 392)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen
         Text = "Sổ kế toán theo tùy chọn"

@@ -78,27 +78,27 @@ Partial Class PrintOptionsForm3
         DocumentTypeCheck.Text = "In loại chứng từ"
         PreparerCheck.Bounds = New Rectangle(240, 52, 220, 20)
         PreparerCheck.Text = "In người lập"
-        ColorBox.Bounds = New Rectangle(12, 212, 150, 70)
+        ColorBox.Bounds = New Rectangle(12, 212, 150, 92)
         ColorBox.Text = "Màu in"
         ColorBox.Controls.Add(ColorModeGroup)
-        ColorModeGroup.Bounds = New Rectangle(8, 20, 134, 44)
+        ColorModeGroup.Bounds = New Rectangle(8, 20, 134, 68)
         ColorModeGroup.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Màu"), New RadioGroupItem(1, "Đen trắng")})
-        LanguageBox.Bounds = New Rectangle(170, 212, 150, 70)
+        LanguageBox.Bounds = New Rectangle(170, 212, 150, 92)
         LanguageBox.Text = "Ngôn ngữ"
         LanguageBox.Controls.Add(LanguageGroup)
-        LanguageGroup.Bounds = New Rectangle(8, 20, 134, 44)
+        LanguageGroup.Bounds = New Rectangle(8, 20, 134, 68)
         LanguageGroup.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Tiếng Việt"), New RadioGroupItem(1, "Tiếng Anh")})
-        GroupControl3.Bounds = New Rectangle(328, 212, 154, 70)
+        GroupControl3.Bounds = New Rectangle(328, 212, 154, 92)
         GroupControl3.Text = "Loại tiền"
         GroupControl3.Controls.Add(CurrencyTypeGroup)
-        CurrencyTypeGroup.Bounds = New Rectangle(8, 20, 138, 44)
+        CurrencyTypeGroup.Bounds = New Rectangle(8, 20, 134, 68)
         CurrencyTypeGroup.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "VNĐ"), New RadioGroupItem(1, "Ngoại tệ")})
-        ProgressBar.Bounds = New Rectangle(12, 290, 470, 14)
-        PrintButton.Bounds = New Rectangle(312, 312, 80, 26)
+        ProgressBar.Bounds = New Rectangle(12, 312, 470, 14)
+        PrintButton.Bounds = New Rectangle(312, 334, 80, 26)
         PrintButton.Text = "In"
-        CancelButton.Bounds = New Rectangle(402, 312, 80, 26)
+        CancelButton.Bounds = New Rectangle(402, 334, 80, 26)
         CancelButton.Text = "Thoát"
-        ClientSize = New Size(494, 350)
+        ClientSize = New Size(494, 372)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen
         Text = "Sổ kế toán theo màu và ngôn ngữ"

@@ -61,22 +61,22 @@ Partial Class ReportPrintForm
         LabelControl2.Location = New Point(10, 56)
         LabelControl2.Text = "Ngày in"
         TxtNgayIn.Bounds = New Rectangle(70, 53, 90, 20)
-        GroupControl1.Bounds = New Rectangle(12, 126, 150, 70)
+        GroupControl1.Bounds = New Rectangle(12, 126, 150, 92)
         GroupControl1.Text = "Loại tiền"
         GroupControl1.Controls.Add(OptLoaiTien)
-        OptLoaiTien.Bounds = New Rectangle(8, 20, 134, 44)
+        OptLoaiTien.Bounds = New Rectangle(8, 20, 134, 68)
         OptLoaiTien.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "VNĐ"), New RadioGroupItem(1, "Ngoại tệ")})
-        GroupControl4.Bounds = New Rectangle(170, 126, 150, 70)
+        GroupControl4.Bounds = New Rectangle(170, 126, 150, 92)
         GroupControl4.Text = "Ngôn ngữ"
         GroupControl4.Controls.Add(OptNgonNgu)
-        OptNgonNgu.Bounds = New Rectangle(8, 20, 134, 44)
+        OptNgonNgu.Bounds = New Rectangle(8, 20, 134, 68)
         OptNgonNgu.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Tiếng Việt"), New RadioGroupItem(1, "Tiếng Anh")})
-        GroupControl5.Bounds = New Rectangle(328, 126, 154, 70)
+        GroupControl5.Bounds = New Rectangle(328, 126, 154, 92)
         GroupControl5.Text = "Mẫu in"
         GroupControl5.Controls.Add(OptMauIn)
-        OptMauIn.Bounds = New Rectangle(8, 20, 138, 44)
+        OptMauIn.Bounds = New Rectangle(8, 20, 134, 68)
         OptMauIn.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Nợ, có một dòng"), New RadioGroupItem(1, "Mỗi tài khoản một dòng")})
-        GroupControl6.Bounds = New Rectangle(12, 202, 470, 92)
+        GroupControl6.Bounds = New Rectangle(12, 224, 470, 92)
         GroupControl6.Text = "Tuỳ chọn"
         GroupControl6.Controls.AddRange(New Control() {OptInTatCaCT, OptXuLyKhongBuTru, OptCapNhatToHTTK, OptCapNhatVaoNamSau, CheckEdit1, CheckEdit2})
         OptInTatCaCT.Bounds = New Rectangle(10, 22, 220, 20)
@@ -91,12 +91,12 @@ Partial Class ReportPrintForm
         CheckEdit1.Text = "In ngày ghi sổ"
         CheckEdit2.Bounds = New Rectangle(240, 66, 220, 20)
         CheckEdit2.Text = "In số trang"
-        Prg.Bounds = New Rectangle(12, 300, 470, 14)
-        CmdIn.Bounds = New Rectangle(312, 322, 80, 26)
+        Prg.Bounds = New Rectangle(12, 322, 470, 14)
+        CmdIn.Bounds = New Rectangle(312, 344, 80, 26)
         CmdIn.Text = "In"
-        Cmd_Thoat.Bounds = New Rectangle(402, 322, 80, 26)
+        Cmd_Thoat.Bounds = New Rectangle(402, 344, 80, 26)
         Cmd_Thoat.Text = "Thoát"
-        ClientSize = New Size(494, 360)
+        ClientSize = New Size(494, 382)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen
         Text = "Sổ nhật ký chung"

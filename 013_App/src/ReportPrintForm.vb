@@ -89,8 +89,8 @@ End Class
 ''' </summary>
 Friend Module BookPrints
     ''' <summary>Journal columns: field|Vietnamese|English|width.</summary>
-    Friend ReadOnly JournalColumns As String() = {"ngay_ct|Ngày|Date|70", "so_ct|Số CT|Voucher|80", "dien_giai|Diễn giải|Description|220", "tk_no|TK nợ|Debit acc.|60", "tk_co|TK có|Credit acc.|60", "so_tien|Số tiền|Amount|100"}
-    Friend ReadOnly LedgerColumns As String() = {"ngay_ct|Ngày|Date|70", "so_ct|Số CT|Voucher|80", "ma_ct|Loại CT|Type|45", "dien_giai|Diễn giải|Description|200", "Tk|TK|Account|50", "Tk_du|TK ĐƯ|Offset acc.|50", "nguoi_lap|Người lập|Prepared by|80", "Ps_no|Phát sinh nợ|Debit|90", "Ps_co|Phát sinh có|Credit|90", "Du|Số dư|Balance|90"}
+    Friend ReadOnly JournalColumns As String() = {"ngay_ct|Ngày|Date|70", "so_ct|Số CT|Voucher|80", "dien_giai|Diễn giải|Description|220", "tk_no|TK nợ|Debit|60", "tk_co|TK có|Credit|60", "so_tien|Số tiền|Amount|100"}
+    Friend ReadOnly LedgerColumns As String() = {"ngay_ct|Ngày|Date|70", "so_ct|Số CT|Voucher|80", "ma_ct|Loại CT|Type|45", "dien_giai|Diễn giải|Description|200", "Tk|TK|Account|50", "Tk_du|TK ĐƯ|Offset|50", "nguoi_lap|Người lập|Prepared by|80", "Ps_no|Phát sinh nợ|Debit|90", "Ps_co|Phát sinh có|Credit|90", "Du|Số dư|Balance|90"}
 
     ''' <summary>The from, to and print dates (dd/MM/yyyy; today without a print box); a date that does not read, or from after to, is refused with a message.</summary>
     Friend Function BookPeriod(ByVal fromBox As Control, ByVal toBox As Control, ByVal printBox As Control, ByRef d1 As Date, ByRef d2 As Date, ByRef printed As Date) As Boolean

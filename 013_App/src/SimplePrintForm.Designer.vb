@@ -57,27 +57,27 @@ Partial Public NotInheritable Class SimplePrintForm
         VoucherDateLabel.Location = New Point(10, 56)
         VoucherDateLabel.Text = "Ngày in"
         PrintDateInput.Bounds = New Rectangle(70, 53, 90, 20)
-        HeaderGroup.Bounds = New Rectangle(12, 126, 150, 70)
+        HeaderGroup.Bounds = New Rectangle(12, 126, 150, 92)
         HeaderGroup.Text = "Mẫu in"
         HeaderGroup.Controls.Add(ColorChoice)
-        ColorChoice.Bounds = New Rectangle(8, 20, 134, 44)
+        ColorChoice.Bounds = New Rectangle(8, 20, 134, 68)
         ColorChoice.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Mẫu màu"), New RadioGroupItem(1, "Mẫu đen trắng")})
-        LanguageGroup.Bounds = New Rectangle(170, 126, 150, 70)
+        LanguageGroup.Bounds = New Rectangle(170, 126, 150, 92)
         LanguageGroup.Text = "Ngôn ngữ"
         LanguageGroup.Controls.Add(LanguageChoice)
-        LanguageChoice.Bounds = New Rectangle(8, 20, 134, 44)
+        LanguageChoice.Bounds = New Rectangle(8, 20, 134, 68)
         LanguageChoice.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Tiếng Việt"), New RadioGroupItem(1, "Tiếng Anh")})
-        LayoutGroup.Bounds = New Rectangle(328, 126, 154, 70)
+        LayoutGroup.Bounds = New Rectangle(328, 126, 154, 92)
         LayoutGroup.Text = "Loại tiền"
         LayoutGroup.Controls.Add(CurrencyChoice)
-        CurrencyChoice.Bounds = New Rectangle(8, 20, 138, 44)
+        CurrencyChoice.Bounds = New Rectangle(8, 20, 134, 68)
         CurrencyChoice.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "VNĐ"), New RadioGroupItem(1, "Ngoại tệ")})
-        ProgressBar.Bounds = New Rectangle(12, 204, 470, 14)
-        PrintButton.Bounds = New Rectangle(312, 226, 80, 26)
+        ProgressBar.Bounds = New Rectangle(12, 226, 470, 14)
+        PrintButton.Bounds = New Rectangle(312, 248, 80, 26)
         PrintButton.Text = "In"
-        ExitButton.Bounds = New Rectangle(402, 226, 80, 26)
+        ExitButton.Bounds = New Rectangle(402, 248, 80, 26)
         ExitButton.Text = "Thoát"
-        ClientSize = New Size(494, 264)
+        ClientSize = New Size(494, 286)
         KeyPreview = True
         StartPosition = FormStartPosition.CenterScreen
         Text = "Sổ kế toán theo mẫu"
