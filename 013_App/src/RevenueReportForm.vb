@@ -32,4 +32,46 @@ Public Class RevenueReportForm
     Dim m_Report_title As List(Of String)
     Dim dic_salf As List(Of Integer)
     '---------------------------------
+    Private Sub RevenueReportForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        SbInitPeriod(MonthEditor, FromDateEditor, ToDateEditor, PrintDateEditor)
+        AccFill(CustomerLookUp, "SELECT Ma_kh, ten_kh FROM dmkh ORDER BY Ma_kh")
+        AccFill(ContractLookUp, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong")
+        AccFill(VoucherLookUp, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
+        AccFill(CustomerGroupLookUp, "SELECT DISTINCT Nhom_Kh_char01 FROM dmkh WHERE Nhom_Kh_char01 <> '' ORDER BY Nhom_Kh_char01")
+        RevenueAccountEditor.Items.AddRange(AccQuery(SqlRevenueAccounts, {}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
+        DebitAccountEditor.Items.AddRange(AccQuery("SELECT Tk FROM dmtk WHERE Tk LIKE '11%' OR Tk LIKE '13%' ORDER BY Tk", {}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
+        TemplateOptionSet.CheckedIndex = 0
+    End Sub
+
+    Private Sub MonthEditor_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MonthEditor.SelectionChanged
+        SbSetMonth(MonthEditor, FromDateEditor, ToDateEditor)
+    End Sub
+
+    Private Sub ListAllButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListAllButton.Click
+        For Each c In {PrintAllCustomersCheck, PrintAllContractsCheck, PrintAllVouchersCheck, PrintAllCustomerGroupsCheck}
+            c.Checked = True
+        Next
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' Revenue of the period on the revenue account chosen (credit) against the debit account chosen, totalled by customer
+    ''' or by item, or line by line; a lookup left empty or its "all" checked filters nothing.
+    ''' </summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OkButton.Click
+        Dim d1, d2 As Date
+        If Not SbPeriod(FromDateEditor, ToDateEditor, d1, d2) Then Return
+        Dim a = SbArgs(d1, d2), pick = Function(l As DevExpress.XtraEditors.GridLookUpEdit, all As CheckBox) If(all.Checked, "", AccValue(l))
+        Dim w = SbEq("c.tk_co", RevenueAccountEditor.Text, a, True) & SbEq("c.tk_no", DebitAccountEditor.Text, a, True) & SbEq("c.ma_kh", pick(CustomerLookUp, PrintAllCustomersCheck), a) &
+            SbEq("c.so_hop_dong", pick(ContractLookUp, PrintAllContractsCheck), a) & SbEq("k.Nhom_Kh_char01", pick(CustomerGroupLookUp, PrintAllCustomerGroupsCheck), a)
+        Dim code = pick(VoucherLookUp, PrintAllVouchersCheck), period = AccPeriod(d1, d2, PrintDateEditor.Value)
+        Select Case TemplateOptionSet.CheckedIndex
+            Case 1 : AccReport("BÁO CÁO DOANH THU THEO MẶT HÀNG", period, SbTotals(code, "c.ma_vt", "v.Ten_vt", w, a), SbTotalColumns)
+            Case 2 : AccReport("BẢNG KÊ DOANH THU", period, SbLines(code, w, a), SbLineColumns)
+            Case Else : AccReport("BÁO CÁO DOANH THU THEO KHÁCH HÀNG", period, SbTotals(code, "c.ma_kh", "k.ten_kh", w, a), SbTotalColumns)
+        End Select
+    End Sub
 End Class

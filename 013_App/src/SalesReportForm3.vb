@@ -38,4 +38,42 @@ Public NotInheritable Class SalesReportForm3
     Dim arrFieldHd As List(Of String)
     Dim arrFieldNotSum As List(Of String)
     Dim arrPostSum As List(Of Integer)
+    Private Sub SalesReportForm3_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        SbInitPeriod(MonthComboEditor, FromDateEditor, ToDateEditor, PrintDateEditor)
+        AccFill(ContractLookUp, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong")
+        AccFill(CustomerLookUp, "SELECT Ma_kh, ten_kh FROM dmkh ORDER BY Ma_kh")
+        AccFill(DocumentLookUp, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
+        RevenueListCombo.Items.AddRange(AccQuery(SqlRevenueAccounts, {}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
+        TemplateOptionSet.CheckedIndex = 0
+    End Sub
+
+    Private Sub MonthComboEditor_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MonthComboEditor.SelectionChanged
+        SbSetMonth(MonthComboEditor, FromDateEditor, ToDateEditor)
+    End Sub
+
+    Private Sub ListAllButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListAllButton.Click
+        For Each c In {PrintAllContractsCheck, PrintAllCustomersCheck, PrintAllDocumentsCheck}
+            c.Checked = True
+        Next
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click
+        Close()
+    End Sub
+
+    ''' <summary>The sales of the period by contract: totalled per contract, or the lines of each contract with the columns checked; a lookup left empty or its "all" checked filters nothing.</summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OkButton.Click
+        Dim d1, d2 As Date
+        If Not SbPeriod(FromDateEditor, ToDateEditor, d1, d2) Then Return
+        Dim a = SbArgs(d1, d2), pick = Function(l As DevExpress.XtraEditors.GridLookUpEdit, all As CheckBox) If(all.Checked, "", AccValue(l))
+        Dim w = " AND ISNULL(c.so_hop_dong, '') <> ''" & SbEq("c.so_hop_dong", pick(ContractLookUp, PrintAllContractsCheck), a) & SbEq("c.ma_kh", pick(CustomerLookUp, PrintAllCustomersCheck), a) & SbEq("c.tk_co", RevenueListCombo.Text, a, True)
+        Dim code = pick(DocumentLookUp, PrintAllDocumentsCheck), period = AccPeriod(d1, d2, PrintDateEditor.Value)
+        If TemplateOptionSet.CheckedIndex = 1 Then
+            Dim cols = SbLineColumns.Where(Function(c) Not ((c.StartsWith("ma_kh") OrElse c.StartsWith("ten_kh")) AndAlso Not PrintCustomerCheck.Checked) AndAlso Not (c.StartsWith("ma_vt") AndAlso Not PrintGoodsGroupCheck.Checked)).ToList()
+            If PrintContractCheck.Checked Then cols.Insert(2, "so_hop_dong|Hợp đồng|70")
+            AccReport("BẢNG KÊ BÁN HÀNG THEO HỢP ĐỒNG", period, SbLines(code, w, a), cols.ToArray())
+        Else
+            AccReport("DOANH SỐ BÁN HÀNG THEO HỢP ĐỒNG", period, SbTotals(code, "c.so_hop_dong", "k.ten_kh", w, a), SbTotalColumns)
+        End If
+    End Sub
 End Class

@@ -73,4 +73,32 @@ Public Class SalesBooksTests
             Assert.Equal({"Từ ngày phải trước đến ngày"}, boxes.Texts)
         End Using
     End Sub
+    <Fact>
+    Public Sub SalesByContractTotalsEachContractOrListsTheContractsLinesWithTheColumnsChecked()
+        Seed()
+        Dim f As New SalesReportForm3()
+        Dim t = Print(f, f.OkButton, Sub() f.ToDateEditor.Value = #4/30/2026#)
+        Assert.Equal({"HĐ-01|700000", "HĐ-02|100000", "|800000"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("Ma").ToString() & "|" & CDec(r("so_tien")).ToString("0")))
+        f = New SalesReportForm3()
+        t = Print(f, f.OkButton, Sub()
+                                     f.ToDateEditor.Value = #4/30/2026# : f.ContractLookUp.EditValue = "HĐ-01" : f.TemplateOptionSet.CheckedIndex = 1 : f.PrintContractCheck.Checked = True
+                                 End Sub)
+        Assert.Equal({"HD0001", "HD0003", ""}, Col(t, "so_ct"))
+        Dim captions = CType(AccountForms.AccLastReport.Bands(1), DevExpress.XtraReports.UI.Band).Controls
+        Assert.Contains(captions, Function(c) c.Text = "Hợp đồng")
+        Assert.DoesNotContain(captions, Function(c) c.Text = "Khách hàng")
+    End Sub
+
+    <Fact>
+    Public Sub RevenueReportTotalsTheRevenueAccountsSalesByCustomerGroup()
+        Seed()
+        TestDatabase.Exec("UPDATE dmkh SET Nhom_Kh_char01 = 'SI' WHERE Ma_kh = 'KH02'")
+        Dim f As New RevenueReportForm()
+        Dim t = Print(f, f.OkButton, Sub() f.RevenueAccountEditor.Text = "511")
+        Assert.Equal({"KH01|500000", "KH02|100000", "|600000"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("Ma").ToString() & "|" & CDec(r("so_tien")).ToString("0")))
+        f = New RevenueReportForm()
+        t = Print(f, f.OkButton, Sub() f.CustomerGroupLookUp.EditValue = "SI")
+        Assert.Equal({"KH02", ""}, Col(t, "Ma"))
+    End Sub
+
 End Class
