@@ -101,4 +101,63 @@ Public Class SalesBooksTests
         Assert.Equal({"KH02", ""}, Col(t, "Ma"))
     End Sub
 
+    <Fact>
+    Public Sub InvoicesCheckedArePostedAsOneVoucherFromTheDebitToTheCreditAccount()
+        Seed()
+        Using f As New InvoicePostingForm(), boxes As New MessageBoxes()
+            f.Show()
+            Dim t = CType(f.InvoiceGrid.DataSource, DataTable)
+            Assert.Equal({"HD0001", "HD0002"}, Col(t, "so_ct"))
+            t.Rows(0)("Chon") = True
+            f.AccountNoCombo.Text = "111" : f.AccountCoCombo.Text = "131"
+            f.PostButton.PerformClick()
+            Assert.Empty(boxes.Texts)
+        End Using
+        Dim r = TestDatabase.Table("SELECT ma_ct, tk_no, tk_co, ma_dtpn_co, so_hoadon, so_tien FROM Ct WHERE ma_ct = 'PK'").Rows
+        Assert.Equal("PK|111|131|KH01|0000101|550000", String.Join("|", r(0).ItemArray.Select(Function(x) If(TypeOf x Is Decimal, CDec(x).ToString("0"), x.ToString()))))
+        Assert.Equal(1, r.Count)
+    End Sub
+
+    <Fact>
+    Public Sub PostingWithNoInvoiceCheckedOrAnUnknownAccountIsRefused()
+        Seed()
+        Using f As New InvoicePostingForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.AccountNoCombo.Text = "111" : f.AccountCoCombo.Text = "999"
+            f.PostButton.PerformClick()
+            f.SelectAllCheck.Checked = True
+            Assert.Equal("660000", f.TotalAmountEditor.Text.Replace(",", "").Replace(".", ""))
+            f.PostButton.PerformClick()
+            Assert.Equal({"Chưa chọn hoá đơn nào.", "Tài khoản '999' không có trong danh mục."}, boxes.Texts)
+        End Using
+        Assert.Equal(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM Ct WHERE ma_ct = 'PK'")))
+    End Sub
+
+    <Fact>
+    Public Sub DiscountAndTaxWorkedOutAreWrittenIntoTheInvoice()
+        Seed()
+        Using f As New DiscountForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.DebitAccountEditor.Text = "HD0001"
+            PressKey(f.DebitAccountEditor, Keys.Enter)
+            f.DiscountPercentEditor.Text = "10"
+            Assert.Equal({"500000", "50000", "450000", "45000", "495000"}, {f.PreDiscountAmountEditor, f.DiscountAmountEditor, f.NetAmountEditor, f.VatAmountEditor, f.GrandTotalEditor}.Select(Function(x) CDec(x.Value).ToString("0")))
+            f.ProcessButton.PerformClick()
+            Assert.Empty(boxes.Texts)
+        End Using
+        Dim t = TestDatabase.Table("SELECT kieu_ct, so_tien, chiet_khau, tien_thue FROM Ct WHERE so_ct = 'HD0001' ORDER BY Id")
+        Assert.Equal({"Hoá đơn|500000|50000|45000", "Thuế GTGT|45000|0|0"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) If(TypeOf x Is Decimal, CDec(x).ToString("0"), x.ToString())))))
+    End Sub
+
+    <Fact>
+    Public Sub DiscountOfAnInvoiceThatIsNotThereIsRefused()
+        Seed()
+        Using f As New DiscountForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.DebitAccountEditor.Text = "HD0009"
+            f.ProcessButton.PerformClick()
+            Assert.Equal({"Không có hoá đơn HD0009."}, boxes.Texts)
+        End Using
+    End Sub
+
 End Class
