@@ -39,4 +39,29 @@ Public NotInheritable Class MonthEndReportForm
         Call FixUnicode()
         Call Load_Cbo_Thang(MonthComboEditor)
     End Sub
+
+    Private Sub ProgressBar_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ButtonProcess.Focus()
+    End Sub
+
+    Private Sub MonthComboEditor_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+        RevSetMonth(CInt(Val(MonthComboEditor.Text)), DateFromEditor, DateToEditor)
+    End Sub
+
+    ''' <summary>The month-end summary of the revenue account typed, item by item: as a report, or to Excel.</summary>
+    Private Sub ButtonProcess_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim t = RevGroup(DateFromEditor.Value, DateToEditor.Value, TextAccountCode.Text, "s.ma_vt", "v.Ten_vt", "", New List(Of Object))
+        Dim title = "TỔNG HỢP DOANH THU CUỐI THÁNG " & DateToEditor.Value.ToString("MM/yyyy")
+        If OptionSetFormat.CheckedIndex = 1 Then
+            RevExcel(Nothing, t, "tong_hop_doanh_thu_cuoi_thang", title)
+        Else
+            BookShow(title, AccPeriod(DateFromEditor.Value, DateToEditor.Value, Today), t, RevColumns("Mặt hàng"), False)
+        End If
+        LabelStatus.Text = "Đã tổng hợp " & (t.Rows.Count - 1) & " mặt hàng"
+        ProgressBar.Value = ProgressBar.Maximum
+    End Sub
+
+    Private Sub ButtonExit_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
 End Class

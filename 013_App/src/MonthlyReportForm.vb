@@ -167,7 +167,7 @@ Friend Module RevenueReports
     End Function
 
     ''' <summary>FROM and WHERE of the revenue lines from d1 to d2 on the accounts given (comma separated, with their sub-accounts).</summary>
-    Private Function RevFrom(ByVal d1 As Date, ByVal d2 As Date, ByVal accounts As String, ByVal args As List(Of Object)) As String
+    Friend Function RevFrom(ByVal d1 As Date, ByVal d2 As Date, ByVal accounts As String, ByVal args As List(Of Object)) As String
         Return " FROM Ct s LEFT JOIN dmkh k ON k.Ma_kh = s.ma_kh LEFT JOIN dmvt v ON v.Ma_vt = s.ma_vt WHERE s.ngay_ct >= " & AccArg(args, d1.Date) & " AND s.ngay_ct < " & AccArg(args, d2.Date.AddDays(1)) &
             AccCondition("s.tk_co", "", If(accounts.Trim() = "", "511", accounts), True, True, args)
     End Function

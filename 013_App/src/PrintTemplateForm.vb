@@ -39,4 +39,33 @@ Public NotInheritable Class PrintTemplateForm
         AddHandler ProgressBar.Enter, AddressOf ProgressBar_Enter
     End Sub
 
+
+    ''' <summary>The month's sales written in the template chosen: the invoice list (line by line), or the sums item by item.</summary>
+    Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If MonthComboBox.SelectedIndex < 0 Then MsgBox("Chưa chọn tháng.", MsgBoxStyle.Exclamation) : Return
+        Dim d1 = New Date(G.Von_bang_ngay.Year, MonthComboBox.SelectedIndex + 1, 1), d2 = d1.AddMonths(1).AddDays(-1)
+        ngay = d1.ToString("MM/yyyy")
+        Dim byItem = TemplateRadioGroup.SelectedIndex = 1
+        Dim t = If(byItem, RevGroup(d1, d2, "", "s.ma_vt", "v.Ten_vt", "", New List(Of Object)), RevLines(d1, d2, "", "", New List(Of Object)))
+        RevExcel(myApp, t, If(byItem, "doanh_thu_mat_hang_", "bang_ke_hoa_don_") & d1.ToString("yyyyMM"), If(byItem, "DOANH THU THEO MẶT HÀNG THÁNG ", "BẢNG KÊ HOÁ ĐƠN BÁN HÀNG THÁNG ") & ngay)
+        ProgressBar.Position = ProgressBar.Properties.Maximum
+    End Sub
+
+    Private Sub MonthComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Dim d1 = New Date(G.Von_bang_ngay.Year, MonthComboBox.SelectedIndex + 1, 1)
+        Label4.Text = "Từ " & AccDateText(d1) & " đến " & AccDateText(d1.AddMonths(1).AddDays(-1))
+    End Sub
+
+    ''' <summary>Entering the month box with none chosen takes the working month.</summary>
+    Private Sub MonthComboBox_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        If MonthComboBox.SelectedIndex < 0 Then MonthComboBox.SelectedIndex = G.Von_bang_ngay.Month - 1
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        PrintButton.Focus()
+    End Sub
 End Class

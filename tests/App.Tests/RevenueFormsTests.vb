@@ -114,4 +114,50 @@ Public Class RevenueFormsTests
         Assert.Null(Run(f, f.PrintButton, f.FromDateEdit, "32/03/2026"))
         Assert.Equal({"Ngày phải ghi dạng dd/MM/yyyy"}, Refusals)
     End Sub
+    <Fact>
+    Public Sub RevenueByMonthRangeGoesToExcelMonthByMonth()
+        Dim folder = NewExcelFolder()
+        Dim f As New MonthRangeExportForm()
+        Run(f, f.OkButton, f.FromMonthEdit, 1, f.ToMonthEdit, 2)
+        Dim text = WorkbookText(IO.Path.Combine(folder, "doanh_thu_theo_thang.xls"))
+        Assert.Contains("DOANH THU TỪ THÁNG 2 ĐẾN THÁNG 3/2026", text)
+        Assert.Contains("|2|2|2|1000000|0|100000|1100000|3|3|4|5000000|200000|480000|5280000|", text)
+    End Sub
+
+    <Fact>
+    Public Sub MonthEndSummaryGoesItemByItem()
+        Dim f As New MonthEndReportForm()
+        Dim t = Run(f, f.ButtonProcess, f.MonthComboEditor, 2)
+        Assert.Equal({"VT01", "VT02", ""}, Col(t, "Ma"))
+        Assert.Equal({3300000D, 1980000D, 5280000D}, Amounts(t, "Tong"))
+        Assert.Equal("Đã tổng hợp 2 mặt hàng", f.LabelStatus.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheItemTemplateWritesTheMonthsSalesItemByItem()
+        Dim folder = NewExcelFolder()
+        Dim f As New PrintTemplateForm()
+        Run(f, f.PrintButton, f.MonthComboBox, 1, f.TemplateRadioGroup, 1)
+        Dim text = WorkbookText(IO.Path.Combine(folder, "doanh_thu_mat_hang_202602.xls"))
+        Assert.Contains("DOANH THU THEO MẶT HÀNG THÁNG 02/2026", text)
+        Assert.Contains("|VT01|Thép|2|1000000|", text)
+        Assert.DoesNotContain("VT02", text)
+    End Sub
+
+    <Fact>
+    Public Sub RevenueByYearHasAColumnPerMonth()
+        Dim folder = NewExcelFolder()
+        Dim f As New ExcelExportForm2()
+        Run(f, f.OkButton, f.MonthComboBox, 2, f.FileTypeGroup, 1)
+        Dim text = WorkbookText(IO.Path.Combine(folder, "doanh_thu_nam_2026.xls"))
+        Assert.Contains("|Ma|Ten|T01|T02|T03|Cong|", text)
+        Assert.Contains("|KH01|Công ty A|0|1000000|2000000|3000000|KH02|Công ty B|0|0|3000000|3000000|", text)
+    End Sub
+
+    <Fact>
+    Public Sub MonthsReversedAreRefused()
+        Dim g As New MonthRangeExportForm()
+        Run(g, g.OkButton, g.FromMonthEdit, 3, g.ToMonthEdit, 2)
+        Assert.Equal({"Tháng đầu phải trước tháng cuối."}, Refusals)
+    End Sub
 End Class
