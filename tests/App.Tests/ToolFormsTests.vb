@@ -1,0 +1,54 @@
+Imports App
+
+''' <summary>The tools menu's Excel import and export, data and column forms (issue 33), on the list of items or the items' table.</summary>
+Public Class ToolFormsTests
+    Private Shared Sub Seed()
+        TestDatabase.Create("tools")
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('VT01', N'Thép', 'kg'), ('VT02', N'Sắt', 'tấm')")
+        strActiveServerTable = "[srv].[db].[dbo].[dmvt]" : strActiveServerField = "Ten_vt"
+    End Sub
+
+    <Fact>
+    Public Sub CalculatorRoundsTheExpressionAndRefusesOneItCantWorkOut()
+        Using f As New ExpressionCalculatorForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.ExpressionInput.Text = "(2+3)*4/3" : f.DecimalInput.Text = "2"
+            f.OkButton.PerformClick()
+            Assert.Equal(6.67D.ToString("N2"), f.ResultInput.Text)
+            f.ExpressionInput.Text = "2+*3"
+            f.OkButton.PerformClick()
+            Assert.Equal("", f.ResultInput.Text)
+            Assert.Single(boxes.Texts)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DataEditorSavesTheGridsChangesToTheChosenTable()
+        Seed()
+        Using f As New DataEditorForm(), boxes As New MessageBoxes()
+            f.Show()
+            Dim t = CType(f.ItemGrid.DataSource, DataTable)
+            t.Select("Ma_vt = 'VT02'")(0)("Ten_vt") = "Sắt cây"
+            f.UpdateButton.PerformClick()
+        End Using
+        Assert.Equal("Sắt cây", TestDatabase.Scalar("SELECT Ten_vt FROM dmvt WHERE Ma_vt = 'VT02'"))
+    End Sub
+
+    <Fact>
+    Public Sub ColumnMergeAddsTheJoinedColumnToTheTargetGridAndRefusesOneColumn()
+        Seed()
+        Using items As New ItemListForm(), f As New ColumnMergeForm(), boxes As New MessageBoxes()
+            items.Show() : f.Show()
+            For Each c In {"Ten_vt", "Dvt"}
+                Dim cols = CType(f.Lst_DsCot_Nguon.DataSource, DataTable)
+                f.GridView1.FocusedRowHandle = cols.Rows.IndexOf(cols.Select("Cot = '" & c & "'")(0))
+                PressKey(f.Lst_DsCot_Nguon, Keys.Enter)
+                If c = "Ten_vt" Then f.CmdOK.PerformClick()
+            Next
+            Assert.Single(boxes.Texts)
+            f.CmdOK.PerformClick()
+            Dim t = CType(items.MainGrid.DataSource, DataTable)
+            Assert.Equal("Thép kg", t.Select("Ma_vt = 'VT01'")(0)("Ten_vt_Dvt"))
+        End Using
+    End Sub
+End Class
