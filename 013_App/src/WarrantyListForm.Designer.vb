@@ -13,6 +13,20 @@ Partial Class WarrantyListForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        MainGrid = New DevExpress.XtraGrid.GridControl() : MainGridView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        SuspendLayout()
+        MainGrid.Dock = DockStyle.Fill : MainGrid.MainView = MainGridView : MainGridView.OptionsBehavior.Editable = False
+        ClientSize = New Size(640, 420)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Danh sách bảo hành (F12: đóng)"
+        Controls.Add(MainGrid)
+        Name = "WarrantyListForm"
+        ResumeLayout(False)
+    End Sub
+
     Friend WithEvents MainGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents MainGridView As DevExpress.XtraGrid.Views.Grid.GridView
 End Class

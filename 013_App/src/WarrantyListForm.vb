@@ -17,4 +17,10 @@ Public NotInheritable Class WarrantyListForm
         ' unchanged.
         If e.KeyCode = Keys.F12 Then Me.Close()
     End Sub
+
+    ''' <summary>The warranties (Bao_hanh) by IMEI, each with whether it still holds on the working date.</summary>
+    Private Sub WarrantyListForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        EnglishLang = gNgonNgu
+        FillList(MainGrid, "Bao_hanh", "SELECT Imei, Ma_vt, Ma_kh, So_hd, Ngay_ban, Han_bh, CASE WHEN Han_bh >= @p0 THEN N'Còn bảo hành' ELSE N'Hết bảo hành' END AS Tinh_trang FROM Bao_hanh ORDER BY Han_bh DESC", G.Von_bang_ngay)
+    End Sub
 End Class

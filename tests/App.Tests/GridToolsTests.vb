@@ -146,13 +146,17 @@ Public Class GridToolsTests
         TestDatabase.Exec("INSERT INTO Vc_hop_dong (So_hop_dong, Ma_kh) VALUES ('HD01', 'KH01')")
         TestDatabase.Exec("INSERT INTO Lenh_sx (Ma_lenh, Ten_lenh) VALUES ('L01', N'Lệnh 1')")
         TestDatabase.Exec("INSERT INTO dmdtpn (Ma_dtpn, Ten_dtpn) VALUES ('KH01', N'Công ty A')")
+        TestDatabase.Exec("INSERT INTO Bao_hanh (Imei, Ma_vt, Han_bh) VALUES ('IM1', 'VT01', @p0), ('IM2', 'VT01', @p1)", #4/30/2026#, #1/31/2026#)
         Dim count = Function(f As Form, g As DevExpress.XtraGrid.GridControl)
                         f.Show()
                         Dim n = CType(g.MainView, DevExpress.XtraGrid.Views.Grid.GridView).RowCount
                         f.Dispose()
                         Return n
                     End Function
-        Dim lookup As New LookupListForm(), receipts As New ReceiptGridForm(), contracts As New ContractGridForm(), orders As New CommandListForm(), deliveries As New PgHListForm()
+        Dim warranties As New WarrantyListForm(), lookup As New LookupListForm(), receipts As New ReceiptGridForm(), contracts As New ContractGridForm(), orders As New CommandListForm(), deliveries As New PgHListForm()
+        warranties.Show()
+        Assert.Equal("Còn bảo hành|Hết bảo hành", CStr(warranties.MainGridView.GetRowCellValue(0, "Tinh_trang")) & "|" & CStr(warranties.MainGridView.GetRowCellValue(1, "Tinh_trang")))
+        warranties.Dispose()
         Assert.Equal({1, 3, 1, 1, 1}, {count(lookup, lookup.MainGrid), count(receipts, receipts.ReceiptGrid), count(contracts, contracts.ContractGrid), count(orders, orders.GridControl), count(deliveries, deliveries.GridControl)})
     End Sub
 
