@@ -83,4 +83,71 @@ Public NotInheritable Class ReportPrintForm4
     ''' </summary>
     Dim xlApp As Excel.Application
 
+
+    Private Sub ReportPrintForm4_Load(ByVal sender As Object, ByVal e As EventArgs)
+        AccFill(AccountCodeLookup, SqlAccounts)
+        AccFill(PartnerCodeLookup, SqlPartners)
+        AccFill(ContractNumberLookup, "SELECT So_hop_dong FROM Vc_hop_dong ORDER BY So_hop_dong")
+        CurrencyTypeOptions.SelectedIndex = 0 : LanguageOptions.SelectedIndex = 0 : PrintTemplateOptions.SelectedIndex = 0 : SingleOrMultiOptions.SelectedIndex = 1
+        AccInitPeriod(MonthComboBox, FromDateEdit, ToDateEdit, PrintDateEdit)
+    End Sub
+
+    Private Sub ReportPrintForm4_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If m_Cnn IsNot Nothing Then m_Cnn.Dispose()
+    End Sub
+
+    Private Sub PrintDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ToDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub FromDateEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub MonthComboBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub AccountCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub PartnerCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ContractNumberLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub MonthComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthComboBox, FromDateEdit, ToDateEdit)
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        PrintButton.Focus()
+    End Sub
+
+    Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>Print: the trial balance of the period, account by account (the one chosen with its sub-accounts, or all), for the partner and contract chosen; as a report or to Excel.</summary>
+    Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, t_ngay_ct, t_to_ngay_ct, t_ngay_in) Then Return
+        Dim tk = AccValue(AccountCodeLookup), a As New List(Of Object)
+        If SingleOrMultiOptions.SelectedIndex = 0 AndAlso Not BookAccount(tk) Then Return
+        Dim w = If(SingleOrMultiOptions.SelectedIndex = 0, " AND s.Tk LIKE " & AccArg(a, tk & "%"), "") & RevFilter(a, "s.Ma_dtpn", AccValue(PartnerCodeLookup), "s.so_hop_dong", AccValue(ContractNumberLookup))
+        Dim t = AccBalances(t_ngay_ct, t_to_ngay_ct, "s.Tk", "t.Ten_tk", " LEFT JOIN dmtk t ON t.Tk = s.Tk", w, a, CurrencyTypeOptions.SelectedIndex = 1)
+        If PrintTemplateOptions.SelectedIndex = 1 Then
+            AccExcel(xlApp, t, "can_doi_tai_khoan")
+        Else
+            BookShow(BookText("BẢNG CÂN ĐỐI TÀI KHOẢN", "TRIAL BALANCE", LanguageOptions.SelectedIndex), AccPeriod(t_ngay_ct, t_to_ngay_ct, t_ngay_in), t, BalanceColumns, False)
+        End If
+        ProgressBar.Position = ProgressBar.Properties.Maximum
+    End Sub
 End Class

@@ -1,0 +1,98 @@
+Imports App
+
+''' <summary>The financial statements' forms (issue 27), on the vouchers of February and March 2026: capital and a credit sale in February; in March a cash sale with its VAT, its cost, an expense paid in cash and a customer's payment to the bank.</summary>
+Public Class FinancialStatementsTests
+    Private Shared Sub Seed()
+        TestDatabase.Create("fs")
+        G.Von_bang_ngay = #3/31/2026#
+        For Each a In {"111", "112", "131", "156", "3331", "411", "511", "632", "642"}
+            TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES (@p0, @p0)", a)
+        Next
+        TestDatabase.Exec("INSERT INTO dmdtpn (Ma_dtpn, Ten_dtpn, Ma_nhom) VALUES ('KH01', N'Công ty A', 'N1'), ('KH02', N'Công ty B', 'N2')")
+        Line("PT0001", #2/1/2026#, "111", "411", 300000)
+        Line("HD0002", #2/10/2026#, "131", "511", 500000, "KH01")
+        Line("PT0003", #3/2/2026#, "111", "511", 1000000)
+        Line("PT0003", #3/2/2026#, "111", "3331", 100000)
+        Line("PX0004", #3/5/2026#, "632", "156", 600000)
+        Line("PC0005", #3/10/2026#, "642", "111", 200000)
+        Line("BC0006", #3/15/2026#, "112", "131", 500000, Nothing, "KH01")
+    End Sub
+
+    Private Shared Sub Line(soCt As String, ngay As Date, tkNo As String, tkCo As String, amount As Decimal, Optional dtNo As String = Nothing, Optional dtCo As String = Nothing)
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, so_tien, ma_dtpn_no, ma_dtpn_co) VALUES (LEFT(@p0, 2), @p0, @p1, @p0, @p2, @p3, @p4, @p5, @p6)",
+                          soCt, ngay, tkNo, tkCo, amount, dtNo, dtCo)
+    End Sub
+
+    ''' <summary>The messages of the last Run.</summary>
+    Private Shared Refusals As List(Of String)
+
+    ''' <summary>Seeds, shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the rows of the report shown (Nothing for none).</summary>
+    Friend Shared Function Run(f As Form, button As Control, ParamArray sets() As Object) As DataTable
+        Seed()
+        AccountForms.AccLastReport = Nothing
+        Using boxes As New MessageBoxes(), shown = f
+            f.Show()
+            For i = 0 To sets.Length - 1 Step 2
+                Dim c = sets(i), v = sets(i + 1)
+                If TypeOf c Is CheckBox Then
+                    c.Checked = v
+                ElseIf TypeOf v Is Integer Then
+                    c.SelectedIndex = v
+                ElseIf TypeOf c Is DevExpress.XtraEditors.GridLookUpEdit Then
+                    c.EditValue = v
+                Else
+                    c.Text = v
+                End If
+            Next
+            CType(button, Object).PerformClick()
+            Refusals = boxes.Texts
+        End Using
+        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+            p.Close()
+        Next
+        Return If(AccountForms.AccLastReport Is Nothing, Nothing, CType(AccountForms.AccLastReport.DataSource, DataTable))
+    End Function
+
+    Friend Shared Function Col(t As DataTable, name As String) As String()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), "", Convert.ToString(r(name)))).ToArray()
+    End Function
+
+    Friend Shared Function Amounts(t As DataTable, name As String) As Decimal()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), 0D, CDec(r(name)))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub IncomeStatementComputesProfitFromTheTurnover()
+        Dim f As New PeriodOptionsForm()
+        Dim t = Run(f, f.OkButton, f.MonthCombo, 2, f.VatCheck, True)
+        Assert.Equal({"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"}, Col(t, "Ma"))
+        Assert.Equal({1000000D, 600000D, 400000D, 0D, 0D, 0D, 200000D, 200000D, 0D, 0D, 200000D, 100000D}, Amounts(t, "So_tien"))
+    End Sub
+
+    <Fact>
+    Public Sub CashFlowGoesByCounterAccountBetweenOpeningAndClosingCash()
+        Dim f As New LedgerRangeDialog()
+        Dim t = Run(f, f.OkButton, f.MonthComboBox, 2)
+        Assert.Equal({"", "131", "3331", "511", "642", "", ""}, Col(t, "Ma"))
+        Assert.Equal({300000D, 500000D, 100000D, 1000000D, 0D, 1600000D, 1700000D}, Amounts(t, "Ps_no"))
+        Assert.Equal(200000D, Amounts(t, "Ps_co")(4))
+    End Sub
+
+    <Fact>
+    Public Sub TrialBalanceGoesAccountByAccount()
+        Dim f As New ReportPrintForm4()
+        Dim t = Run(f, f.PrintButton, f.MonthComboBox, 2)
+        Assert.Equal({"111", "112", "131", "156", "3331", "411", "511", "632", "642", ""}, Col(t, "Ma"))
+        Dim r = t.Rows(0)
+        Assert.Equal({300000D, 1100000D, 200000D, 1200000D}, {CDec(r("Dn_dau")), CDec(r("Ps_no")), CDec(r("Ps_co")), CDec(r("Dn_cuoi"))})
+        Dim total = t.Rows(t.Rows.Count - 1)
+        Assert.Equal(CDec(total("Dn_cuoi")), CDec(total("Dc_cuoi")))
+    End Sub
+
+    <Fact>
+    Public Sub TrialBalanceOfOneAccountRefusesWithoutAnAccount()
+        Dim f As New ReportPrintForm4()
+        Assert.Null(Run(f, f.PrintButton, f.SingleOrMultiOptions, 0))
+        Assert.Equal({"Chưa chọn tài khoản"}, Refusals)
+    End Sub
+End Class
