@@ -30,4 +30,31 @@ Public NotInheritable Class ReportPrintForm2
     Dim Dol_Ty_Gia As Double
     Dim Dol_Gia_In_Hoadon As Double
 
+    Private Sub ReportPrintForm2_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        AccFill(CategoryLookup, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
+        SelectionRadioGroup.SelectedIndex = 0
+        MonthComboBox.SelectedIndex = G.Von_bang_ngay.Month - 1
+        AccSetMonth(MonthComboBox, txt_tu_ngay, ToDateEdit)
+    End Sub
+
+    Private Sub MonthComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MonthComboBox.SelectedIndexChanged
+        AccSetMonth(MonthComboBox, txt_tu_ngay, ToDateEdit)
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click
+        Close()
+    End Sub
+
+    ''' <summary>The invoice lines of the period by voucher, sold (crediting 51x) or bought, for the voucher numbers from..to and the voucher code chosen (HD when none); the warehouse column and the total row when asked.</summary>
+    Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click
+        Dim d1, d2, dp As Date
+        If Not BookPeriod(txt_tu_ngay, ToDateEdit, Nothing, d1, d2, dp) Then Return
+        Dim a = SbArgs(d1, d2), w = If(SelectionRadioGroup.SelectedIndex = 1, " AND c.tk_co NOT LIKE '51%'", SbSales)
+        If FromNumberEdit.Text.Trim() <> "" Then w &= " AND c.so_ct >= " & AccArg(a, FromNumberEdit.Text.Trim())
+        If ToNumberEdit.Text.Trim() <> "" Then w &= " AND c.so_ct <= " & AccArg(a, ToNumberEdit.Text.Trim())
+        Dim t = SbLines(AccValue(CategoryLookup), w, a), cols = SbLineColumns.ToList()
+        If Not PrintTotalSalaryCheck.Checked Then t.Rows.RemoveAt(t.Rows.Count - 1)
+        If PrintWarehouseCheck.Checked Then cols.Insert(6, "ma_kho|Kho|45")
+        AccReport(If(SelectionRadioGroup.SelectedIndex = 1, "BẢNG KÊ CHỨNG TỪ MUA VÀO", "BẢNG KÊ CHỨNG TỪ BÁN RA"), AccPeriod(d1, d2, Today), t, cols.ToArray())
+    End Sub
 End Class

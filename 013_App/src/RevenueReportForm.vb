@@ -65,7 +65,7 @@ Public Class RevenueReportForm
         Dim d1, d2 As Date
         If Not SbPeriod(FromDateEditor, ToDateEditor, d1, d2) Then Return
         Dim a = SbArgs(d1, d2), pick = Function(l As DevExpress.XtraEditors.GridLookUpEdit, all As CheckBox) If(all.Checked, "", AccValue(l))
-        Dim w = SbEq("c.tk_co", RevenueAccountEditor.Text, a, True) & SbEq("c.tk_no", DebitAccountEditor.Text, a, True) & SbEq("c.ma_kh", pick(CustomerLookUp, PrintAllCustomersCheck), a) &
+        Dim w = SbSales & SbEq("c.tk_co", RevenueAccountEditor.Text, a, True) & SbEq("c.tk_no", DebitAccountEditor.Text, a, True) & SbEq("c.ma_kh", pick(CustomerLookUp, PrintAllCustomersCheck), a) &
             SbEq("c.so_hop_dong", pick(ContractLookUp, PrintAllContractsCheck), a) & SbEq("k.Nhom_Kh_char01", pick(CustomerGroupLookUp, PrintAllCustomerGroupsCheck), a)
         Dim code = pick(VoucherLookUp, PrintAllVouchersCheck), period = AccPeriod(d1, d2, PrintDateEditor.Value)
         Select Case TemplateOptionSet.CheckedIndex

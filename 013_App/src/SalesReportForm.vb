@@ -97,7 +97,7 @@ Partial Public NotInheritable Class SalesReportForm
         Dim d1, d2 As Date
         If Not SbPeriod(FromDateEditor, TxtDenNgay, d1, d2) Then Return
         Dim a = SbArgs(d1, d2), code = VoucherCodeCombo.Text.Trim()
-        Dim w = SbEq("c.ma_kh", CustomerCombo.Text, a) & SbEq("c.so_hop_dong", Cbo_So_hopdong.Text, a) & SbEq("c.tk_co", RevenueListCombo.Text, a, True)
+        Dim w = SbSales & SbEq("c.ma_kh", CustomerCombo.Text, a) & SbEq("c.so_hop_dong", Cbo_So_hopdong.Text, a) & SbEq("c.tk_co", RevenueListCombo.Text, a, True)
         Dim period = AccPeriod(d1, d2, PrintDateEditor.Value)
         Select Case PrintTemplateOptions.CheckedIndex
             Case 1 : AccReport("DOANH SỐ BÁN HÀNG THEO KHÁCH HÀNG", period, SbTotals(code, "c.ma_kh", "k.ten_kh", w, a), SbTotalColumns)

@@ -66,7 +66,7 @@ Public NotInheritable Class SalesReportForm3
         Dim d1, d2 As Date
         If Not SbPeriod(FromDateEditor, ToDateEditor, d1, d2) Then Return
         Dim a = SbArgs(d1, d2), pick = Function(l As DevExpress.XtraEditors.GridLookUpEdit, all As CheckBox) If(all.Checked, "", AccValue(l))
-        Dim w = " AND ISNULL(c.so_hop_dong, '') <> ''" & SbEq("c.so_hop_dong", pick(ContractLookUp, PrintAllContractsCheck), a) & SbEq("c.ma_kh", pick(CustomerLookUp, PrintAllCustomersCheck), a) & SbEq("c.tk_co", RevenueListCombo.Text, a, True)
+        Dim w = SbSales & " AND ISNULL(c.so_hop_dong, '') <> ''" & SbEq("c.so_hop_dong", pick(ContractLookUp, PrintAllContractsCheck), a) & SbEq("c.ma_kh", pick(CustomerLookUp, PrintAllCustomersCheck), a) & SbEq("c.tk_co", RevenueListCombo.Text, a, True)
         Dim code = pick(DocumentLookUp, PrintAllDocumentsCheck), period = AccPeriod(d1, d2, PrintDateEditor.Value)
         If TemplateOptionSet.CheckedIndex = 1 Then
             Dim cols = SbLineColumns.Where(Function(c) Not ((c.StartsWith("ma_kh") OrElse c.StartsWith("ten_kh")) AndAlso Not PrintCustomerCheck.Checked) AndAlso Not (c.StartsWith("ma_vt") AndAlso Not PrintGoodsGroupCheck.Checked)).ToList()

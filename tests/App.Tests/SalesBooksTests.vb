@@ -160,4 +160,61 @@ Public Class SalesBooksTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub InvoiceListGivesOneRowPerSalesInvoiceOfTheNumbersChosen()
+        Seed()
+        Dim f As New PeriodReportForm()
+        Dim t = Print(f, f.PrintButton)
+        Assert.Equal({"0000101|Công ty An|550000", "0000102|Công ty Bình|110000", "|Cộng|660000"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("so_hoadon").ToString() & "|" & r("ten_kh").ToString() & "|" & CDec(r("thanh_toan")).ToString("0")))
+        f = New PeriodReportForm()
+        t = Print(f, f.PrintButton, Sub()
+                                        f.FromNumberEdit.Text = "0000102" : f.TotalCheck.Checked = False
+                                    End Sub)
+        Assert.Equal({"HD0002"}, Col(t, "so_ct"))
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceListByVoucherGivesTheLinesOfTheVoucherNumbersWithTheWarehouse()
+        Seed()
+        Dim f As New ReportPrintForm2()
+        Dim t = Print(f, f.PrintButton, Sub()
+                                            f.FromNumberEdit.Text = "HD0002" : f.PrintWarehouseCheck.Checked = True
+                                        End Sub)
+        Assert.Equal({"HD0002", ""}, Col(t, "so_ct"))
+        Assert.Contains(CType(AccountForms.AccLastReport.Bands(1), DevExpress.XtraReports.UI.Band).Controls, Function(c) c.Text = "Kho")
+        f = New ReportPrintForm2()
+        t = Print(f, f.PrintButton, Sub() f.SelectionRadioGroup.SelectedIndex = 1)
+        Assert.Equal({""}, Col(t, "so_ct"))
+    End Sub
+
+    <Fact>
+    Public Sub SalesInvoiceListShowsTheCustomersLinesOfTheMonthAndTheItemsStock()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, ma_vt, so_luong, so_tien) VALUES ('PN', 'PN0001', '2026-03-01', '156', '331', 'VT01', 20, 1000000)")
+        AccountForms.AccLastReport = Nothing
+        Using f As New SalesInvoiceForm()
+            f.Show()
+            f.txt_Makh.EditValue = "KH01" : f.ItemCodeLookUp.EditValue = "VT01" : f.ProcessToDateEdit.Text = "30/04/2026"
+            f.Cmd_View.PerformClick()
+            Assert.Equal({"HD0003|200000|0"}, {f.DocumentNumberEdit.Text & "|" & f.VendorPriceEdit.Text & "|" & f.TaxEdit.Text})
+            f.Cmd_XuLyTonKho.PerformClick()
+            Assert.Equal("20", f.StockEdit.Text)
+            f.PrintButton.PerformClick()
+        End Using
+        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+            p.Close()
+        Next
+        Assert.Equal({"HD0003", ""}, Col(CType(AccountForms.AccLastReport.DataSource, DataTable), "so_ct"))
+    End Sub
+
+    <Fact>
+    Public Sub AnInvoiceListWithADateNotWrittenDdMmYyyyIsRefused()
+        Seed()
+        Using boxes As New MessageBoxes()
+            Dim f As New PeriodReportForm()
+            Assert.Null(Print(f, f.PrintButton, Sub() f.FromDateEdit.Text = "31/13/2026"))
+            Assert.Equal({"Ngày phải ghi dạng dd/MM/yyyy"}, boxes.Texts)
+        End Using
+    End Sub
+
 End Class

@@ -22,7 +22,7 @@ Friend Module SalesBooks
 
     ''' <summary>The goods lines of the invoices (code maCt, HD when empty) under the conditions, with the customer's, the item's and the account's (t) names, and a total row.</summary>
     Friend Function SbLines(ByVal maCt As String, ByVal where As String, ByVal args As List(Of Object)) As DataTable
-        Dim t = AccQuery("SELECT c.ngay_ct, c.so_ct, c.so_hoadon, c.serial_hd, c.ma_kh, k.ten_kh, c.so_hop_dong, c.ma_vt, v.Ten_vt, c.dien_giai, c.tk_no, c.tk_co, c.so_luong, c.so_tien, c.chiet_khau, c.tien_thue," &
+        Dim t = AccQuery("SELECT c.ngay_ct, c.so_ct, c.so_hoadon, c.serial_hd, c.ma_kh, k.ten_kh, c.so_hop_dong, c.ma_vt, v.Ten_vt, c.ma_kho, c.dien_giai, c.tk_no, c.tk_co, c.so_luong, c.so_tien, c.chiet_khau, c.tien_thue," &
             " c.so_tien - c.chiet_khau + c.tien_thue AS thanh_toan" & String.Format(Lines, "c.tk_co") & SbEq("c.ma_ct", If(maCt = "", "HD", maCt), args) & where & " ORDER BY c.ngay_ct, c.so_ct, c.Id", args)
         Return SbTotalRow(t, "dien_giai")
     End Function
@@ -45,6 +45,18 @@ Friend Module SalesBooks
         Next
         t.Rows.Add(total)
         Return t
+    End Function
+
+    ''' <summary>Sales lines: those crediting a revenue account (51x); the other invoice lines are purchases.</summary>
+    Friend Const SbSales As String = " AND c.tk_co LIKE '51%'"
+    Friend ReadOnly SbInvoiceColumns As String() = {"ngay_ct|Ngày|65", "so_ct|Số CT|85", "so_hoadon|Số HĐ|60", "serial_hd|Ký hiệu|60", "ma_kh|Mã KH|55", "ten_kh|Khách hàng|150", "so_tien|Tiền hàng|85", "chiet_khau|Chiết khấu|75", "tien_thue|Thuế GTGT|75", "thanh_toan|Thanh toán|90"}
+
+    ''' <summary>The invoices (code HD) whose lines meet the conditions, one row each with their sums, and a total row.</summary>
+    Friend Function SbInvoices(ByVal where As String, ByVal args As List(Of Object)) As DataTable
+        Dim t = AccQuery("SELECT MIN(c.ngay_ct) AS ngay_ct, c.so_ct, MAX(c.so_hoadon) AS so_hoadon, MAX(c.serial_hd) AS serial_hd, MAX(c.ma_kh) AS ma_kh, MAX(k.ten_kh) AS ten_kh, SUM(c.so_luong) AS so_luong," &
+            " SUM(c.so_tien) AS so_tien, SUM(c.chiet_khau) AS chiet_khau, SUM(c.tien_thue) AS tien_thue, SUM(c.so_tien - c.chiet_khau + c.tien_thue) AS thanh_toan" & String.Format(Lines, "c.tk_co") &
+            " AND c.ma_ct = 'HD'" & where & " GROUP BY c.so_ct ORDER BY MIN(c.ngay_ct), c.so_ct", args)
+        Return SbTotalRow(t, "ten_kh")
     End Function
 
     ''' <summary>The period of two date editors; refused (after the message) when it ends before it starts.</summary>
