@@ -45,4 +45,22 @@ Public NotInheritable Class VoucherExportForm
         CurrencyOption.EditValue = 0
 
     End Sub
+
+    Private Sub MonthCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MonthCombo.SelectedIndexChanged
+        AccSetMonth(MonthCombo, FromDateEdit, ToDateEdit)
+        If PrintDateEdit.Text = "" Then PrintDateEdit.Text = AccDateText(Today)
+    End Sub
+
+    ''' <summary>The revenue of the period to Excel, a row per voucher with its customer, in VND or foreign currency, titled in the language chosen.</summary>
+    Private Sub RunButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RunButton.Click
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, Ngay_ct1, Ngay_ct2, Ngay_ct) Then Return
+        Dim t = RevGroup(Ngay_ct1, Ngay_ct2, "", "s.so_ct", "k.ten_kh", "", New List(Of Object), CurrencyOption.SelectedIndex = 1)
+        TenFile = "doanh_thu_theo_chung_tu"
+        RevExcel(Exxcel_Dulieu, t, TenFile, BookText("DOANH THU THEO CHỨNG TỪ", "REVENUE BY VOUCHER", CInt(LanguageOption.EditValue)) & " " & AccDateText(Ngay_ct1) & " - " & AccDateText(Ngay_ct2))
+        ProgressBar.Position = ProgressBar.Properties.Maximum
+    End Sub
+
+    Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CancelButton.Click
+        Close()
+    End Sub
 End Class

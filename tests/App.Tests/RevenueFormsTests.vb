@@ -37,6 +37,8 @@ Public Class RevenueFormsTests
                     c.Checked = v
                 ElseIf TypeOf v Is Integer AndAlso (TypeOf c Is ComboBox OrElse TypeOf c Is DevExpress.XtraEditors.RadioGroup) Then
                     c.SelectedIndex = v
+                ElseIf TypeOf c Is DevExpress.XtraEditors.GridLookUpEdit Then
+                    c.EditValue = v
                 ElseIf TypeOf c Is Infragistics.Win.UltraWinEditors.UltraOptionSet Then
                     c.CheckedIndex = v
                 Else
@@ -159,5 +161,43 @@ Public Class RevenueFormsTests
         Dim g As New MonthRangeExportForm()
         Run(g, g.OkButton, g.FromMonthEdit, 3, g.ToMonthEdit, 2)
         Assert.Equal({"Tháng đầu phải trước tháng cuối."}, Refusals)
+    End Sub
+    <Fact>
+    Public Sub RevenueByVoucherNumberKeepsThatVouchersLinesInForeignCurrency()
+        Dim f As New VoucherReportForm()
+        Dim t = Run(f, f.OkButton, f.TxtSoCT, "HD0003", f.OptionSet, 1)
+        Assert.Equal({"HD0003", ""}, Col(t, "so_ct"))
+        Assert.Equal({120D, 120D}, Amounts(t, "so_tien"))
+    End Sub
+
+    <Fact>
+    Public Sub RevenueByVoucherGoesToExcelVoucherByVoucher()
+        Dim folder = NewExcelFolder()
+        Dim f As New VoucherExportForm()
+        Run(f, f.RunButton, f.MonthCombo, 2, f.LanguageOption, 1)
+        Dim text = WorkbookText(IO.Path.Combine(folder, "doanh_thu_theo_chung_tu.xls"))
+        Assert.Contains("REVENUE BY VOUCHER 01/03/2026 - 31/03/2026", text)
+        Assert.Contains("|HD0002|Công ty A|1|2000000|200000|180000|1980000|HD0003|Công ty B|3|3000000|0|300000|3300000|", text)
+    End Sub
+
+    <Fact>
+    Public Sub RevenueToExcelTakesTheItemAndItsOriginalWhenMerged()
+        Dim folder = NewExcelFolder()
+        Dim f As New ExcelExportForm()
+        Run(f, f.PrintButton, f.StageComboBox, 1, f.TemplateRadioGroup, 1, f.CategoryLookUp, "VT01", f.CboMatp_Goc, "VT02", f.MergeCheckBox, True)
+        Dim text = WorkbookText(IO.Path.Combine(folder, "doanh_thu_excel.xls"))
+        Assert.Contains("DOANH THU TỪ 01/01/2026 ĐẾN 31/03/2026 - VT01, VT02", text)
+        Assert.Contains("|KH01|Công ty A|3|3000000|", text)
+        Assert.Contains("|KH02|Công ty B|3|3000000|", text)
+    End Sub
+
+    <Fact>
+    Public Sub AVoucherNumberNoneOrUnknownIsRefused()
+        Dim f As New VoucherReportForm()
+        Assert.Null(Run(f, f.OkButton))
+        Assert.Equal({"Chưa nhập số chứng từ."}, Refusals)
+        f = New VoucherReportForm()
+        Assert.Null(Run(f, f.OkButton, f.TxtSoCT, "HD0001"))
+        Assert.Equal({"Không có chứng từ số HD0001 trong kỳ."}, Refusals)
     End Sub
 End Class
