@@ -51,4 +51,24 @@ Public Class ToolFormsTests
             Assert.Equal("Thép kg", t.Select("Ma_vt = 'VT01'")(0)("Ten_vt_Dvt"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub RenumberGivesTheMonthsVouchersNumbersInDateOrderPerTypeAndRefusesAReverseRange()
+        TestDatabase.Create("renum")
+        G.Von_bang_ngay = #3/31/2026#
+        For Each v In {"HD0005|3/20/2026", "HD0003|3/5/2026", "HD0003|3/5/2026", "HD0009|2/1/2026", "PT07|3/10/2026"}
+            Dim s = v.Split("|"c)
+            TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES (LEFT(@p0, 2), @p0, @p1, '111', '131', 1)", s(0), Date.Parse(s(1), Globalization.CultureInfo.InvariantCulture))
+        Next
+        Using f As New NumberRangeForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.FromNumberEditor.Text = "3" : f.ToNumberEditor.Text = "2"
+            f.OkButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.FromNumberEditor.Text = "3" : f.ToNumberEditor.Text = "3"
+            f.OkButton.PerformClick()
+        End Using
+        Dim t = TestDatabase.Table("SELECT so_ct FROM Ct ORDER BY ngay_ct, so_ct")
+        Assert.Equal({"HD0009", "HD0001", "HD0001", "PT0001", "HD0002"}, t.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+    End Sub
 End Class
