@@ -71,4 +71,25 @@ Public Class ToolFormsTests
         Dim t = TestDatabase.Table("SELECT so_ct FROM Ct ORDER BY ngay_ct, so_ct")
         Assert.Equal({"HD0009", "HD0001", "HD0001", "PT0001", "HD0002"}, t.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub ExportWritesTheChosenTableToACsvFileAndRefusesATableTheDatabaseLacks()
+        Seed()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "export_" & Guid.NewGuid().ToString("N") & ".csv")
+        Using f As New ExportForm(), boxes As New MessageBoxes()
+            f.Show()
+            Assert.Equal("dmvt", f.TxtTenbang.Text)
+            f.TxtPath.Text = file
+            f.TxtTenbang.Text = "khong_co"
+            f.CmdOK.PerformClick()
+            Assert.False(IO.File.Exists(file))
+            f.TxtTenbang.Text = "dmvt"
+            f.CmdOK.PerformClick()
+            Assert.Equal(2, boxes.Texts.Count)
+        End Using
+        Dim lines = IO.File.ReadAllLines(file)
+        Dim head = lines(0).Split(","c).ToList()
+        Assert.Equal(3, lines.Length)
+        Assert.Equal("Sắt", lines.Single(Function(l) l.StartsWith("VT02") OrElse l.Contains(",VT02,")).Split(","c)(head.IndexOf("Ten_vt")))
+    End Sub
 End Class
