@@ -23,8 +23,15 @@ Public Class ToolFormsTests
     End Sub
 
     <Fact>
-    Public Sub DataEditorSavesTheGridsChangesToTheChosenTable()
+    Public Sub DataSourceChoiceIsTheTableTheDataEditorSavesTheGridsChangesTo()
         Seed()
+        strActiveServerTable = ""
+        Using f As New DataSourceForm()
+            f.Show()
+            Dim t = CType(f.Lst_Nguon.DataSource, DataTable)
+            f.Lst_Nguon_Gridview.FocusedRowHandle = t.Rows.IndexOf(t.Select("TABLE_NAME = 'dmvt'")(0))
+            PressKey(f.Lst_Nguon, Keys.Enter)
+        End Using
         Using f As New DataEditorForm(), boxes As New MessageBoxes()
             f.Show()
             Dim t = CType(f.ItemGrid.DataSource, DataTable)
