@@ -99,4 +99,23 @@ Public Class ToolFormsTests
         Assert.Equal(3, lines.Length)
         Assert.Equal("Sắt", lines.Single(Function(l) l.StartsWith("VT02") OrElse l.Contains(",VT02,")).Split(","c)(head.IndexOf("Ten_vt")))
     End Sub
+
+    <Fact>
+    Public Sub ExcelByFormatWritesTheTitleHeaderAndRowsOfTheChosenTableAndRefusesNoFile()
+        Seed()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "fmt_" & Guid.NewGuid().ToString("N") & ".xls")
+        Using f As New FmFomat_Exel_4(), boxes As New MessageBoxes()
+            f.Show()
+            f.TxtPath.Text = ""
+            f.CmdOK.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.TxtPath.Text = file
+            f.CmdOK.PerformClick()
+        End Using
+        Dim ss As XNamespace = "urn:schemas-microsoft-com:office:spreadsheet"
+        Dim rows = XDocument.Load(file).Descendants(ss + "Row").ToDictionary(Function(r) CInt(r.Attribute(ss + "Index")), Function(r) r.Elements(ss + "Cell").Select(Function(c) c.Value).ToList())
+        Assert.Equal("DMVT", rows(1)(0))
+        Dim col = rows(3).IndexOf("Ten_vt")
+        Assert.Equal({"Thép", "Sắt"}, {rows(4)(col), rows(5)(col)})
+    End Sub
 End Class
