@@ -1,7 +1,8 @@
 // Stand-in for Microsoft Excel's automation objects (Microsoft.Office.Interop.Excel), which need Excel
 // and COM: Application (found by CreateObject("Excel.Application") through its ProgId), Workbooks,
 // Workbook, Sheets, Worksheet, Range and Font, with only the members the program calls. Cells are kept
-// in memory; SaveAs writes the workbook as SpreadsheetML 2003 (XML that Excel opens as a workbook).
+// in memory; SaveAs writes the workbook as SpreadsheetML 2003 (XML that Excel opens as a workbook), and
+// Workbooks.Open reads one back.
 using System;
 using System.Collections.Generic;
 using System.Globalization;
@@ -33,6 +34,32 @@ namespace Microsoft.Office.Interop.Excel
             Active = b;
             return b;
         }
+
+        /// <summary>A SpreadsheetML 2003 workbook (as SaveAs writes it): its sheets, cells and typed values.</summary>
+        public Workbook Open(object filename)
+        {
+            var b = new Workbook(app, System.IO.Path.GetFullPath(filename.ToString().Replace('\\', System.IO.Path.DirectorySeparatorChar)));
+            XNamespace ss = "urn:schemas-microsoft-com:office:spreadsheet";
+            foreach (var sheet in XDocument.Load(b.FullName).Root.Elements(ss + "Worksheet"))
+            {
+                var ws = b.Worksheets.Add(); ws.Name = (string)sheet.Attribute(ss + "Name") ?? ws.Name;
+                int r = 0;
+                foreach (var row in sheet.Elements(ss + "Table").Elements(ss + "Row"))
+                {
+                    r = (int?)row.Attribute(ss + "Index") ?? r + 1; int c = 0;
+                    foreach (var cell in row.Elements(ss + "Cell"))
+                    {
+                        c = (int?)cell.Attribute(ss + "Index") ?? c + 1;
+                        var d = cell.Element(ss + "Data"); if (d == null) continue;
+                        string t = (string)d.Attribute(ss + "Type");
+                        ws.At(r, c, true).Value = t == "Number" ? double.Parse(d.Value, CultureInfo.InvariantCulture) : t == "DateTime" ? DateTime.Parse(d.Value, CultureInfo.InvariantCulture) : t == "Boolean" ? d.Value == "1" : (object)d.Value;
+                    }
+                }
+            }
+            b.ActiveSheet = b.Worksheets.List.FirstOrDefault();
+            Active = b;
+            return b;
+        }
     }
 
     public class Workbook
@@ -42,6 +69,7 @@ namespace Microsoft.Office.Interop.Excel
             Application = app; Worksheets = new Sheets(this);
             Worksheets.Add();
         }
+        internal Workbook(Application app, string fullName) { Application = app; Worksheets = new Sheets(this); FullName = fullName; }
         public Application Application { get; }
         public Sheets Worksheets { get; }
         public Worksheet ActiveSheet { get; internal set; }
@@ -95,6 +123,7 @@ namespace Microsoft.Office.Interop.Excel
         internal readonly List<Worksheet> List = new List<Worksheet>();
         readonly Workbook book;
         internal Sheets(Workbook book) { this.book = book; }
+        public int Count => List.Count;
         /// <summary>A sheet by its 1-based number or its name.</summary>
         public Worksheet this[object index] => index is string n ? List.First(w => string.Equals(w.Name, n, StringComparison.OrdinalIgnoreCase)) : List[Convert.ToInt32(index) - 1];
         internal Worksheet Add()

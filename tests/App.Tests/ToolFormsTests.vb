@@ -118,4 +118,27 @@ Public Class ToolFormsTests
         Dim col = rows(3).IndexOf("Ten_vt")
         Assert.Equal({"Thép", "Sắt"}, {rows(4)(col), rows(5)(col)})
     End Sub
+
+    <Fact>
+    Public Sub ExcelImportUpdatesTheRowsOfTheSameKeyAddsTheOthersAndRefusesAKeyTheSheetLacks()
+        Seed()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "import_" & Guid.NewGuid().ToString("N") & ".xml")
+        Dim ss As XNamespace = "urn:schemas-microsoft-com:office:spreadsheet"
+        Dim rows = {({"Ma_vt", "Ten_vt", "Dvt"}), ({"VT02", "Sắt tròn", "cây"}), ({"VT03", "Nhôm", "kg"})}
+        Call New XDocument(New XElement(ss + "Workbook", New XElement(ss + "Worksheet", New XAttribute(ss + "Name", "Hàng"), New XElement(ss + "Table",
+            rows.Select(Function(r) New XElement(ss + "Row", r.Select(Function(c) New XElement(ss + "Cell", New XElement(ss + "Data", New XAttribute(ss + "Type", "String"), c))))))))).Save(file)
+        Using f As New ExcelImportForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.PathTextBox.Text = file
+            f.ListSheetsButton.PerformClick()
+            Assert.Equal("Hàng", f.WorksheetComboBox.Text)
+            f.SearchColumn1TextBox.Text = "Ma_kho"
+            f.UpdateButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.SearchColumn1TextBox.Text = "Ma_vt"
+            f.UpdateButton.PerformClick()
+        End Using
+        Dim t = TestDatabase.Table("SELECT Ma_vt, Ten_vt, Dvt FROM dmvt ORDER BY Ma_vt")
+        Assert.Equal({"VT01|Thép|kg", "VT02|Sắt tròn|cây", "VT03|Nhôm|kg"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+    End Sub
 End Class
