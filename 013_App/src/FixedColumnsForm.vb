@@ -64,19 +64,59 @@ cont:
 
 
     Private Sub CmdXoa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdXoa.Click
+        If Lst02.SelectedIndex >= 0 Then Lst02.Items.RemoveAt(Lst02.SelectedIndex)
+        _txt_socot_codinh.Text = CStr(Lst02.ItemCount)
     End Sub
 
     Private Sub CmdXoaHet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdXoaHet.Click
+        Lst02.Items.Clear()
+        _txt_socot_codinh.Text = "0"
     End Sub
     Private Sub Lst02_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Lst02.KeyDown
+        If e.KeyCode = Keys.Delete Then CmdXoa.PerformClick()
     End Sub
 
     Private Sub frmBaoCao_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, Lst_Nguon.KeyDown
-
+        ' Enter on the list adds its focused row as the last column (26 at most, A to Z).
+        If sender Is Lst_Nguon AndAlso e.KeyCode = Keys.Enter Then AddColumn(Lst02.ItemCount)
 
     End Sub
 
     Private Sub CmdChenVaoGiua_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdChenVaoGiua.Click
+        AddColumn(Math.Max(Lst02.SelectedIndex, 0))
     End Sub
 
+    ''' <summary>The focused row of the list as a column at the position, once and up to 26 columns.</summary>
+    Private Sub AddColumn(ByVal position As Integer)
+        Dim h = Lst_Nguon_Gridview.FocusedRowHandle
+        If h < 0 OrElse Lst02.ItemCount >= 26 Then Return
+        Dim item As New FixedColumn With {.Code = CStr(Lst_Nguon_Gridview.GetRowCellValue(h, "Ma")), .Caption = CStr(Lst_Nguon_Gridview.GetRowCellValue(h, "Ten"))}
+        If Lst02.Items.Cast(Of FixedColumn)().Any(Function(x) x.Code = item.Code) Then Return
+        Lst02.ValueMember = "Code"
+        Lst02.Items.Insert(Math.Min(position, Lst02.ItemCount), item)
+        _txt_socot_codinh.Text = CStr(Lst02.ItemCount)
+    End Sub
+
+End Class
+
+''' <summary>The columns FixedColumnsForm fixes for a report: their codes (MA_CGT), captions (HOTEN) and count (M_COLUM).</summary>
+Friend Module FixedColumns
+    Friend M_COLUM As Integer
+    Friend MA_CGT As String() = {}
+    Friend HOTEN As String() = {}
+
+    ''' <summary>The staff (dmnv) whose code starts with the prefix (all when none) into the view: Ma, Ten; its layout kept by the Organizer.</summary>
+    Friend Sub V_DG_NHOM(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal prefix As String)
+        view.GridControl.DataSource = AccQuery("SELECT Ma_nv AS Ma, Ho_va_Ten AS Ten FROM dmnv WHERE Ma_nv LIKE @p0 ORDER BY Ma_nv", {If(prefix, "") & "%"})
+        cl_border_cell_Grid.GridExtension.Organizer.RestoreGridLayout(view, IO.Path.Combine(ExcelFolder, "FixedColumnsForm.xml"))
+    End Sub
+End Module
+
+''' <summary>An item of FixedColumnsForm's list: shows its caption, gives its code.</summary>
+Friend Class FixedColumn
+    Public Property Code As String
+    Public Property Caption As String
+    Public Overrides Function ToString() As String
+        Return Caption
+    End Function
 End Class

@@ -141,4 +141,24 @@ Public Class ToolFormsTests
         Dim t = TestDatabase.Table("SELECT Ma_vt, Ten_vt, Dvt FROM dmvt ORDER BY Ma_vt")
         Assert.Equal({"VT01|Thép|kg", "VT02|Sắt tròn|cây", "VT03|Nhôm|kg"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub FixedColumnsKeepTheChosenStaffInTheirOrder()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmnv (Ma_nv, Ho_va_Ten) VALUES ('NV01', N'An'), ('NV02', N'Bình'), ('NV03', N'Chi')")
+        Using f As New FixedColumnsForm()
+            f.Show()
+            For Each code In {"NV02", "NV03", "NV02"}
+                f.Lst_Nguon_Gridview.FocusedRowHandle = CInt(code.Substring(3)) - 1
+                PressKey(f.Lst_Nguon, Keys.Enter)
+            Next
+            f.Lst_Nguon_Gridview.FocusedRowHandle = 0 : f.Lst02.SelectedIndex = 1
+            f.CmdChenVaoGiua.PerformClick()
+            f.Lst02.SelectedIndex = 2 : f.CmdXoa.PerformClick()
+            f.CmdOK.PerformClick()
+        End Using
+        Assert.Equal({"NV02", "NV01"}, MA_CGT)
+        Assert.Equal({"Bình", "An"}, HOTEN)
+        Assert.Equal(2, M_COLUM)
+    End Sub
 End Class
