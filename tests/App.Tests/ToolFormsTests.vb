@@ -161,4 +161,29 @@ Public Class ToolFormsTests
         Assert.Equal({"Bình", "An"}, HOTEN)
         Assert.Equal(2, M_COLUM)
     End Sub
+
+    <Fact>
+    Public Sub PrintSetupPrintsTheChosenColumnsOfTheGridWithTheTotalAndRefusesNone()
+        TestDatabase.Create("print")
+        For Each v In {"PT01|1000", "PT02|2500"}
+            TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, so_tien) VALUES ('PT', @p0, '2026-03-02', @p0, '111', '131', @p1)", v.Split("|"c)(0), CDec(v.Split("|"c)(1)))
+        Next
+        AccountForms.AccLastReport = Nothing
+        Using receipts As New ReceiptGridForm(), f As New FmThietLapIn(), boxes As New MessageBoxes()
+            receipts.Show() : f.Show()
+            f.Cmd_In.PerformClick()
+            Assert.Single(boxes.Texts)
+            Dim cols = CType(f.Lst_Nguon.DataSource, DataTable)
+            For Each c In {"so_ct", "so_tien"}
+                f.Lst_Nguon_Gridview.FocusedRowHandle = cols.Rows.IndexOf(cols.Select("Ma = '" & c & "'")(0))
+                PressKey(f.Lst_Nguon, Keys.Enter)
+            Next
+            f.Cmd_In.PerformClick()
+        End Using
+        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+            p.Close()
+        Next
+        Dim t = CType(AccountForms.AccLastReport.DataSource, DataTable)
+        Assert.Equal({"PT01|1000", "PT02|2500", "Tổng cộng|3500"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("so_ct") & "|" & CDec(r("so_tien")).ToString("0")).ToArray())
+    End Sub
 End Class
