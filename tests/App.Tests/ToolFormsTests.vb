@@ -186,4 +186,20 @@ Public Class ToolFormsTests
         Dim t = CType(AccountForms.AccLastReport.DataSource, DataTable)
         Assert.Equal({"PT01|1000", "PT02|2500", "Tổng cộng|3500"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("so_ct") & "|" & CDec(r("so_tien")).ToString("0")).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub ColumnProcessSetsTheChosenColumnFromAnotherAndRefusesNoColumn()
+        Seed()
+        Using f As New ColumnProcessForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.ColumnRadioGroup.SelectedIndex = 1 : f.RotationColumnTextBox.Text = "Ma_vt"
+            f.ProcessButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            Dim cols = CType(f.SourceGrid.DataSource, DataTable)
+            f.SourceGridView.FocusedRowHandle = cols.Rows.IndexOf(cols.Select("COLUMN_NAME = 'Dvt'")(0))
+            PressKey(f.SourceGrid, Keys.Enter)
+            f.ProcessButton.PerformClick()
+        End Using
+        Assert.Equal(2, TestDatabase.Scalar("SELECT COUNT(*) FROM dmvt WHERE Dvt = Ma_vt"))
+    End Sub
 End Class
