@@ -202,4 +202,28 @@ Public Class ToolFormsTests
         End Using
         Assert.Equal(2, TestDatabase.Scalar("SELECT COUNT(*) FROM dmvt WHERE Dvt = Ma_vt"))
     End Sub
+
+    <Fact>
+    Public Sub FontConversionTurnsTheChosenTableToTcvn3AndBackAndRefusesNoTable()
+        Seed()
+        Dim abc = "Sắt"
+        Call New ConvertDB.vnConvert.ConvertFont().Convert(abc, ConvertDB.vnConvert.FontIndex.UNI, ConvertDB.vnConvert.FontIndex.TCV)
+        Assert.NotEqual("Sắt", abc)
+        Using boxes As New MessageBoxes()
+            strActiveServerTable = ""
+            Using f As New FontStyleForm()
+                f.Show() : f.OkButton.PerformClick()
+            End Using
+            Assert.Single(boxes.Texts)
+            strActiveServerTable = "[srv].[db].[dbo].[dmvt]"
+            For Each way In {2, 0}
+                Using f As New FontStyleForm()
+                    f.Show()
+                    f.FontStyleOptions.CheckedIndex = way
+                    f.OkButton.PerformClick()
+                End Using
+                Assert.Equal(If(way = 2, abc, "Sắt"), TestDatabase.Scalar("SELECT Ten_vt FROM dmvt WHERE Ma_vt = 'VT02'"))
+            Next
+        End Using
+    End Sub
 End Class
