@@ -28,4 +28,100 @@ Public NotInheritable Class GridAppearanceForm
         AddHandler HeaderFontSizeEdit.Enter, AddressOf HeaderFontSizeEdit_Enter
         AddHandler DefaultCheck.CheckedChanged, AddressOf DefaultCheck_CheckedChanged
     End Sub
+
+    Private Target As GridControl
+
+    ''' <summary>The grid on the form opened last (GridTools.TargetView): its names and present colours and sizes.</summary>
+    Private Sub GridAppearanceForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        Dim view = TargetView(Me)
+        If view Is Nothing Then Return
+        Target = view.GridControl
+        FormNameEdit.Text = Target.FindForm().Name : GridNameEdit.Text = Target.Name : SourceTableNameEdit.Text = TargetName(view)
+        Dim cell = Target.DefaultCellStyle, head = Target.ColumnHeadersDefaultCellStyle
+        HeaderBackColor.Color = head.BackColor : HeaderTextColor.Color = head.ForeColor : HeaderFontSizeEdit.Text = CStr(If(head.Font, Target.Font).Size)
+        GridBackColor.Color = cell.BackColor : GridTextColor.Color = cell.ForeColor : GridFontSizeEdit.Text = CStr(If(cell.Font, Target.Font).Size)
+        FocusRowBackColor1.Color = cell.SelectionBackColor : FocusRowBackColor2.Color = cell.SelectionBackColor : FocusRowTextColor.Color = cell.SelectionForeColor
+        FocusRowFontSizeEdit.Text = GridFontSizeEdit.Text : RowHeightEdit.Text = CStr(Target.RowTemplate.Height)
+        Preview()
+    End Sub
+
+    Private Function Size(ByVal edit As DevExpress.XtraEditors.TextEdit) As Single
+        Return If(Val(edit.Text) > 0, CSng(Val(edit.Text)), Target.Font.Size)
+    End Function
+
+    ''' <summary>The preview lines in the chosen colours and sizes.</summary>
+    Private Sub Preview()
+        If Target Is Nothing Then Return
+        PreviewHeaderLabel.BackColor = HeaderBackColor.Color : PreviewHeaderLabel.ForeColor = HeaderTextColor.Color : PreviewHeaderLabel.Font = New Font(Font.FontFamily, Size(HeaderFontSizeEdit), FontStyle.Bold)
+        PreviewGridLabel.BackColor = GridBackColor.Color : PreviewGridLabel.ForeColor = GridTextColor.Color : PreviewGridLabel.Font = New Font(Font.FontFamily, Size(GridFontSizeEdit))
+        PreviewRowLabel.BackColor = FocusRowBackColor1.Color : PreviewRowLabel.ForeColor = FocusRowTextColor.Color : PreviewRowLabel.Font = New Font(Font.FontFamily, Size(FocusRowFontSizeEdit))
+    End Sub
+
+    ''' <summary>The colours and sizes to the grid; with the default box ticked, the grid's own defaults again.</summary>
+    Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Target Is Nothing Then
+            MsgBox("Không có lưới nào đang mở.", MsgBoxStyle.Exclamation)
+            Return
+        End If
+        If DefaultCheck.Checked Then
+            Target.DefaultCellStyle = New DataGridViewCellStyle() : Target.ColumnHeadersDefaultCellStyle = New DataGridViewCellStyle()
+            Return
+        End If
+        Target.EnableHeadersVisualStyles = False
+        Target.ColumnHeadersDefaultCellStyle.BackColor = HeaderBackColor.Color : Target.ColumnHeadersDefaultCellStyle.ForeColor = HeaderTextColor.Color
+        Target.ColumnHeadersDefaultCellStyle.Font = New Font(Target.Font.FontFamily, Size(HeaderFontSizeEdit), FontStyle.Bold)
+        Target.DefaultCellStyle.BackColor = GridBackColor.Color : Target.DefaultCellStyle.ForeColor = GridTextColor.Color
+        Target.DefaultCellStyle.Font = New Font(Target.Font.FontFamily, Size(GridFontSizeEdit))
+        Target.DefaultCellStyle.SelectionBackColor = FocusRowBackColor1.Color : Target.DefaultCellStyle.SelectionForeColor = FocusRowTextColor.Color
+        If Val(RowHeightEdit.Text) > 0 Then Target.RowTemplate.Height = CInt(Val(RowHeightEdit.Text))
+        Target.Invalidate()
+    End Sub
+
+    Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub FocusRowTextColor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Preview()
+    End Sub
+
+    Private Sub FocusRowBackColor2_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Preview()
+    End Sub
+
+    Private Sub FocusRowBackColor1_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Preview()
+    End Sub
+
+    Private Sub GridTextColor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Preview()
+    End Sub
+
+    Private Sub GridBackColor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Preview()
+    End Sub
+
+    Private Sub HeaderTextColor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Preview()
+    End Sub
+
+    Private Sub HeaderBackColor_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Preview()
+    End Sub
+
+    Private Sub FocusRowFontSizeEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Preview()
+    End Sub
+
+    Private Sub GridFontSizeEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Preview()
+    End Sub
+
+    Private Sub HeaderFontSizeEdit_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Preview()
+    End Sub
+
+    Private Sub DefaultCheck_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        ColorGroup.Enabled = Not DefaultCheck.Checked
+    End Sub
 End Class

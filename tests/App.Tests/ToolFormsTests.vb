@@ -226,4 +226,24 @@ Public Class ToolFormsTests
             Next
         End Using
     End Sub
+
+    <Fact>
+    Public Sub GridColoursGoToTheOpenGridAndNoGridIsRefused()
+        Seed()
+        Using boxes As New MessageBoxes()
+            Using f As New GridAppearanceForm()
+                f.Show() : f.SaveButton.PerformClick()
+            End Using
+            Assert.Single(boxes.Texts)
+        End Using
+        Using items As New ItemListForm(), f As New GridAppearanceForm()
+            items.Show() : f.Show()
+            Assert.Equal("dmvt", f.SourceTableNameEdit.Text)
+            f.GridBackColor.Color = Drawing.Color.LightYellow : f.FocusRowTextColor.Color = Drawing.Color.Red : f.HeaderFontSizeEdit.Text = "12"
+            f.SaveButton.PerformClick()
+            Assert.Equal(Drawing.Color.LightYellow, items.MainGrid.DefaultCellStyle.BackColor)
+            Assert.Equal(Drawing.Color.Red, items.MainGrid.DefaultCellStyle.SelectionForeColor)
+            Assert.Equal(12.0F, items.MainGrid.ColumnHeadersDefaultCellStyle.Font.Size)
+        End Using
+    End Sub
 End Class
