@@ -1,0 +1,78 @@
+Imports App
+
+''' <summary>The tax forms (issue 28), on March 2026's invoices: HD0001 (goods 1,000,000 with its VAT line on 3331) and HD0002 (goods without tax).</summary>
+Public Class TaxFormsTests
+    Private Shared Sub Seed()
+        TestDatabase.Create("tax")
+        G.Von_bang_ngay = #3/31/2026#
+        For Each a In {"131", "3331", "511"}
+            TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES (@p0, @p0)", a)
+        Next
+        Line("HD0001", "", "511", 1000000, 100000)
+        Line("HD0001", "Thuế GTGT", "3331", 100000, 0)
+        Line("HD0002", "", "511", 400000, 0)
+        Line("HD0002", "", "511", 200000, 0)
+    End Sub
+
+    Private Shared Sub Line(soCt As String, kieu As String, tkCo As String, amount As Decimal, thue As Decimal)
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, kieu_ct, tk_no, tk_co, so_tien, tien_thue, so_hoadon) VALUES ('HD', @p0, @p1, @p2, '131', @p3, @p4, @p5, RIGHT(@p0, 3))",
+                          soCt, #3/10/2026#, If(kieu = "", "Hoá đơn", kieu), tkCo, amount, thue)
+    End Sub
+
+    ''' <summary>Shows the form, lets act fill it, and gives the messages shown meanwhile.</summary>
+    Private Shared Function Run(f As Form, act As Action) As List(Of String)
+        AccountForms.AccLastReport = Nothing
+        Using boxes As New MessageBoxes(), shown = f
+            f.Show()
+            act()
+            For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+                p.Close()
+            Next
+            Return boxes.Texts
+        End Using
+    End Function
+
+    Private Shared Function Report() As DataTable
+        Return CType(AccountForms.AccLastReport.DataSource, DataTable)
+    End Function
+
+    <Fact>
+    Public Sub VatDeclarationTakesTheMonthsTaxAndPrintsIt()
+        Seed()
+        Dim f As New VatDeclarationForm()
+        Run(f, Sub()
+                   Assert.Equal(1000000D, CDec(f.TxtTTVND.Value))
+                   Assert.Equal(100000D, CDec(f.TxtTHUEVND.Value))
+                   Assert.Equal(10D, CDec(f.TxtTS_GTGT.Value))
+                   f.TxtTS_GTGT.Text = "5"
+                   f.CmdOk.PerformClick()
+               End Sub)
+        Assert.Equal({1000000D, 5D, 50000D, 1050000D}, Report().Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Gia_tri"))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub AVatDeclarationOnAnAccountTheChartLacksIsRefused()
+        Seed()
+        Dim f As New VatDeclarationForm()
+        Dim said = Run(f, Sub()
+                              f.TxtTKThue.Text = "3339"
+                              f.CmdOk.PerformClick()
+                          End Sub)
+        Assert.Equal({"Tài khoản '3339' không có trong danh mục."}, said)
+        Assert.Null(AccountForms.AccLastReport)
+    End Sub
+
+    <Fact>
+    Public Sub TaxOfAVoucherGoesOnItsGoodsLines()
+        Seed()
+        Dim f As New TaxForm()
+        Run(f, Sub()
+                   f.NoteTextEditor.Text = "HD0002"
+                   f.TaxRateEditor.Text = "10"
+                   PressKey(f.TaxRateEditor, Keys.Enter)
+                   Assert.Equal(60000D, CDec(f.TaxAmountEditor.Value))
+                   f.OkButton.PerformClick()
+               End Sub)
+        Assert.Equal({40000D, 20000D}, TestDatabase.Table("SELECT tien_thue FROM Ct WHERE so_ct = 'HD0002' ORDER BY Id").Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0))).ToArray())
+    End Sub
+End Class
