@@ -27,4 +27,64 @@ Public NotInheritable Class VoucherPrintForm7
     End Sub
 #End Region
 
+    Private Sub Tao_form(ByVal sender As Object, ByVal e As EventArgs)
+        AccFill(AccountLookUp, SqlAccounts)
+        AccFill(MachineLookUp, SqlCostObjects)
+        PrintModeGroup.SelectedIndex = 1 : PrintTemplateGroup.SelectedIndex = 0
+        AccInitPeriod(txt_thang, FromDateEdit, ToDateEdit, PrintDateEdit)
+    End Sub
+
+    Private Sub ExitForm(ByVal sender As Object, ByVal e As EventArgs)
+        If TypeOf e Is KeyEventArgs Then
+            If CType(e, KeyEventArgs).KeyCode = Keys.Escape Then Close() Else AccEnterTab(e)
+        ElseIf TypeOf e Is FormClosedEventArgs Then
+            If ketnoi IsNot Nothing Then ketnoi.Dispose()
+        Else
+            Close()
+        End If
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        PrintButton.Focus()
+    End Sub
+
+    Private Sub SelectAccountButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        AccChoose(AccountListEdit)
+    End Sub
+
+    Private Sub InputChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If TypeOf e Is KeyEventArgs Then AccEnterTab(e) Else AccSetMonth(txt_thang, FromDateEdit, ToDateEdit)
+    End Sub
+
+    Private Sub PrintModeGroup_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccountLookUp.Enabled = PrintModeGroup.SelectedIndex = 0
+        AccountListEdit.Enabled = PrintModeGroup.SelectedIndex = 1 : SelectAccountButton.Enabled = AccountListEdit.Enabled
+    End Sub
+
+    ''' <summary>Print: the cost book of the accounts chosen (one, or the list), for one costing object or all, in detail or by account.</summary>
+    Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, ngay_bd, ngay_kt, Ngay_Ky) Then Return
+        Ma_SP = AccValue(MachineLookUp)
+        CostBook("SỔ CHI PHÍ SẢN XUẤT KINH DOANH", ngay_bd, ngay_kt, Ngay_Ky, AccValue(AccountLookUp), AccountListEdit.Text, PrintModeGroup.SelectedIndex = 1, Ma_SP, PrintTemplateGroup.SelectedIndex)
+        ProgressBar.Position = ProgressBar.Properties.Maximum
+    End Sub
 End Class
+
+''' <summary>The cost books (VoucherPrintForm7, VoucherPrintForm5, VoucherPrintForm4): the ledger of cost accounts, by costing object (Ct.ma_dtgt).</summary>
+Friend Module CostBooks
+    Friend Const SqlCostObjects As String = "SELECT Ma_dtgt, Ten_dtgt FROM Dm_dtgt ORDER BY Ma_dtgt"
+    Friend ReadOnly CostColumns As String() = {"ngay_ct|Ngày|70", "so_ct|Số CT|80", "dien_giai|Diễn giải|200", "Tk|TK|50", "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90", "Du|Số dư|90"}
+
+    ''' <summary>
+    ''' The cost book from d1 to d2 of the account (or the list when byList, with their sub-accounts), for the costing
+    ''' object when given: template 0 the ledger with its balance, 1 one line per account. Refused when no account is chosen.
+    ''' </summary>
+    Friend Function CostBook(ByVal title As String, ByVal d1 As Date, ByVal d2 As Date, ByVal printed As Date, ByVal tk As String, ByVal list As String, ByVal byList As Boolean, ByVal dtgt As String, ByVal template As Integer, Optional ByVal nt As Boolean = False, Optional ByVal colour As Boolean = False) As DevExpress.XtraReports.UI.XtraReport
+        Dim a As New List(Of Object), w = AccCondition("s.Tk", tk, list, byList, True, a)
+        If Not BookAccount(w) Then Return Nothing
+        If dtgt <> "" Then w &= " AND s.Id IN (SELECT Id FROM Ct WHERE ma_dtgt = " & AccArg(a, dtgt) & ")"
+        Dim subtitle = AccPeriod(d1, d2, printed, " - TK " & If(byList, list, tk) & If(dtgt = "", "", " - " & dtgt))
+        If template = 1 Then Return BookShow(title, subtitle, AccBalances(d1, d2, "s.Tk", "k.Ten_tk", " LEFT JOIN dmtk k ON k.Tk = s.Tk", w, a, nt), BalanceColumns, colour)
+        Return BookShow(title, subtitle, AccLedger(d1, d2, w, a, nt, True, "s.ngay_ct, s.so_ct, s.Tk"), CostColumns, colour)
+    End Function
+End Module

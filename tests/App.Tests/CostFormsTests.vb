@@ -1,0 +1,85 @@
+Imports App
+
+''' <summary>The cost books and costing forms (issue 26), on the costs of March 2026: materials (621), labour (622) and overheads (627) of two costing objects SP1 and SP2.</summary>
+Public Class CostFormsTests
+    Private Shared Sub Seed()
+        TestDatabase.Create("cost")
+        G.Von_bang_ngay = #3/31/2026#
+        For Each a In {"152", "154", "334", "621", "622", "627", "6271"}
+            TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES (@p0, @p0)", a)
+        Next
+        TestDatabase.Exec("INSERT INTO Dm_dtgt (Ma_dtgt, Ten_dtgt, Tk) VALUES ('SP1', N'Bàn', '154'), ('SP2', N'Ghế', '154')")
+        Line("PX01", #2/20/2026#, "621", "152", 500000, "SP1", "VV1")
+        Line("PX02", #3/3/2026#, "621", "152", 1000000, "SP1", "VV1")
+        Line("PX03", #3/4/2026#, "621", "152", 3000000, "SP2", "VV2")
+        Line("BL01", #3/31/2026#, "622", "334", 600000, "SP1", "VV1")
+        Line("PC01", #3/15/2026#, "6271", "152", 200000, Nothing, Nothing)
+    End Sub
+
+    Private Shared Sub Line(soCt As String, ngay As Date, tkNo As String, tkCo As String, amount As Decimal, dtgt As String, vv As String)
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, so_tien, ma_dtgt, ma_vv) VALUES (LEFT(@p0, 2), @p0, @p1, @p0, @p2, @p3, @p4, @p5, @p6)",
+                          soCt, ngay, tkNo, tkCo, amount, dtgt, vv)
+    End Sub
+
+    ''' <summary>The messages of the last Run.</summary>
+    Private Shared Refusals As List(Of String)
+
+    ''' <summary>Seeds, shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the rows of the report shown (Nothing for none).</summary>
+    Private Shared Function Run(f As Form, button As Button, ParamArray sets() As Object) As DataTable
+        Seed()
+        AccountForms.AccLastReport = Nothing
+        Using boxes As New MessageBoxes(), shown = f
+            f.Show()
+            For i = 0 To sets.Length - 1 Step 2
+                Dim c = sets(i), v = sets(i + 1)
+                If TypeOf c Is CheckBox Then
+                    c.Checked = v
+                ElseIf TypeOf v Is Integer AndAlso (TypeOf c Is ComboBox OrElse TypeOf c Is DevExpress.XtraEditors.RadioGroup) Then
+                    c.SelectedIndex = v
+                ElseIf TypeOf c Is DevExpress.XtraEditors.GridLookUpEdit Then
+                    c.EditValue = v
+                Else
+                    c.Text = v
+                End If
+            Next
+            button.PerformClick()
+            Refusals = boxes.Texts
+        End Using
+        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+            p.Close()
+        Next
+        Return If(AccountForms.AccLastReport Is Nothing, Nothing, CType(AccountForms.AccLastReport.DataSource, DataTable))
+    End Function
+
+    Private Shared Function Col(t As DataTable, name As String) As String()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), "", Convert.ToString(r(name)))).ToArray()
+    End Function
+
+    Private Shared Function Amounts(t As DataTable, name As String) As Decimal()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), 0D, CDec(r(name)))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub CostBookByAccountListGoesAccountByAccountForTheObject()
+        Dim f As New VoucherPrintForm7()
+        Dim t = Run(f, f.PrintButton, f.AccountListEdit, "621,622", f.MachineLookUp, "SP1", f.PrintTemplateGroup, 1)
+        Assert.Equal({"621", "622", ""}, Col(t, "Ma"))
+        Assert.Equal({500000D, 0D, 500000D}, Amounts(t, "Dn_dau"))
+        Assert.Equal({1000000D, 600000D, 1600000D}, Amounts(t, "Ps_no"))
+    End Sub
+
+    <Fact>
+    Public Sub CostBookByAccountTakesItsSubAccountsWithTheOpeningBalance()
+        Dim f As New VoucherPrintForm4()
+        Dim t = Run(f, f.RunButton, f.MatkLookUp, "627")
+        Assert.Equal({"Số dư đầu kỳ", "PC01", "Cộng phát sinh"}, Col(t, "dien_giai"))
+        Assert.Equal({0D, 200000D, 200000D}, Amounts(t, "Du"))
+    End Sub
+
+    <Fact>
+    Public Sub CostBookWithoutAnAccountIsRefused()
+        Dim f As New VoucherPrintForm7()
+        Assert.Null(Run(f, f.PrintButton, f.AccountListEdit, ""))
+        Assert.Equal({"Chưa chọn tài khoản"}, Refusals)
+    End Sub
+End Class
