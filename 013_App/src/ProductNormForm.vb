@@ -46,7 +46,7 @@ Public NotInheritable Class ProductNormForm
         Dim p = DTkt.Select("Ma_vt = '" & Ma_tp.Replace("'", "''") & "'")
         ProductNameEdit.Text = If(p.Length = 0, "", p(0)("Ten_vt").ToString())
         ProductUnitLabel.Text = If(p.Length = 0, "", p(0)("Dvt").ToString())
-        DTngl = AccQuery("SELECT n.Ma_vt AS ma_nl, n.ten_nguyenlieu, n.dvt, 0.0 + ISNULL(k.dinhmuc_1_sp, 0) AS dinhmuc_1_sp FROM timnguyenlieu n LEFT JOIN ktmuahangck k ON k.ma_nl = n.Ma_vt AND k.ma_tp = @p0 AND k.giaidoan = @p1 ORDER BY n.Ma_vt", {Ma_tp, Format(G.Von_bang_ngay, "yyyyMM")})
+        DTngl = NormTable(Ma_tp)
         NormGrid.DataSource = DTngl
     End Sub
 
@@ -113,6 +113,11 @@ End Class
 
 ''' <summary>The material norms of products (ktmuahangck), per working month (giaidoan yyyyMM).</summary>
 Friend Module ProductNorms
+    ''' <summary>The materials with the product's norms of the working month (0 where it has none).</summary>
+    Friend Function NormTable(ByVal product As String) As DataTable
+        Return AccQuery("SELECT n.Ma_vt AS ma_nl, n.ten_nguyenlieu, n.dvt, 0.0 + ISNULL(k.dinhmuc_1_sp, 0) AS dinhmuc_1_sp FROM timnguyenlieu n LEFT JOIN ktmuahangck k ON k.ma_nl = n.Ma_vt AND k.ma_tp = @p0 AND k.giaidoan = @p1 ORDER BY n.Ma_vt", {product, Format(G.Von_bang_ngay, "yyyyMM")})
+    End Function
+
     ''' <summary>The norms (ma_nl, dinhmuc_1_sp; those above 0) of the working month for the product, in place of those kept.</summary>
     Friend Sub SaveNorms(ByVal product As String, ByVal norms As DataTable)
         Dim giaidoan = Format(G.Von_bang_ngay, "yyyyMM")

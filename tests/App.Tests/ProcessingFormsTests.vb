@@ -213,4 +213,24 @@ Public Class ProcessingFormsTests
         Assert.Equal(2, TestDatabase.Scalar("SELECT COUNT(*) FROM Ct WHERE ma_vt = 'THEP'"))
         Assert.Equal({"THEP"}, TestDatabase.Table("SELECT Ma_vt FROM dmvt WHERE Ma_vt LIKE 'THEP%'").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub GroupNormsGoToEveryProductOfTheGroupAndAnEmptyGroupIsRefused()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmnhomvt (Ma_nhom, Ten_nhom) VALUES ('BAN', N'Bàn'), ('GHE', N'Ghế')")
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Ma_nhom) VALUES ('SP01', N'Bàn nhỏ', 'BAN'), ('SP02', N'Bàn lớn', 'BAN')")
+        TestDatabase.Exec("INSERT INTO timnguyenlieu (Ma_vt, ten_nguyenlieu, dvt) VALUES ('NL01', N'Gỗ', 'm3')")
+        Using f As New ProductNormForm2(), boxes As New MessageBoxes()
+            f.Show()
+            f.ProductCodeLookup.EditValue = "GHE"
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.ProductCodeLookup.EditValue = "BAN"
+            PressKey(f.NormGrid, Keys.Enter)
+            f.NormQuantityBox.Text = (2).ToString()
+            PressKey(f.NormQuantityBox, Keys.Enter)
+            f.SaveButton.PerformClick()
+        End Using
+        Assert.Equal({"SP01", "SP02"}, TestDatabase.Table("SELECT ma_tp FROM ktmuahangck WHERE ma_nl = 'NL01' AND dinhmuc_1_sp = 2 ORDER BY ma_tp").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+    End Sub
 End Class
