@@ -29,6 +29,11 @@ Public Class FinancialStatementsTests
     ''' <summary>Seeds, shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the rows of the report shown (Nothing for none).</summary>
     Friend Shared Function Run(f As Form, button As Control, ParamArray sets() As Object) As DataTable
         Seed()
+        Return Click(f, button, sets)
+    End Function
+
+    ''' <summary>As Run, on the database as it is.</summary>
+    Friend Shared Function Click(f As Form, button As Control, ParamArray sets() As Object) As DataTable
         AccountForms.AccLastReport = Nothing
         Using boxes As New MessageBoxes(), shown = f
             f.Show()
@@ -94,5 +99,27 @@ Public Class FinancialStatementsTests
         Dim f As New ReportPrintForm4()
         Assert.Null(Run(f, f.PrintButton, f.SingleOrMultiOptions, 0))
         Assert.Equal({"Chưa chọn tài khoản"}, Refusals)
+    End Sub
+    <Fact>
+    Public Sub LedgerCheckFindsKeptBalancesThatTheVouchersNoLongerGiveAndAccountsOutOfTheChart()
+        Dim f As New LedgerCheckForm()
+        Run(f, f.ProcessButton, f.MonthCombo, 2)
+        Assert.Equal(1200000D, CDec(TestDatabase.Scalar("SELECT Du_no FROM So_du_tk WHERE Ngay = @p0 AND Tk = '111'", #3/31/2026#)))
+        Line("PC0007", #3/20/2026#, "999", "111", 50000)
+        Dim g As New LedgerCheckForm()
+        Dim t = Click(g, g.Cmd_KiemTra, g.MonthCombo, 2)
+        Assert.Equal({"111", "999", "999"}, Col(t, "Tk"))
+        Assert.Equal({"", "", "PC0007"}, Col(t, "So_ct"))
+        Assert.Equal({1150000D, 50000D, 50000D}, Amounts(t, "So_tinh"))
+    End Sub
+
+    <Fact>
+    Public Sub PartnerGroupShowsTheGroupsPartnersBalancesInTheGrid()
+        Dim f As New PeriodSelectForm()
+        Run(f, f.Cmd_OK, f.Cbo_Madtpn1, "N1")
+        Dim t = CType(f.Grid_ktdtpn.DataSource, DataTable)
+        Assert.Equal({"KH01", ""}, Col(t, "Ma"))
+        Assert.Equal({500000D, 500000D}, Amounts(t, "Ps_no"))
+        Assert.Equal({500000D, 500000D}, Amounts(t, "Ps_co"))
     End Sub
 End Class
