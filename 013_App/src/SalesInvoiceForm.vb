@@ -118,6 +118,7 @@ Public NotInheritable Class SalesInvoiceForm
         Dim a = SbArgs(Tu_Ngay, Den_Ngay)
         Dt_View = SbLines("HD", SbSales & SbEq("c.ma_kh", AccValue(txt_Makh), a) & SbEq("c.ma_vt", AccValue(ItemCodeLookUp), a), a)
         ItemGrid.DataSource = Dt_View
+        AccGridColumns(ItemGridView, SbLineColumns)
         ItemGridView.FocusedRowHandle = 0
         ShowCurrent()
     End Sub
