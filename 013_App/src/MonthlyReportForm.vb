@@ -208,7 +208,7 @@ Friend Module RevenueReports
         For Each c As DataColumn In t.Columns : c.ReadOnly = False : c.AllowDBNull = True : Next
         Dim tot = t.NewRow() : tot(caption) = "Cộng"
         For Each c As DataColumn In t.Columns
-            If c.DataType Is GetType(Decimal) OrElse c.DataType Is GetType(Double) Then tot(c) = t.Rows.Cast(Of DataRow)().Sum(Function(r) If(IsDBNull(r(c)), 0D, Convert.ToDecimal(r(c))))
+            If {GetType(Decimal), GetType(Double), GetType(Integer), GetType(Long)}.Contains(c.DataType) Then tot(c) = t.Rows.Cast(Of DataRow)().Sum(Function(r) If(IsDBNull(r(c)), 0D, Convert.ToDecimal(r(c))))
         Next
         t.Rows.Add(tot)
         Return t

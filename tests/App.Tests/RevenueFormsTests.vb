@@ -200,4 +200,27 @@ Public Class RevenueFormsTests
         Assert.Null(Run(f, f.OkButton, f.TxtSoCT, "HD0001"))
         Assert.Equal({"Không có chứng từ số HD0001 trong kỳ."}, Refusals)
     End Sub
+    <Fact>
+    Public Sub VoucherSummaryListsTheMonthsVouchersShowsOneAndSavesItsDescription()
+        Seed()
+        Using boxes As New MessageBoxes(), shown As New VoucherSummaryForm()
+            shown.Show()
+            shown.CboThang.SelectedIndex = 2
+            shown.CmdListTongHop.PerformClick()
+            Assert.Equal({"HD0002", "HD0003", ""}, Col(CType(shown.ListChungTu.DataSource, DataTable), "Ma"))
+            shown.CmdXemChiTiet.PerformClick()
+            Assert.Equal({"HD0002", "Công ty A", "1,980,000", "10"}, {shown.TxtSoctChiTiet.Text, shown.TxtTenkh.Text, shown.TxtVndTongTien.Text, shown.TxtTsGtgt.Text})
+            shown.CmdCtuSau.PerformClick()
+            Assert.Equal({"HD0003", "120"}, {shown.TxtSoctChiTiet.Text, shown.TxtUsdTienHang.Text})
+            shown.TxtDiengiai.Text = "Bán thép"
+            shown.CmdSave.PerformClick()
+            Assert.Equal("Bán thép", TestDatabase.Scalar("SELECT dien_giai FROM Ct WHERE so_ct = 'HD0003'"))
+            TestDatabase.Exec("INSERT INTO Khoa_so (Ngay_khoa) VALUES ('2026-03-31')")
+            shown.TxtDiengiai.Text = "Khác"
+            shown.CmdSave.PerformClick()
+            Assert.Equal("Bán thép", TestDatabase.Scalar("SELECT dien_giai FROM Ct WHERE so_ct = 'HD0003'"))
+            Application.DoEvents()
+            Assert.Equal({"Sổ đã khoá đến ngày 31/03/2026."}, boxes.Texts)
+        End Using
+    End Sub
 End Class
