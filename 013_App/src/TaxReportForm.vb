@@ -30,4 +30,49 @@ Public NotInheritable Class TaxReportForm
         AddHandler ExitButton.Click, AddressOf ExitButton_Click
     End Sub
 
+    Private Sub TaxReportForm_Load(ByVal sender As Object, ByVal e As EventArgs)
+        AccInitPeriod(MonthCombo, FromDateEdit, ToDateEdit, InDateEdit)
+        Dim rates As New DataTable
+        rates.Columns.Add("Thue_suat", GetType(Decimal))
+        For Each r In {0D, 5D, 8D, 10D} : rates.Rows.Add(r) : Next
+        TaxRateLookUp.Properties.ValueMember = "Thue_suat" : TaxRateLookUp.Properties.DisplayMember = "Thue_suat" : TaxRateLookUp.Properties.DataSource = rates
+        OptMauIn.SelectedIndex = 0
+    End Sub
+
+    Private Sub TaxReportForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        xlWs = Nothing : xlWb = Nothing : xlApp = Nothing
+    End Sub
+
+    Private Sub TaxReportForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Key_F(Me, e)
+    End Sub
+
+    Private Sub MonthCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthCombo, FromDateEdit, ToDateEdit)
+    End Sub
+
+    ''' <summary>Another choice of columns: the list is to be made again.</summary>
+    Private Sub TaxIncludedCheck_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Prg.Position = 0
+    End Sub
+
+    Private Sub Prg_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        CmdIn.Focus()
+    End Sub
+
+    ''' <summary>The invoices of the period (sales or purchases) at the rate chosen (all when none), with their tax and, when asked, the total, into Excel.</summary>
+    Private Sub CmdIn_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, InDateEdit, Tu_ngay, Den_ngay, Den_ng) Then Return
+        Dim rate = AccValue(TaxRateLookUp)
+        Dim t = TaxInvoices(Tu_ngay, Den_ngay, OptMauIn.SelectedIndex = 1, If(rate = "", Nothing, CObj(CDec(rate))))
+        t.Columns("ten_kh").ReadOnly = False
+        If TaxIncludedCheck.Checked Then t.Columns.Add("thanh_toan", GetType(Decimal), "tien_hang + tien_thue")
+        AccExcel(xlApp, t, "thue_theo_thue_suat")
+        Prg.Position = Prg.Properties.Maximum
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
 End Class

@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The tax forms (issue 28), on March 2026's invoices: HD0001 (goods 1,000,000 with its VAT line on 3331) and HD0002 (goods without tax).</summary>
+''' <summary>The tax forms (issue 28), on March 2026's invoices: HD0001 (goods 1,000,000 with its VAT line on 3331) and HD0002 (goods without tax); a purchase PN0003 with its VAT on 1331.</summary>
 Public Class TaxFormsTests
     Private Shared Sub Seed()
         TestDatabase.Create("tax")
@@ -12,11 +12,15 @@ Public Class TaxFormsTests
         Line("HD0001", "Thuế GTGT", "3331", 100000, 0)
         Line("HD0002", "", "511", 400000, 0)
         Line("HD0002", "", "511", 200000, 0)
+        TestDatabase.Exec("INSERT INTO dmkh (Ma_kh, ten_kh) VALUES ('KH01', N'Công ty A')")
+        TestDatabase.Exec("UPDATE Ct SET ma_kh = 'KH01' WHERE so_ct = 'HD0001'")
+        Line("PN0003", "", "331", 300000, 15000, "152")
+        Line("PN0003", "Thuế GTGT", "331", 15000, 0, "1331")
     End Sub
 
-    Private Shared Sub Line(soCt As String, kieu As String, tkCo As String, amount As Decimal, thue As Decimal)
-        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, kieu_ct, tk_no, tk_co, so_tien, tien_thue, so_hoadon) VALUES ('HD', @p0, @p1, @p2, '131', @p3, @p4, @p5, RIGHT(@p0, 3))",
-                          soCt, #3/10/2026#, If(kieu = "", "Hoá đơn", kieu), tkCo, amount, thue)
+    Private Shared Sub Line(soCt As String, kieu As String, tkCo As String, amount As Decimal, thue As Decimal, Optional tkNo As String = "131")
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, kieu_ct, tk_no, tk_co, so_tien, tien_thue, so_hoadon) VALUES (LEFT(@p0, 2), @p0, @p1, @p2, @p6, @p3, @p4, @p5, RIGHT(@p0, 3))",
+                          soCt, #3/10/2026#, If(kieu = "", "Hoá đơn", kieu), tkCo, amount, thue, tkNo)
     End Sub
 
     ''' <summary>Shows the form, lets act fill it, and gives the messages shown meanwhile.</summary>
@@ -74,5 +78,36 @@ Public Class TaxFormsTests
                    f.OkButton.PerformClick()
                End Sub)
         Assert.Equal({40000D, 20000D}, TestDatabase.Table("SELECT tien_thue FROM Ct WHERE so_ct = 'HD0002' ORDER BY Id").Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub TaxListGivesThePurchaseInvoicesWithTheirVat()
+        Seed()
+        Dim f As New TaxListForm()
+        Run(f, Sub()
+                   f.ListComboBox.SelectedIndex = 1
+                   f.TaxOfficeNameBox.Text = "Chi cục thuế Q1"
+                   f.PrintButton.PerformClick()
+               End Sub)
+        Assert.Equal({"003", ""}, Report().Rows.Cast(Of DataRow)().Select(Function(r) Convert.ToString(r("so_hoadon"))).ToArray())
+        Assert.Equal({15000D, 15000D}, Report().Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("tien_thue"))).ToArray())
+        Assert.Contains("Chi cục thuế Q1", AccountForms.AccLastReport.Bands(0).Controls(1).Text)
+    End Sub
+
+    <Fact>
+    Public Sub TaxByRateKeepsTheSalesAtTheRateChosen()
+        Seed()
+        Dim folder = NewExcelFolder()
+        Dim f As New TaxReportForm()
+        Run(f, Sub()
+                   f.TaxRateLookUp.EditValue = 10D
+                   f.TaxIncludedCheck.Checked = True
+                   f.CmdIn.PerformClick()
+               End Sub)
+        Dim text = WorkbookText(IO.Path.Combine(folder, "thue_theo_thue_suat.xls"))
+        Assert.Contains("|HD0001|001|", text)
+        Assert.Contains("Công ty A", text)
+        Assert.Contains("1100000", text)
+        Assert.DoesNotContain("PN0003", text)
     End Sub
 End Class
