@@ -27,4 +27,33 @@ Public NotInheritable Class AllocationForm7
         AddHandler DebitAccountEdit.KeyDown, AddressOf DebitAccountEdit_KeyDown
         AddHandler CreditAccountEdit.KeyDown, AddressOf CreditAccountEdit_KeyDown
     End Sub
+    Private Sub AllocationForm7_Load(ByVal sender As Object, ByVal e As EventArgs)
+        MonthComboBox.SelectedIndex = G.Von_bang_ngay.Month - 1
+        DebitAccountEdit.Text = "154" : AllocationOptions.SelectedIndex = 0
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        ProcessButton.Focus()
+    End Sub
+
+    Private Sub MonthComboBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub DebitAccountEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CreditAccountEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>Carries the month's balance of the credit account to the debit account, per costing object or per account.</summary>
+    Private Sub ProcessButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        StatusLabel.Text = "Đã kết chuyển: " & PbMonthTransfer(MonthComboBox, DebitAccountEdit.Text, CreditAccountEdit.Text, AllocationOptions.SelectedIndex = 0, ProgressBar) & " dòng"
+    End Sub
 End Class

@@ -18,4 +18,33 @@ Public NotInheritable Class AllocationForm8
         AddHandler DebitAccountEdit.KeyDown, AddressOf DebitAccountEdit_KeyDown
         AddHandler CreditAccountEdit.KeyDown, AddressOf CreditAccountEdit_KeyDown
     End Sub
+    Private Sub rh_HamKhoiTao(ByVal sender As Object, ByVal e As EventArgs)
+        MonthCombo.SelectedIndex = G.Von_bang_ngay.Month - 1
+        DebitAccountEdit.Text = "154" : AllocationOption.SelectedIndex = 0
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Cmd_Xuly.Focus()
+    End Sub
+
+    Private Sub MonthCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub DebitAccountEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CreditAccountEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>Carries the month's balance of the credit account to the debit account, per costing object or per account.</summary>
+    Private Sub Cmd_Xuly_Click(ByVal sender As Object, ByVal e As EventArgs)
+        InfoLabel.Text = "Đã kết chuyển: " & PbMonthTransfer(MonthCombo, DebitAccountEdit.Text, CreditAccountEdit.Text, AllocationOption.SelectedIndex = 0, ProgressBar) & " dòng"
+    End Sub
 End Class

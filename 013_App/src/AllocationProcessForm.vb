@@ -19,4 +19,119 @@ Public NotInheritable Class AllocationProcessForm
         InitializeComponent()
     End Sub
 
+    Private Sub AllocationProcessForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        MonthEdit.SelectedIndex = G.Von_bang_ngay.Month - 1
+    End Sub
+
+    Private Sub MonthEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MonthEdit.KeyDown
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CloseButton.Click
+        Close()
+    End Sub
+
+    ''' <summary>Allocates 621, 622 and 627 of the month (of each month from January when asked) to the costing objects.</summary>
+    Private Sub ProcessButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ProcessButton.Click
+        PbMonths(MonthEdit, Opt_XuLyLTNhieuThang.Checked, {AllocationMode621, AllocationMode622, AllocationMode627}, Opt_Xoa_Madtgt.Checked, ProgressBar)
+    End Sub
 End Class
+
+''' <summary>
+''' Cost allocation shared by the allocation forms: the balance of an account in a period (debits less credits in Ct)
+''' carried to another account, per costing object (Dm_dtgt, Ct.ma_dtgt) or in proportion to the objects' direct
+''' material cost (621), written as allocation vouchers (ma_ct PB) on the period's last day.
+''' </summary>
+Friend Module CostAllocation
+    Friend Const PbCode As String = "PB"
+    Friend ReadOnly PbAccounts As String() = {"621", "622", "627"}
+
+    ''' <summary>The choices of a 621/622/627 option group: carried per object, allocated by 621, or left.</summary>
+    Friend Sub PbItems(ParamArray groups As DevExpress.XtraEditors.RadioGroup())
+        For Each g In groups
+            g.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Tập hợp trực tiếp theo đối tượng"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Phân bổ theo chi phí NVL trực tiếp"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Không phân bổ")})
+            g.SelectedIndex = 0
+        Next
+    End Sub
+
+    Friend Function PbMonth(ByVal month As ComboBox) As Date
+        Return New Date(G.Von_bang_ngay.Year, Math.Max(month.SelectedIndex, 0) + 1, 1)
+    End Function
+
+    ''' <summary>Debits less credits of the accounts under acct in the period, per costing object and account.</summary>
+    Private Function PbBalances(ByVal d1 As Date, ByVal d2 As Date, ByVal acct As String) As DataTable
+        Return AccQuery("SELECT ma_dtgt, Tk, SUM(v) AS Du FROM (SELECT COALESCE(ma_dtgt, '') AS ma_dtgt, tk_no AS Tk, so_tien AS v FROM Ct WHERE tk_no LIKE @p0 AND ngay_ct >= @p1 AND ngay_ct <= @p2" &
+                        " UNION ALL SELECT COALESCE(ma_dtgt, ''), tk_co, -so_tien FROM Ct WHERE tk_co LIKE @p0 AND ngay_ct >= @p1 AND ngay_ct <= @p2) x GROUP BY ma_dtgt, Tk ORDER BY Tk, ma_dtgt", {acct & "%", d1, d2})
+    End Function
+
+    Private Sub PbLine(ByVal d As Date, ByVal debit As String, ByVal credit As String, ByVal obj As String, ByVal v As Decimal)
+        AccExec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, ma_dtgt, so_tien) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)",
+                PbCode, PbCode & d.ToString("MMyy"), d, "Kết chuyển " & credit & " sang " & debit, debit, credit, If(obj = "", Nothing, obj), v)
+    End Sub
+
+    ''' <summary>Deletes the allocation vouchers of the period (to allocate it again).</summary>
+    Friend Sub PbClear(ByVal d1 As Date, ByVal d2 As Date)
+        AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND ngay_ct >= @p1 AND ngay_ct <= @p2", PbCode, d1, d2)
+    End Sub
+
+    ''' <summary>Carries the balance of credit's accounts to debit: per costing object (lines without one stay) or per account alone. Gives the lines written.</summary>
+    Friend Function PbTransfer(ByVal d1 As Date, ByVal d2 As Date, ByVal debit As String, ByVal credit As String, ByVal byObject As Boolean) As Integer
+        Dim n = 0
+        For Each g In PbBalances(d1, d2, credit).Rows.Cast(Of DataRow)().GroupBy(Function(r) If(byObject, CStr(r("ma_dtgt")), "") & "|" & CStr(r("Tk")))
+            Dim p = g.Key.Split("|"c), v = g.Sum(Function(r) CDec(r("Du")))
+            If v = 0 OrElse (byObject AndAlso p(0) = "") Then Continue For
+            PbLine(d2, debit, p(1), p(0), v) : n += 1
+        Next
+        Return n
+    End Function
+
+    ''' <summary>Allocates the balance of acct's accounts to the costing objects in proportion to their direct material cost (621 debits) of the period; refuses without one.</summary>
+    Friend Function PbAllocate(ByVal d1 As Date, ByVal d2 As Date, ByVal debit As String, ByVal acct As String) As Integer
+        Dim basis = AccQuery("SELECT ma_dtgt, SUM(so_tien) AS v FROM Ct WHERE tk_no LIKE @p0 AND ma_dtgt <> '' AND ma_ct <> @p1 AND ngay_ct >= @p2 AND ngay_ct <= @p3 GROUP BY ma_dtgt ORDER BY ma_dtgt", {"621%", PbCode, d1, d2})
+        Dim total = basis.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r("v"))), n = 0
+        For Each g In PbBalances(d1, d2, acct).Rows.Cast(Of DataRow)().GroupBy(Function(r) CStr(r("Tk")))
+            Dim v = g.Sum(Function(r) CDec(r("Du"))), rest = v
+            If v = 0 Then Continue For
+            If total = 0 Then MsgBox("Chưa có chi phí NVL trực tiếp (621) theo đối tượng giá thành để phân bổ TK " & g.Key & ".", MsgBoxStyle.Exclamation) : Return n
+            For i = 0 To basis.Rows.Count - 1
+                Dim part = If(i = basis.Rows.Count - 1, rest, Math.Round(v * CDec(basis.Rows(i)("v")) / total, 0))
+                PbLine(d2, debit, g.Key, CStr(basis.Rows(i)("ma_dtgt")), part) : rest -= part : n += 1
+            Next
+        Next
+        Return n
+    End Function
+
+    ''' <summary>621, 622 and 627 of the period to 154, each as its option group says (0 per object, 1 by 621, 2 left); first deletes the period's allocation when asked.</summary>
+    Friend Function PbRun(ByVal d1 As Date, ByVal d2 As Date, ByVal modes As Integer(), ByVal clear As Boolean, ByVal bar As DevExpress.XtraEditors.ProgressBarControl) As Integer
+        If clear Then PbClear(d1, d2)
+        bar.Properties.Maximum = modes.Length : bar.Position = 0
+        Dim n = 0
+        For i = 0 To modes.Length - 1
+            If modes(i) = 0 Then n += PbTransfer(d1, d2, "154", PbAccounts(i), True)
+            If modes(i) = 1 Then n += PbAllocate(d1, d2, "154", PbAccounts(i))
+            bar.Position = i + 1
+        Next
+        Return n
+    End Function
+
+    ''' <summary>PbRun over the months from the first (or the month alone) to the month chosen, then tells how many lines it wrote.</summary>
+    Friend Sub PbMonths(ByVal month As ComboBox, ByVal fromFirst As Boolean, ByVal groups As DevExpress.XtraEditors.RadioGroup(), ByVal clear As Boolean, ByVal bar As DevExpress.XtraEditors.ProgressBarControl)
+        If month.SelectedIndex < 0 Then MsgBox("Chưa chọn tháng.", MsgBoxStyle.Exclamation) : Return
+        Dim n = 0, d2 = PbMonth(month)
+        For m = If(fromFirst, 1, d2.Month) To d2.Month
+            Dim d1 As New Date(d2.Year, m, 1)
+            n += PbRun(d1, d1.AddMonths(1).AddDays(-1), groups.Select(Function(g) g.SelectedIndex).ToArray(), clear, bar)
+        Next
+        MsgBox("Đã phân bổ: " & n & " dòng.", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>Carries the month's balance of the credit account to the debit account (per costing object when byObject), in place of the month's earlier lines between the two; refuses an account left empty.</summary>
+    Friend Function PbMonthTransfer(ByVal month As ComboBox, ByVal debit As String, ByVal credit As String, ByVal byObject As Boolean, ByVal bar As DevExpress.XtraEditors.ProgressBarControl) As Integer
+        If debit.Trim() = "" OrElse credit.Trim() = "" Then MsgBox("Chưa nhập tài khoản nợ và tài khoản có.", MsgBoxStyle.Exclamation) : Return 0
+        Dim d1 = PbMonth(month), d2 = d1.AddMonths(1).AddDays(-1)
+        AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND tk_co LIKE @p2 AND ngay_ct >= @p3 AND ngay_ct <= @p4", PbCode, debit.Trim(), credit.Trim() & "%", d1, d2)
+        Dim n = PbTransfer(d1, d2, debit.Trim(), credit.Trim(), byObject)
+        bar.Position = bar.Properties.Maximum
+        Return n
+    End Function
+End Module

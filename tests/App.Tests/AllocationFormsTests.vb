@@ -1,0 +1,87 @@
+Imports App
+
+''' <summary>The cost allocation forms (issue 29), on March 2026: materials issued to costing objects CT1 (600,000) and CT2 (400,000), wages (622, 500,000) and overheads (6271, 300,000) without an object.</summary>
+Public Class AllocationFormsTests
+    Private Shared Sub Seed(Optional ByVal material As Boolean = True)
+        TestDatabase.Create("pb")
+        G.Von_bang_ngay = #3/31/2026#
+        TestDatabase.Exec("INSERT INTO Dm_dtgt (Ma_dtgt, Ten_dtgt, Tk) VALUES ('CT1', N'Công trình 1', '154'), ('CT2', N'Công trình 2', '154')")
+        If material Then
+            Line(#3/5/2026#, "621", "152", 600000, "CT1")
+            Line(#3/6/2026#, "621", "152", 400000, "CT2")
+        End If
+        Line(#3/25/2026#, "622", "334", 500000, Nothing)
+        Line(#3/28/2026#, "6271", "214", 300000, Nothing)
+    End Sub
+
+    Private Shared Sub Line(ngay As Date, tkNo As String, tkCo As String, amount As Decimal, dtgt As String)
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien, ma_dtgt) VALUES ('PX', 'PX1', @p0, @p1, @p2, @p3, @p4)", ngay, tkNo, tkCo, amount, dtgt)
+    End Sub
+
+    ''' <summary>The messages of the last Run.</summary>
+    Private Shared Refusals As List(Of String)
+
+    ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the allocation lines written (credit account, object, amount).</summary>
+    Private Shared Function Run(f As Form, button As Button, ParamArray sets() As Object) As String()
+        Using boxes As New MessageBoxes(), shown = f
+            f.Show()
+            For i = 0 To sets.Length - 1 Step 2
+                Dim c = sets(i), v = sets(i + 1)
+                If TypeOf c Is CheckBox Then
+                    c.Checked = v
+                ElseIf TypeOf v Is Integer Then
+                    c.SelectedIndex = v
+                Else
+                    c.Text = v
+                End If
+            Next
+            button.PerformClick()
+            Refusals = boxes.Texts
+        End Using
+        Return TestDatabase.Table("SELECT tk_no, tk_co, ma_dtgt, so_tien FROM Ct WHERE ma_ct = 'PB' ORDER BY tk_co, ma_dtgt").Rows.Cast(Of DataRow)().
+            Select(Function(r) String.Format("{0}/{1} {2} {3:0}", r(0), r(1), r(2), r(3))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ProductionCostsGoToTheObjectsBy621()
+        Seed()
+        Dim f As New AllocationProcessForm()
+        Dim t = Run(f, f.ProcessButton, f.MonthEdit, 2, f.AllocationMode622, 1, f.AllocationMode627, 1)
+        Assert.Equal({"154/621 CT1 600000", "154/621 CT2 400000", "154/622 CT1 300000", "154/622 CT2 200000", "154/6271 CT1 180000", "154/6271 CT2 120000"}, t)
+        Dim f2 As New AllocationProcessForm()
+        Assert.Equal(t, Run(f2, f2.ProcessButton, f2.MonthEdit, 2, f2.AllocationMode622, 1, f2.AllocationMode627, 1))
+    End Sub
+
+    <Fact>
+    Public Sub AllocationWithoutDirectMaterialIsRefused()
+        Seed(False)
+        Dim f As New AllocationProcessForm()
+        Assert.Empty(Run(f, f.ProcessButton, f.MonthEdit, 2, f.AllocationMode622, 1, f.AllocationMode627, 2))
+        Assert.Contains("622", Refusals(0))
+    End Sub
+
+    <Fact>
+    Public Sub ByAccountFormCarriesTheDirectCostsAndLeavesTheOthers()
+        Seed()
+        Dim f As New AllocationForm2()
+        Assert.Equal({"154/621 CT1 600000", "154/621 CT2 400000"}, Run(f, f.BtnProcess, f.CboMonth, 2, f.OptAllocation622, 2, f.OptAllocation627, 2))
+    End Sub
+
+    <Fact>
+    Public Sub TransferBetweenTwoAccountsCarriesTheMonthsBalance()
+        Seed()
+        Dim f As New AllocationForm7()
+        Assert.Equal({"632/6271  300000"}, Run(f, f.ProcessButton, f.MonthComboBox, 2, f.DebitAccountEdit, "632", f.CreditAccountEdit, "627", f.AllocationOptions, 1))
+        Dim f8 As New AllocationForm8()
+        Assert.Equal({"154/621 CT1 600000", "154/621 CT2 400000", "632/6271  300000"}, Run(f8, f8.Cmd_Xuly, f8.MonthCombo, 2, f8.CreditAccountEdit, "621"))
+        Assert.Equal("Đã kết chuyển: 2 dòng", f8.InfoLabel.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TransferWithoutAnAccountIsRefused()
+        Seed()
+        Dim f As New AllocationForm8()
+        Assert.Empty(Run(f, f.Cmd_Xuly, f.MonthCombo, 2, f.DebitAccountEdit, ""))
+        Assert.Contains("tài khoản", Refusals(0))
+    End Sub
+End Class
