@@ -39,4 +39,45 @@ Public NotInheritable Class AllocationDialog
         AddHandler OkButton.Click, AddressOf OkButton_Click
         AddHandler ProgressBar.Enter, AddressOf ProgressBar_Enter
     End Sub
+    Private Sub AllocationDialog_Load(ByVal sender As Object, ByVal e As EventArgs)
+        MonthComboBox.SelectedIndex = G.Von_bang_ngay.Month - 1
+    End Sub
+
+    Private Sub AllocationDialog_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        If cnn IsNot Nothing Then cnn.Dispose()
+    End Sub
+
+    Private Sub MonthComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthComboBox, FromDateEdit, ToDateEdit)
+        StrThang = (MonthComboBox.SelectedIndex + 1).ToString("00") : StrNam = G.Von_bang_ngay.Year.ToString()
+        PeriodEdit.Text = StrThang & "/" & StrNam
+    End Sub
+
+    Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        OkButton.Focus()
+    End Sub
+
+    ''' <summary>Allocates 621, 622 and 627 of the dates as the option groups say, then reports per account the costs that arose (less allocations), what was allocated and, when asked, the difference.</summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ProgressTaskLabel.Text = PbRange(FromDateEdit, ToDateEdit, {Allocation621Options.SelectedIndex, Allocation622Options.SelectedIndex, Allocation627Options.SelectedIndex}, True, ProgressBar)
+        If ProgressTaskLabel.Text = "" Then Return
+        StrTu_ngay = FromDateEdit.Text : StrDen_ngay = ToDateEdit.Text
+        Dim cost(3), done(3) As Decimal
+        For i = 0 To 2
+            dt = AccQuery("SELECT SUM(CASE WHEN tk_no LIKE @p0 AND ma_ct <> @p1 THEN so_tien ELSE 0 END), SUM(CASE WHEN tk_co LIKE @p0 AND ma_ct = @p1 THEN so_tien ELSE 0 END) FROM Ct WHERE ngay_ct >= @p2 AND ngay_ct <= @p3",
+                          {PbAccounts(i) & "%", PbCode, AccDate(FromDateEdit), AccDate(ToDateEdit)})
+            cost(i) = If(IsDBNull(dt.Rows(0)(0)), 0D, CDec(dt.Rows(0)(0))) : done(i) = If(IsDBNull(dt.Rows(0)(1)), 0D, CDec(dt.Rows(0)(1)))
+            cost(3) += cost(i) : done(3) += done(i)
+        Next
+        Dim rows = {({CostCreditEdit, CostLaborEdit, CostProductionEdit, CostTotalEdit}), ({ScopeCreditEdit, ScopeLaborEdit, ScopeProductionEdit, ScopeTotalEdit}), ({VerifyCreditEdit, VerifyLaborEdit, VerifyProductionEdit, VerifyTotalEdit})}
+        For c = 0 To 3
+            rows(0)(c).Text = cost(c).ToString("N0") : rows(1)(c).Text = done(c).ToString("N0")
+            rows(2)(c).Text = If(VerifyValueCheck.Checked, (cost(c) - done(c)).ToString("N0"), "")
+        Next
+        MainTabs.SelectedTabPage = SecondTab
+    End Sub
 End Class

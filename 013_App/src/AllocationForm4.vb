@@ -20,4 +20,30 @@ Public NotInheritable Class AllocationForm4
         AddHandler OkButton.Click, AddressOf OkButton_Click
         AddHandler ProgressBar.Enter, AddressOf ProgressBar_Enter
     End Sub
+
+    Private Sub AllocationForm4_Load(ByVal sender As Object, ByVal e As EventArgs)
+        MonthCombo.SelectedIndex = G.Von_bang_ngay.Month - 1
+        StageText.Text = "1"
+    End Sub
+
+    Private Sub AllocationForm4_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If db IsNot Nothing Then db.Dispose()
+    End Sub
+
+    Private Sub MonthCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthCombo, FromDateText, ToDateText)
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        OkButton.Focus()
+    End Sub
+
+    ''' <summary>Allocates 621, 622 and 627 of the stage's dates to the costing objects, each as its option group says.</summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ProcessNameLabel.Text = PbRange(FromDateText, ToDateText, {Allocation621Option.SelectedIndex, Allocation622Option.SelectedIndex, Allocation627Option.SelectedIndex}, True, ProgressBar)
+    End Sub
 End Class

@@ -134,4 +134,12 @@ Friend Module CostAllocation
         bar.Position = bar.Properties.Maximum
         Return n
     End Function
+    ''' <summary>PbRun over the dates of two boxes (dd/MM/yyyy); gives the count of lines written as a message, or "" when the dates are refused.</summary>
+    Friend Function PbRange(ByVal fromBox As Control, ByVal toBox As Control, ByVal modes As Integer(), ByVal clear As Boolean, ByVal bar As DevExpress.XtraEditors.ProgressBarControl) As String
+        Dim d1, d2 As Date
+        If Not Date.TryParseExact(fromBox.Text.Trim(), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, d1) OrElse Not Date.TryParseExact(toBox.Text.Trim(), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, d2) OrElse d2 < d1 Then
+            MsgBox("Từ ngày, đến ngày (dd/MM/yyyy) không hợp lệ.", MsgBoxStyle.Exclamation) : Return ""
+        End If
+        Return "Đã phân bổ: " & PbRun(d1, d2, modes, clear, bar) & " dòng"
+    End Function
 End Module

@@ -23,4 +23,26 @@ Public NotInheritable Class SupplementDialog
         AddHandler Prg.Enter, AddressOf Prg_Enter
     End Sub
 
+
+    Private Sub SupplementDialog_Load(ByVal sender As Object, ByVal e As EventArgs)
+        MonthComboBox.SelectedIndex = G.Von_bang_ngay.Month - 1
+    End Sub
+
+    Private Sub MonthComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        AccSetMonth(MonthComboBox, FromDateEdit, ToDateEdit)
+    End Sub
+
+    Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub Prg_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        OkButton.Focus()
+    End Sub
+
+    ''' <summary>Adds allocation vouchers for what the dates' costs still hold (or deletes the dates' allocation and makes it again).</summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim s = PbRange(FromDateEdit, ToDateEdit, {0, 1, 1}, SupplementTypeGroup.SelectedIndex = 1, Prg)
+        If s <> "" Then LabelControl1.Text = s
+    End Sub
 End Class

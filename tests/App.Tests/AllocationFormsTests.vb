@@ -42,6 +42,8 @@ Public Class AllocationFormsTests
             Select(Function(r) String.Format("{0}/{1} {2} {3:0}", r(0), r(1), r(2), r(3))).ToArray()
     End Function
 
+    Private Shared ReadOnly Full As String() = {"154/621 CT1 600000", "154/621 CT2 400000", "154/622 CT1 300000", "154/622 CT2 200000", "154/6271 CT1 180000", "154/6271 CT2 120000"}
+
     <Fact>
     Public Sub ProductionCostsGoToTheObjectsBy621()
         Seed()
@@ -83,5 +85,54 @@ Public Class AllocationFormsTests
         Dim f As New AllocationForm8()
         Assert.Empty(Run(f, f.Cmd_Xuly, f.MonthCombo, 2, f.DebitAccountEdit, ""))
         Assert.Contains("tài khoản", Refusals(0))
+    End Sub
+
+    <Fact>
+    Public Sub DateRangeAndStageFormsAllocateTheirDatesAgain()
+        Seed()
+        Dim f As New AllocationForm6()
+        Assert.Equal(Full.Take(4), Run(f, f.CmdOk, f.FromDateEdit, "01/03/2026", f.ToDateEdit, "26/03/2026"))
+        Dim f2 As New DateRangeForm2()
+        Assert.Equal(Full, Run(f2, f2.OkButton))
+        Dim f3 As New PeriodProcessForm2()
+        Assert.Equal(Full, Run(f3, f3.OkButton))
+        Dim f4 As New AllocationProcessForm2()
+        Assert.Equal(Full, Run(f4, f4.ProcessButton))
+    End Sub
+
+    <Fact>
+    Public Sub SupplementAddsOnlyWhatIsLeft()
+        Seed()
+        Dim f As New AllocationForm6()
+        Run(f, f.CmdOk, f.FromDateEdit, "01/03/2026", f.ToDateEdit, "26/03/2026")
+        Dim d As New SupplementDialog()
+        Assert.Equal(Full, Run(d, d.OkButton, d.SupplementTypeGroup, 0))
+    End Sub
+
+    <Fact>
+    Public Sub PeriodAndStageFormsFollowTheirOptionGroups()
+        Seed()
+        Dim f As New AllocationForm3()
+        Assert.Equal(Full.Take(4), Run(f, f.OkButton, f.Allocation622Option, 1, f.Allocation627Option, 2))
+        Dim f4 As New AllocationForm4()
+        Assert.Equal(Full.Take(2).Concat(Full.Skip(4)), Run(f4, f4.OkButton, f4.Allocation622Option, 0, f4.Allocation627Option, 1))
+    End Sub
+
+    <Fact>
+    Public Sub DatesOutOfOrderAreRefused()
+        Seed()
+        Dim f As New AllocationForm4()
+        Assert.Empty(Run(f, f.OkButton, f.FromDateText, "31/03/2026", f.ToDateText, "01/03/2026"))
+        Assert.Contains("ngày", Refusals(0))
+    End Sub
+
+    <Fact>
+    Public Sub ReportShowsCostsAllocatedAndLeft()
+        Seed()
+        Dim f As New AllocationDialog()
+        Assert.Equal(Full.Take(4), Run(f, f.OkButton, f.Allocation622Options, 1, f.Allocation627Options, 2))
+        Assert.Equal({"1,000,000", "500,000", "300,000", "1,800,000"}, {f.CostCreditEdit.Text, f.CostLaborEdit.Text, f.CostProductionEdit.Text, f.CostTotalEdit.Text})
+        Assert.Equal({"1,000,000", "500,000", "0", "1,500,000"}, {f.ScopeCreditEdit.Text, f.ScopeLaborEdit.Text, f.ScopeProductionEdit.Text, f.ScopeTotalEdit.Text})
+        Assert.Equal({"0", "0", "300,000", "300,000"}, {f.VerifyCreditEdit.Text, f.VerifyLaborEdit.Text, f.VerifyProductionEdit.Text, f.VerifyTotalEdit.Text})
     End Sub
 End Class
