@@ -85,17 +85,17 @@ Friend Module CostAllocation
         Return n
     End Function
 
-    ''' <summary>Allocates the balance of acct's accounts to the costing objects in proportion to their direct material cost (621 debits) of the period; refuses without one.</summary>
-    Friend Function PbAllocate(ByVal d1 As Date, ByVal d2 As Date, ByVal debit As String, ByVal acct As String) As Integer
-        Dim basis = AccQuery("SELECT ma_dtgt, SUM(so_tien) AS v FROM Ct WHERE tk_no LIKE @p0 AND ma_dtgt <> '' AND ma_ct <> @p1 AND ngay_ct >= @p2 AND ngay_ct <= @p3 GROUP BY ma_dtgt ORDER BY ma_dtgt", {"621%", PbCode, d1, d2})
-        Dim total = basis.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r("v"))), n = 0
+    ''' <summary>Allocates the balance of acct's accounts to the costing objects in proportion to a basis (object, weight), by default their direct material cost (621 debits) of the period; refuses without one.</summary>
+    Friend Function PbAllocate(ByVal d1 As Date, ByVal d2 As Date, ByVal debit As String, ByVal acct As String, Optional ByVal basis As DataTable = Nothing) As Integer
+        If basis Is Nothing Then basis = AccQuery("SELECT ma_dtgt, SUM(so_tien) AS v FROM Ct WHERE tk_no LIKE @p0 AND ma_dtgt <> '' AND ma_ct <> @p1 AND ngay_ct >= @p2 AND ngay_ct <= @p3 GROUP BY ma_dtgt ORDER BY ma_dtgt", {"621%", PbCode, d1, d2})
+        Dim total = basis.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r(1))), n = 0
         For Each g In PbBalances(d1, d2, acct).Rows.Cast(Of DataRow)().GroupBy(Function(r) CStr(r("Tk")))
             Dim v = g.Sum(Function(r) CDec(r("Du"))), rest = v
             If v = 0 Then Continue For
-            If total = 0 Then MsgBox("Chưa có chi phí NVL trực tiếp (621) theo đối tượng giá thành để phân bổ TK " & g.Key & ".", MsgBoxStyle.Exclamation) : Return n
+            If total = 0 Then MsgBox("Chưa có tiêu thức (chi phí NVL trực tiếp 621 hay hệ số) theo đối tượng giá thành để phân bổ TK " & g.Key & ".", MsgBoxStyle.Exclamation) : Return n
             For i = 0 To basis.Rows.Count - 1
-                Dim part = If(i = basis.Rows.Count - 1, rest, Math.Round(v * CDec(basis.Rows(i)("v")) / total, 0))
-                PbLine(d2, debit, g.Key, CStr(basis.Rows(i)("ma_dtgt")), part) : rest -= part : n += 1
+                Dim part = If(i = basis.Rows.Count - 1, rest, Math.Round(v * CDec(basis.Rows(i)(1)) / total, 0))
+                PbLine(d2, debit, g.Key, CStr(basis.Rows(i)(0)), part) : rest -= part : n += 1
             Next
         Next
         Return n

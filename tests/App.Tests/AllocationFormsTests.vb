@@ -38,6 +38,11 @@ Public Class AllocationFormsTests
             button.PerformClick()
             Refusals = boxes.Texts
         End Using
+        Return Lines()
+    End Function
+
+    ''' <summary>The allocation lines in the database: debit/credit account, object, amount.</summary>
+    Private Shared Function Lines() As String()
         Return TestDatabase.Table("SELECT tk_no, tk_co, ma_dtgt, so_tien FROM Ct WHERE ma_ct = 'PB' ORDER BY tk_co, ma_dtgt").Rows.Cast(Of DataRow)().
             Select(Function(r) String.Format("{0}/{1} {2} {3:0}", r(0), r(1), r(2), r(3))).ToArray()
     End Function
@@ -134,5 +139,19 @@ Public Class AllocationFormsTests
         Assert.Equal({"1,000,000", "500,000", "300,000", "1,800,000"}, {f.CostCreditEdit.Text, f.CostLaborEdit.Text, f.CostProductionEdit.Text, f.CostTotalEdit.Text})
         Assert.Equal({"1,000,000", "500,000", "0", "1,500,000"}, {f.ScopeCreditEdit.Text, f.ScopeLaborEdit.Text, f.ScopeProductionEdit.Text, f.ScopeTotalEdit.Text})
         Assert.Equal({"0", "0", "300,000", "300,000"}, {f.VerifyCreditEdit.Text, f.VerifyLaborEdit.Text, f.VerifyProductionEdit.Text, f.VerifyTotalEdit.Text})
+    End Sub
+
+    <Fact>
+    Public Sub CoefficientsShareTheAccountChosen()
+        Seed()
+        Dim f As New AllocationForm()
+        Using f
+            f.Show()
+            CType(f.PnkGrid.DataSource, DataTable).Rows(0)("He_so") = 3
+            f.PhanBoOption.SelectedIndex = 2
+            f.ProcessButton.PerformClick()
+            Assert.Equal({225000D, 75000D}, CType(f.CtuPbGrid.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("so_tien"))).ToArray())
+        End Using
+        Assert.Equal({"154/6271 CT1 225000", "154/6271 CT2 75000"}, Lines())
     End Sub
 End Class
