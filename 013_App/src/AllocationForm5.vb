@@ -32,4 +32,29 @@ Partial Public NotInheritable Class AllocationForm5
     Public Sub New()
         InitializeComponent()
     End Sub
+    Private Sub AllocationForm5_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        MonthComboBox.SelectedIndex = G.Von_bang_ngay.Month - 1
+    End Sub
+
+    Private Sub MonthComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MonthComboBox.SelectedIndexChanged
+        AccSetMonth(MonthComboBox, FromDateTextBox, ToDateTextBox)
+        PeriodTextBox.Text = (MonthComboBox.SelectedIndex + 1).ToString("00") & "/" & G.Von_bang_ngay.Year
+    End Sub
+
+    Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click
+        Close()
+    End Sub
+
+    Private Sub HelpButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HelpButton.Click
+        MsgBox("Chọn kỳ, nhóm tài khoản cần phân bổ và cách phân bổ của từng tài khoản, rồi bấm Thực hiện: chứng từ phân bổ cũ của kỳ được xoá và lập lại.", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>Allocates the accounts of the group chosen (621, 622 and 627; 621 alone; 622 and 627) as their option groups say; the others are left.</summary>
+    Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OkButton.Click
+        intValue = RadioGroup1.SelectedIndex
+        Dim modes = {Allocation621Group.SelectedIndex, Allocation622Group.SelectedIndex, Allocation627Group.SelectedIndex}
+        If intValue = 1 Then modes(1) = 2 : modes(2) = 2
+        If intValue = 2 Then modes(0) = 2
+        TaskNameLabel.Text = PbRange(FromDateTextBox, ToDateTextBox, modes, True, ProgressBar)
+    End Sub
 End Class

@@ -119,6 +119,8 @@ Public Class AllocationFormsTests
         Seed()
         Dim f As New AllocationForm3()
         Assert.Equal(Full.Take(4), Run(f, f.OkButton, f.Allocation622Option, 1, f.Allocation627Option, 2))
+        Dim f5 As New AllocationForm5()
+        Assert.Equal(Full.Skip(2), Run(f5, f5.OkButton, f5.RadioGroup1, 2, f5.Allocation622Group, 1, f5.Allocation627Group, 1))
         Dim f4 As New AllocationForm4()
         Assert.Equal(Full.Take(2).Concat(Full.Skip(4)), Run(f4, f4.OkButton, f4.Allocation622Option, 0, f4.Allocation627Option, 1))
     End Sub
