@@ -54,6 +54,12 @@ Friend Module CostAllocation
         Next
     End Sub
 
+    ''' <summary>The costing account that allocations debit: AllocationEditForm's setting, 154 by default.</summary>
+    Friend Function PbDebit() As String
+        Dim tk = FGetSetting(SetDB, "Tk_154")
+        Return If(tk = "", "154", tk)
+    End Function
+
     Friend Function PbMonth(ByVal month As ComboBox) As Date
         Return New Date(G.Von_bang_ngay.Year, Math.Max(month.SelectedIndex, 0) + 1, 1)
     End Function
@@ -107,8 +113,8 @@ Friend Module CostAllocation
         bar.Properties.Maximum = modes.Length : bar.Position = 0
         Dim n = 0
         For i = 0 To modes.Length - 1
-            If modes(i) = 0 Then n += PbTransfer(d1, d2, "154", PbAccounts(i), True)
-            If modes(i) = 1 Then n += PbAllocate(d1, d2, "154", PbAccounts(i))
+            If modes(i) = 0 Then n += PbTransfer(d1, d2, PbDebit(), PbAccounts(i), True)
+            If modes(i) = 1 Then n += PbAllocate(d1, d2, PbDebit(), PbAccounts(i))
             bar.Position = i + 1
         Next
         Return n

@@ -156,4 +156,17 @@ Public Class AllocationFormsTests
         End Using
         Assert.Equal({"154/6271 CT1 225000", "154/6271 CT2 75000"}, Lines())
     End Sub
+
+    <Fact>
+    Public Sub SettingsChooseTheCostingAccount()
+        Seed()
+        Dim e As New AllocationEditForm()
+        Run(e, e.BtnSave, e.TxtAccount154, "1541")
+        Dim f As New AllocationProcessForm2()
+        Assert.Equal(Full.Select(Function(x) x.Replace("154/", "1541/")), Run(f, f.ProcessButton))
+        Dim e2 As New AllocationEditForm()
+        Run(e2, e2.BtnSave, e2.TxtAccount154, "155", e2.TxtAmount622, "1")
+        Assert.Contains("thứ tự", Refusals(0))
+        Assert.Equal("1541", CStr(TestDatabase.Scalar("SELECT Gia_Tri FROM HT_ThietLap WHERE Ma_Thiet_Lap = 'Tk_154'")))
+    End Sub
 End Class
