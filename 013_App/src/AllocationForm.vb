@@ -25,7 +25,7 @@ Public NotInheritable Class AllocationForm
     End Sub
 
     Private Sub AllocationForm_Load(ByVal sender As Object, ByVal e As EventArgs)
-        Tb_phanbo = AccQuery("SELECT Ma_dtgt, Ten_dtgt, 1.0 AS He_so FROM Dm_dtgt ORDER BY Ma_dtgt", {})
+        Tb_phanbo = AccQuery("SELECT Ma_dtgt, Ten_dtgt, COALESCE(Ty_le, 1.0) AS He_so FROM Dm_dtgt ORDER BY Ma_dtgt", {})
         For Each c As DataColumn In Tb_phanbo.Columns
             c.ReadOnly = c.ColumnName <> "He_so"
         Next

@@ -21,13 +21,15 @@ Public Class AllocationFormsTests
     ''' <summary>The messages of the last Run.</summary>
     Private Shared Refusals As List(Of String)
 
-    ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the allocation lines written (credit account, object, amount).</summary>
+    ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...; a button and anything to click it), clicks the button and gives the allocation lines written (credit account, object, amount).</summary>
     Private Shared Function Run(f As Form, button As Button, ParamArray sets() As Object) As String()
         Using boxes As New MessageBoxes(), shown = f
             f.Show()
             For i = 0 To sets.Length - 1 Step 2
                 Dim c = sets(i), v = sets(i + 1)
-                If TypeOf c Is CheckBox Then
+                If TypeOf c Is Button Then
+                    c.PerformClick()
+                ElseIf TypeOf c Is CheckBox Then
                     c.Checked = v
                 ElseIf TypeOf v Is Integer Then
                     c.SelectedIndex = v
@@ -168,5 +170,18 @@ Public Class AllocationFormsTests
         Run(e2, e2.BtnSave, e2.TxtAccount154, "155", e2.TxtAmount622, "1")
         Assert.Contains("thứ tự", Refusals(0))
         Assert.Equal("1541", CStr(TestDatabase.Scalar("SELECT Gia_Tri FROM HT_ThietLap WHERE Ma_Thiet_Lap = 'Tk_154'")))
+    End Sub
+
+    <Fact>
+    Public Sub RatesOfTheWorksBecomeTheCoefficients()
+        Seed()
+        Dim f As New AllocationRateForm()
+        Run(f, f.SaveButton, f.ContractLookUp, "CT2", f.RateTextBox, "80", f.Cmd_Tiep, 0, f.ContractLookUp, "CT1", f.RateTextBox, "30", f.Cmd_Tiep, 0)
+        Assert.Contains("100%", Refusals(0))
+        Dim f2 As New AllocationRateForm()
+        Run(f2, f2.SaveButton, f2.CopyButton, 0)
+        Assert.Equal({60D, 40D}, TestDatabase.Table("SELECT Ty_le FROM Dm_dtgt ORDER BY Ma_dtgt").Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0))).ToArray())
+        Dim a As New AllocationForm()
+        Assert.Equal({"154/6271 CT1 180000", "154/6271 CT2 120000"}, Run(a, a.ProcessButton, a.PhanBoOption, 2))
     End Sub
 End Class

@@ -346,3 +346,6 @@ CREATE TABLE Bao_hanh (Imei nvarchar(50) NOT NULL PRIMARY KEY, Ma_vt nvarchar(30
   Tk nvarchar(20) NULL, So_hd nvarchar(20) NULL, Ma_kh nvarchar(20) NULL, Noi_dung nvarchar(500) NULL, Ghi_chu nvarchar(255) NULL, Ngay_nhap datetime NULL,
   Ngay_xuat datetime NULL, Ngay_ban datetime NULL, Han_bh datetime NULL)
 GO
+-- Cost allocation (issue 29): each work's allocation rate in % (AllocationRateForm), the coefficients' default (AllocationForm).
+ALTER TABLE Dm_dtgt ADD Ty_le decimal(18, 6) NULL
+GO
