@@ -184,4 +184,16 @@ Public Class AllocationFormsTests
         Dim a As New AllocationForm()
         Assert.Equal({"154/6271 CT1 180000", "154/6271 CT2 120000"}, Run(a, a.ProcessButton, a.PhanBoOption, 2))
     End Sub
+
+    <Fact>
+    Public Sub ProductRatiosOfTheMonthAreKept()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('TP1', N'Thành phẩm 1', 'cái')")
+        Dim f As New ProductRatioForm()
+        Run(f, f.SaveButton, f.ProductLookup, "TP1", f.RateEdit, "1.5", f.SaveButton, 0, f.RateEdit, "0.4")
+        Assert.Contains("Tỷ lệ", Refusals(0))
+        Dim r = TestDatabase.Table("SELECT Thang, Ma_dtpn, Ma_vt, Ty_le FROM Ty_le_ytcp").Rows(0)
+        Assert.Equal({"202603", "", "TP1"}, {CStr(r(0)), CStr(r(1)), CStr(r(2))})
+        Assert.Equal(0.4D, CDec(r(3)))
+    End Sub
 End Class
