@@ -196,4 +196,16 @@ Public Class AllocationFormsTests
         Assert.Equal({"202603", "", "TP1"}, {CStr(r(0)), CStr(r(1)), CStr(r(2))})
         Assert.Equal(0.4D, CDec(r(3)))
     End Sub
+
+    <Fact>
+    Public Sub ProductQuantitiesOfTheObjectsAreKept()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('TP1', N'Thành phẩm 1', 'cái')")
+        Dim f As New ProductQuantityForm()
+        Run(f, f.SaveButton, f.TargetCodeLookUp, "CT1", f.ProductCodeLookUp, "TP1", f.SaveButton, 0, f.QuantityEdit, "10", f.PriceEdit, "5000")
+        Assert.Contains("số lượng", Refusals(0))
+        Dim r = TestDatabase.Table("SELECT Thang, Giai_doan, Ma_dtgt, Ma_vt, So_luong, Thanh_tien FROM Sl_thanh_pham").Rows(0)
+        Assert.Equal({"202603", "1", "CT1", "TP1"}, {CStr(r(0)), CStr(r(1)), CStr(r(2)), CStr(r(3))})
+        Assert.Equal({10D, 50000D}, {CDec(r(4)), CDec(r(5))})
+    End Sub
 End Class

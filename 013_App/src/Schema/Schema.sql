@@ -349,3 +349,7 @@ GO
 -- Cost allocation (issue 29): each work's allocation rate in % (AllocationRateForm), the coefficients' default (AllocationForm).
 ALTER TABLE Dm_dtgt ADD Ty_le decimal(18, 6) NULL
 GO
+-- Finished products' quantities per costing object, month and phase, with price, customer and contract (ProductQuantityForm).
+CREATE TABLE Sl_thanh_pham (Thang nvarchar(6) NOT NULL, Giai_doan int NOT NULL, Ma_dtgt nvarchar(20) NOT NULL, Ma_vt nvarchar(30) NOT NULL, So_luong decimal(18, 3) NOT NULL,
+  Don_gia decimal(18, 2) NULL, Thanh_tien decimal(18, 2) NULL, Ma_kh nvarchar(20) NULL, So_hop_dong nvarchar(30) NULL, Ngay_hop_dong datetime NULL, PRIMARY KEY (Thang, Giai_doan, Ma_dtgt, Ma_vt))
+GO
