@@ -93,18 +93,32 @@ Friend Module CostAllocation
 
     ''' <summary>Allocates the balance of acct's accounts to the costing objects in proportion to a basis (object, weight), by default their direct material cost (621 debits) of the period; refuses without one.</summary>
     Friend Function PbAllocate(ByVal d1 As Date, ByVal d2 As Date, ByVal debit As String, ByVal acct As String, Optional ByVal basis As DataTable = Nothing) As Integer
-        If basis Is Nothing Then basis = AccQuery("SELECT ma_dtgt, SUM(so_tien) AS v FROM Ct WHERE tk_no LIKE @p0 AND ma_dtgt <> '' AND ma_ct <> @p1 AND ngay_ct >= @p2 AND ngay_ct <= @p3 GROUP BY ma_dtgt ORDER BY ma_dtgt", {"621%", PbCode, d1, d2})
-        Dim total = basis.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r(1))), n = 0
+        If basis Is Nothing Then basis = PbBasis(d1, d2)
+        Dim n = 0
         For Each g In PbBalances(d1, d2, acct).Rows.Cast(Of DataRow)().GroupBy(Function(r) CStr(r("Tk")))
-            Dim v = g.Sum(Function(r) CDec(r("Du"))), rest = v
+            Dim v = g.Sum(Function(r) CDec(r("Du")))
             If v = 0 Then Continue For
-            If total = 0 Then MsgBox("Chưa có tiêu thức (chi phí NVL trực tiếp 621 hay hệ số) theo đối tượng giá thành để phân bổ TK " & g.Key & ".", MsgBoxStyle.Exclamation) : Return n
-            For i = 0 To basis.Rows.Count - 1
-                Dim part = If(i = basis.Rows.Count - 1, rest, Math.Round(v * CDec(basis.Rows(i)(1)) / total, 0))
-                PbLine(d2, debit, g.Key, CStr(basis.Rows(i)(0)), part) : rest -= part : n += 1
-            Next
+            Dim k = PbSplit(d2, debit, g.Key, v, basis)
+            If k = 0 Then Return n
+            n += k
         Next
         Return n
+    End Function
+
+    ''' <summary>The costing objects' direct material cost (621 debits) of the period: the default basis.</summary>
+    Friend Function PbBasis(ByVal d1 As Date, ByVal d2 As Date) As DataTable
+        Return AccQuery("SELECT ma_dtgt, SUM(so_tien) AS v FROM Ct WHERE tk_no LIKE @p0 AND ma_dtgt <> '' AND ma_ct <> @p1 AND ngay_ct >= @p2 AND ngay_ct <= @p3 GROUP BY ma_dtgt ORDER BY ma_dtgt", {"621%", PbCode, d1, d2})
+    End Function
+
+    ''' <summary>Writes amount from credit to debit split over the basis's objects (object, weight), the last taking what rounding leaves; refuses an empty basis.</summary>
+    Friend Function PbSplit(ByVal d As Date, ByVal debit As String, ByVal credit As String, ByVal amount As Decimal, ByVal basis As DataTable) As Integer
+        Dim total = basis.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r(1))), rest = amount
+        If total = 0 Then MsgBox("Chưa có tiêu thức (chi phí NVL trực tiếp 621 hay hệ số) theo đối tượng giá thành để phân bổ TK " & credit & ".", MsgBoxStyle.Exclamation) : Return 0
+        For i = 0 To basis.Rows.Count - 1
+            Dim part = If(i = basis.Rows.Count - 1, rest, Math.Round(amount * CDec(basis.Rows(i)(1)) / total, 0))
+            PbLine(d, debit, credit, CStr(basis.Rows(i)(0)), part) : rest -= part
+        Next
+        Return basis.Rows.Count
     End Function
 
     ''' <summary>621, 622 and 627 of the period to 154, each as its option group says (0 per object, 1 by 621, 2 left); first deletes the period's allocation when asked.</summary>

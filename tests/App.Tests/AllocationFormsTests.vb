@@ -208,4 +208,14 @@ Public Class AllocationFormsTests
         Assert.Equal({"202603", "1", "CT1", "TP1"}, {CStr(r(0)), CStr(r(1)), CStr(r(2)), CStr(r(3))})
         Assert.Equal({10D, 50000D}, {CDec(r(4)), CDec(r(5))})
     End Sub
+
+    <Fact>
+    Public Sub PrepaidExpensesAreSpreadOverTheMonthsLeft()
+        Seed()
+        Line(#1/10/2026#, "242", "111", 1200000, Nothing)
+        Dim f As New ExpenseAllocationForm()
+        Assert.Equal({"627/242 CT1 72000", "627/242 CT2 48000"}, Run(f, f.SelectAllCostsButton, f.ListCostsButton, 0))
+        Dim f2 As New ExpenseAllocationForm()
+        Assert.Equal({"627/242 CT1 50000", "627/242 CT2 50000"}, Run(f2, f2.SelectAllCostsButton, f2.WholeYearCheck, True, f2.AllocationMarkOptions, 1))
+    End Sub
 End Class
