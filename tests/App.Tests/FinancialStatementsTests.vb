@@ -122,4 +122,11 @@ Public Class FinancialStatementsTests
         Assert.Equal({500000D, 500000D}, Amounts(t, "Ps_no"))
         Assert.Equal({500000D, 500000D}, Amounts(t, "Ps_co"))
     End Sub
+    <Fact>
+    Public Sub MergedReportMergesSubAccountsIntoTheirLevelOneAccount()
+        Dim f As New MergeReportForm()
+        Dim t = Run(f, f.OkButton, f.MonthComboBox, 2)
+        Assert.Equal({"111", "112", "131", "156", "333", "411", "511", "632", "642", ""}, Col(t, "Ma"))
+        Assert.Equal(100000D, Amounts(t, "Dc_cuoi")(4))
+    End Sub
 End Class
