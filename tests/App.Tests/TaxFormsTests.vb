@@ -110,4 +110,29 @@ Public Class TaxFormsTests
         Assert.Contains("1100000", text)
         Assert.DoesNotContain("PN0003", text)
     End Sub
+
+    <Fact>
+    Public Sub VatListsGoToExcelSalesAndPurchases()
+        Seed()
+        Dim folder = NewExcelFolder()
+        Dim f As New VatReportForm()
+        Run(f, Sub() f.ExportExcelButton.PerformClick())
+        Dim sales = WorkbookText(IO.Path.Combine(folder, "bang_ke_ban_ra.xls")), purchases = WorkbookText(IO.Path.Combine(folder, "bang_ke_mua_vao.xls"))
+        Assert.Contains("|HD0001|001|", sales)
+        Assert.DoesNotContain("PN0003", sales)
+        Assert.Contains("|PN0003|003|", purchases)
+        Assert.Contains("15000", purchases)
+    End Sub
+
+    <Fact>
+    Public Sub VatListsWithNoListTickedAreRefused()
+        Seed()
+        Dim f As New VatReportForm()
+        Dim said = Run(f, Sub()
+                              f.OutInvoiceCheck.Checked = False
+                              f.InInvoiceCheck.Checked = False
+                              f.ExportExcelButton.PerformClick()
+                          End Sub)
+        Assert.Equal({"Chọn bảng kê bán ra hoặc mua vào."}, said)
+    End Sub
 End Class
