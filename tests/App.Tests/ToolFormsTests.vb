@@ -246,4 +246,30 @@ Public Class ToolFormsTests
             Assert.Equal(12.0F, items.MainGrid.ColumnHeadersDefaultCellStyle.Font.Size)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub PrintGridFormatGoesToTheFocusedColumnAndTheGridIsKeptAndNoGridIsRefused()
+        Seed()
+        Using boxes As New MessageBoxes()
+            Using f As New GridFormatDialog()
+                f.Show() : CType(f.AcceptButton, Button).PerformClick()
+            End Using
+            Assert.Single(boxes.Texts)
+        End Using
+        Using items As New ItemListForm()
+            items.Show()
+            Using f As New GridFormatDialog()
+                f.Show()
+                f.TitleEditor.Text = "Mã hàng" : f.WidthEditor.Text = "120" : f.GridBackColorEditor.Text = "LightYellow"
+                CType(f.AcceptButton, Button).PerformClick()
+            End Using
+            Assert.Equal("Mã hàng", items.MainGridView.Columns(0).Caption)
+            Assert.Equal(120, items.MainGridView.Columns(0).Width)
+            Assert.Equal(Drawing.Color.LightYellow.ToArgb(), items.MainGrid.DefaultCellStyle.BackColor.ToArgb())
+            Using f As New GridFormatDialog()
+                f.Show()
+                Assert.Equal("LightYellow", f.GridBackColorEditor.Text)
+            End Using
+        End Using
+    End Sub
 End Class
