@@ -272,4 +272,20 @@ Public Class ToolFormsTests
             End Using
         End Using
     End Sub
+
+    <Fact>
+    Public Sub CatalogFromAnotherDatabaseAddsTheCodesMissingHereAndRefusesNoSource()
+        Dim src = TestDatabase.Create("src")
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('VT01', N'Khác', 'kg'), ('VT09', N'Nhôm', 'kg')")
+        Seed()
+        Using f As New DataSourceImportForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.CmdXuLy.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.DataSourceRadio.EditValue = src : f.CategoryRadio.SelectedIndex = 2
+            f.CmdXuLy.PerformClick()
+        End Using
+        Dim t = TestDatabase.Table("SELECT Ma_vt, Ten_vt FROM dmvt ORDER BY Ma_vt")
+        Assert.Equal({"VT01|Thép", "VT02|Sắt", "VT09|Nhôm"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+    End Sub
 End Class
