@@ -1,3 +1,5 @@
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class KtgtctListForm
     Inherits System.Windows.Forms.Form
@@ -12,6 +14,24 @@ Partial Class KtgtctListForm
     End Sub
 
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Grid_Ktgtct = New GridControl()
+        Grid_Ktgtct_View = New GridView()
+        SuspendLayout()
+        Grid_Ktgtct.Bounds = New Rectangle(0, 0, 720, 400)
+        Grid_Ktgtct.Dock = DockStyle.Fill
+        Grid_Ktgtct.MainView = Grid_Ktgtct_View
+        ClientSize = New Size(720, 400)
+        KeyPreview = True
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Danh sách giá thành công trình"
+        Controls.AddRange(New Control() {Grid_Ktgtct})
+        Name = "KtgtctListForm"
+        ResumeLayout(False)
+        PerformLayout()
+    End Sub
 
     Friend WithEvents Grid_Ktgtct As DevExpress.XtraGrid.GridControl
     Friend WithEvents Grid_Ktgtct_View As DevExpress.XtraGrid.Views.Grid.GridView

@@ -82,4 +82,51 @@ Public Class CostFormsTests
         Assert.Null(Run(f, f.PrintButton, f.AccountListEdit, ""))
         Assert.Equal({"Chưa chọn tài khoản"}, Refusals)
     End Sub
+
+    <Fact>
+    Public Sub CostBookByTemplateSumsEachCostingObject()
+        Dim f As New VoucherPrintForm5()
+        Dim t = Run(f, f.PrintButton, f.txt_Matk, "621", f.TemplateOptions, 1, f.SingleOrMultiOptions, 1)
+        Assert.Equal({"SP1", "SP2", ""}, Col(t, "Ma"))
+        Assert.Equal({1000000D, 3000000D, 4000000D}, Amounts(t, "Ps_no"))
+    End Sub
+
+    <Fact>
+    Public Sub CostBookByTemplateForOneObjectNeedsTheObject()
+        Dim f As New VoucherPrintForm5()
+        Assert.Null(Run(f, f.PrintButton, f.txt_Matk, "621"))
+        Assert.Equal({"Chưa chọn đối tượng tập hợp chi phí"}, Refusals)
+    End Sub
+
+    <Fact>
+    Public Sub ProjectCostingListSumsEachProjectsCostsOfTheYear()
+        Seed()
+        Using f As New KtgtctListForm()
+            f.Show()
+            Dim t = CType(f.Grid_Ktgtct.DataSource, DataTable)
+            Assert.Equal({"VV1", "VV2"}, Col(t, "ma_vv"))
+            Assert.Equal({1500000D, 3000000D}, Amounts(t, "Cp_nvl"))
+            Assert.Equal({2100000D, 3000000D}, Amounts(t, "Tong"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OpeningWorkInProgressIsKeptByObjectAndStage()
+        Seed()
+        Using boxes As New MessageBoxes(), f As New DebtEntryForm()
+            f.Show()
+            f.TargetLookUp.EditValue = "SP1" : f.StageLookUp.EditValue = "202603"
+            f.DdDnNlEdit.Text = "100000" : f.DdDnNcEdit.Text = "20000" : f.DdDnSxcEdit.Text = "5000"
+            f.CmdSave.PerformClick()
+            f.DdDnNlEdit.Text = "150000"
+            f.CmdSave.PerformClick()
+            f.CmdNextDt.PerformClick()
+            f.CmdSave.PerformClick()
+            Assert.Equal({"Chưa chọn đối tượng hoặc giai đoạn"}, boxes.Texts)
+            Assert.Equal(1, CType(f.DebtGrid.DataSource, DataTable).Rows.Count)
+        End Using
+        Dim t = TestDatabase.Table("SELECT Giai_doan, Ma_dtgt, Dd_nvl, Dd_tong FROM Dd_dau_ky")
+        Assert.Equal({"202603", "SP1"}, {t.Rows(0)(0), t.Rows(0)(1)})
+        Assert.Equal({150000D, 175000D}, {CDec(t.Rows(0)(2)), CDec(t.Rows(0)(3))})
+    End Sub
 End Class

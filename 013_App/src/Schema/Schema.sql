@@ -352,4 +352,7 @@ GO
 -- Finished products' quantities per costing object, month and phase, with price, customer and contract (ProductQuantityForm).
 CREATE TABLE Sl_thanh_pham (Thang nvarchar(6) NOT NULL, Giai_doan int NOT NULL, Ma_dtgt nvarchar(20) NOT NULL, Ma_vt nvarchar(30) NOT NULL, So_luong decimal(18, 3) NOT NULL,
   Don_gia decimal(18, 2) NULL, Thanh_tien decimal(18, 2) NULL, Ma_kh nvarchar(20) NULL, So_hop_dong nvarchar(30) NULL, Ngay_hop_dong datetime NULL, PRIMARY KEY (Thang, Giai_doan, Ma_dtgt, Ma_vt))
+-- Cost books and product costing (issue 26): the opening work in progress of each costing object at a stage (yyyyMM), by cost element (DebtEntryForm).
+CREATE TABLE Dd_dau_ky (Giai_doan nvarchar(10) NOT NULL, Ma_dtgt nvarchar(20) NOT NULL, Dd_nvl decimal(18, 2) NOT NULL DEFAULT 0,
+  Dd_nc decimal(18, 2) NOT NULL DEFAULT 0, Dd_sxc decimal(18, 2) NOT NULL DEFAULT 0, Dd_tong decimal(18, 2) NOT NULL DEFAULT 0, PRIMARY KEY (Giai_doan, Ma_dtgt))
 GO
