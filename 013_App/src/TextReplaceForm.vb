@@ -44,10 +44,11 @@ Public NotInheritable Class TextReplaceForm
         Dim columncoutcot As Integer
         Dim progress As Integer
         ProgressBar.Position = 0
-        strBanggoc = Replace(Tool.Prpstring(strActiveServerTable, 4, "].["), "[ACCESS_", "")
-        strCotgoc = "[" & Tool.Prpstring(strActiveServerTable, 5, "].[")
-        strServerTable = strActiveServerTable
-        rs_Get_normal("select top 1 " & strCotgoc & " from " & strServerTable, adoConnection)
+        ' The table and column chosen in the table list (its name and strActiveServerField).
+        strXacdinhbangcanxuatdenexcel()
+        ' The copy the count below is checked against: made from the table before its first replace.
+        If AccQuery("SELECT name FROM sysobjects WHERE name = @p0", {strBanggoc & "_BACKUP"}).Rows.Count = 0 Then AccExec("SELECT * INTO [" & strBanggoc & "_BACKUP] FROM " & strServerTable)
+        rs_Get_normal("select " & strCotgoc & " from " & strServerTable, adoConnection)
         rowcount = rs.RecordCount
         rs.Close()
 

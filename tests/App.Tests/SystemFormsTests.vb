@@ -136,6 +136,27 @@ Public Class SystemFormsTests
     End Sub
 
     <Fact>
+    Public Sub TextReplaceReplacesInTheChosenColumnAfterABackupAndNotWhenTheBackupDiffers()
+        TestDatabase.Create("txt")
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt) VALUES ('VT01', N'Thép lá'), ('VT02', N'Thép ống')")
+        TestDatabase.Exec("INSERT INTO [_OTHER_CATEGORIES] (Ma_BN, Bang) VALUES ('1', N'Thép')")
+        strActiveServerTable = "[localhost].[x].[dbo].[dmvt]" : strActiveServerField = "Ten_vt"
+        Using f As New TextReplaceForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.FindTextBox.Text = "Thép" : f.ReplaceTextBox.Text = "Tôn"
+            f.ProcessButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            Assert.Equal(2, TestDatabase.Scalar("SELECT COUNT(*) FROM dmvt WHERE Ten_vt LIKE N'Tôn %'"))
+            Assert.Equal("Tôn", TestDatabase.Scalar("SELECT Bang FROM [_OTHER_CATEGORIES]"))
+            Assert.Equal(2, TestDatabase.Scalar("SELECT COUNT(*) FROM dmvt_BACKUP WHERE Ten_vt LIKE N'Thép %'"))
+            TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt) VALUES ('VT03', N'Tôn cuộn')")
+            f.FindTextBox.Text = "Tôn" : f.ReplaceTextBox.Text = "Inox"
+            f.ProcessButton.PerformClick()
+        End Using
+        Assert.Equal(0, TestDatabase.Scalar("SELECT COUNT(*) FROM dmvt WHERE Ten_vt LIKE 'Inox%'"))
+    End Sub
+
+    <Fact>
     Public Sub CacheCleanupDeletesTheChosenWorkbooksOnlyAndRefusesNone()
         TestDatabase.Create("cache")
         Dim folder = NewExcelFolder()

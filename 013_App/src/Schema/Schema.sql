@@ -356,3 +356,6 @@ CREATE TABLE Sl_thanh_pham (Thang nvarchar(6) NOT NULL, Giai_doan int NOT NULL, 
 CREATE TABLE Dd_dau_ky (Giai_doan nvarchar(10) NOT NULL, Ma_dtgt nvarchar(20) NOT NULL, Dd_nvl decimal(18, 2) NOT NULL DEFAULT 0,
   Dd_nc decimal(18, 2) NOT NULL DEFAULT 0, Dd_sxc decimal(18, 2) NOT NULL DEFAULT 0, Dd_tong decimal(18, 2) NOT NULL DEFAULT 0, PRIMARY KEY (Giai_doan, Ma_dtgt))
 GO
+-- The question categories of the survey tools, whose codes TextReplaceForm replaces with the text it replaces in a column.
+CREATE TABLE [_OTHER_CATEGORIES] (Ma_BN nvarchar(20) NULL, MA_CAUHOI nvarchar(50) NULL, Ma_LUAN nvarchar(100) NULL, Ma_KHAC nvarchar(100) NULL, Bang nvarchar(100) NULL, MA_BANG nvarchar(100) NULL)
+GO
