@@ -26,27 +26,37 @@ Public Class AccountFormsTests
     ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...), clicks print and gives the rows of the report shown (its preview closed).</summary>
     Friend Shared Function Print(f As Form, button As Button, ParamArray sets() As Object) As DataTable
         Seed()
+        Return RunReport(f, button, sets)
+    End Function
+
+    Friend Shared Refusals As List(Of String)
+
+    ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...), clicks the button, keeps the messages shown (Refusals) and gives the rows of the report shown (its preview closed), or Nothing.</summary>
+    Friend Shared Function RunReport(f As Form, button As Button, ParamArray sets() As Object) As DataTable
         AccountForms.AccLastReport = Nothing
-        Using f
+        Using boxes As New MessageBoxes(), shown = f
             f.Show()
             For i = 0 To sets.Length - 1 Step 2
                 Dim c = sets(i), v = sets(i + 1)
                 If TypeOf c Is CheckBox Then
                     c.Checked = v
-                ElseIf TypeOf c Is DevExpress.XtraEditors.RadioGroup Then
+                ElseIf TypeOf c Is Infragistics.Win.UltraWinEditors.UltraOptionSet Then
+                    c.CheckedIndex = v
+                ElseIf TypeOf v Is Integer AndAlso (TypeOf c Is ComboBox OrElse TypeOf c Is DevExpress.XtraEditors.RadioGroup OrElse TypeOf c Is DevExpress.XtraEditors.ComboBoxEdit) Then
                     c.SelectedIndex = v
-                ElseIf TypeOf c Is ComboBox Then
+                ElseIf TypeOf c Is DevExpress.XtraEditors.GridLookUpEdit Then
                     c.EditValue = v
                 Else
                     c.Text = v
                 End If
             Next
             button.PerformClick()
+            Refusals = boxes.Texts
         End Using
         For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
             p.Close()
         Next
-        Return CType(AccountForms.AccLastReport.DataSource, DataTable)
+        Return If(AccountForms.AccLastReport Is Nothing, Nothing, CType(AccountForms.AccLastReport.DataSource, DataTable))
     End Function
 
     Friend Shared Function Col(t As DataTable, name As String) As String()

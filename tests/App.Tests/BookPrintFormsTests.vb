@@ -1,4 +1,5 @@
 Imports App
+Imports App.Tests.AccountFormsTests
 
 ''' <summary>The account-book print forms (issue 20), each on a database of its own: a chart of accounts and vouchers of February and March 2026.</summary>
 Public Class BookPrintFormsTests
@@ -23,35 +24,7 @@ Public Class BookPrintFormsTests
     ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the rows of the report shown (its preview closed).</summary>
     Private Shared Function Print(f As Form, button As Button, ParamArray sets() As Object) As DataTable
         Seed()
-        AccountForms.AccLastReport = Nothing
-        Using f
-            f.Show()
-            For i = 0 To sets.Length - 1 Step 2
-                Dim c = sets(i), v = sets(i + 1)
-                If TypeOf c Is CheckBox Then
-                    c.Checked = v
-                ElseIf TypeOf c Is DevExpress.XtraEditors.RadioGroup OrElse TypeOf c Is DevExpress.XtraEditors.ComboBoxEdit Then
-                    c.SelectedIndex = v
-                ElseIf TypeOf c Is ComboBox Then
-                    c.EditValue = v
-                Else
-                    c.Text = v
-                End If
-            Next
-            button.PerformClick()
-        End Using
-        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
-            p.Close()
-        Next
-        Return If(AccountForms.AccLastReport Is Nothing, Nothing, CType(AccountForms.AccLastReport.DataSource, DataTable))
-    End Function
-
-    Private Shared Function Col(t As DataTable, name As String) As String()
-        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), "", Convert.ToString(r(name)))).ToArray()
-    End Function
-
-    Private Shared Function Amounts(t As DataTable, name As String) As Decimal()
-        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), 0D, CDec(r(name)))).ToArray()
+        Return RunReport(f, button, sets)
     End Function
 
     Private Shared Function Title() As String

@@ -1,4 +1,5 @@
 Imports App
+Imports App.Tests.AccountFormsTests
 
 ''' <summary>The stock, warehouse and lot books (issue 21) on stock vouchers of February and March 2026: two warehouses, two items, a customer.</summary>
 Public Class StockFormsTests
@@ -22,44 +23,11 @@ Public Class StockFormsTests
                           soCt, ngay, tkNo, tkCo, vt, kho, qty, amount, kh, lo)
     End Sub
 
-    ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the rows of the report shown (its preview closed).</summary>
-    Public Shared Function Print(f As Form, button As Button, ParamArray sets() As Object) As DataTable
-        AccountForms.AccLastReport = Nothing
-        Using f
-            f.Show()
-            For i = 0 To sets.Length - 1 Step 2
-                Dim c = sets(i), v = sets(i + 1)
-                If TypeOf c Is CheckBox Then
-                    c.Checked = v
-                ElseIf TypeOf c Is DevExpress.XtraEditors.RadioGroup Then
-                    c.SelectedIndex = v
-                ElseIf TypeOf c Is DevExpress.XtraEditors.GridLookUpEdit Then
-                    c.EditValue = v
-                Else
-                    c.Text = v
-                End If
-            Next
-            button.PerformClick()
-        End Using
-        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
-            p.Close()
-        Next
-        Return If(AccountForms.AccLastReport Is Nothing, Nothing, CType(AccountForms.AccLastReport.DataSource, DataTable))
-    End Function
-
-    Public Shared Function Col(t As DataTable, name As String) As String()
-        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), "", Convert.ToString(r(name)))).ToArray()
-    End Function
-
-    Public Shared Function Amounts(t As DataTable, name As String) As Decimal()
-        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), 0D, CDec(r(name)))).ToArray()
-    End Function
-
     <Fact>
     Public Sub StockCardRunsTheItemsQuantityInTheWarehouse()
         Seed()
         Dim f As New StockReportForm2()
-        Dim t = Print(f, f.Cmd_In, f.txt_Mahh, "VT01", f.WarehouseEdit, "K1")
+        Dim t = RunReport(f, f.Cmd_In, f.txt_Mahh, "VT01", f.WarehouseEdit, "K1")
         Assert.Equal({"", "PN0002", "PX0004", ""}, Col(t, "so_ct"))
         Assert.Equal({0D, 10D, 6D, 6D}, Amounts(t, "Sl_ton"))
     End Sub
@@ -68,7 +36,7 @@ Public Class StockFormsTests
     Public Sub SummaryGivesEachItemsOpeningInOutAndClosingStock()
         Seed()
         Dim f As New InventorySummaryForm()
-        Dim t = Print(f, f.OkButton)
+        Dim t = RunReport(f, f.OkButton)
         Assert.Equal({"VT01", "VT02", ""}, Col(t, "Ma"))
         Assert.Equal({0D, 3D, 3D}, Amounts(t, "Sl_dau"))
         Assert.Equal({11D, 2D, 13D}, Amounts(t, "Sl_cuoi"))
@@ -79,7 +47,7 @@ Public Class StockFormsTests
     Public Sub DetailBookPrintsEveryItemOfTheAccountOneAfterAnother()
         Seed()
         Dim f As New ReportPrintForm5()
-        Dim t = Print(f, f.PrintButton, f.MultiPrintRadioGroup, 1)
+        Dim t = RunReport(f, f.PrintButton, f.MultiPrintRadioGroup, 1)
         Assert.Equal({"", "PN0002", "PN0003", "PX0004", "", "", "PX0006", ""}, Col(t, "so_ct"))
         Assert.Equal({0D, 10D, 15D, 11D, 11D, 3D, 2D, 2D}, Amounts(t, "Sl_ton"))
     End Sub
@@ -88,7 +56,7 @@ Public Class StockFormsTests
     Public Sub IssueListKeepsTheCustomersIssuesFromStock()
         Seed()
         Dim f As New WarehouseStockExportForm()
-        Dim t = Print(f, f.CmdOk, f.CheckAllMaKh, False, f.CboMakh, "KH01")
+        Dim t = RunReport(f, f.CmdOk, f.CheckAllMaKh, False, f.CboMakh, "KH01")
         Assert.Equal({"PX0004", ""}, Col(t, "so_ct"))
         Assert.Equal({4D, 4D}, Amounts(t, "Sl_co"))
     End Sub
@@ -96,21 +64,22 @@ Public Class StockFormsTests
     <Fact>
     Public Sub BooksRefuseAMissingItemOrAccount()
         Seed()
-        Using boxes As New MessageBoxes()
-            Dim f1 As New StockReportForm2()
-            Assert.Null(Print(f1, f1.Cmd_In))
-            Dim f2 As New InventorySummaryForm()
-            Assert.Null(Print(f2, f2.OkButton, f2.MaterialStockText, "", f2.ProductStockText, ""))
-            Dim f3 As New WarehouseStockExportForm()
-            Assert.Null(Print(f3, f3.CmdOk, f3.TxtDstkKtdm, ""))
-            Assert.Equal(3, boxes.Texts.Count)
-        End Using
+        Dim f1 As New StockReportForm2()
+        Assert.Null(RunReport(f1, f1.Cmd_In))
+        Assert.Single(Refusals)
+        Dim f2 As New InventorySummaryForm()
+        Assert.Null(RunReport(f2, f2.OkButton, f2.MaterialStockText, "", f2.ProductStockText, ""))
+        Assert.Single(Refusals)
+        Dim f3 As New WarehouseStockExportForm()
+        Assert.Null(RunReport(f3, f3.CmdOk, f3.TxtDstkKtdm, ""))
+        Assert.Single(Refusals)
     End Sub
+
     <Fact>
     Public Sub GoodsByWarehouseAndCustomerCarryTheirRevenue()
         Seed()
         Dim f As New ReportSelectionForm()
-        Dim t = Print(f, f.CmdOk)
+        Dim t = RunReport(f, f.CmdOk)
         Assert.Equal({"VT02", "VT01", ""}, Col(t, "ma_vt"))
         Assert.Equal({"K1", "K1", ""}, Col(t, "ma_kho"))
         Assert.Equal({0D, 600000D, 600000D}, Amounts(t, "Doanh_thu"))
@@ -183,7 +152,7 @@ Public Class StockFormsTests
         SeedLots()
         Voucher("PX0009", #3/20/2026#, "632", "156", "VT01", "K1", 4, 400000, lo:="L1")
         Dim f As New LotStockPrintForm()
-        Dim t = Print(f, f.Cmd_In)
+        Dim t = RunReport(f, f.Cmd_In)
         Assert.Equal({"L1", "L1", "L1", "L1", "L2", "L2", "L2"}, Col(t, "so_lo"))
         Assert.Equal({"", "PN0007", "PX0009", "", "", "PN0008", ""}, Col(t, "so_ct"))
         Assert.Equal({0D, 10D, 6D, 6D, 0D, 5D, 5D}, Amounts(t, "Sl_ton"))
