@@ -87,4 +87,17 @@ Friend Module CostBooks
         If template = 1 Then Return BookShow(title, subtitle, AccBalances(d1, d2, "s.Tk", "k.Ten_tk", " LEFT JOIN dmtk k ON k.Tk = s.Tk", w, a, nt), BalanceColumns, colour)
         Return BookShow(title, subtitle, AccLedger(d1, d2, w, a, nt, True, "s.ngay_ct, s.so_ct, s.Tk"), CostColumns, colour)
     End Function
+
+    Friend ReadOnly ElementColumns As String() = {"Ma|Mã|70", "Ten|Tên|150", "Cp_nvl|CP NVL trực tiếp|95", "Cp_nc|CP nhân công|95", "Cp_sxc|CP sản xuất chung|95", "Tong|Tổng chi phí|100"}
+
+    ''' <summary>The costs (debits of 621, 622 and 627 in Ct c, costing object g) from d1 to d2 under where, one row per key: materials, labour, overheads and their total (foreign currency when nt); a total row last.</summary>
+    Friend Function CostElements(ByVal d1 As Date, ByVal d2 As Date, ByVal key As String, ByVal name As String, ByVal where As String, ByVal args As List(Of Object), Optional ByVal nt As Boolean = False) As DataTable
+        Dim v = If(nt, "c.tien_nt", "c.so_tien"), e = Function(tk As String) "SUM(CASE WHEN c.tk_no LIKE '" & tk & "%' THEN " & v & " ELSE 0 END) AS "
+        Dim t = AccQuery("SELECT " & key & " AS Ma, MAX(" & name & ") AS Ten, " & e("621") & "Cp_nvl, " & e("622") & "Cp_nc, " & e("627") & "Cp_sxc, SUM(" & v & ") AS Tong FROM Ct c LEFT JOIN Dm_dtgt g ON g.Ma_dtgt = c.ma_dtgt" &
+            " WHERE (c.tk_no LIKE '621%' OR c.tk_no LIKE '622%' OR c.tk_no LIKE '627%') AND c.ngay_ct >= " & AccArg(args, d1) & " AND c.ngay_ct <= " & AccArg(args, d2) & where & " GROUP BY " & key & " ORDER BY " & key, args)
+        Dim tot = t.NewRow() : tot("Ten") = "Cộng"
+        For Each c In {"Cp_nvl", "Cp_nc", "Cp_sxc", "Tong"} : tot(c) = t.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r(c))) : Next
+        t.Rows.Add(tot)
+        Return t
+    End Function
 End Module

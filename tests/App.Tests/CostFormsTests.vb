@@ -129,4 +129,57 @@ Public Class CostFormsTests
         Assert.Equal({"202603", "SP1"}, {t.Rows(0)(0), t.Rows(0)(1)})
         Assert.Equal({150000D, 175000D}, {CDec(t.Rows(0)(2)), CDec(t.Rows(0)(3))})
     End Sub
+
+    <Fact>
+    Public Sub CostReportSumsEachObjectsCostsByElement()
+        Dim f As New ExpenseReportDialog()
+        Dim t = Run(f, f.OkButton)
+        Assert.Equal({"", "SP1", "SP2", ""}, Col(t, "Ma"))
+        Assert.Equal({0D, 600000D, 0D, 600000D}, Amounts(t, "Cp_nc"))
+        Assert.Equal({200000D, 1600000D, 3000000D, 4800000D}, Amounts(t, "Tong"))
+    End Sub
+
+    <Fact>
+    Public Sub CostListByPeriodGoesMonthByMonth()
+        Dim f As New ReportPrintForm8()
+        Dim t = Run(f, f.PrintButton, f.FromDateEdit, "01/02/2026")
+        Assert.Equal({"202602", "202603", ""}, Col(t, "Ma"))
+        Assert.Equal({500000D, 4800000D, 5300000D}, Amounts(t, "Tong"))
+    End Sub
+
+    <Fact>
+    Public Sub CostListInDetailCanKeepToCostsWithoutAnObject()
+        Dim f As New ReportPrintForm8()
+        Dim t = Run(f, f.PrintButton, f.PrintTypeOption, 1, f.AllItemsOption, 1)
+        Assert.Equal({"PC01", ""}, Col(t, "so_ct"))
+        Assert.Equal({200000D, 200000D}, Amounts(t, "so_tien"))
+    End Sub
+
+    ''' <summary>Shows the closing work in progress form on the costs, SP1's opening materials and SP2's half finished; gives the messages.</summary>
+    Private Shared Function ClosingWip(act As Action(Of DataSummaryForm)) As List(Of String)
+        Seed()
+        TestDatabase.Exec("INSERT INTO Dd_dau_ky (Giai_doan, Ma_dtgt, Dd_nvl, Dd_tong) VALUES ('202603', 'SP1', 100000, 100000)")
+        Line("NK01", #3/31/2026#, "155", "154", 1500000, "SP2", Nothing)
+        Using boxes As New MessageBoxes(), f As New DataSummaryForm()
+            f.Show()
+            act(f)
+            f.CmdTinhDdck.PerformClick()
+            Return boxes.Texts
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ClosingWorkInProgressKeepsWhatIsNotFinishedAsNextStagesOpening()
+        Assert.Empty(ClosingWip(Sub(f) f.CmdXlDdTudong.PerformClick()))
+        Dim t = TestDatabase.Table("SELECT Ma_dtgt, Dd_nvl, Dd_nc, Dd_tong FROM Dd_dau_ky WHERE Giai_doan = '202604' ORDER BY Ma_dtgt")
+        Assert.Equal({"SP1", "SP2"}, Col(t, "Ma_dtgt"))
+        Assert.Equal({1100000D, 1500000D}, Amounts(t, "Dd_nvl"))
+        Assert.Equal({1700000D, 1500000D}, Amounts(t, "Dd_tong"))
+    End Sub
+
+    <Fact>
+    Public Sub ClosingWorkInProgressAboveTheCostsIsRefused()
+        Assert.Equal({"Dở dang cuối kỳ lớn hơn chi phí của đối tượng SP2"}, ClosingWip(Sub(f) CType(f.GridNhapDd.DataSource, DataTable).Rows(1)("Ck_nvl") = 3000001))
+        Assert.Equal(0, TestDatabase.Table("SELECT * FROM Dd_dau_ky WHERE Giai_doan = '202604'").Rows.Count)
+    End Sub
 End Class
