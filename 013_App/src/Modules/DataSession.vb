@@ -100,7 +100,8 @@ Module DataSession
     End Sub
 
     Public Sub ConnectADO()
-        If x_Cnn Is Nothing OrElse x_Cnn.State = 0 Then
+        ' Opened again when the login's choice of database changes, as SqlConn is.
+        If x_Cnn Is Nothing OrElse x_Cnn.State = 0 OrElse x_Cnn.ConnectionString <> "Provider=SQLOLEDB;" & ConnectionText() Then
             x_Cnn = New ADODB.Connection()
             x_Cnn.Open("Provider=SQLOLEDB;" & ConnectionText())
         End If
