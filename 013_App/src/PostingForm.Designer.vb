@@ -1,3 +1,4 @@
+Imports DevExpress.XtraEditors
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class PostingForm
     Inherits DevExpress.XtraEditors.XtraForm
@@ -13,6 +14,28 @@ Partial Class PostingForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        LabelControl1 = New LabelControl() : GroupControl2 = New GroupControl() : txt_thang = New ComboBoxEdit() : LabelControl4 = New LabelControl()
+        LabelControl2 = New LabelControl() : txt_tkno = New TextEdit() : Cmd_HachToan = New SimpleButton() : Cmd_Thoat = New SimpleButton() : Prg = New ProgressBarControl()
+        SuspendLayout()
+        LabelControl1.Location = New Point(12, 10) : LabelControl1.Text = "HẠCH TOÁN KHẤU HAO TÀI SẢN CỐ ĐỊNH" : LabelControl1.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        GroupControl2.Bounds = New Rectangle(12, 36, 360, 84) : GroupControl2.Text = "Khấu hao tháng"
+        VcRow(GroupControl2, 10, 24, LabelControl4, 90, "Tháng", txt_thang, 60, Nothing)
+        VcRow(GroupControl2, 10, 50, LabelControl2, 90, "TK nợ (chi phí)", txt_tkno, 80, Nothing)
+        txt_thang.Properties.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
+        Prg.Bounds = New Rectangle(12, 128, 360, 14)
+        Cmd_HachToan.Bounds = New Rectangle(182, 150, 90, 26) : Cmd_HachToan.Text = "Hạch toán"
+        Cmd_Thoat.Bounds = New Rectangle(282, 150, 90, 26) : Cmd_Thoat.Text = "Thoát"
+        ClientSize = New Size(384, 188)
+        Controls.AddRange(New Control() {LabelControl1, GroupControl2, Prg, Cmd_HachToan, Cmd_Thoat})
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Hạch toán khấu hao"
+        Name = "PostingForm"
+        ResumeLayout(False)
+        PerformLayout()
+    End Sub
 
     Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl

@@ -135,4 +135,48 @@ Public Class TaxFormsTests
                           End Sub)
         Assert.Equal({"Chọn bảng kê bán ra hoặc mua vào."}, said)
     End Sub
+
+    <Fact>
+    Public Sub TaxDeclarationPrintsTheMonthsPurchasesSalesAndTheVatDue()
+        Seed()
+        Dim f As New TaxDeclarationPrintForm()
+        Run(f, Sub() f.PrintButton.PerformClick())
+        Assert.Equal({"[23]", "[24]", "[34]", "[35]", "[40]"}, Report().Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Ma"))).ToArray())
+        Assert.Equal({300000D, 15000D, 1000000D, 100000D, 85000D}, Report().Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Gia_tri"))).ToArray())
+    End Sub
+
+    ''' <summary>Fixed assets: TS01 (cost 1,200,000, 100,000 a month from January 2026, expense 6274, depreciation 2141), accounts of the disposal.</summary>
+    Private Shared Sub AssetSeed()
+        TestDatabase.Create("asset")
+        G.Von_bang_ngay = #3/31/2026#
+        For Each a In {"6274", "2141", "211", "811"}
+            TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES (@p0, @p0)", a)
+        Next
+        TestDatabase.Exec("INSERT INTO dmtaisan (Ma_ts, Ten_ts, Nguyen_gia, Kh_thang, Thoi_gian_kh, Ngay_trich, Tk_ts, Tk_cp, Tk_kh) VALUES ('TS01', N'Máy tiện', 1200000, 100000, 12, @p0, '211', '6274', '2141')", #1/1/2026#)
+    End Sub
+
+    <Fact>
+    Public Sub DepreciationOfTheMonthIsPostedAsAVoucher()
+        AssetSeed()
+        Dim f As New PostingForm()
+        Run(f, Sub()
+                   f.txt_thang.SelectedIndex = 2
+                   f.Cmd_HachToan.PerformClick()
+               End Sub)
+        Dim t = TestDatabase.Table("SELECT so_ct, ngay_ct, tk_no, tk_co, so_tien FROM Ct WHERE ma_ct = 'KH'")
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal({"KH0326", "6274", "2141"}, {CStr(t.Rows(0)("so_ct")), CStr(t.Rows(0)("tk_no")), CStr(t.Rows(0)("tk_co"))})
+        Assert.Equal(#3/31/2026#, CDate(t.Rows(0)("ngay_ct")))
+        Assert.Equal(100000D, CDec(t.Rows(0)("so_tien")))
+    End Sub
+
+    <Fact>
+    Public Sub DepreciationOfALockedMonthIsRefused()
+        AssetSeed()
+        TestDatabase.Exec("INSERT INTO BrariTor_ThangDaoDong_Khoa (SoPhieu, Nam_So, Thang, User_ID, ACTIVE) VALUES ('K1', 2026, 3, @p0, 1)", giaidieu.Ten_Nhan_Vien)
+        Dim f As New PostingForm()
+        Dim said = Run(f, Sub() f.Cmd_HachToan.PerformClick())
+        Assert.Equal({"Tháng 03/2026 đã khoá: không được ghi chứng từ vào tháng này."}, said)
+        Assert.Equal(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM Ct")))
+    End Sub
 End Class

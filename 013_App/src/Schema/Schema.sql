@@ -358,4 +358,12 @@ CREATE TABLE Dd_dau_ky (Giai_doan nvarchar(10) NOT NULL, Ma_dtgt nvarchar(20) NO
 GO
 -- The question categories of the survey tools, whose codes TextReplaceForm replaces with the text it replaces in a column.
 CREATE TABLE [_OTHER_CATEGORIES] (Ma_BN nvarchar(20) NULL, MA_CAUHOI nvarchar(50) NULL, Ma_LUAN nvarchar(100) NULL, Ma_KHAC nvarchar(100) NULL, Bang nvarchar(100) NULL, MA_BANG nvarchar(100) NULL)
+-- Fixed assets (issue 28): the catalog (FixedAssetEditForm, AssetDetailForm), depreciation of Kh_thang a month from Ngay_trich,
+-- on top of Lkkh_dau, up to Nguyen_gia; Ngay_ban and Gia_ban once sold (SaleForm).
+CREATE TABLE dmtaisan (Ma_ts nvarchar(30) NOT NULL PRIMARY KEY, Ten_ts nvarchar(200) NOT NULL, Ma_ts_me nvarchar(30) NULL, Ma_nhom nvarchar(20) NULL,
+  Ten_nhom nvarchar(100) NULL, Dvt nvarchar(20) NULL, So_luong decimal(18, 3) NOT NULL DEFAULT 1, Don_gia decimal(18, 2) NOT NULL DEFAULT 0,
+  Ma_nt nvarchar(10) NULL, Ty_gia decimal(18, 2) NOT NULL DEFAULT 0, Nguyen_gia decimal(18, 2) NOT NULL DEFAULT 0, Lkkh_dau decimal(18, 2) NOT NULL DEFAULT 0,
+  Kh_thang decimal(18, 2) NOT NULL DEFAULT 0, Thoi_gian_kh int NOT NULL DEFAULT 0, Co_kh nvarchar(10) NULL, Ngay_mua datetime NULL, Ngay_trich datetime NULL,
+  Doi_tuong_sd nvarchar(100) NULL, Tk_ts nvarchar(20) NULL, Tk_kh nvarchar(20) NULL, Tk_cp nvarchar(20) NULL, Quy_cach nvarchar(100) NULL, Model nvarchar(50) NULL,
+  Nam_sx nvarchar(10) NULL, Nuoc_sx nvarchar(50) NULL, Ky_hieu nvarchar(50) NULL, Ngay_ban datetime NULL, Gia_ban decimal(18, 2) NOT NULL DEFAULT 0)
 GO
