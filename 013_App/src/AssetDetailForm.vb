@@ -87,4 +87,285 @@ Partial Public Class AssetDetailForm
         AddHandler TxtVndKhT01.KeyDown, AddressOf TxtVndKhT01_KeyDown
         AddHandler CmdAuto.Click, AddressOf CmdAuto_Click
     End Sub
+
+    ''' <summary>Each box and the asset's column (dmtaisan) it holds.</summary>
+    Private Function Boxes() As Object()
+        Return {TxtTents, "Ten_ts", TxtMatsMe, "Ma_ts_me", TxtMaNhom, "Ma_nhom", TxtTenNhom, "Ten_nhom", TxtDVT, "Dvt", TxtLuong, "So_luong", TxtDgVnd, "Don_gia", TxtLoaiTien, "Ma_nt",
+            TxtTyGia, "Ty_gia", TxtVndNguyengia, "Nguyen_gia", TxtVndLkkhDauNam, "Lkkh_dau", TxtVndKH1Thang, "Kh_thang", TxtThoiGianKH, "Thoi_gian_kh", TxtCoKh, "Co_kh",
+            TxtNgayMua, "Ngay_mua", TxtNgayTrich, "Ngay_trich", TxtDTSD, "Doi_tuong_sd", TxtTKTS, "Tk_ts", TxtTKCP, "Tk_cp", TxtQuyCach, "Quy_cach", TxtModel, "Model",
+            TxtNamSanXuat, "Nam_sx", TxtNuocSanXuat, "Nuoc_sx", TxtKyHieu, "Ky_hieu"}
+    End Function
+
+    Private Function Months() As Control()
+        Return {TxtVndKhT01, TxtVndKhT02, TxtVndKh_T03, TxtVndKhT04, TxtVndKhT05, TxtVndKhT06, TxtVndKh_T07, TxtVndKhT08, TxtVndKh_T09, TxtVndKh_T10, TxtVndKhT11, TxtVndKhT12}
+    End Function
+
+    Private Sub AssetDetailForm_Load(sender As Object, e As EventArgs)
+        TsLists(GridDMCPCPB, LblMatsMax, {TxtMaTS, TxtMatsMe}, {TxtTKTS, TxtTKCP}, TxtMaNhom, TxtLoaiTien, TxtCoKh)
+        If _assetCode <> "" Then ShowAsset(_assetCode)
+    End Sub
+
+    Private Sub AssetDetailForm_FormClosing(sender As Object, e As FormClosingEventArgs)
+        If CnnString IsNot Nothing Then CnnString.Close()
+    End Sub
+
+    ''' <summary>The asset's details, what is left of its cost, and its depreciation in each month of the working year.</summary>
+    Private Sub ShowAsset(code As String)
+        TxtMaTS.Text = code
+        If TsShow(code, Boxes()) Is Nothing Then CatRefuse("Không có tài sản '" & code & "'.") : Return
+        TxtTentsMe.Text = CatName("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", TxtMatsMe.Text.Trim())
+        TxtVndGtclDauNam.Value = CDec(TxtVndNguyengia.Value) - CDec(TxtVndLkkhDauNam.Value)
+        TsShowMonths(code, Boxes(), Months())
+    End Sub
+
+    ''' <summary>The month's depreciation from the cost, the opening depreciation and the months of its life, and the year's months.</summary>
+    Private Sub CmdAuto_Click(sender As Object, e As EventArgs)
+        TxtVndKH1Thang.Value = TsPerMonth(TxtVndNguyengia.Value, TxtVndLkkhDauNam.Value, TxtThoiGianKH.Value)
+        TsShowMonths(TxtMaTS.Text, Boxes(), Months())
+    End Sub
+
+    ''' <summary>Saves the asset's details (an empty code or name refused).</summary>
+    Private Sub CmdCapnhat_Click(sender As Object, e As EventArgs)
+        If TsWrite(TxtMaTS.Text.Trim(), False, Boxes()) Then ShowAsset(TxtMaTS.Text.Trim())
+    End Sub
+
+    Private Sub CmdCapnhat_Enter(sender As Object, e As EventArgs)
+        CmdCapnhat.BackColor = Color.LightSkyBlue
+    End Sub
+
+    Private Sub CmdCapnhat_Leave(sender As Object, e As EventArgs)
+        CmdCapnhat.BackColor = SystemColors.Control
+    End Sub
+
+    Private Sub CmdThoat_Click(sender As Object, e As EventArgs)
+        Close()
+    End Sub
+
+    ''' <summary>The amount and the cost from the quantity and the unit price, when a price is typed.</summary>
+    Private Sub TxtDgVnd_ValueChanged(sender As Object, e As EventArgs)
+        If CDec(TxtDgVnd.Value) = 0 Then Return
+        TxtTTVND.Value = CDec(TxtLuong.Value) * CDec(TxtDgVnd.Value)
+        TxtVndNguyengia.Value = TxtTTVND.Value
+    End Sub
+
+    Private Sub TxtLuong_ValueChanged(sender As Object, e As EventArgs)
+        TxtDgVnd_ValueChanged(sender, e)
+    End Sub
+
+    ''' <summary>A price in USD: its amount, cost, and the price in VND at the rate.</summary>
+    Private Sub TxtDgUsd_ValueChanged(sender As Object, e As EventArgs)
+        txtTTUSD.Value = CDec(TxtLuong.Value) * CDec(TxtDgUsd.Value) : TxtUsdNguyengia.Value = txtTTUSD.Value
+        If CDec(TxtTyGia.Value) <> 0 Then TxtDgVnd.Value = CDec(TxtDgUsd.Value) * CDec(TxtTyGia.Value)
+    End Sub
+
+    Private Sub TxtUsdKH1Thang_ValueChanged(sender As Object, e As EventArgs)
+        If CDec(TxtTyGia.Value) <> 0 Then TxtVndKH1Thang.Value = CDec(TxtUsdKH1Thang.Value) * CDec(TxtTyGia.Value)
+    End Sub
+
+    Private Sub TxtMaTS_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then ShowAsset(TxtMaTS.Text.Trim())
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtMatsMe_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then TxtTentsMe.Text = CatName("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", TxtMatsMe.Text.Trim())
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtMaNhom_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then TxtTenNhom.Text = CatName("SELECT MAX(Ten_nhom) FROM dmtaisan WHERE Ma_nhom = @p0", TxtMaNhom.Text.Trim())
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub GridDMCPCPB_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter AndAlso TsGridCode(GridDMCPCPB) <> "" Then ShowAsset(TsGridCode(GridDMCPCPB))
+    End Sub
+
+    Private Sub TxtTents_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtDVT_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtTTVND_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtDgVnd_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtLuong_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtTyGia_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub txtTTUSD_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtDgUsd_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtMatsCuoi_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtTentsMe_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtLoaiTien_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub UltraTabControl1_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtMaCt_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtMaytcpNo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtMadtpnCo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtMadtpnNo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtDTSD_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtTKCP_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtTKTS_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtUsdKH1Thang_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtUsdNguyengia_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtCoKh_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtNgayTrich_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtNgayMua_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndGtclDauNam_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndLkkhDauNam_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKH1Thang_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtThoiGianKH_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndNguyengia_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtTenNhom_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtQuyCach_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtModel_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtNamSanXuat_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtNuocSanXuat_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtKyHieu_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKhT12_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKhT11_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKh_T10_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKh_T09_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKhT08_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKh_T07_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKhT06_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKhT05_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKhT04_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKh_T03_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKhT02_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKhT01_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
 End Class

@@ -91,4 +91,308 @@ Public NotInheritable Class FixedAssetEditForm
         AddHandler VndDepreciationMonth01Editor.KeyDown, AddressOf VndDepreciationMonth01Editor_KeyDown
     End Sub
 
+
+    ''' <summary>Each box and the asset's column (dmtaisan) it holds.</summary>
+    Private Function Boxes() As Object()
+        Return {TentsTextBox, "Ten_ts", ParentAssetCodeCombo, "Ma_ts_me", GroupCodeCombo, "Ma_nhom", GroupNameTextBox, "Ten_nhom", TxtDVT, "Dvt", QuantityEditor, "So_luong",
+            UnitPriceVndEditor, "Don_gia", CurrencyCombo, "Ma_nt", ExchangeRateEditor, "Ty_gia", VndOriginalCostEditor, "Nguyen_gia", VndAccumulatedStartEditor, "Lkkh_dau",
+            TxtVndKH1Thang, "Kh_thang", DepreciationPeriodEditor, "Thoi_gian_kh", TxtCo_Kh, "Co_kh", PurchaseDateEditor, "Ngay_mua", DepreciationDateEditor, "Ngay_trich",
+            UsefulLifeTextBox, "Doi_tuong_sd", AssetAccountCombo, "Tk_ts", DepreciationAccountCombo, "Tk_kh", ExpenseAccountCombo, "Tk_cp", SpecificationTextBox, "Quy_cach",
+            ModelTextBox, "Model", txtNamSanXuat, "Nam_sx", CountryOfOriginTextBox, "Nuoc_sx", SymbolTextBox, "Ky_hieu"}
+    End Function
+
+    Private Function Months() As Control()
+        Return {VndDepreciationMonth01Editor, VndDepreciationMonth02Editor, VndDepreciationMonth03Editor, VndDepreciationMonth04Editor, TxtVndKh_T05, TxtVndKh_T06,
+            VndDepreciationMonth07Editor, TxtVndKh_T08, VndDepreciationMonth09Editor, VndDepreciationMonth10Editor, VndDepreciationMonth11Editor, VndDepreciationMonth12Editor}
+    End Function
+
+    Private Sub Lists()
+        TsLists(AssetGrid, MaxAssetCodeLabel, {AssetCodeCombo, ParentAssetCodeCombo}, {AssetAccountCombo, DepreciationAccountCombo, ExpenseAccountCombo, DebitAccountCodeCombo, CreditAccountCodeCombo},
+                GroupCodeCombo, CurrencyCombo, TxtCo_Kh)
+    End Sub
+
+    Private Sub FixedAssetEditForm_Load(sender As Object, e As EventArgs)
+        Lists()
+        CurrencyCombo.Text = "VND" : TxtCo_Kh.Text = "Có" : DepreciationDateEditor.Value = G.Von_bang_ngay
+        If _editCode <> "" Then ShowAsset(_editCode)
+    End Sub
+
+    Private Sub FixedAssetEditForm_FormClosing(sender As Object, e As FormClosingEventArgs)
+        If cnMain IsNot Nothing Then cnMain.Close()
+    End Sub
+
+    ''' <summary>An asset of the catalog into the boxes, to be changed (m_htd 1); a code the catalog lacks is a new asset (m_htd 0).</summary>
+    Private Sub ShowAsset(code As String)
+        AssetCodeCombo.Text = code
+        m_htd = If(TsShow(code, Boxes()) Is Nothing, 0, 1)
+        ParentTentsTextBox.Text = CatName("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", ParentAssetCodeCombo.Text.Trim())
+        VndResidualStartEditor.Value = CDec(VndOriginalCostEditor.Value) - CDec(VndAccumulatedStartEditor.Value)
+        TsShowMonths(code, Boxes(), Months())
+    End Sub
+
+    ''' <summary>Adds the asset (refused when its code is empty or taken, or its name empty) or saves the one shown.</summary>
+    Private Sub UpdateButton_Click(sender As Object, e As EventArgs)
+        Dim code = AssetCodeCombo.Text.Trim()
+        If Not TsWrite(code, m_htd = 0, Boxes()) Then AssetCodeCombo.Focus() : Return
+        Lists()
+        ShowAsset(code)
+    End Sub
+
+    ''' <summary>The month's depreciation from the cost, the opening depreciation and the months of its life, and the year's months.</summary>
+    Private Sub CmdAuto_Click(sender As Object, e As EventArgs)
+        TxtVndKH1Thang.Value = TsPerMonth(VndOriginalCostEditor.Value, VndAccumulatedStartEditor.Value, DepreciationPeriodEditor.Value)
+        VndResidualStartEditor.Value = CDec(VndOriginalCostEditor.Value) - CDec(VndAccumulatedStartEditor.Value)
+        TsShowMonths(AssetCodeCombo.Text, Boxes(), Months())
+    End Sub
+
+    Private Sub ExitButton_Click(sender As Object, e As EventArgs)
+        Close()
+    End Sub
+
+    Private Sub UpdateButton_Enter(sender As Object, e As EventArgs)
+        UpdateButton.BackColor = Color.LightSkyBlue
+    End Sub
+
+    Private Sub UpdateButton_Leave(sender As Object, e As EventArgs)
+        UpdateButton.BackColor = SystemColors.Control
+    End Sub
+
+    ''' <summary>The amount and the cost from the quantity and the unit price, when a price is typed.</summary>
+    Private Sub UnitPriceVndEditor_ValueChanged(sender As Object, e As EventArgs)
+        If CDec(UnitPriceVndEditor.Value) = 0 Then Return
+        TotalVndEditor.Value = CDec(QuantityEditor.Value) * CDec(UnitPriceVndEditor.Value)
+        VndOriginalCostEditor.Value = TotalVndEditor.Value
+    End Sub
+
+    Private Sub QuantityEditor_ValueChanged(sender As Object, e As EventArgs)
+        UnitPriceVndEditor_ValueChanged(sender, e)
+    End Sub
+
+    ''' <summary>A price in USD: its amount, cost, and the price in VND at the rate.</summary>
+    Private Sub UnitPriceUsdEditor_ValueChanged(sender As Object, e As EventArgs)
+        txtTTUSD.Value = CDec(QuantityEditor.Value) * CDec(UnitPriceUsdEditor.Value) : UsdOriginalCostEditor.Value = txtTTUSD.Value
+        If CDec(ExchangeRateEditor.Value) <> 0 Then UnitPriceVndEditor.Value = CDec(UnitPriceUsdEditor.Value) * CDec(ExchangeRateEditor.Value)
+    End Sub
+
+    Private Sub UsdMonthlyDepreciationEditor_ValueChanged(sender As Object, e As EventArgs)
+        If CDec(ExchangeRateEditor.Value) <> 0 Then TxtVndKH1Thang.Value = CDec(UsdMonthlyDepreciationEditor.Value) * CDec(ExchangeRateEditor.Value)
+    End Sub
+
+    Private Sub AssetCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then ShowAsset(AssetCodeCombo.Text.Trim())
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ParentAssetCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then ParentTentsTextBox.Text = CatName("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", ParentAssetCodeCombo.Text.Trim())
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub GroupCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then GroupNameTextBox.Text = CatName("SELECT MAX(Ten_nhom) FROM dmtaisan WHERE Ma_nhom = @p0", GroupCodeCombo.Text.Trim())
+        AccEnterTab(e)
+    End Sub
+
+    ''' <summary>Enter on a row of the catalog shows its asset; Delete takes it out of the catalog, once confirmed.</summary>
+    Private Sub AssetGrid_KeyDown(sender As Object, e As KeyEventArgs)
+        Dim code = TsGridCode(AssetGrid)
+        If code = "" Then Return
+        If e.KeyCode = Keys.Enter Then ShowAsset(code)
+        If e.KeyCode = Keys.Delete AndAlso MsgBox("Xoá tài sản " & code & "?", MsgBoxStyle.OkCancel, "Danh mục") = MsgBoxResult.Ok Then
+            AccExec("DELETE FROM dmtaisan WHERE Ma_ts = @p0", code)
+            Lists()
+        End If
+    End Sub
+
+    Private Sub TentsTextBox_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtDVT_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TotalVndEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub UnitPriceVndEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub QuantityEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ExchangeRateEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub txtTTUSD_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub UnitPriceUsdEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub EndAssetCodeTextBox_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ParentTentsTextBox_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CurrencyCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub UltraTabControl1_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VoucherCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub DebitCompanyCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CreditAccountCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub DebitAccountCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub UsefulLifeTextBox_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub DepreciationAccountCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ExpenseAccountCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub AssetAccountCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub UsdMonthlyDepreciationEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub UsdOriginalCostEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtCo_Kh_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub DepreciationDateEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub PurchaseDateEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndResidualStartEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndAccumulatedStartEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKH1Thang_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub DepreciationPeriodEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndOriginalCostEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub GroupNameTextBox_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub SpecificationTextBox_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub ModelTextBox_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub txtNamSanXuat_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CountryOfOriginTextBox_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub SymbolTextBox_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndDepreciationMonth12Editor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndDepreciationMonth11Editor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndDepreciationMonth10Editor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndDepreciationMonth09Editor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKh_T08_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndDepreciationMonth07Editor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKh_T06_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtVndKh_T05_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndDepreciationMonth04Editor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndDepreciationMonth03Editor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndDepreciationMonth02Editor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub VndDepreciationMonth01Editor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
 End Class

@@ -45,6 +45,110 @@ Public Class SaleForm
         AddHandler QuantityEditor.KeyDown, AddressOf QuantityEditor_KeyDown
     End Sub
 
+
+    Private Sub SaleForm_Load(sender As Object, e As EventArgs)
+        CatCombo(MatsCombo, "SELECT Ma_ts, Ten_ts FROM dmtaisan WHERE Ngay_ban IS NULL ORDER BY Ma_ts")
+        For Each c In {HmAccountCombo, CpAccountCombo, TsAccountCombo}
+            CatCombo(c, SqlAccounts)
+        Next
+        TxtNgayBan.Value = G.Von_bang_ngay
+        If MatCode <> "" Then MatsCombo.Text = MatCode : ShowAsset()
+    End Sub
+
+    Private Sub SaleForm_FormClosing(sender As Object, e As FormClosingEventArgs)
+        If connection IsNot Nothing Then connection.Close()
+    End Sub
+
+    ''' <summary>The asset chosen: its name, unit, quantity and accounts, its depreciation to the sale date and what is left of its cost.</summary>
+    Private Sub ShowAsset()
+        Dim r = TsRow(MatsCombo.Text)
+        If r Is Nothing Then Return
+        TentsText.Text = CStr(r("Ten_ts")) : UnitEditor.Text = Convert.ToString(r("Dvt")) : QuantityEditor.Value = r("So_luong")
+        TsAccountCombo.Text = Convert.ToString(r("Tk_ts")) : HmAccountCombo.Text = If(Convert.ToString(r("Tk_kh")) = "", "214", CStr(r("Tk_kh"))) : CpAccountCombo.Text = "811"
+        KhlkEditor.Value = TsAccumulated(r, TxtNgayBan.Value.Date)
+        RemainingValueEditor.Value = CDec(r("Nguyen_gia")) - CDec(KhlkEditor.Value)
+    End Sub
+
+    Private Sub UpdateButton_Enter(sender As Object, e As EventArgs)
+        ShowAsset()
+    End Sub
+
+    ''' <summary>The sale's amount from the quantity and the unit price in VND, when one is typed.</summary>
+    Private Sub UpdateButton_Click1(sender As Object, e As EventArgs)
+        If CDec(UnitPriceVndEditor.Value) <> 0 Then TotalVndEditor.Value = CDec(QuantityEditor.Value) * CDec(UnitPriceVndEditor.Value)
+    End Sub
+
+    ''' <summary>
+    ''' Disposes of the asset on the sale date: voucher TL takes its cost off the asset account, the depreciation to the depreciation
+    ''' account and what is left to the expense account (811); the asset is marked sold, with the date and the sale's amount.
+    ''' Refused: no asset, one already sold, an account the chart lacks, a locked month.
+    ''' </summary>
+    Private Sub UpdateButton_Click(sender As Object, e As EventArgs)
+        Dim r = TsRow(MatsCombo.Text), d = TxtNgayBan.Value.Date, tkTs = TsAccountCombo.Text.Trim()
+        If VcRefused(If(r Is Nothing, "Chưa chọn tài sản.", If(IsDBNull(r("Ngay_ban")), "", "Tài sản này đã bán ngày " & AccDateText(CDate(r("Ngay_ban"))) & "."))) Then Return
+        ShowAsset()
+        If VcLinesRefused(d, HmAccountCombo.Text.Trim(), CpAccountCombo.Text.Trim(), tkTs) Then Return
+        Dim line = Function(tk As String, amount As Object) New Dictionary(Of String, Object) From {{"ngay_ct", d}, {"kieu_ct", "Thanh lý TSCĐ"},
+            {"dien_giai", "Thanh lý " & CStr(r("Ma_ts")) & " - " & TentsText.Text}, {"tk_no", tk}, {"tk_co", tkTs}, {"so_tien", amount}}
+        VcSave("TL", VcNextNumber("TL"), {line(HmAccountCombo.Text.Trim(), KhlkEditor.Value), line(CpAccountCombo.Text.Trim(), RemainingValueEditor.Value)}.Where(Function(l) CDec(l("so_tien")) <> 0))
+        AccExec("UPDATE dmtaisan SET Ngay_ban = @p1, Gia_ban = @p2 WHERE Ma_ts = @p0", r("Ma_ts"), d, TotalVndEditor.Value)
+        SaleForm_Load(sender, e)
+    End Sub
+
+    Private Sub MatsCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then ShowAsset()
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TxtNgayBan_KeyDown(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then ShowAsset()
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TentsText_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub RemainingValueEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub KhlkEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub UnitPriceEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub HmAccountCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub CpAccountCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TsAccountCombo_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub UnitEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub TotalVndEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub UnitPriceVndEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
+    Private Sub QuantityEditor_KeyDown(sender As Object, e As KeyEventArgs)
+        AccEnterTab(e)
+    End Sub
+
     Private Sub CloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         ' Close raises FormClosing, so SaleForm_FormClosing runs here as well and may cancel the
         ' close.

@@ -179,4 +179,68 @@ Public Class TaxFormsTests
         Assert.Equal({"Tháng 03/2026 đã khoá: không được ghi chứng từ vào tháng này."}, said)
         Assert.Equal(0, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM Ct")))
     End Sub
+
+    <Fact>
+    Public Sub ASaleTakesTheAssetOffItsAccountsAndMarksItSold()
+        AssetSeed()
+        Dim f As New SaleForm()
+        Run(f, Sub()
+                   f.MatsCombo.Text = "TS01"
+                   PressKey(f.MatsCombo, Keys.Enter)
+                   Assert.Equal(300000D, CDec(f.KhlkEditor.Value))
+                   f.UnitPriceVndEditor.Value = 950000D
+                   f.UpdateButton.PerformClick()
+               End Sub)
+        Assert.Equal({"2141|300000", "811|900000"}, TestDatabase.Table("SELECT tk_no, so_tien FROM Ct WHERE ma_ct = 'TL' AND tk_co = '211' ORDER BY tk_no").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & "|" & Format(r(1), "0")).ToArray())
+        Dim a = TestDatabase.Table("SELECT Ngay_ban, Gia_ban FROM dmtaisan").Rows(0)
+        Assert.Equal(#3/31/2026#, CDate(a(0)))
+        Assert.Equal(950000D, CDec(a(1)))
+    End Sub
+
+    <Fact>
+    Public Sub TheAssetCatalogAddsAnAssetAndDeletesOne()
+        AssetSeed()
+        Dim f As New FixedAssetEditForm()
+        Run(f, Sub()
+                   f.AssetCodeCombo.Text = "TS02"
+                   f.TentsTextBox.Text = "Xe tải"
+                   f.QuantityEditor.Value = 2D
+                   f.UnitPriceVndEditor.Value = 1200000D
+                   f.DepreciationPeriodEditor.Value = 24D
+                   f.CmdAuto.PerformClick()
+                   f.UpdateButton.PerformClick()
+                   f.AssetGrid.CurrentCell = f.AssetGrid.Rows(0).Cells(0)
+                   PressKey(f.AssetGrid, Keys.Delete)
+               End Sub)
+        Assert.Equal({"TS02|2400000|100000"}, TestDatabase.Table("SELECT Ma_ts, Nguyen_gia, Kh_thang FROM dmtaisan").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & "|" & Format(r(1), "0") & "|" & Format(r(2), "0")).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub AnAssetCodeAlreadyInTheCatalogIsRefused()
+        AssetSeed()
+        Dim f As New FixedAssetEditForm()
+        Dim said = Run(f, Sub()
+                              f.AssetCodeCombo.Text = "TS01"
+                              f.TentsTextBox.Text = "Máy khác"
+                              f.UpdateButton.PerformClick()
+                          End Sub)
+        Assert.Equal({"Mã này đã có."}, said)
+        Assert.Equal("Máy tiện", CStr(TestDatabase.Scalar("SELECT Ten_ts FROM dmtaisan")))
+    End Sub
+
+    <Fact>
+    Public Sub AnAssetsDetailsShowItsDepreciationByMonthFromItsLife()
+        AssetSeed()
+        Dim f As New AssetDetailForm()
+        Run(f, Sub()
+                   f.TxtMaTS.Text = "TS01"
+                   PressKey(f.TxtMaTS, Keys.Enter)
+                   Assert.Equal("Máy tiện", f.TxtTents.Text)
+                   f.TxtThoiGianKH.Value = 10D
+                   f.CmdAuto.PerformClick()
+                   Assert.Equal({120000D, 120000D, 0D}, {f.TxtVndKhT01.Value, f.TxtVndKh_T10.Value, f.TxtVndKhT11.Value}.Select(Function(v) CDec(v)).ToArray())
+                   f.CmdCapnhat.PerformClick()
+               End Sub)
+        Assert.Equal(120000D, CDec(TestDatabase.Scalar("SELECT Kh_thang FROM dmtaisan")))
+    End Sub
 End Class

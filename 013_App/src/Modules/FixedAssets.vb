@@ -7,7 +7,6 @@ Imports Infragistics.Win.UltraWinEditors
 ''' </summary>
 Friend Module FixedAssets
     Friend Const SqlAssets As String = "SELECT Ma_ts, Ten_ts FROM dmtaisan ORDER BY Ma_ts"
-    Friend Const TsColumns As String = "Ma_ts, Ten_ts, Dvt, So_luong, Nguyen_gia, Kh_thang, Ngay_trich, Ngay_ban"
 
     ''' <summary>The asset of code, Nothing when the catalog lacks it.</summary>
     Friend Function TsRow(code As String) As DataRow
@@ -15,35 +14,59 @@ Friend Module FixedAssets
         Return If(t.Rows.Count = 0, Nothing, t.Rows(0))
     End Function
 
-    ''' <summary>Shows the asset's columns in the boxes ({box, column} each); Nothing (boxes kept) for an unknown code.</summary>
-    Friend Function TsShow(code As String, boxes As Object()()) As DataRow
+    ''' <summary>Shows the asset's columns in the boxes (box, column, box, column...); Nothing (boxes kept) for an unknown code.</summary>
+    Friend Function TsShow(code As String, boxes As Object()) As DataRow
         Dim r = TsRow(code)
         If r Is Nothing Then Return Nothing
-        For Each b In boxes
-            Dim v = r(CStr(b(1)))
-            If TypeOf b(0) Is DateTimePicker Then
-                If Not IsDBNull(v) Then b(0).Value = CDate(v)
-            ElseIf TypeOf b(0) Is UltraNumericEditor Then
-                b(0).Value = If(IsDBNull(v), 0D, v)
+        For i = 0 To boxes.Length - 1 Step 2
+            Dim b = boxes(i), v = r(CStr(boxes(i + 1)))
+            If TypeOf b Is DateTimePicker Then
+                If Not IsDBNull(v) Then b.Value = CDate(v)
+            ElseIf TypeOf b Is UltraNumericEditor Then
+                b.Value = If(IsDBNull(v), 0D, v)
             Else
-                b(0).Text = Convert.ToString(v)
+                b.Text = Convert.ToString(v)
             End If
         Next
         Return r
     End Function
 
+    ''' <summary>The boxes' values by column.</summary>
+    Friend Function TsValues(boxes As Object()) As Dictionary(Of String, Object)
+        Return Enumerable.Range(0, boxes.Length \ 2).ToDictionary(Function(i) CStr(boxes(2 * i + 1)), Function(i) If(TypeOf boxes(2 * i) Is DateTimePicker, CObj(boxes(2 * i).Value.Date),
+            If(TypeOf boxes(2 * i) Is UltraNumericEditor, boxes(2 * i).Value, CObj(boxes(2 * i).Text.Trim()))))
+    End Function
+
     ''' <summary>Writes the boxes into the asset of code, added or changed; an empty code or name, or a new code already there, is refused (False).</summary>
-    Friend Function TsWrite(code As String, isNew As Boolean, boxes As Object()()) As Boolean
-        Dim name = boxes.First(Function(b) CStr(b(1)) = "Ten_ts")(0).Text.Trim()
+    Friend Function TsWrite(code As String, isNew As Boolean, boxes As Object()) As Boolean
+        Dim v = TsValues(boxes), name = CStr(v("Ten_ts"))
         Dim fault = CatFault(code = "" OrElse name = "", isNew AndAlso TsRow(code) IsNot Nothing)
-        If fault <> "" Then Return CatRefuse(If(name = "" AndAlso code <> "", "Chưa nhập tên tài sản.", fault))
-        CatWrite("dmtaisan", 1, New String() {"Ma_ts"}.Concat(boxes.Select(Function(b) CStr(b(1)))).ToArray(),
-                 New Object() {code}.Concat(boxes.Select(Function(b) If(TypeOf b(0) Is DateTimePicker, CObj(b(0).Value.Date), If(TypeOf b(0) Is UltraNumericEditor, b(0).Value, b(0).Text.Trim())))).ToArray())
+        If fault <> "" Then Return CatRefuse(If(code <> "" AndAlso name = "", "Chưa nhập tên tài sản.", fault))
+        CatWrite("dmtaisan", 1, New String() {"Ma_ts"}.Concat(v.Keys).ToArray(), New Object() {code}.Concat(v.Values).ToArray())
         Return True
     End Function
 
-    ''' <summary>Depreciation accumulated to the end of the month of d.</summary>
-    Friend Function TsAccumulated(r As DataRow, d As Date) As Decimal
+    ''' <summary>The catalog in the grid, its greatest code beside; the lists of assets, accounts, groups, currencies and whether to depreciate.</summary>
+    Friend Sub TsLists(grid As DataGridView, maxLabel As Control, assets As ComboBox(), accounts As ComboBox(), group As ComboBox, currency As ComboBox, depreciate As ComboBox)
+        grid.DataSource = AccQuery("SELECT Ma_ts, Ten_ts, Dvt, So_luong, Nguyen_gia, Kh_thang, Ngay_trich, Ngay_ban FROM dmtaisan ORDER BY Ma_ts", {})
+        maxLabel.Text = "Mã lớn nhất: " & VcText("SELECT MAX(Ma_ts) FROM dmtaisan")
+        For Each c In assets
+            CatCombo(c, SqlAssets)
+        Next
+        For Each c In accounts
+            CatCombo(c, SqlAccounts)
+        Next
+        CatCombo(group, "SELECT Ma_nhom, MAX(Ten_nhom) AS Ten_nhom FROM dmtaisan WHERE Ma_nhom <> '' GROUP BY Ma_nhom")
+        If currency.Items.Count = 0 Then currency.Items.AddRange({"VND", "USD"}) : depreciate.Items.AddRange({"Có", "Không"})
+    End Sub
+
+    ''' <summary>The code of the asset in the grid's current row, "" when none.</summary>
+    Friend Function TsGridCode(grid As DataGridView) As String
+        Return If(grid.CurrentRow Is Nothing, "", Convert.ToString(grid.CurrentRow.Cells("Ma_ts").Value))
+    End Function
+
+    ''' <summary>Depreciation accumulated to the end of the month of d (r: the asset's row or values by column).</summary>
+    Friend Function TsAccumulated(r As Object, d As Date) As Decimal
         Dim n = 0
         If Not IsDBNull(r("Ngay_trich")) AndAlso Convert.ToString(r("Co_kh")) <> "Không" Then
             Dim last = If(Not IsDBNull(r("Ngay_ban")) AndAlso CDate(r("Ngay_ban")) < d, CDate(r("Ngay_ban")), d), start = CDate(r("Ngay_trich"))
@@ -53,14 +76,16 @@ Friend Module FixedAssets
     End Function
 
     ''' <summary>Depreciation of the month of d.</summary>
-    Friend Function TsMonth(r As DataRow, d As Date) As Decimal
+    Friend Function TsMonth(r As Object, d As Date) As Decimal
         Return TsAccumulated(r, d) - TsAccumulated(r, New Date(d.Year, d.Month, 1).AddDays(-1))
     End Function
 
-    ''' <summary>Shows the depreciation of each month of the working year in the twelve editors (January first).</summary>
-    Friend Sub TsShowMonths(r As DataRow, months As Control())
+    ''' <summary>Shows the depreciation of each month of the working year, of the asset as the boxes have it, in the twelve editors (January first).</summary>
+    Friend Sub TsShowMonths(code As String, boxes As Object(), months As Control())
+        Dim v = TsValues(boxes), r = TsRow(code)
+        v("Ngay_ban") = If(r Is Nothing, DBNull.Value, r("Ngay_ban"))
         For i = 0 To 11
-            CType(months(i), Object).Value = If(r Is Nothing, 0D, TsMonth(r, New Date(G.Von_bang_ngay.Year, i + 1, 1)))
+            CType(months(i), Object).Value = TsMonth(v, New Date(G.Von_bang_ngay.Year, i + 1, 1))
         Next
     End Sub
 
