@@ -61,6 +61,7 @@ Public NotInheritable Class ImportForm
 #Region " -------------------------------------------------------------- Sub Form_FormClosing "
 
     Private Sub Form_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Con IsNot Nothing Then Con.Dispose()
 
     End Sub
 #End Region
@@ -69,6 +70,9 @@ Public NotInheritable Class ImportForm
 
     Private Sub Form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         strLastDirectory = System.IO.Directory.GetCurrentDirectory
+        Txttendatabase.Text = ConnectionStrings.DatabaseName : TableNameTextBox.Text = "_OTHER_CATEGORIES"
+        Con = NewConnection(Txttendatabase.Text)
+        LoadQuestions()
 
     End Sub
 #End Region
@@ -87,7 +91,26 @@ Public NotInheritable Class ImportForm
 
 #Region " ------------------------------------------------------------------------Press_PreviewKey_Grid1----------------------------------------------------------------------- "
     Private Sub Press_PreviewKey_Grid1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListBox1.KeyDown
+        If e.KeyCode = Keys.Delete AndAlso ListBox1.SelectedItem IsNot Nothing Then ListBox1.Items.Remove(ListBox1.SelectedItem)
+    End Sub
 
+    Private Sub TargetListBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Delete AndAlso TargetListBox.SelectedItem IsNot Nothing Then TargetListBox.Items.Remove(TargetListBox.SelectedItem)
+    End Sub
+
+    Private Sub ProgressBar_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        OkButton.Focus()
+    End Sub
+
+    Private Sub BrowsePathButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Using d As New OpenFileDialog With {.Filter = {"Văn bản (*.txt)|*.txt", "CSV (*.csv)|*.csv", "XML (*.xml)|*.xml"}(FileTypeOption.SelectedIndex) & "|*.*|*.*", .InitialDirectory = strLastDirectory}
+            If d.ShowDialog(Me) = DialogResult.OK Then PathTextBox.Text = d.FileName : strLastDirectory = Path.GetDirectoryName(d.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>Keeping or clearing the old rows is for a table that is there already.</summary>
+    Private Sub AppendTypeOption_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        UseExistingTableCheck.Checked = True
     End Sub
 
 #End Region
@@ -95,9 +118,91 @@ Public NotInheritable Class ImportForm
 #Region " --------------------------------------------------------------------------Process_Data------------------------------------------------------------------------ "
 
 #Region " ---------------------------------------------------------------------Subcreate_Table_tempo_Insert--------------------------------------------------------- "
+    ''' <summary>
+    ''' The file's rows into the table named, as ExportForm writes them: tab-separated text, comma-separated
+    ''' or XML (FileTypeOption), the column names first. The table is made anew from the file's columns (as
+    ''' text) unless UseExistingTableCheck keeps it, its old rows then cleared or kept (AppendTypeOption).
+    ''' </summary>
     Private Sub Subcreate_Table_tempo_Insert(ByVal STR As String)
-
+        Dim t As New DataTable, table As String = QuoteSqlName(TableNameTextBox.Text)
+        If FileTypeOption.SelectedIndex = 2 Then
+            t.ReadXml(STR)
+        Else
+            Using p As New FileIO.TextFieldParser(STR, System.Text.Encoding.UTF8) With {.Delimiters = {If(FileTypeOption.SelectedIndex = 1, ",", vbTab)}, .HasFieldsEnclosedInQuotes = FileTypeOption.SelectedIndex = 1}
+                For Each c In p.ReadFields() : t.Columns.Add(c) : Next
+                While Not p.EndOfData : t.Rows.Add(p.ReadFields()) : End While
+            End Using
+        End If
+        Dim cols = t.Columns.Cast(Of DataColumn)().Select(Function(c) QuoteSqlName(c.ColumnName))
+        If Not UseExistingTableCheck.Checked Then
+            AccessSQLReport("IF OBJECT_ID(" & QuoteSqlText(TableNameTextBox.Text) & ") IS NOT NULL DROP TABLE " & table, "", 0, Name)
+            AccessSQLReport("CREATE TABLE " & table & " (" & String.Join(", ", cols.Select(Function(c) c & " nvarchar(255) NULL")) & ")", "", 0, Name)
+        ElseIf AppendTypeOption.SelectedIndex = 0 Then
+            AccessSQLReport("DELETE FROM " & table, "", 0, Name)
+        End If
+        ProgressBar.Properties.Maximum = t.Rows.Count : ProgressBar.Position = 0
+        For Each r As DataRow In t.Rows
+            Using cmd As New SqlCommand("INSERT INTO " & table & " (" & String.Join(", ", cols) & ") VALUES (" & String.Join(", ", cols.Select(Function(c, i) "@p" & i)) & ")", Con)
+                For i = 0 To t.Columns.Count - 1
+                    cmd.Parameters.AddWithValue("@p" & i, r(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+            ProgressBar.Position += 1
+        Next
+        ProgressLabel.Text = "Đã nhập " & t.Rows.Count & " dòng vào " & table
     End Sub
+
+    ''' <summary>
+    ''' Opens the database named, takes the file into the table when one is named, and makes the temporary
+    ''' list [_OTHER_LIST] anew, dropping what the SELECT INTOs below create.
+    ''' </summary>
+    Private Sub CreateTabletemp()
+        If Con IsNot Nothing Then Con.Dispose()
+        Con = NewConnection(Txttendatabase.Text)
+        If PathTextBox.Text <> "" Then Subcreate_Table_tempo_Insert(PathTextBox.Text)
+        For Each t In {"_lenhlaymabn", "_MAHOA_LIST", "_OTHER_LIST"}
+            AccessSQLReport("IF OBJECT_ID('" & t & "') IS NOT NULL DROP TABLE [" & t & "]", "", 0, Name)
+        Next
+        AccessSQLReport("CREATE TABLE [_OTHER_LIST] (Ma_BN nvarchar(255) NULL)", "", 0, Name)
+        LoadQuestions()
+    End Sub
+
+    ''' <summary>The temporary list: each Ma_BN of the table once.</summary>
+    Private Sub INSERTwwwwwwww()
+        AccessSQLReport("INSERT INTO [_OTHER_LIST] (Ma_BN) SELECT DISTINCT Ma_BN FROM " & QuoteSqlName(TableNameTextBox.Text), "", 0, Name)
+    End Sub
+
+    ''' <summary>The questions (MA_CAUHOI) of [_OTHER_CATEGORIES], while the list is empty.</summary>
+    Private Sub LoadQuestions()
+        If ListBox1.Items.Count > 0 Then Return
+        Using cmd As New SqlCommand("IF OBJECT_ID('_OTHER_CATEGORIES') IS NOT NULL SELECT DISTINCT MA_CAUHOI FROM [_OTHER_CATEGORIES] ORDER BY MA_CAUHOI", Con), r = cmd.ExecuteReader()
+            While r.Read()
+                ListBox1.Items.Add(New ListBoxItem(r(0)))
+            End While
+        End Using
+    End Sub
+
+    ''' <summary>Runs a statement on the form's database (the calls name no other), with no time limit when timeout is 0.</summary>
+    Private Sub AccessSQLReport(ByVal sql As String, ByVal database As String, ByVal timeout As Integer, ByVal caller As String)
+        Using cmd As New SqlCommand(sql, Con) With {.CommandTimeout = timeout}
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>The database of the coded list, in brackets for its three-part name.</summary>
+    Private ReadOnly Property Servername As String
+        Get
+            Return QuoteSqlName(Txttendatabase.Text)
+        End Get
+    End Property
+
+    ''' <summary>The grid that the coded list is shown in: the form has none, the workbook holds it.</summary>
+    Private ReadOnly Property CopyDatafromSQLtoGRID As Object
+        Get
+            Return Nothing
+        End Get
+    End Property
 #End Region
 
 #Region " ----------------------------------------------------------------------------------SubXuatBangExcel------------------------------------------------------- "
@@ -133,7 +238,7 @@ Public NotInheritable Class ImportForm
              & " FROM [_OTHER_LIST]"
         Call AccessSQLReport(lenh, "", 0, Me.Name)
         lenh = ""
-        lenh = " Select [_lenhlaymabn].MaBN, x1.*"
+        lenh = " Select x1.*"
         ' When TargetListBox is empty, every question in ListBox1 becomes one output column.
         If TargetListBox.Items.Count = 0 Then
             For i = 0 To ListBox1.Items.Count - 1
@@ -147,7 +252,7 @@ Public NotInheritable Class ImportForm
                 End If
             Next
             ' The inner join keeps only the Ma_BN values that also appear in [_OTHER_CATEGORIES].
-            lenh = lenh & " into [_MAHOA_LIST] FROM [" & Strxoa & "]" & " as x1 inner join [_OTHER_CATEGORIES]" & " as x2 on x1.Ma_BN = x2.Ma_BN"
+            lenh = lenh & " into [_MAHOA_LIST] FROM " & Strxoa & " as x1 inner join [_OTHER_CATEGORIES]" & " as x2 on x1.Ma_BN = x2.Ma_BN"
             For i = 0 To ListBox1.Items.Count - 1
                 lenh = lenh & " left join [_OTHER_CATEGORIES]" & " as b" & i & " on [x1].[Ma_BN] = b" & i & ".[Ma_BN]"
             Next

@@ -296,6 +296,14 @@ namespace DevExpress.XtraEditors.Controls
         public string Description { get; set; }
     }
 
+    /// <summary>An item of a ListBoxControl: its Value, shown as text.</summary>
+    public partial class ListBoxItem
+    {
+        public ListBoxItem(object value) { Value = value; }
+        public object Value { get; set; }
+        public override string ToString() => Convert.ToString(Value);
+    }
+
     public partial class ComboBoxItemCollection : IEnumerable
     {
         readonly ComboBox.ObjectCollection _i;

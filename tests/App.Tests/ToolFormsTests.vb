@@ -288,4 +288,19 @@ Public Class ToolFormsTests
         Dim t = TestDatabase.Table("SELECT Ma_vt, Ten_vt FROM dmvt ORDER BY Ma_vt")
         Assert.Equal({"VT01|Thép", "VT02|Sắt", "VT09|Nhôm"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
     End Sub
+    <Fact>
+    Public Sub ImportTakesTheAnswersFileAndCodesEachPatientWithAColumnPerQuestion()
+        TestDatabase.Create("answers")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "answers_" & Guid.NewGuid().ToString("N") & ".csv"), folder = NewExcelFolder()
+        IO.File.WriteAllLines(file, {"Ma_BN,MA_CAUHOI,C1", "BN02,C1,Có", "BN01,C1,""Không, chưa"""})
+        Using f As New ImportForm()
+            f.Show()
+            f.FileTypeOption.SelectedIndex = 1 : f.PathTextBox.Text = file
+            f.OkButton.PerformClick()
+            Assert.Equal("C1", f.ListBox1.Items(0).ToString())
+        End Using
+        Dim t = TestDatabase.Table("SELECT MaBN, Ma_BN, C1 FROM [_MAHOA_LIST] ORDER BY MaBN")
+        Assert.Equal({"000001|BN01|Không, chưa", "000002|BN02|Có"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+        Assert.Contains("BN02|000002|Có", WorkbookText(IO.Path.Combine(folder, "_MAHOA_LIST.xls")))
+    End Sub
 End Class
