@@ -303,4 +303,32 @@ Public Class ToolFormsTests
         Assert.Equal({"000001|BN01|Không, chưa", "000002|BN02|Có"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
         Assert.Contains("BN02|000002|Có", WorkbookText(IO.Path.Combine(folder, "_MAHOA_LIST.xls")))
     End Sub
+
+    <Fact>
+    Public Sub LayoutExportWritesTheMonthsPostingsWithEachMonthsSumOrTheAccountPairsSumsAndRefusesAReverseRange()
+        TestDatabase.Create("layout")
+        G.Von_bang_ngay = #3/31/2026#
+        For Each v In {"PC01|1/10/2026|100", "PC02|2/5/2026|200", "PT01|3/7/2026|300", "PC03|3/9/2026|400"}
+            Dim s = v.Split("|"c)
+            TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES (LEFT(@p0, 2), @p0, @p1, '642', '111', @p2)", s(0), Date.Parse(s(1), Globalization.CultureInfo.InvariantCulture), CDec(s(2)))
+        Next
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "layout_" & Guid.NewGuid().ToString("N") & ".xls"), texts As New List(Of String)
+        Using f As New LayoutExportForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.SourceFileBox.Text = file : f.FromMonthBox.Text = "3" : f.ToMonthBox.Text = "2"
+            f.OkButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            Assert.False(IO.File.Exists(file))
+            f.FromMonthBox.Text = "2" : f.ToMonthBox.Text = "3"
+            f.OkButton.PerformClick()
+            texts.Add(WorkbookText(file))
+            f.OptCachlay.CheckedIndex = 1 : f.OptCachLay_BRAVALIA.CheckedIndex = 1
+            f.OkButton.PerformClick()
+            texts.Add(WorkbookText(file))
+        End Using
+        Assert.Contains("Tháng 2/2026|ngay_ct|so_ct|dien_giai|TK_No|TK_Co|so_tien", texts(0))
+        Assert.Contains("PC02|642|111|200.00|Cộng tháng 2|200.00|Tháng 3/2026", texts(0))
+        Assert.EndsWith("Cộng tháng 3|700.00|Tổng cộng|900.00", texts(0))
+        Assert.EndsWith("TK_No|TK_Co|so_tien|642|111|900|Tổng cộng|900", texts(1))
+    End Sub
 End Class

@@ -21,7 +21,7 @@ Public Module UiExcel
     End Sub
 
     ''' <summary>A table from a row down: the column names in bold, then the rows (nulls left empty).</summary>
-    Private Sub WriteTable(ByVal ws As Excel.Worksheet, ByVal t As DataTable, ByVal row As Integer, Optional ByVal rowCount As Integer = -1, Optional ByVal colCount As Integer = -1)
+    Friend Sub WriteTable(ByVal ws As Excel.Worksheet, ByVal t As DataTable, ByVal row As Integer, Optional ByVal rowCount As Integer = -1, Optional ByVal colCount As Integer = -1)
         If rowCount < 0 Then rowCount = t.Rows.Count + 1
         If colCount < 0 Then colCount = t.Columns.Count
         For c As Integer = 1 To colCount
