@@ -61,7 +61,7 @@ Partial Class ImportForm
         UseExistingTableCheck.Bounds = New Rectangle(95, 72, 195, 20) : UseExistingTableCheck.Text = "Bảng đã có (không tạo lại)"
         OptionsGroup.Bounds = New Rectangle(318, 116, 154, 100) : OptionsGroup.Text = "Dữ liệu cũ của bảng"
         OptionsGroup.Controls.Add(AppendTypeOption)
-        AppendTypeOption.Bounds = New Rectangle(8, 22, 138, 60) : AppendTypeOption.Enabled = False
+        AppendTypeOption.Bounds = New Rectangle(8, 22, 138, 72) : AppendTypeOption.Enabled = False
         AppendTypeOption.Properties.Items.AddRange(New RadioGroupItem() {New RadioGroupItem(0, "Xoá trước khi nhập"), New RadioGroupItem(1, "Giữ, nối thêm")})
         AppendTypeOption.SelectedIndex = 0
         ListGroup.Bounds = New Rectangle(12, 220, 460, 150) : ListGroup.Text = "Câu hỏi mã hoá (Delete: bỏ câu hỏi)"

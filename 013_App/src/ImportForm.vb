@@ -133,6 +133,10 @@ Public NotInheritable Class ImportForm
                 While Not p.EndOfData : t.Rows.Add(p.ReadFields()) : End While
             End Using
         End If
+        If Not t.Columns.Contains("Ma_BN") Then
+            MsgBox("Tệp " & STR & " không có cột Ma_BN: không nhập.", MsgBoxStyle.Exclamation)
+            Return
+        End If
         Dim cols = t.Columns.Cast(Of DataColumn)().Select(Function(c) QuoteSqlName(c.ColumnName))
         If Not UseExistingTableCheck.Checked Then
             AccessSQLReport("IF OBJECT_ID(" & QuoteSqlText(TableNameTextBox.Text) & ") IS NOT NULL DROP TABLE " & table, "", 0, Name)
@@ -173,10 +177,10 @@ Public NotInheritable Class ImportForm
         AccessSQLReport("INSERT INTO [_OTHER_LIST] (Ma_BN) SELECT DISTINCT Ma_BN FROM " & QuoteSqlName(TableNameTextBox.Text), "", 0, Name)
     End Sub
 
-    ''' <summary>The questions (MA_CAUHOI) of [_OTHER_CATEGORIES], while the list is empty.</summary>
+    ''' <summary>The questions (MA_CAUHOI) of [_OTHER_CATEGORIES] that have a column of their answers there, while the list is empty.</summary>
     Private Sub LoadQuestions()
         If ListBox1.Items.Count > 0 Then Return
-        Using cmd As New SqlCommand("IF OBJECT_ID('_OTHER_CATEGORIES') IS NOT NULL SELECT DISTINCT MA_CAUHOI FROM [_OTHER_CATEGORIES] ORDER BY MA_CAUHOI", Con), r = cmd.ExecuteReader()
+        Using cmd As New SqlCommand("SELECT DISTINCT MA_CAUHOI FROM [_OTHER_CATEGORIES] WHERE MA_CAUHOI IN (SELECT COLUMN_NAME FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = '_OTHER_CATEGORIES') ORDER BY MA_CAUHOI", Con), r = cmd.ExecuteReader()
             While r.Read()
                 ListBox1.Items.Add(New ListBoxItem(r(0)))
             End While

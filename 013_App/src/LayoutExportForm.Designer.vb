@@ -43,8 +43,8 @@ Partial Public NotInheritable Class LayoutExportForm
         SuspendLayout()
         SourceGroup.Bounds = New Rectangle(12, 8, 440, 52) : SourceGroup.Text = "Tệp Excel nhận sổ"
         SourceGroup.Controls.AddRange(New Control() {SourceLabel, SourceFileBox, BrowseButton})
-        SourceLabel.Bounds = New Rectangle(10, 22, 60, 18) : SourceLabel.Text = "Đường dẫn"
-        SourceFileBox.Bounds = New Rectangle(75, 19, 310, 21) : BrowseButton.Bounds = New Rectangle(392, 18, 38, 23) : BrowseButton.Text = "..."
+        SourceLabel.Bounds = New Rectangle(8, 22, 70, 18) : SourceLabel.Text = "Đường dẫn"
+        SourceFileBox.Bounds = New Rectangle(80, 19, 305, 21) : BrowseButton.Bounds = New Rectangle(392, 18, 38, 23) : BrowseButton.Text = "..."
         PeriodGroup.Bounds = New Rectangle(12, 66, 440, 50) : PeriodGroup.Text = "Kỳ (tháng của năm làm việc)"
         PeriodGroup.Controls.AddRange(New Control() {FromMonthLabel, FromMonthBox, ToMonthLabel, ToMonthBox})
         FromMonthLabel.Bounds = New Rectangle(10, 22, 60, 18) : FromMonthLabel.Text = "Từ tháng" : FromMonthBox.Bounds = New Rectangle(75, 19, 50, 21)

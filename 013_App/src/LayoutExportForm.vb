@@ -32,7 +32,7 @@ Partial Public NotInheritable Class LayoutExportForm
         ws.Cells(1, 1).Font.Bold = True
         ExportProgress.Maximum = b - a + 1 : ExportProgress.Value = 0
         For Each m In If(byMonth, Enumerable.Range(a, b - a + 1), {a})
-            Dim t = AccQuery(sql, {Dau_thang(m), Dau_thang(If(byMonth, m, b)).AddMonths(1)}), sum = CDec(If(t.Compute("SUM(so_tien)", ""), 0D))
+            Dim t = AccQuery(sql, {Dau_thang(m), Dau_thang(If(byMonth, m, b)).AddMonths(1)}), v = t.Compute("SUM(so_tien)", ""), sum = If(IsDBNull(v), 0D, CDec(v))
             If byMonth Then ws.Cells(row, 1).Value = "Tháng " & m & "/" & N() : row += 1
             WriteTable(ws, t, row)
             row += t.Rows.Count + 1

@@ -289,12 +289,17 @@ Public Class ToolFormsTests
         Assert.Equal({"VT01|Thép", "VT02|Sắt", "VT09|Nhôm"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
     End Sub
     <Fact>
-    Public Sub ImportTakesTheAnswersFileAndCodesEachPatientWithAColumnPerQuestion()
+    Public Sub ImportTakesTheAnswersFileAndCodesEachPatientWithAColumnPerQuestionAndRefusesAFileWithoutPatients()
         TestDatabase.Create("answers")
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "answers_" & Guid.NewGuid().ToString("N") & ".csv"), folder = NewExcelFolder()
         IO.File.WriteAllLines(file, {"Ma_BN,MA_CAUHOI,C1", "BN02,C1,Có", "BN01,C1,""Không, chưa"""})
-        Using f As New ImportForm()
+        IO.File.WriteAllLines(file & ".txt", {"So_BN", "BN09"})
+        Using f As New ImportForm(), boxes As New MessageBoxes()
             f.Show()
+            f.PathTextBox.Text = file & ".txt"
+            f.OkButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            Assert.Equal(0, f.ListBox1.Items.Count)
             f.FileTypeOption.SelectedIndex = 1 : f.PathTextBox.Text = file
             f.OkButton.PerformClick()
             Assert.Equal("C1", f.ListBox1.Items(0).ToString())
@@ -319,7 +324,7 @@ Public Class ToolFormsTests
             f.OkButton.PerformClick()
             Assert.Single(boxes.Texts)
             Assert.False(IO.File.Exists(file))
-            f.FromMonthBox.Text = "2" : f.ToMonthBox.Text = "3"
+            f.FromMonthBox.Text = "2" : f.ToMonthBox.Text = "4"
             f.OkButton.PerformClick()
             texts.Add(WorkbookText(file))
             f.OptCachlay.CheckedIndex = 1 : f.OptCachLay_BRAVALIA.CheckedIndex = 1
@@ -328,7 +333,7 @@ Public Class ToolFormsTests
         End Using
         Assert.Contains("Tháng 2/2026|ngay_ct|so_ct|dien_giai|TK_No|TK_Co|so_tien", texts(0))
         Assert.Contains("PC02|642|111|200.00|Cộng tháng 2|200.00|Tháng 3/2026", texts(0))
-        Assert.EndsWith("Cộng tháng 3|700.00|Tổng cộng|900.00", texts(0))
+        Assert.EndsWith("Cộng tháng 3|700.00|Tháng 4/2026|ngay_ct|so_ct|dien_giai|TK_No|TK_Co|so_tien|Cộng tháng 4|0|Tổng cộng|900.00", texts(0))
         Assert.EndsWith("TK_No|TK_Co|so_tien|642|111|900|Tổng cộng|900", texts(1))
     End Sub
 End Class
