@@ -236,4 +236,72 @@ Public NotInheritable Class LedgerForm2
 
     End Sub
 
+    ''' <summary>The database, the working year and month and this computer; the journal of that month shows once the window is up.</summary>
+    Private Sub BRAVALIA_2_Load(ByVal sender As Object, ByVal e As EventArgs)
+        DatabaseEdit.Text = ConnectionStrings.DatabaseName : ComputerNameEdit.Text = Environment.MachineName : CompanyNameLabel.Text = G.Dvsd
+        YearEdit.Text = G.Von_bang_ngay.Year : txtThang.Text = G.Von_bang_ngay.Month : txt_TrangHienHanh.Text = "1" : TableNameLabel.Text = "Nhật ký chung"
+    End Sub
+
+    Private Sub BRAVALIA_2_Shown(ByVal sender As Object, ByVal e As EventArgs)
+        Kiem_tra_truyen_lenh_Sql(0)
+    End Sub
+
+    ''' <summary>The key the window saw last (KeyPreview: before the grid does).</summary>
+    Dim Phim As Keys
+
+    ''' <summary>Enter loads the month, rows a page and page typed.</summary>
+    Private Sub Xu_ly_nut_enter(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Phim = e.KeyCode
+        If e.KeyCode = Keys.Enter Then Kiem_tra_truyen_lenh_Sql(0)
+    End Sub
+
+    Private Sub Reset_Bien_tra_cuu(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        Data_Tam = Nothing : TrangLuaChon = 0 : SoTrang = 0
+    End Sub
+
+    ''' <summary>
+    ''' Shows a page of the journal (the month's voucher lines in date order): kieu 0 the page typed, kieu 1 (PageDown, PageUp
+    ''' in the grid) PageDown on the page's last row the next page, PageUp on its first row the page before. A page after the first
+    ''' opens with the amount carried from the pages before it; each closes with the amount carried to the next one.
+    ''' </summary>
+    Private Sub Kiem_tra_truyen_lenh_Sql(ByVal kieu As Integer)
+        Dim trang = CInt(Val(txt_TrangHienHanh.Text)), n = CInt(Val(RowCountEdit.Text)), m = CInt(Val(txtThang.Text)), y = CInt(Val(YearEdit.Text))
+        If kieu = 1 Then
+            Dim h = BravaliaGridView.FocusedRowHandle
+            trang = If(Phim = Keys.PageDown AndAlso h = BravaliaGridView.RowCount - 1, TrangLuaChon + 1, If(Phim = Keys.PageUp AndAlso h = 0, TrangLuaChon - 1, 0))
+            If trang < 1 OrElse trang > SoTrang Then Return
+        End If
+        If m < 1 OrElse m > 12 OrElse y < 1900 OrElse y > 9998 Then
+            MsgBox("Tháng hoặc năm không hợp lệ.", MsgBoxStyle.Exclamation, Text)
+            Return
+        End If
+        If n < 1 Then n = 50 : RowCountEdit.Text = "50"
+        tungay = New Date(y, m, 1) : denngay = tungay.AddMonths(1).AddDays(-1)
+        Data_Tam = AccQuery("SELECT ngay_ct, so_ct, dien_giai, tk_no, tk_co, so_tien FROM Ct WHERE ngay_ct >= @p0 AND ngay_ct <= @p1 ORDER BY ngay_ct, so_ct, Id", {tungay, denngay})
+        SoTrang = Math.Max(1, CInt(Math.Ceiling(Data_Tam.Rows.Count / n)))
+        TrangLuaChon = Math.Min(Math.Max(trang, 1), SoTrang)
+        Dim lines = Data_Tam.Rows.Cast(Of DataRow)(), mang = Data_Tam.Clone(), chuyen = lines.Take((TrangLuaChon - 1) * n).Sum(Function(r) CDec(r("so_tien")))
+        For Each c As DataColumn In mang.Columns : c.AllowDBNull = True : c.ReadOnly = False : Next
+        If TrangLuaChon > 1 Then mang.Rows.Add(Nothing, Nothing, "Số trang trước chuyển sang", Nothing, Nothing, chuyen)
+        For Each r In lines.Skip((TrangLuaChon - 1) * n).Take(n)
+            mang.ImportRow(r) : chuyen += CDec(r("so_tien"))
+        Next
+        mang.Rows.Add(Nothing, Nothing, If(TrangLuaChon < SoTrang, "Cộng chuyển sang trang sau", "Tổng cộng"), Nothing, Nothing, chuyen)
+        BravaliaGridView.FocusedRowHandle = 0 : BravaliaGridControl.DataSource = mang
+        AccGridColumns(BravaliaGridView, {"ngay_ct|Ngày", "so_ct|Số CT", "dien_giai|Diễn giải", "tk_no|TK nợ", "tk_co|TK có", "so_tien|Số tiền"})
+        txt_TrangHienHanh.Text = TrangLuaChon : txt_TongSoTrang.Text = SoTrang : txt_DongHienHanh.Text = (TrangLuaChon - 1) * n + 1
+        FilteredRowCountLabel.Text = Data_Tam.Rows.Count & " dòng"
+    End Sub
+
+    ''' <summary>The paging buttons (the constructor wires none of them): the page they name, the grid's first or last row, the page typed read again, or every line on one page.</summary>
+    Private Sub Nut_phan_trang_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FirstPageButton.Click, PreviousPageButton.Click, NextPageButton.Click, LastPageButton.Click, RefreshButton.Click, Cmd_ShowAlldata.Click, Cmd_To_DongDau.Click, LastRowButton.Click
+        If sender Is Cmd_To_DongDau OrElse sender Is LastRowButton Then
+            BravaliaGridView.FocusedRowHandle = If(sender Is Cmd_To_DongDau, 0, BravaliaGridView.RowCount - 1)
+            Return
+        End If
+        If sender Is Cmd_ShowAlldata AndAlso Data_Tam IsNot Nothing Then RowCountEdit.Text = Math.Max(Data_Tam.Rows.Count, 1)
+        If sender IsNot RefreshButton Then txt_TrangHienHanh.Text = If(sender Is PreviousPageButton, TrangLuaChon - 1, If(sender Is NextPageButton, TrangLuaChon + 1, If(sender Is LastPageButton, SoTrang, 1)))
+        Kiem_tra_truyen_lenh_Sql(0)
+    End Sub
+
 End Class

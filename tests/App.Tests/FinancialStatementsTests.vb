@@ -129,4 +129,58 @@ Public Class FinancialStatementsTests
         Assert.Equal({"111", "112", "131", "156", "333", "411", "511", "632", "642", ""}, Col(t, "Ma"))
         Assert.Equal(100000D, Amounts(t, "Dc_cuoi")(4))
     End Sub
+
+    <Fact>
+    Public Sub LedgerWindowPagesTheBookChosenAndSavesTheLineEdited()
+        Seed()
+        Using boxes As New MessageBoxes(), f As New LedgerForm()
+            f.Show()
+            f.MonthTextBox.Text = "3" : f.RowCountTextBox.Text = "2"
+            f.SummaryItem01.PerformClick()
+            Assert.Equal("3", f.PageCountTextBox.Text)
+            f.NextPageButton.PerformClick()
+            Dim g = f.LedgerGridControl
+            Assert.Equal({"PX0004", "PC0005"}, Col(g.DataSource, "so_ct"))
+            g.CurrentCell = g.Rows(0).Cells("dien_giai") : g.BeginEdit(True) : g.EditingControl.Text = "Giá vốn hàng bán"
+            g.CurrentCell = g.Rows(1).Cells("dien_giai")
+            Assert.Equal("Giá vốn hàng bán", TestDatabase.Scalar("SELECT dien_giai FROM Ct WHERE so_ct = 'PX0004'"))
+            f.LastPageButton.PerformClick()
+            Assert.Equal({"BC0006"}, Col(g.DataSource, "so_ct"))
+            Assert.Equal("5", f.CurrentRowTextBox.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LedgerWindowRefusesAnAccountOutOfTheChartAndABookWorkedOut()
+        Seed()
+        Using boxes As New MessageBoxes(), f As New LedgerForm()
+            f.Show()
+            f.MonthTextBox.Text = "3"
+            f.SummaryItem01.PerformClick()
+            Dim g = f.LedgerGridControl
+            g.CurrentCell = g.Rows(0).Cells("tk_co") : g.BeginEdit(True) : g.EditingControl.Text = "999"
+            g.CurrentCell = g.Rows(1).Cells("tk_co")
+            Assert.Equal("511", TestDatabase.Scalar("SELECT tk_co FROM Ct WHERE Id = 3"))
+            f.SummaryItem03.PerformClick()
+            Assert.Equal("Cộng", Col(g.DataSource, "Ten").Last())
+            g.CurrentCell = g.Rows(0).Cells("Ten")
+            Assert.False(g.BeginEdit(True))
+            Assert.Equal({"Tài khoản '999' không có trong danh mục.", "Sổ này tính từ chứng từ, không sửa ở đây được."}, boxes.Texts)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PagedLedgerWindowCarriesEachPagesTotalToTheNext()
+        Seed()
+        Using f As New LedgerForm2()
+            f.Show() : Application.DoEvents()
+            Assert.Equal({1000000D, 100000D, 600000D, 200000D, 500000D, 2400000D}, Amounts(f.BravaliaGridControl.DataSource, "so_tien"))
+            f.RowCountEdit.Text = "2" : PressKey(f, Keys.Enter)
+            f.BravaliaGridView.FocusedRowHandle = 2 : PressKey(f, Keys.PageDown) : PressKey(f.BravaliaGridControl, Keys.PageDown)
+            Assert.Equal({1100000D, 600000D, 200000D, 1900000D}, Amounts(f.BravaliaGridControl.DataSource, "so_tien"))
+            f.NextPageButton.PerformClick()
+            Assert.Equal({"Số trang trước chuyển sang", "BC0006", "Tổng cộng"}, Col(f.BravaliaGridControl.DataSource, "dien_giai"))
+            Assert.Equal("3", f.txt_TongSoTrang.Text)
+        End Using
+    End Sub
 End Class
