@@ -233,4 +233,106 @@ Public Class ProcessingFormsTests
         End Using
         Assert.Equal({"SP01", "SP02"}, TestDatabase.Table("SELECT ma_tp FROM ktmuahangck WHERE ma_nl = 'NL01' AND dinhmuc_1_sp = 2 ORDER BY ma_tp").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub RangeSummaryPutsOneVoucherInPlaceOfTheRangesLinesAndRefusesAnEndBeforeTheStart()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PT', 'PT0003', @p0, '111', '131', 100000)", #3/20/2026#)
+        Using f As New PeriodRangeForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.EndDateBox.DateTime = #2/1/2026#
+            f.OkButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.EndDateBox.DateTime = #3/31/2026#
+            f.OkButton.PerformClick()
+        End Using
+        Dim t = TestDatabase.Table("SELECT so_ct, tk_no, so_tien FROM Ct WHERE ngay_ct >= @p0 ORDER BY tk_no", #3/1/2026#)
+        Assert.Equal({"TH310326", "TH310326", "TH310326"}, AccountFormsTests.Col(t, "so_ct"))
+        Assert.Equal({2100600D, 5000000D, 300000D}, AccountFormsTests.Amounts(t, "so_tien"))
+        Assert.Equal(1, TestDatabase.Scalar("SELECT COUNT(*) FROM Ct WHERE so_ct = 'PT0002'"))
+    End Sub
+
+    <Fact>
+    Public Sub RegionProcessingDeletesThePeriodsLinesOfOtherRegionsPartnersAndNeedsARegion()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmbp (Ma_tt, Ma_tt_Ten) VALUES ('MB', N'Miền Bắc'), ('MN', N'Miền Nam')")
+        TestDatabase.Exec("INSERT INTO dmdtpn (Ma_dtpn, Ten_dtpn, Ma_tiep_thi) VALUES ('KH1', 'A', 'MB'), ('KH2', 'B', 'MN'), ('KH3', 'C', NULL)")
+        TestDatabase.Exec("UPDATE Ct SET ma_dtpn_co = CASE so_ct WHEN 'PT0001' THEN 'KH1' WHEN 'PC0001' THEN 'KH3' ELSE 'KH2' END")
+        Using f As New DateRangeForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.ProcessButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.RegionCombo.Value = "MB"
+            f.ProcessButton.PerformClick()
+        End Using
+        Assert.Equal({"PC0001", "PT0001", "PT0002"}, AccountFormsTests.Col(TestDatabase.Table("SELECT so_ct FROM Ct ORDER BY so_ct"), "so_ct"))
+    End Sub
+
+    <Fact>
+    Public Sub ContractProductsAreKeptForTheMonthWithTheContractsCustomerAndNeedAContract()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Vc_hop_dong (So_hop_dong, Ten_hop_dong, So_hd, Ma_kh, Ngay_hop_dong) VALUES ('HD01', N'Bàn ghế', '01/HĐ', 'KH1', @p0)", #3/2/2026#)
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('SP01', N'Bàn', N'cái')")
+        Using f As New ProductEntryForm2(), boxes As New MessageBoxes()
+            f.Show()
+            f.ProductLookup.EditValue = "SP01" : f.QuantityEdit.Text = "10"
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.ContractLookup.EditValue = "HD01"
+            PressKey(f.ContractLookup, Keys.Enter)
+            Assert.Equal("02/03/2026", f.ContractDateEdit.Text)
+            f.ProductLookup.EditValue = "SP01" : f.PriceEdit.Text = "5000" : f.QuantityEdit.Text = "10"
+            f.SaveButton.PerformClick()
+            Assert.Equal(1, f.ProductDetailView.RowCount)
+        End Using
+        Dim r = TestDatabase.Table("SELECT Thang, Ma_dtgt, Ma_kh, Thanh_tien FROM Sl_thanh_pham WHERE Ma_vt = 'SP01'").Rows(0)
+        Assert.Equal({"202603", "HD01", "KH1", "50000"}, {CStr(r(0)), CStr(r(1)), CStr(r(2)), CDec(r(3)).ToString("0")})
+    End Sub
+
+    <Fact>
+    Public Sub QuotationShowsEachProductsStockAndShortfallAndNeedsACustomer()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('SP01', N'Bàn', N'cái')")
+        TestDatabase.Exec("INSERT INTO dmdtpn (Ma_dtpn, Ten_dtpn) VALUES ('KH1', N'Công ty A')")
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, ma_vt, so_luong, so_tien) VALUES ('PN', 'PN01', @p0, '156', '331', 'SP01', 20, 2000), ('PX', 'PX01', @p0, '632', '156', 'SP01', 5, 500)", #3/3/2026#)
+        Using f As New ProductStockForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.CategoryLookUp.EditValue = "SP01"
+            PressKey(f.CategoryLookUp, Keys.Enter)
+            Assert.Equal("15", f.VendorStockEdit.Text)
+            f.StockEdit.Text = "20" : f.ExportPriceEdit.Text = "1000"
+            PressKey(f.ExportPriceEdit, Keys.Enter)
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.TpnLookUp.EditValue = "KH1"
+            f.SaveButton.PerformClick()
+            Assert.Equal(5D, CDec(f.StockGridView.GetRowCellValue(0, "Thieu")))
+        End Using
+        Assert.Equal("KH1", TestDatabase.Scalar("SELECT ma_dt FROM BP_CHUNG_TU WHERE SC = 'BG00001'"))
+        Assert.Equal(20000D, CDec(TestDatabase.Scalar("SELECT thanh_tien FROM BP_BH_CHI_TIET WHERE SC = 'BG00001' AND ma_vt = 'SP01'")))
+    End Sub
+
+    <Fact>
+    Public Sub MaterialQuantitiesFromTheProductsNormsAreIssuedToTheAccountAndNeedAList()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('621', N'Chi phí NVL')")
+        TestDatabase.Exec("INSERT INTO timnguyenlieu (Ma_vt, ten_nguyenlieu, dvt) VALUES ('NL01', N'Gỗ', 'm3'), ('NL02', N'Đinh', 'kg')")
+        TestDatabase.Exec("INSERT INTO Sl_thanh_pham (Thang, Giai_doan, Ma_dtgt, Ma_vt, So_luong) VALUES ('202603', 1, 'HD01', 'SP01', 10)")
+        TestDatabase.Exec("INSERT INTO ktmuahangck (giaidoan, ma_tp, ma_nl, dinhmuc_1_sp) VALUES ('202603', 'SP01', 'NL01', 0.5), ('202603', 'SP01', 'NL02', 2)")
+        Using f As New MaterialQuantityForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.SaveButton.PerformClick()
+            Assert.Single(boxes.Texts)
+            f.ListMaterialButton.PerformClick()
+            f.IngredientGridView.FocusedRowHandle = 1
+            PressKey(f.IngredientGrid, Keys.Enter)
+            Assert.Equal("Đinh", f.MaterialNameBox.Text)
+            f.MaterialQuantityBox.Text = "18"
+            f.NextMaterialButton.PerformClick()
+            f.SaveButton.PerformClick()
+        End Using
+        Dim t = TestDatabase.Table("SELECT ma_vt, tk_no, so_luong FROM Ct WHERE so_ct = 'NL202603-1' AND ngay_ct = @p0 AND tk_co = '152' ORDER BY ma_vt", #3/31/2026#)
+        Assert.Equal({"NL01", "NL02"}, AccountFormsTests.Col(t, "ma_vt"))
+        Assert.Equal({5D, 18D}, AccountFormsTests.Amounts(t, "so_luong"))
+    End Sub
 End Class
