@@ -27,7 +27,7 @@ Partial Class PeriodRangeForm
         PeriodLabel.Bounds = New Rectangle(10, 24, 130, 20) : PeriodLabel.Text = "Tháng" : MonthCombo.Bounds = New Rectangle(150, 22, 60, 20)
         StartDateLabel.Bounds = New Rectangle(10, 48, 130, 20) : StartDateLabel.Text = "Từ ngày" : StartDateBox.Bounds = New Rectangle(150, 46, 110, 20)
         EndDateLabel.Bounds = New Rectangle(10, 72, 130, 20) : EndDateLabel.Text = "Đến ngày" : EndDateBox.Bounds = New Rectangle(150, 70, 110, 20)
-        ProcessDateLabel.Bounds = New Rectangle(10, 96, 130, 20) : ProcessDateLabel.Text = "Ngày chứng từ tổng hợp" : ProcessDateBox.Bounds = New Rectangle(150, 94, 110, 20)
+        ProcessDateLabel.Bounds = New Rectangle(10, 96, 130, 20) : ProcessDateLabel.Text = "Ngày tổng hợp" : ProcessDateBox.Bounds = New Rectangle(150, 94, 110, 20)
         DeleteOldCheckBox.Bounds = New Rectangle(150, 114, 220, 20) : DeleteOldCheckBox.Text = "Xóa chứng từ gốc" : DeleteOldCheckBox.Checked = True
         OptionsGroup.Controls.AddRange(New Control() {PeriodLabel, MonthCombo, StartDateLabel, StartDateBox, EndDateLabel, EndDateBox, ProcessDateLabel, ProcessDateBox, DeleteOldCheckBox})
         InfoLabel.Bounds = New Rectangle(12, 174, 380, 34) : InfoLabel.Text = "Các dòng chứng từ trong khoảng được cộng theo mã, tài khoản, đối tượng, vật tư và kho thành một chứng từ TH."

@@ -92,8 +92,10 @@ Public Class MainWindowTests
                 Assert.False(m.Bar_CongCu_ChonExcel.Enabled)
                 Assert.Null(MenuForms.Find("InputDialog"))
                 ' The list views show each menu's items, a disabled one grey; activating that opens nothing.
-                Dim grey = {m.ulv_DanhMuc, m.ulv_SoKeToan, m.ulv_SoCongNo, m.ulvSoHangTonKho, m.ulv_XuLyCuoiThang}.SelectMany(Function(l) l.Items.Cast(Of ListViewItem)()).First(Function(i) Not CType(i.Tag, DevExpress.XtraBars.BarItem).Enabled)
-                Assert.Equal(Drawing.SystemColors.GrayText, grey.ForeColor)
+                Dim items = {m.ulv_DanhMuc, m.ulv_SoKeToan, m.ulv_SoCongNo, m.ulvSoHangTonKho, m.ulv_XuLyCuoiThang}.SelectMany(Function(l) l.Items.Cast(Of ListViewItem)()).ToList()
+                Assert.All(items, Sub(i) Assert.Equal(If(CType(i.Tag, DevExpress.XtraBars.BarItem).Enabled, Drawing.SystemColors.WindowText, Drawing.SystemColors.GrayText), i.ForeColor))
+                Dim grey = items.Last()
+                CType(grey.Tag, DevExpress.XtraBars.BarItem).Enabled = False
                 Dim count = Application.OpenForms.Count
                 grey.Selected = True
                 grey.ListView.GetType().GetMethod("OnItemActivate", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grey.ListView, {EventArgs.Empty})
