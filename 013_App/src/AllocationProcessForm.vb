@@ -162,4 +162,29 @@ Friend Module CostAllocation
         End If
         Return "Đã phân bổ: " & PbRun(d1, d2, modes, clear, bar) & " dòng"
     End Function
+
+    ''' <summary>Per costing object (or all for ""), months m1 to m2: the costs (621, 622, 623, 627 debits) and, as Dd_, the work in progress left: opening at m1 (Dd_dau_ky) + costs - work accepted (Gt_nghiem_thu).</summary>
+    Friend Function PbWip(ByVal obj As String, ByVal m1 As Integer, ByVal m2 As Integer) As DataTable
+        Dim d1 As New Date(G.Von_bang_ngay.Year, m1, 1), d2 = New Date(G.Von_bang_ngay.Year, m2, 1).AddMonths(1)
+        Dim t = AccQuery("SELECT g.Ma_dtgt AS CTCP_MACTCP, g.Ten_dtgt AS CTCP_TENCT, COALESCE(c.Nvl, 0) AS Nvl, COALESCE(c.Nc, 0) AS Nc, COALESCE(c.Mtc, 0) AS Mtc, COALESCE(c.Sxc, 0) AS Sxc," &
+            " COALESCE(d.Dd_nvl, 0) + COALESCE(c.Nvl, 0) - COALESCE(a.Nvl, 0) AS Dd_Nvl, COALESCE(d.Dd_nc, 0) + COALESCE(c.Nc, 0) - COALESCE(a.Nc, 0) AS Dd_Nc," &
+            " COALESCE(c.Mtc, 0) - COALESCE(a.Mtc, 0) AS Dd_Mtc, COALESCE(d.Dd_sxc, 0) + COALESCE(c.Sxc, 0) - COALESCE(a.Sxc, 0) AS Dd_Sxc FROM Dm_dtgt g" &
+            " LEFT JOIN (SELECT ma_dtgt, SUM(CASE WHEN tk_no LIKE '621%' THEN so_tien ELSE 0 END) AS Nvl, SUM(CASE WHEN tk_no LIKE '622%' THEN so_tien ELSE 0 END) AS Nc," &
+            " SUM(CASE WHEN tk_no LIKE '623%' THEN so_tien ELSE 0 END) AS Mtc, SUM(CASE WHEN tk_no LIKE '627%' THEN so_tien ELSE 0 END) AS Sxc FROM Ct WHERE ngay_ct >= @p1 AND ngay_ct < @p2 GROUP BY ma_dtgt) c ON c.ma_dtgt = g.Ma_dtgt" &
+            " LEFT JOIN Dd_dau_ky d ON d.Ma_dtgt = g.Ma_dtgt AND d.Giai_doan = @p3 LEFT JOIN (SELECT Ma_dtgt, SUM(Cp_nvl) AS Nvl, SUM(Cp_nc) AS Nc, SUM(Cp_mtc) AS Mtc, SUM(Cp_sxc) AS Sxc" &
+            " FROM Gt_nghiem_thu WHERE Thang >= @p3 AND Thang <= @p4 GROUP BY Ma_dtgt) a ON a.Ma_dtgt = g.Ma_dtgt WHERE g.Ma_dtgt = @p0 OR @p0 = '' ORDER BY g.Ma_dtgt",
+            {obj, d1, d2, d1.ToString("yyyyMM"), d2.AddDays(-1).ToString("yyyyMM")})
+        t.Columns.Add("Tong", GetType(Decimal), "Nvl + Nc + Mtc + Sxc")
+        t.Columns.Add("Dd_Tong", GetType(Decimal), "Dd_Nvl + Dd_Nc + Dd_Mtc + Dd_Sxc")
+        Return t
+    End Function
+
+    ''' <summary>The sums of PbWip's costs (prefix "") or work in progress ("Dd_") in five boxes.</summary>
+    Friend Sub PbWipShow(ByVal t As DataTable, ByVal prefix As String, ParamArray boxes() As Control)
+        Dim cols = {"Nvl", "Nc", "Mtc", "Sxc", "Tong"}
+        For i = 0 To 4
+            Dim v = t.Compute("SUM(" & prefix & cols(i) & ")", "")
+            boxes(i).Text = If(IsDBNull(v), 0D, CDec(v)).ToString("#,##0", Globalization.CultureInfo.InvariantCulture)
+        Next
+    End Sub
 End Module

@@ -43,6 +43,8 @@ Public NotInheritable Class CostAggregationForm
     End Sub
 
     Private Sub CostAggregationForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        Load_Lookup()
+        txt_thang.SelectedIndex = G.Von_bang_ngay.Month - 1
         Txt_TK_154.Focus()
     End Sub
 
@@ -55,5 +57,40 @@ Public NotInheritable Class CostAggregationForm
         Call fc_Insert_Nhat_Ky_Chung_Tu()
         Prg.Visible = False
         Cmd_Thoat.Enabled = True
+    End Sub
+
+    Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_Thoat.Click
+        Close()
+    End Sub
+
+    ''' <summary>The month chosen gives the dates and the stage (MM/yyyy).</summary>
+    Private Sub txt_thang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt_thang.SelectedIndexChanged
+        AccSetMonth(txt_thang, txt_Tu_ngay, txt_Den_ngay)
+        txt_GiaiDoan.Text = (txt_thang.SelectedIndex + 1).ToString("00") & "/" & G.Von_bang_ngay.Year
+    End Sub
+
+    ''' <summary>The accounts; the costing account (PbDebit) chosen.</summary>
+    Private Sub Load_Lookup()
+        AccFill(Txt_TK_154, SqlAccounts)
+        Txt_TK_154.EditValue = PbDebit()
+    End Sub
+
+    ''' <summary>The lines carried to the costing account in the period.</summary>
+    Private Sub Create_dt_Grid2()
+        My_Dt_Ps = AccQuery("SELECT so_ct, ngay_ct, tk_no, tk_co, ma_dtgt, so_tien FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND ngay_ct >= @p2 AND ngay_ct <= @p3", {PbCode, xTk_154, XDateTu_Ngay, XDateDen_Ngay})
+    End Sub
+
+    ''' <summary>The period's 621, 622 and 627 to the costing account, per costing object or merged, in place of its earlier lines; refuses bad dates.</summary>
+    Private Sub fc_Insert_Nhat_Ky_Chung_Tu()
+        xTk_154 = AccValue(Txt_TK_154)
+        If xTk_154 = "" OrElse Not Date.TryParseExact(txt_Tu_ngay.Text.Trim(), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, XDateTu_Ngay) OrElse Not Date.TryParseExact(txt_Den_ngay.Text.Trim(), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, XDateDen_Ngay) Then
+            MsgBox("Tài khoản hoặc ngày (dd/MM/yyyy) không hợp lệ.", MsgBoxStyle.Exclamation) : Return
+        End If
+        AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND ngay_ct >= @p2 AND ngay_ct <= @p3", PbCode, xTk_154, XDateTu_Ngay, XDateDen_Ngay)
+        For Each a In PbAccounts
+            PbTransfer(XDateTu_Ngay, XDateDen_Ngay, xTk_154, a, Opt_Gop_MaThanhPham.SelectedIndex = 0)
+        Next
+        Create_dt_Grid2()
+        MsgBox("Đã tập hợp: " & My_Dt_Ps.Rows.Count & " dòng.", MsgBoxStyle.Information)
     End Sub
 End Class

@@ -27,6 +27,7 @@ Public NotInheritable Class CostAllocationForm
 
     Private Sub CostAllocationForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
+        txt_thang.SelectedIndex = G.Von_bang_ngay.Month - 1
         txt_thang.Focus()
 
     End Sub
@@ -37,5 +38,25 @@ Public NotInheritable Class CostAllocationForm
 
         Call Load_Theo_Thang()
 
+    End Sub
+
+    ''' <summary>The month chosen gives the dates and the stage (MM/yyyy).</summary>
+    Private Sub Load_Theo_Thang()
+        AccSetMonth(txt_thang, txt_Tu_ngay, txt_Den_ngay)
+        sThang = (txt_thang.SelectedIndex + 1).ToString("00")
+        txt_GiaiDoan.Text = sThang & "/" & G.Von_bang_ngay.Year
+    End Sub
+
+    Private Sub txt_thang_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt_thang.SelectedIndexChanged
+        Load_Theo_Thang()
+    End Sub
+
+    ''' <summary>621, 622 and 627 of the dates as the option groups say (PbRange).</summary>
+    Private Sub CmdOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdOK.Click
+        lblTenTienTrinh.Text = PbRange(txt_Tu_ngay, txt_Den_ngay, {Opt_phanbo_621.SelectedIndex, Opt_phanbo_622.SelectedIndex, Opt_phanbo_627.SelectedIndex}, True, Prg)
+    End Sub
+
+    Private Sub CmdThoat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdThoat.Click
+        Close()
     End Sub
 End Class

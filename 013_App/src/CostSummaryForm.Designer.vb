@@ -1,3 +1,6 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class CostSummaryForm
     Inherits DevExpress.XtraEditors.XtraForm
@@ -13,6 +16,75 @@ Partial Class CostSummaryForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        HeaderLabel = New LabelControl() : DetailGroup = New GroupControl() : VoucherCodeLabel = New LabelControl() : VoucherCodeLookup = New GridLookUpEdit() : VoucherCodeView = New GridView()
+        ProjectNameLabel = New LabelControl() : opt_In_all_Congtrinh = New CheckEdit() : MadmcoLabel = New LabelControl() : MadmcoLookup = New GridLookUpEdit() : MadmcoView = New GridView() : AllMadmcoOption = New CheckEdit()
+        TknoLabel = New LabelControl() : TknoLookup = New GridLookUpEdit() : TknoView = New GridView() : AllTkOption = New CheckEdit() : lbl_maytcpno = New LabelControl() : MaytcpnoLookup = New GridLookUpEdit()
+        MaytcpnoView = New GridView() : AllYtcpOption = New CheckEdit() : FromMonthLabel = New LabelControl() : FromMonthCombo = New ComboBoxEdit() : ToMonthLabel = New LabelControl() : ToMonthCombo = New ComboBoxEdit()
+        DetailGrid = New GridControl() : DetailGridView = New GridView() : SummaryGroup = New GroupControl() : LabelControl17 = New LabelControl() : lbl_NVL = New LabelControl() : NcLabel = New LabelControl()
+        Lbl_MTC = New LabelControl() : SxcLabel = New LabelControl() : TotalLabel = New LabelControl() : CumulativeNvlText = New TextEdit() : CumulativeNcText = New TextEdit() : CumulativeMtcText = New TextEdit()
+        CumulativeSxcText = New TextEdit() : CumulativeTotalText = New TextEdit() : DodangNvlText = New TextEdit() : DodangNcText = New TextEdit() : DodangMtcText = New TextEdit() : DodangSxcText = New TextEdit()
+        DodangTotalText = New TextEdit() : ProgressBar = New ProgressBarControl() : ProcessSummaryButton = New SimpleButton() : ViewButton = New SimpleButton() : PrintButton = New SimpleButton()
+        InAllButton = New SimpleButton() : CmdThoat = New SimpleButton()
+        SuspendLayout()
+        HeaderLabel.Location = New Point(12, 8)
+        HeaderLabel.Text = "TỔNG HỢP CHI PHÍ"
+        HeaderLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)
+        DetailGroup.Bounds = New Rectangle(12, 32, 616, 134)
+        DetailGroup.Text = "Điều kiện"
+        DetailGroup.Controls.AddRange(New Control() {VoucherCodeLabel, VoucherCodeLookup, ProjectNameLabel, opt_In_all_Congtrinh, MadmcoLabel, MadmcoLookup, AllMadmcoOption, TknoLabel, TknoLookup, AllTkOption,
+            lbl_maytcpno, MaytcpnoLookup, AllYtcpOption, FromMonthLabel, FromMonthCombo, ToMonthLabel, ToMonthCombo})
+        Dim y = 28
+        For Each r In New Control()() {New Control() {VoucherCodeLabel, VoucherCodeLookup, opt_In_all_Congtrinh}, New Control() {MadmcoLabel, MadmcoLookup, AllMadmcoOption}, New Control() {TknoLabel, TknoLookup, AllTkOption}, New Control() {lbl_maytcpno, MaytcpnoLookup, AllYtcpOption}}
+            r(0).Location = New Point(10, y) : r(1).Bounds = New Rectangle(100, y - 3, 120, 20) : r(2).Bounds = New Rectangle(230, y - 3, 130, 20) : y += 26
+        Next
+        VoucherCodeLabel.Text = "Công trình" : opt_In_all_Congtrinh.Text = "Tất cả công trình"
+        MadmcoLabel.Text = "Đơn vị" : AllMadmcoOption.Text = "Tất cả đơn vị"
+        TknoLabel.Text = "TK nợ" : AllTkOption.Text = "Tất cả tài khoản"
+        lbl_maytcpno.Text = "Đối tượng dở dang" : AllYtcpOption.Text = "Tất cả đối tượng"
+        VoucherCodeLookup.Properties.View = VoucherCodeView : MadmcoLookup.Properties.View = MadmcoView : TknoLookup.Properties.View = TknoView : MaytcpnoLookup.Properties.View = MaytcpnoView
+        ProjectNameLabel.Location = New Point(370, 28)
+        FromMonthLabel.Location = New Point(370, 80)
+        FromMonthLabel.Text = "Từ tháng"
+        FromMonthCombo.Bounds = New Rectangle(440, 77, 60, 20)
+        ToMonthLabel.Location = New Point(370, 106)
+        ToMonthLabel.Text = "Đến tháng"
+        ToMonthCombo.Bounds = New Rectangle(440, 103, 60, 20)
+        DetailGrid.Bounds = New Rectangle(12, 172, 380, 240)
+        DetailGrid.MainView = DetailGridView : DetailGridView.OptionsBehavior.Editable = False
+        SummaryGroup.Bounds = New Rectangle(400, 172, 228, 170)
+        SummaryGroup.Text = "Phát sinh và dở dang cuối kỳ"
+        SummaryGroup.Controls.AddRange(New Control() {LabelControl17, lbl_NVL, NcLabel, Lbl_MTC, SxcLabel, TotalLabel, CumulativeNvlText, CumulativeNcText, CumulativeMtcText, CumulativeSxcText, CumulativeTotalText,
+            DodangNvlText, DodangNcText, DodangMtcText, DodangSxcText, DodangTotalText})
+        LabelControl17.Location = New Point(70, 24)
+        LabelControl17.Text = "Phát sinh           Dở dang"
+        Dim labels = {lbl_NVL, NcLabel, Lbl_MTC, SxcLabel, TotalLabel}, sums = {CumulativeNvlText, CumulativeNcText, CumulativeMtcText, CumulativeSxcText, CumulativeTotalText}
+        Dim wip = {DodangNvlText, DodangNcText, DodangMtcText, DodangSxcText, DodangTotalText}, names = {"NVL", "Nhân công", "Máy TC", "SX chung", "Tổng"}
+        For i = 0 To 4
+            labels(i).Location = New Point(8, 47 + 24 * i) : labels(i).Text = names(i)
+            sums(i).Bounds = New Rectangle(70, 44 + 24 * i, 74, 20) : wip(i).Bounds = New Rectangle(148, 44 + 24 * i, 74, 20)
+        Next
+        ProgressBar.Bounds = New Rectangle(400, 350, 228, 14)
+        ProcessSummaryButton.Bounds = New Rectangle(12, 420, 110, 26)
+        ProcessSummaryButton.Text = "Tổng hợp"
+        ViewButton.Bounds = New Rectangle(132, 420, 80, 26)
+        ViewButton.Text = "Xem"
+        PrintButton.Bounds = New Rectangle(358, 420, 80, 26)
+        PrintButton.Text = "In"
+        InAllButton.Bounds = New Rectangle(448, 420, 90, 26)
+        InAllButton.Text = "In tất cả"
+        CmdThoat.Bounds = New Rectangle(548, 420, 80, 26)
+        CmdThoat.Text = "Thoát"
+        ClientSize = New Size(640, 456)
+        StartPosition = FormStartPosition.CenterScreen
+        Text = "Tổng hợp chi phí"
+        Controls.AddRange(New Control() {HeaderLabel, DetailGroup, DetailGrid, SummaryGroup, ProgressBar, ProcessSummaryButton, ViewButton, PrintButton, InAllButton, CmdThoat})
+        Name = "CostSummaryForm"
+        ResumeLayout(False)
+        PerformLayout()
+    End Sub
 
     Friend WithEvents DetailGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents DetailGridView As DevExpress.XtraGrid.Views.Grid.GridView

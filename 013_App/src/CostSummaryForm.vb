@@ -129,7 +129,8 @@ Public NotInheritable Class CostSummaryForm
                 .ClearSelection()
             End With
         End With
-
+        VoucherCodeLookup.Properties.DataSource = dtTmp_chiphi : MadmcoLookup.Properties.DataSource = dtTmp_madmco
+        TknoLookup.Properties.DataSource = dtTmp_matk : MaytcpnoLookup.Properties.DataSource = dtTmp_DDCP
 
     End Sub
 
@@ -151,6 +152,31 @@ Public NotInheritable Class CostSummaryForm
 
 #End Region
 #Region "Control"
+    ''' <summary>The months' costs and work in progress left (PbWip) of the project or all; refused without a project.</summary>
+    Private Function Summary() As Boolean
+        Mactct = If(opt_In_all_Congtrinh.Checked, "", AccValue(VoucherCodeLookup))
+        If Mactct = "" AndAlso Not opt_In_all_Congtrinh.Checked Then MsgBox("Chưa chọn công trình.", MsgBoxStyle.Exclamation) : Return False
+        dtTmp = PbWip(Mactct, FromMonthCombo.SelectedIndex + 1, ToMonthCombo.SelectedIndex + 1)
+        DetailGrid.DataSource = dtTmp
+        PbWipShow(dtTmp, "", CumulativeNvlText, CumulativeNcText, CumulativeMtcText, CumulativeSxcText, CumulativeTotalText)
+        PbWipShow(dtTmp, "Dd_", DodangNvlText, DodangNcText, DodangMtcText, DodangSxcText, DodangTotalText)
+        ProjectNameLabel.Text = If(Mactct = "", opt_In_all_Congtrinh.Text, String.Join(", ", dtTmp.Rows.Cast(Of DataRow)().Select(Function(r) r("CTCP_TENCT").ToString())))
+        ProgressBar.Position = ProgressBar.Properties.Maximum
+        Return True
+    End Function
 
+    Private Sub ViewButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ViewButton.Click, ProcessSummaryButton.Click
+        Summary()
+    End Sub
+
+    Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click, InAllButton.Click
+        If sender Is InAllButton Then opt_In_all_Congtrinh.Checked = True
+        If Summary() Then AccReport("TỔNG HỢP CHI PHÍ", "Từ tháng " & FromMonthCombo.Text & " đến tháng " & ToMonthCombo.Text & "/" & G.Von_bang_ngay.Year, dtTmp, "CTCP_MACTCP|Công trình|70", "CTCP_TENCT|Tên công trình|150",
+            "Nvl|NVL|80", "Nc|Nhân công|80", "Mtc|Máy TC|80", "Sxc|SX chung|80", "Tong|Phát sinh|90", "Dd_Tong|Dở dang|90")
+    End Sub
+
+    Private Sub CmdThoat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdThoat.Click
+        Close()
+    End Sub
 #End Region
 End Class

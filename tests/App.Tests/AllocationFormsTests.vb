@@ -218,4 +218,69 @@ Public Class AllocationFormsTests
         Dim f2 As New ExpenseAllocationForm()
         Assert.Equal({"627/242 CT1 50000", "627/242 CT2 50000"}, Run(f2, f2.SelectAllCostsButton, f2.WholeYearCheck, True, f2.AllocationMarkOptions, 1))
     End Sub
+
+    <Fact>
+    Public Sub CostAggregationCarriesTheCostsPerObjectOrMerged()
+        Seed()
+        Dim f As New CostAggregationForm()
+        Assert.Equal(Full.Take(2), Run(f, f.Cmd_OK))
+        Dim f2 As New CostAggregationForm()
+        Assert.Equal({"154/621  1000000", "154/622  500000", "154/6271  300000"}, Run(f2, f2.Cmd_OK, f2.Opt_Gop_MaThanhPham, 1))
+    End Sub
+
+    <Fact>
+    Public Sub CostAllocationFormFollowsItsOptionGroups()
+        Seed()
+        Dim f As New CostAllocationForm()
+        Assert.Equal(Full, Run(f, f.CmdOK, f.Opt_phanbo_622, 1, f.Opt_phanbo_627, 1))
+    End Sub
+
+    <Fact>
+    Public Sub ProjectRatesShareTheAccountChosen()
+        Seed()
+        Using f As New CostAllocationForm3()
+            f.Show()
+            Dim t = CType(f.ProjectGrid.DataSource, DataTable)
+            t.Rows(0)("Ty_le") = 40 : t.Rows(1)("Ty_le") = 60
+            f.AllocationOptions.SelectedIndex = 2
+            f.ProcessAllocationButton.PerformClick()
+        End Using
+        Assert.Equal({"154/6271 CT1 120000", "154/6271 CT2 180000"}, Lines())
+    End Sub
+
+    <Fact>
+    Public Sub CostOfTheWorkAcceptedIsKeptAndLeavesTheWorkInProgress()
+        Seed()
+        Using boxes As New MessageBoxes(), f As New CostAllocationForm2()
+            f.Show()
+            f.SaveButton.PerformClick()
+            f.VoucherCodeLookUp.EditValue = "CT1" : f.VoucherNumberEdit.Text = "NT01" : f.RawMaterialCostEdit.Text = "450000" : f.LaborCostEdit.Text = "50000"
+            f.SaveButton.PerformClick()
+            Assert.Equal({"Chưa chọn công trình hoặc số chứng từ."}, boxes.Texts)
+            Assert.Equal({"600,000", "150,000", "-50,000"}, {f.CumulativeRawMaterialEdit.Text, f.WipRawMaterialEdit.Text, f.WipLaborEdit.Text})
+            Assert.Equal(1, CType(f.CostGridControl.DataSource, DataTable).Rows.Count)
+        End Using
+        Dim r = TestDatabase.Table("SELECT Thang, Ma_dtgt, Ngay_ct, Cp_nvl, Cp_tong FROM Gt_nghiem_thu").Rows(0)
+        Assert.Equal({"202603", "CT1"}, {CStr(r(0)), CStr(r(1))})
+        Assert.Equal({#3/31/2026#, 450000D, 500000D}, {CDate(r(2)), CDec(r(3)), CDec(r(4))})
+    End Sub
+
+    <Fact>
+    Public Sub CostSummaryGivesTheCostsAndTheWorkInProgressLeft()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Dd_dau_ky (Giai_doan, Ma_dtgt, Dd_nvl, Dd_tong) VALUES ('202603', 'CT1', 100000, 100000)")
+        TestDatabase.Exec("INSERT INTO Gt_nghiem_thu (Thang, Ma_dtgt, So_ct, Cp_nvl, Cp_tong) VALUES ('202603', 'CT1', 'NT01', 450000, 450000)")
+        Dim f As New CostSummaryForm()
+        Run(f, f.ProcessSummaryButton, f.ProcessSummaryButton, 0, f.FromMonthCombo, 2, f.ToMonthCombo, 2, f.VoucherCodeLookup, "CT1")
+        Assert.Equal({"Chưa chọn công trình."}, Refusals)
+        Assert.Equal({"600,000", "0", "600,000", "250,000"}, {f.CumulativeNvlText.Text, f.CumulativeNcText.Text, f.CumulativeTotalText.Text, f.DodangNvlText.Text})
+        Dim f2 As New CostSummaryForm()
+        Run(f2, f2.InAllButton, f2.ToMonthCombo, 2)
+        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
+            p.Close()
+        Next
+        Dim t = CType(AccountForms.AccLastReport.DataSource, DataTable)
+        Assert.Equal({"CT1", "CT2"}, t.Rows.Cast(Of DataRow)().Select(Function(x) CStr(x("CTCP_MACTCP"))))
+        Assert.Equal({150000D, 400000D}, t.Rows.Cast(Of DataRow)().Select(Function(x) CDec(x("Dd_Tong"))))
+    End Sub
 End Class

@@ -129,6 +129,8 @@ End Module
 Module G
     Public NameDtbHienHanh As String = "", Dvsd As String = "", bophan As String = ""
     Public Von_bang_ngay As Date = Today
+    ''' <summary>The prefix that CostSummaryForm's lookups keep their codes to; empty: all codes.</summary>
+    Public namdmco As String = ""
 End Module
 
 ''' <summary>The main window's period: the accounting date and the fiscal year.</summary>

@@ -366,4 +366,16 @@ CREATE TABLE dmtaisan (Ma_ts nvarchar(30) NOT NULL PRIMARY KEY, Ten_ts nvarchar(
   Kh_thang decimal(18, 2) NOT NULL DEFAULT 0, Thoi_gian_kh int NOT NULL DEFAULT 0, Co_kh nvarchar(10) NULL, Ngay_mua datetime NULL, Ngay_trich datetime NULL,
   Doi_tuong_sd nvarchar(100) NULL, Tk_ts nvarchar(20) NULL, Tk_kh nvarchar(20) NULL, Tk_cp nvarchar(20) NULL, Quy_cach nvarchar(100) NULL, Model nvarchar(50) NULL,
   Nam_sx nvarchar(10) NULL, Nuoc_sx nvarchar(50) NULL, Ky_hieu nvarchar(50) NULL, Ngay_ban datetime NULL, Gia_ban decimal(18, 2) NOT NULL DEFAULT 0)
+-- Cost of the work accepted per costing object and month (CostAllocationForm2); CostSummaryForm's catalogs.
+CREATE TABLE Gt_nghiem_thu (Thang nvarchar(6) NOT NULL, Ma_dtgt nvarchar(20) NOT NULL, So_ct nvarchar(20) NOT NULL, Ngay_ct datetime NULL, Hang_muc nvarchar(200) NULL,
+  Cp_nvl decimal(18, 2) NOT NULL DEFAULT 0, Cp_nc decimal(18, 2) NOT NULL DEFAULT 0, Cp_mtc decimal(18, 2) NOT NULL DEFAULT 0, Cp_sxc decimal(18, 2) NOT NULL DEFAULT 0,
+  Cp_tong decimal(18, 2) NOT NULL DEFAULT 0, PRIMARY KEY (Thang, Ma_dtgt, So_ct))
+GO
+CREATE PROCEDURE Taikhoan_All AS SELECT Tk AS Matk, Ten_tk AS Tentk, N'' AS tinh_tnhom FROM dmtk ORDER BY Tk
+GO
+CREATE PROCEDURE DmDonVi_ALLNewCreat AS SELECT Madmco AS ma_dmco, Ten_Dmco AS ten_dmco FROM Dmco ORDER BY Madmco
+GO
+CREATE PROCEDURE DmDDCP_Dodang_Getdata_cbo AS SELECT DISTINCT d.Ma_dtgt AS DDCP_MADDCP, g.Ten_dtgt AS DDCP_TENDODAN FROM Dd_dau_ky d LEFT JOIN Dm_dtgt g ON g.Ma_dtgt = d.Ma_dtgt ORDER BY d.Ma_dtgt
+GO
+CREATE PROCEDURE dmChiPhi_SXC_Getdata AS SELECT Ma_dtgt AS CTCP_MACTCP, Ten_dtgt AS CTCP_TENCT FROM Dm_dtgt ORDER BY Ma_dtgt
 GO
