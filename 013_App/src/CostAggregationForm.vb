@@ -75,8 +75,9 @@ Public NotInheritable Class CostAggregationForm
         Txt_TK_154.EditValue = PbDebit()
     End Sub
 
-    ''' <summary>The lines carried to the costing account in the period.</summary>
+    ''' <summary>The lines carried to the costing account in the period (none before a run).</summary>
     Private Sub Create_dt_Grid2()
+        If XDateTu_Ngay = Nothing OrElse XDateDen_Ngay = Nothing Then Return
         My_Dt_Ps = AccQuery("SELECT so_ct, ngay_ct, tk_no, tk_co, ma_dtgt, so_tien FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND ngay_ct >= @p2 AND ngay_ct <= @p3", {PbCode, xTk_154, XDateTu_Ngay, XDateDen_Ngay})
     End Sub
 
