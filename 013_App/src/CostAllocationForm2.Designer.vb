@@ -53,7 +53,7 @@ Partial Class CostAllocationForm2
             WipTotalEdit, CumulativeRawMaterialEdit, CumulativeLaborEdit, CumulativeMtcEdit, CumulativeProcessingEdit, CumulativeTotalEdit})
         Dim heads = {NinthLabel, TenthLabel, EleventhLabel, EighthLabel}, boxes = {VoucherNumberEdit, VoucherDateEdit, VoucherMonthEdit, CategoryEdit}, names = {"Số CT", "Ngày", "Kỳ", "Hạng mục"}
         For i = 0 To 3
-            heads(i).Location = New Point(10 + 150 * i, 28) : heads(i).Text = names(i) : boxes(i).Bounds = New Rectangle(62 + 150 * i, 25, 84, 20)
+            heads(i).Location = New Point(10 + 150 * i, 28) : heads(i).Text = names(i) : boxes(i).Bounds = New Rectangle(68 + 150 * i, 25, 80, 20)
         Next
         CategoryEdit.Width = 94 : VoucherMonthEdit.ReadOnly = True
         Dim cols = {ThirdLabel, FourthLabel, FifthLabel, SixthLabel, SeventhLabel}, rows = {TwelfthLabel, ThirteenthLabel, FourteenthLabel}

@@ -57,11 +57,11 @@ Public NotInheritable Class CostAllocationForm2
         ShowFigures()
     End Sub
 
-    ''' <summary>The project's costs from January and the work in progress left (PbWip).</summary>
+    ''' <summary>The project's costs from January and the work in progress left at the month's end (PbWip).</summary>
     Private Sub ShowFigures()
         If AccValue(VoucherCodeLookUp) = "" OrElse sThang = "" Then Return
-        dtWork = PbWip(AccValue(VoucherCodeLookUp), 1, CInt(sThang))
-        PbWipShow(dtWork, "", CumulativeRawMaterialEdit, CumulativeLaborEdit, CumulativeMtcEdit, CumulativeProcessingEdit, CumulativeTotalEdit)
+        PbWipShow(PbWip(AccValue(VoucherCodeLookUp), 1, CInt(sThang)), "", CumulativeRawMaterialEdit, CumulativeLaborEdit, CumulativeMtcEdit, CumulativeProcessingEdit, CumulativeTotalEdit)
+        dtWork = PbWip(AccValue(VoucherCodeLookUp), CInt(sThang), CInt(sThang))
         PbWipShow(dtWork, "Dd_", WipRawMaterialEdit, WipLaborEdit, WipMtcEdit, WipProcessingEdit, WipTotalEdit)
     End Sub
 

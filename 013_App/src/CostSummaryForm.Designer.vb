@@ -43,7 +43,7 @@ Partial Class CostSummaryForm
         VoucherCodeLabel.Text = "Công trình" : opt_In_all_Congtrinh.Text = "Tất cả công trình"
         MadmcoLabel.Text = "Đơn vị" : AllMadmcoOption.Text = "Tất cả đơn vị"
         TknoLabel.Text = "TK nợ" : AllTkOption.Text = "Tất cả tài khoản"
-        lbl_maytcpno.Text = "Đối tượng dở dang" : AllYtcpOption.Text = "Tất cả đối tượng"
+        lbl_maytcpno.Text = "Dở dang" : AllYtcpOption.Text = "Tất cả đối tượng"
         VoucherCodeLookup.Properties.View = VoucherCodeView : MadmcoLookup.Properties.View = MadmcoView : TknoLookup.Properties.View = TknoView : MaytcpnoLookup.Properties.View = MaytcpnoView
         ProjectNameLabel.Location = New Point(370, 28)
         FromMonthLabel.Location = New Point(370, 80)

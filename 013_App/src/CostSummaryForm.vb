@@ -152,12 +152,14 @@ Public NotInheritable Class CostSummaryForm
 
 #End Region
 #Region "Control"
-    ''' <summary>The months' costs and work in progress left (PbWip) of the project or all; refused without a project.</summary>
+    ''' <summary>The months' costs and work in progress left (PbWip) of the project or all; refused without a project or with months out of order.</summary>
     Private Function Summary() As Boolean
         Mactct = If(opt_In_all_Congtrinh.Checked, "", AccValue(VoucherCodeLookup))
         If Mactct = "" AndAlso Not opt_In_all_Congtrinh.Checked Then MsgBox("Chưa chọn công trình.", MsgBoxStyle.Exclamation) : Return False
-        dtTmp = PbWip(Mactct, FromMonthCombo.SelectedIndex + 1, ToMonthCombo.SelectedIndex + 1)
-        DetailGrid.DataSource = dtTmp
+        Dim m1 = CInt(Val(FromMonthCombo.Text)), m2 = CInt(Val(ToMonthCombo.Text))
+        If m1 < 1 OrElse m2 > 12 OrElse m1 > m2 Then MsgBox("Từ tháng, đến tháng không hợp lệ.", MsgBoxStyle.Exclamation) : Return False
+        dtTmp = PbWip(Mactct, m1, m2)
+        CatGrid(DetailGrid, dtTmp, "CTCP_MACTCP|Công trình", "CTCP_TENCT|Tên công trình", "Tong|Phát sinh", "Dd_Tong|Dở dang")
         PbWipShow(dtTmp, "", CumulativeNvlText, CumulativeNcText, CumulativeMtcText, CumulativeSxcText, CumulativeTotalText)
         PbWipShow(dtTmp, "Dd_", DodangNvlText, DodangNcText, DodangMtcText, DodangSxcText, DodangTotalText)
         ProjectNameLabel.Text = If(Mactct = "", opt_In_all_Congtrinh.Text, String.Join(", ", dtTmp.Rows.Cast(Of DataRow)().Select(Function(r) r("CTCP_TENCT").ToString())))
