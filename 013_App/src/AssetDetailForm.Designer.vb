@@ -57,7 +57,6 @@ Partial Public Class AssetDetailForm
         VcRow(p, 8, 98, UltraLabel2, 80, "Đơn vị tính", TxtDVT, 90, Nothing, LblSoLuong, 90, "Số lượng", TxtLuong, 100, Nothing, LblLoaiTien, 75, "Loại tiền", TxtLoaiTien, 70, Nothing, lblTyGia, 85, "Tỷ giá", TxtTyGia, 70, Nothing)
         VcRow(p, 8, 124, UltraLabel3, 80, "Đơn giá VNĐ", TxtDgVnd, 90, Nothing, UltraLabel5, 90, "Thành tiền VNĐ", TxtTTVND, 100, Nothing, LblDgUsd, 75, "Đơn giá USD", TxtDgUsd, 70, Nothing, LblTTUSD, 85, "Thành tiền USD", txtTTUSD, 70, Nothing)
         UltraTabControl1.Bounds = New Rectangle(12, 188, 736, 292)
-        UltraTabControl1.Controls.AddRange(New Control() {UltraTabSharedControlsPage1, UltraTabPageControl1, UltraTabPageControl2})
         UltraTabPageControl1.Text = "Khấu hao" : UltraTabPageControl2.Text = "Thông tin khác"
         p = UltraTabPageControl1
         VcRow(p, 216, 2, LblUsd, 90, "USD")
@@ -77,6 +76,7 @@ Partial Public Class AssetDetailForm
         VcRow(p, 8, 36, LblQuyCach, 100, "Quy cách", TxtQuyCach, 404, Nothing)
         VcRow(p, 8, 62, LblModel, 100, "Model", TxtModel, 200, Nothing, LblNamSanXuat, 96, "Năm sản xuất", TxtNamSanXuat, 100, Nothing)
         VcRow(p, 8, 88, lblNuocSanXuat, 100, "Nước sản xuất", TxtNuocSanXuat, 200, Nothing, LblKyHieu, 96, "Ký hiệu", TxtKyHieu, 100, Nothing)
+        UltraTabControl1.Controls.AddRange(New Control() {UltraTabSharedControlsPage1, UltraTabPageControl1, UltraTabPageControl2}) ' the pages filled first: the shared page goes under their controls
         GridDMCPCPB.Bounds = New Rectangle(12, 486, 736, 150) : GridDMCPCPB.ReadOnly = True : GridDMCPCPB.AllowUserToAddRows = False : GridDMCPCPB.AllowUserToDeleteRows = False
         CmdAuto.Bounds = New Rectangle(468, 644, 90, 26) : CmdAuto.Text = "Tính khấu hao"
         CmdCapnhat.Bounds = New Rectangle(563, 644, 90, 26) : CmdCapnhat.Text = "Cập nhật"

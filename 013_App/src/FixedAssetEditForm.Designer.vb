@@ -61,7 +61,6 @@ Partial Class FixedAssetEditForm
         VcRow(p, 8, 98, Label2, 80, "Đơn vị tính", TxtDVT, 90, Nothing, QuantityLabel, 90, "Số lượng", QuantityEditor, 100, Nothing, CurrencyLabel, 75, "Loại tiền", CurrencyCombo, 70, Nothing, lblTyGia, 85, "Tỷ giá", ExchangeRateEditor, 70, Nothing)
         VcRow(p, 8, 124, Label3, 80, "Đơn giá VNĐ", UnitPriceVndEditor, 90, Nothing, Label5, 90, "Thành tiền VNĐ", TotalVndEditor, 100, Nothing, UnitPriceUsdLabel, 75, "Đơn giá USD", UnitPriceUsdEditor, 70, Nothing, TotalUsdLabel, 85, "Thành tiền USD", txtTTUSD, 70, Nothing)
         UltraTabControl1.Bounds = New Rectangle(12, 188, 736, 292)
-        UltraTabControl1.Controls.AddRange(New Control() {SharedControlsPage, UltraTabPageControl1, TabPage2Control})
         UltraTabPageControl1.Text = "Khấu hao" : TabPage2Control.Text = "Thông tin khác"
         p = UltraTabPageControl1
         VcRow(p, 216, 2, UsdLabel, 90, "USD")
@@ -81,6 +80,7 @@ Partial Class FixedAssetEditForm
         VcRow(p, 8, 36, SpecificationLabel, 100, "Quy cách", SpecificationTextBox, 404, Nothing)
         VcRow(p, 8, 62, ModelLabel, 100, "Model", ModelTextBox, 200, Nothing, YearOfManufactureLabel, 96, "Năm sản xuất", txtNamSanXuat, 100, Nothing)
         VcRow(p, 8, 88, CountryOfOriginLabel, 100, "Nước sản xuất", CountryOfOriginTextBox, 200, Nothing, SymbolLabel, 96, "Ký hiệu", SymbolTextBox, 100, Nothing)
+        UltraTabControl1.Controls.AddRange(New Control() {SharedControlsPage, UltraTabPageControl1, TabPage2Control}) ' the pages filled first: the shared page goes under their controls
         AssetGrid.Bounds = New Rectangle(12, 486, 736, 150) : AssetGrid.ReadOnly = True : AssetGrid.AllowUserToAddRows = False : AssetGrid.AllowUserToDeleteRows = False
         CmdAuto.Bounds = New Rectangle(468, 644, 90, 26) : CmdAuto.Text = "Tính khấu hao"
         UpdateButton.Bounds = New Rectangle(563, 644, 90, 26) : UpdateButton.Text = "Cập nhật"

@@ -59,18 +59,20 @@ Public Class SaleForm
         If connection IsNot Nothing Then connection.Close()
     End Sub
 
-    ''' <summary>The asset chosen: its name, unit, quantity and accounts, its depreciation to the sale date and what is left of its cost.</summary>
-    Private Sub ShowAsset()
+    ''' <summary>The asset chosen: its depreciation to the sale date and what is left of its cost; with its name, unit, quantity and accounts when asked (or none is shown yet).</summary>
+    Private Sub ShowAsset(Optional ByVal all As Boolean = True)
         Dim r = TsRow(MatsCombo.Text)
         If r Is Nothing Then Return
-        TentsText.Text = CStr(r("Ten_ts")) : UnitEditor.Text = Convert.ToString(r("Dvt")) : QuantityEditor.Value = r("So_luong")
-        TsAccountCombo.Text = Convert.ToString(r("Tk_ts")) : HmAccountCombo.Text = If(Convert.ToString(r("Tk_kh")) = "", "214", CStr(r("Tk_kh"))) : CpAccountCombo.Text = "811"
+        If all OrElse TentsText.Text = "" Then
+            TentsText.Text = CStr(r("Ten_ts")) : UnitEditor.Text = Convert.ToString(r("Dvt")) : QuantityEditor.Value = r("So_luong")
+            TsAccountCombo.Text = Convert.ToString(r("Tk_ts")) : HmAccountCombo.Text = If(Convert.ToString(r("Tk_kh")) = "", "214", CStr(r("Tk_kh"))) : CpAccountCombo.Text = "811"
+        End If
         KhlkEditor.Value = TsAccumulated(r, TxtNgayBan.Value.Date)
         RemainingValueEditor.Value = CDec(r("Nguyen_gia")) - CDec(KhlkEditor.Value)
     End Sub
 
     Private Sub UpdateButton_Enter(sender As Object, e As EventArgs)
-        ShowAsset()
+        ShowAsset(False)
     End Sub
 
     ''' <summary>The sale's amount from the quantity and the unit price in VND, when one is typed.</summary>
@@ -86,7 +88,7 @@ Public Class SaleForm
     Private Sub UpdateButton_Click(sender As Object, e As EventArgs)
         Dim r = TsRow(MatsCombo.Text), d = TxtNgayBan.Value.Date, tkTs = TsAccountCombo.Text.Trim()
         If VcRefused(If(r Is Nothing, "Chưa chọn tài sản.", If(IsDBNull(r("Ngay_ban")), "", "Tài sản này đã bán ngày " & AccDateText(CDate(r("Ngay_ban"))) & "."))) Then Return
-        ShowAsset()
+        ShowAsset(False)
         If VcLinesRefused(d, HmAccountCombo.Text.Trim(), CpAccountCombo.Text.Trim(), tkTs) Then Return
         Dim line = Function(tk As String, amount As Object) New Dictionary(Of String, Object) From {{"ngay_ct", d}, {"kieu_ct", "Thanh lý TSCĐ"},
             {"dien_giai", "Thanh lý " & CStr(r("Ma_ts")) & " - " & TentsText.Text}, {"tk_no", tk}, {"tk_co", tkTs}, {"so_tien", amount}}
@@ -101,7 +103,7 @@ Public Class SaleForm
     End Sub
 
     Private Sub TxtNgayBan_KeyDown(sender As Object, e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then ShowAsset()
+        If e.KeyCode = Keys.Enter Then ShowAsset(False)
         AccEnterTab(e)
     End Sub
 
