@@ -183,4 +183,35 @@ Public Class FinancialStatementsTests
             Assert.Equal("3", f.txt_TongSoTrang.Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub StatementUpdateCopiesTheSalaryVoucherAgainIntoTheYearsDatabase()
+        Dim yearDb = TestDatabase.Create("yr")
+        For i = 1 To 2
+            TestDatabase.Exec("INSERT INTO Chungtu (Sohieu, NgayHachToan, MaTK, MaTKDu, Amount_No, Amount_Co, Thanhtien) VALUES ('L01', @p0, '334', '111', 100000, 0, 100000)", #3/31/2026#)
+        Next
+        TestDatabase.Create("fs")
+        TestDatabase.Exec("INSERT INTO HT_CongTy (TenDVCS, DBKeToan) VALUES (N'Công ty A', @p0); INSERT INTO HT_CauHinh (DBNam) VALUES (@p0)", yearDb)
+        strKeToanTemp_Luong = "L01"
+        Dim f As New ReportSelectionForm2()
+        Using boxes As New MessageBoxes() With {.Answer = DialogResult.Yes}, shown = f
+            f.Show()
+            f.UpdateButton.PerformClick()
+            Assert.Equal({"Công ty A", "False"}, {f.AccountingRegimeLabel.Text, f.UpdateButton.Enabled.ToString()})
+        End Using
+        Dim t = TestDatabase.Table("SELECT MaTK, Thanhtien FROM [" & yearDb & "].dbo.Chungtu ORDER BY Thanhtien")
+        Assert.Equal({"334", "334", ""}, Col(t, "MaTK"))
+        Assert.Equal({100000D, 100000D, 200000D}, Amounts(t, "Thanhtien"))
+    End Sub
+
+    <Fact>
+    Public Sub NotesGiveThePartnersBalancesOfTheAccount()
+        Seed()
+        Line("HD0008", #3/20/2026#, "131", "511", 300000, "KH02")
+        Dim f As New ReportPrintForm3()
+        Dim t = Click(f, f.CmdIn, f.txt_thang, 2, f.TxtMatk, "131", f.OptMau_In, 1)
+        Assert.Equal({"KH01", "KH02", ""}, Col(t, "Ma"))
+        Assert.Equal({500000D, 0D, 500000D}, Amounts(t, "Dn_dau"))
+        Assert.Equal({0D, 300000D, 300000D}, Amounts(t, "Dn_cuoi"))
+    End Sub
 End Class

@@ -6,6 +6,8 @@ Imports System.Reflection
 Public Class MessageBoxes
     Implements IDisposable
     Public ReadOnly Texts As New List(Of String)
+    ''' <summary>The button each box is closed with.</summary>
+    Public Answer As DialogResult = DialogResult.OK
     Private WithEvents Tick As New Timer With {.Interval = 50, .Enabled = True}
 
     Private Sub Tick_Tick(sender As Object, e As EventArgs) Handles Tick.Tick
@@ -13,7 +15,7 @@ Public Class MessageBoxes
             If f.GetType().Name.Contains("MessageBox") Then
                 Dim fld = f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).FirstOrDefault(Function(x) x.FieldType Is GetType(String) AndAlso x.Name.Contains("text"))
                 Texts.Add(If(fld IsNot Nothing, CStr(fld.GetValue(f)), f.Text))
-                f.DialogResult = DialogResult.OK
+                f.DialogResult = Answer
                 f.Close()
             End If
         Next

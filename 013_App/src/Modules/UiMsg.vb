@@ -7,3 +7,14 @@ Namespace VBMsg.Msg
         End Function
     End Module
 End Namespace
+
+''' <summary>The older forms' message boxes: a notice, and a question answered Yes or No.</summary>
+Public Module gfMessages
+    Public Sub gf_Msg(ByVal text As String)
+        VBMsg.Msg.Msg(text)
+    End Sub
+
+    Public Function gf_Ans(ByVal text As String) As DialogResult
+        Return MessageBox.Show(text, "Thông báo", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+    End Function
+End Module

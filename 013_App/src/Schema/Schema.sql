@@ -70,6 +70,14 @@ CREATE TABLE HT_CongTy (TenDVCS nvarchar(255) NULL, DBKeToan nvarchar(128) NULL)
 GO
 CREATE TABLE HT_CauHinh (DBNam nvarchar(128) NULL)
 GO
+-- The year's salary vouchers; the view is those that ReportSelectionForm2 copies again.
+CREATE TABLE Chungtu (Sohieu nvarchar(30) NULL, NgayHachToan datetime NULL, MaKHoan_Thu nvarchar(20) NULL, MaHTraNS nvarchar(20) NULL, MoneyPayment float NULL,
+  MaTK nvarchar(20) NULL, MaTKDu nvarchar(20) NULL, Soluong float NULL, Dongia float NULL, Thanhtien float NULL, MaCP_Luong1 nvarchar(20) NULL, MaCP_Luong2 nvarchar(20) NULL,
+  MaRate nvarchar(10) NULL, TKVang nvarchar(20) NULL, TyGia float NULL, Amount_No float NULL, Amount_Co float NULL, SoQd nvarchar(30) NULL, NgayQD datetime NULL,
+  NguoiLap nvarchar(50) NULL, NgayLap datetime NULL, NguoiDuyet nvarchar(50) NULL, NgayDuyet datetime NULL)
+GO
+CREATE VIEW VW_UNG_LUONG_CHUNGTU AS SELECT * FROM Chungtu
+GO
 -- VoucherReversalForm: vouchers, their related vouchers and the lines of those; Mo_nguoc_* rebuild a period's links.
 CREATE TABLE BP_CHUNG_TU (SC nvarchar(30) NOT NULL PRIMARY KEY, ma_ct nvarchar(10) NOT NULL, so_ct nvarchar(30) NULL, ngay_ct datetime NOT NULL,
   gio_ct nvarchar(10) NULL, mau_in nvarchar(20) NULL, kieu_in nvarchar(20) NULL, so_ct_goc nvarchar(30) NULL, ma_kho nvarchar(20) NULL,
