@@ -86,7 +86,7 @@ Partial NotInheritable Class ReportPrintForm3
         OptExportToExcel.Bounds = New Rectangle(6, 330, 200, 20) : OptExportToExcel.Text = "Xuất ra Excel"
         XtraTabPage2.Controls.AddRange(New Control() {CmdXemTongHop, GridKtcnTongHop})
         CmdXemTongHop.Bounds = New Rectangle(6, 6, 110, 26) : CmdXemTongHop.Text = "Xem tổng hợp"
-        GridKtcnTongHop.Bounds = New Rectangle(6, 38, 596, 348) : GridKtcnTongHop.MainView = GridKtcnTongHopView
+        GridKtcnTongHop.Bounds = New Rectangle(6, 38, 596, 348) : GridKtcnTongHop.MainView = GridKtcnTongHopView : GridKtcnTongHopView.OptionsBehavior.Editable = False
         XtraTabPage3.Controls.AddRange(New Control() {LabelControl11, TxtMakh, LabelControl12, TxtTenkh, GridKtcnChiTiet, LabelControl5, TxtVndduNo, LabelControl4, TxtVndduCo, LabelControl7, TxtVndpsNo, LabelControl6, TxtVndpsCo, LabelControl10, TxtVndckNo, LabelControl9, txt_VndckCo})
         TxtMakh.Location = New Point(90, 10) : TxtTenkh.Location = New Point(230, 10)
         GridKtcnChiTiet.Bounds = New Rectangle(6, 30, 596, 300) : GridKtcnChiTiet.MainView = Grid_Ktcn_ChiTiet_View
