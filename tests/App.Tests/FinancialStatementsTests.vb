@@ -191,7 +191,7 @@ Public Class FinancialStatementsTests
             TestDatabase.Exec("INSERT INTO Chungtu (Sohieu, NgayHachToan, MaTK, MaTKDu, Amount_No, Amount_Co, Thanhtien) VALUES ('L01', @p0, '334', '111', 100000, 0, 100000)", #3/31/2026#)
         Next
         TestDatabase.Create("fs")
-        TestDatabase.Exec("INSERT INTO HT_CongTy (TenDVCS, DBKeToan) VALUES (N'Công ty A', @p0); INSERT INTO HT_CauHinh (DBNam) VALUES (@p0)", yearDb)
+        TestDatabase.Exec("INSERT INTO HT_CongTy (TenDVCS, DBKeToan) VALUES (N'Công ty A', @p0); UPDATE HT_CauHinh SET DBNam = @p0", yearDb)
         strKeToanTemp_Luong = "L01"
         Dim f As New ReportSelectionForm2()
         Using boxes As New MessageBoxes() With {.Answer = DialogResult.Yes}, shown = f

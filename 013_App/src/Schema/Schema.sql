@@ -70,6 +70,8 @@ CREATE TABLE HT_CongTy (TenDVCS nvarchar(255) NULL, DBKeToan nvarchar(128) NULL)
 GO
 CREATE TABLE HT_CauHinh (DBNam nvarchar(128) NULL)
 GO
+INSERT INTO HT_CauHinh (DBNam) VALUES (DB_NAME())
+GO
 -- The year's salary vouchers; the view is those that ReportSelectionForm2 copies again.
 CREATE TABLE Chungtu (Sohieu nvarchar(30) NULL, NgayHachToan datetime NULL, MaKHoan_Thu nvarchar(20) NULL, MaHTraNS nvarchar(20) NULL, MoneyPayment float NULL,
   MaTK nvarchar(20) NULL, MaTKDu nvarchar(20) NULL, Soluong float NULL, Dongia float NULL, Thanhtien float NULL, MaCP_Luong1 nvarchar(20) NULL, MaCP_Luong2 nvarchar(20) NULL,
