@@ -133,4 +133,8 @@ Public NotInheritable Class VoucherPrintForm3
         End If
     End Sub
 
+    Private Sub AccessFileEdit_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles AccessFileEdit.TextChanged
+        AccessFile = AccessFileEdit.Text.Trim()
+    End Sub
+
 End Class

@@ -31,7 +31,7 @@ sealed class Session
 
     // ---- login, requests, errors
 
-    public bool Login(string user, string pwd, string db, bool integrated, TokenWriter tw)
+    public bool Login(string user, string pwd, string db, bool integrated, TokenWriter tw, string file = "")
     {
         w = tw;
         try
@@ -46,6 +46,8 @@ sealed class Session
                 LoginName = r.GetString(0); def = r.IsDBNull(2) ? def : r.GetString(2);
             }
             else LoginName = Environment.MachineName + "\\" + Environment.UserName;
+            // AttachDbFilename: the file is attached as the database named (else as its path) unless that name is taken.
+            if (file != "" && srv.DbFile(db = db != "" ? db : file) == null) AttachDb(db, file);
             var target = db != "" ? db : def;
             if (srv.DbFile(target) == null) throw new SqlErr(4060, $"Cannot open database \"{target}\" requested by the login. The login failed.", 11);
             Use(target); loginDb = Db;

@@ -138,7 +138,7 @@ sealed class Conn
         int req = BitConverter.ToInt32(m, 8);
         if (req >= 512 && req <= 32767) packetSize = req;
         var w = new TokenWriter();
-        if (ses.Login(Str(40), Str(44, true), Str(68), (m[25] & 0x80) != 0, w))
+        if (ses.Login(Str(40), Str(44, true), Str(68), (m[25] & 0x80) != 0, w, Str(82)))
         {
             w.EnvChange(4, packetSize.ToString(), "4096");
             w.Sized(0xAD, t =>

@@ -182,4 +182,33 @@ Public Class CostFormsTests
         Assert.Equal({"Dở dang cuối kỳ lớn hơn chi phí của đối tượng SP2"}, ClosingWip(Sub(f) CType(f.GridNhapDd.DataSource, DataTable).Rows(1)("Ck_nvl") = 3000001))
         Assert.Equal(0, TestDatabase.Table("SELECT * FROM Dd_dau_ky WHERE Giai_doan = '202604'").Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub WipCostingPricesTheIssuesAtThePeriodsAverage()
+        Seed()
+        Dim stock = Sub(so As String, d As Date, no As String, co As String, q As Integer, v As Integer) TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, ma_vt, so_luong, so_tien) VALUES ('VT', @p0, @p1, @p2, @p3, 'VT1', @p4, @p5)", so, d, no, co, q, v)
+        stock("NK01", #2/10/2026#, "152", "331", 10, 1000000) : stock("NK02", #3/5/2026#, "152", "331", 10, 1400000) : stock("PX09", #3/20/2026#, "621", "152", 5, 0)
+        Using f As New WipCostProcessForm()
+            f.Show()
+            f.SelectAccount152Button.PerformClick()
+            f.ProcessButton.PerformClick()
+        End Using
+        Assert.Equal(600000D, CDec(TestDatabase.Scalar("SELECT so_tien FROM Ct WHERE so_ct = 'PX09'")))
+    End Sub
+
+    <Fact>
+    Public Sub AccessFileIsOpenedAsTheDatabaseFileChosen()
+        TestDatabase.Create("acc")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "acc" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".accdb")
+        TestDatabase.Exec("BACKUP DATABASE [" & ConnectionStrings.DatabaseName & "] TO DISK = @p0", file)
+        For Each name In {file, file.Replace(".accdb", "x.accdb")}
+            Using boxes As New MessageBoxes(), f As New VoucherPrintForm3()
+                f.Show()
+                f.AccessFileEdit.Text = name
+                f.PrintButton.PerformClick()
+                Assert.Equal(If(name = file, 1, 2), boxes.Texts.Count)
+                Assert.StartsWith("Sao du lieu mau", boxes.Texts.Last())
+            End Using
+        Next
+    End Sub
 End Class

@@ -171,6 +171,16 @@ namespace SqlServer.Tests
         }
 
         [Fact]
+        public void AttachDbFilenameOpensTheFileAsTheDatabaseNamed()
+        {
+            var db = NewDb("af", "CREATE TABLE K (id int); INSERT INTO K VALUES (5)");
+            var file = System.IO.Path.Combine(System.IO.Path.GetTempPath(), db + ".accdb");
+            using (var c = Open()) Scalar(c, "BACKUP DATABASE [" + db + "] TO DISK = N'" + file + "'");
+            using (var c = Open(db + "copy", "AttachDbFilename=" + file + ";")) Assert.Equal(5, Scalar(c, "SELECT id FROM K"));
+            Assert.Throws<SqlException>(() => Open(db + "none", "AttachDbFilename=" + file + "x;"));
+        }
+
+        [Fact]
         public void CreateSchemaIsTakenAndItsNamesWork()
         {
             var db = NewDb("c");

@@ -120,8 +120,13 @@ Module DataSession
         ConnectData()
     End Sub
 
+    ''' <summary>The export file chosen in VoucherPrintForm3 (AccessFileEdit); IsAction: focus may move on a refusal.</summary>
+    Public AccessFile As String = "", IsAction As Boolean
+
+    ''' <summary>The connection to the export file: SqlClient opens it as the server's database file (AttachDbFilename), named as the file; none chosen: the session's database.</summary>
     Public Function Get_Connection_Status_Access() As String
-        Return ConnectionText()
+        If AccessFile = "" Then Return ConnectionText()
+        Return "Data Source=" & ConnectionStrings.ServerName & ";AttachDbFilename=" & AccessFile & ";Initial Catalog=" & IO.Path.GetFileNameWithoutExtension(AccessFile) & ";"
     End Function
 End Module
 

@@ -1,4 +1,4 @@
-Namespace VBMsg.Msg
+Namespace Global.VBMsg.Msg
     ''' <summary>The program's message box: kind "FF" shows an error, any other kind a notice.</summary>
     Public Module MsgBoxes
         Public Function Msg(ByVal text As String, Optional ByVal kind As String = "II") As DialogResult
