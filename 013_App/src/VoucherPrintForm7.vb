@@ -88,7 +88,7 @@ Friend Module CostBooks
         Return BookShow(title, subtitle, AccLedger(d1, d2, w, a, nt, True, "s.ngay_ct, s.so_ct, s.Tk"), CostColumns, colour)
     End Function
 
-    Friend ReadOnly ElementColumns As String() = {"Ma|Mã|70", "Ten|Tên|150", "Cp_nvl|CP NVL trực tiếp|95", "Cp_nc|CP nhân công|95", "Cp_sxc|CP sản xuất chung|95", "Tong|Tổng chi phí|100"}
+    Friend ReadOnly ElementColumns As String() = {"Ma|Mã|70", "Ten|Tên|150", "Cp_nvl|CP NVL TT|95", "Cp_nc|CP nhân công|95", "Cp_sxc|CP SX chung|95", "Tong|Tổng chi phí|100"}
 
     ''' <summary>The costs (debits of 621, 622 and 627 in Ct c, costing object g) from d1 to d2 under where, one row per key: materials, labour, overheads and their total (foreign currency when nt); a total row last.</summary>
     Friend Function CostElements(ByVal d1 As Date, ByVal d2 As Date, ByVal key As String, ByVal name As String, ByVal where As String, ByVal args As List(Of Object), Optional ByVal nt As Boolean = False) As DataTable
