@@ -21,6 +21,14 @@ Public NotInheritable Class ReportSelectionForm2
         Me.Dispose()
     End Sub
 
+    ''' <summary>Each statement ticked is built in its own form: the trial balance, the income statement, the cash flow, the ledger checks, the notes.</summary>
+    Private Sub BuildStatements(ByVal sender As Object, ByVal e As EventArgs) Handles UpdateButton.Click
+        For Each c In {New Object() {BalanceSheetCheck, GetType(ReportPrintForm4)}, New Object() {IncomeStatementCheck, GetType(PeriodOptionsForm)}, New Object() {CashFlowDirectCheck, GetType(LedgerRangeDialog)},
+                       New Object() {CashFlowIndirectCheck, GetType(LedgerRangeDialog)}, New Object() {CheckKTTK, GetType(LedgerCheckForm)}, New Object() {NotesCheck, GetType(ReportPrintForm3)}}
+            If CType(c(0), DevExpress.XtraEditors.CheckEdit).Checked Then MenuForms.Open(CType(c(1), Type))
+        Next
+    End Sub
+
     Private Sub UpdateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateButton.Click
         Dim Cnkt As SqlConnection
 

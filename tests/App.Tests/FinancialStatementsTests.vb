@@ -205,6 +205,20 @@ Public Class FinancialStatementsTests
     End Sub
 
     <Fact>
+    Public Sub StatementsTickedAreOpenedToBeBuilt()
+        TestDatabase.Create("fs")
+        Dim f As New ReportSelectionForm2()
+        Using boxes As New MessageBoxes(), shown = f
+            f.Show()
+            f.IncomeStatementCheck.Checked = True : f.CheckKTTK.Checked = True
+            f.UpdateButton.PerformClick()
+        End Using
+        Dim opened = Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is PeriodOptionsForm OrElse TypeOf x Is LedgerCheckForm OrElse TypeOf x Is ReportPrintForm4).ToList()
+        Assert.Equal({"LedgerCheckForm", "PeriodOptionsForm"}, opened.Select(Function(x) x.GetType().Name).OrderBy(Function(n) n).ToArray())
+        opened.ForEach(Sub(x) x.Close())
+    End Sub
+
+    <Fact>
     Public Sub NotesGiveThePartnersBalancesOfTheAccount()
         Seed()
         Line("HD0008", #3/20/2026#, "131", "511", 300000, "KH02")
