@@ -49,6 +49,9 @@ Friend Module FixedAssets
     ''' <summary>The catalog in the grid, its greatest code beside; the lists of assets, accounts, groups, currencies and whether to depreciate.</summary>
     Friend Sub TsLists(grid As DataGridView, maxLabel As Control, assets As ComboBox(), accounts As ComboBox(), group As ComboBox, currency As ComboBox, depreciate As ComboBox)
         grid.DataSource = AccQuery("SELECT Ma_ts, Ten_ts, Dvt, So_luong, Nguyen_gia, Kh_thang, Ngay_trich, Ngay_ban FROM dmtaisan ORDER BY Ma_ts", {})
+        For Each c As DataGridViewColumn In grid.Columns
+            c.HeaderText = Split("Mã TS|Tên tài sản|ĐVT|Số lượng|Nguyên giá|KH tháng|Ngày tính KH|Ngày bán", "|")(c.Index)
+        Next
         maxLabel.Text = "Mã lớn nhất: " & VcText("SELECT MAX(Ma_ts) FROM dmtaisan")
         For Each c In assets
             CatCombo(c, SqlAssets)
