@@ -32,7 +32,7 @@ Public Class AccountFormsTests
     Friend Shared Refusals As List(Of String)
 
     ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...), clicks the button, keeps the messages shown (Refusals) and gives the rows of the report shown (its preview closed), or Nothing.</summary>
-    Friend Shared Function RunReport(f As Form, button As Button, ParamArray sets() As Object) As DataTable
+    Friend Shared Function RunReport(f As Form, button As Control, ParamArray sets() As Object) As DataTable
         AccountForms.AccLastReport = Nothing
         Using boxes As New MessageBoxes(), shown = f
             f.Show()
@@ -50,7 +50,7 @@ Public Class AccountFormsTests
                     c.Text = v
                 End If
             Next
-            button.PerformClick()
+            CType(button, Object).PerformClick()
             Refusals = boxes.Texts
         End Using
         For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()

@@ -1,4 +1,5 @@
 Imports App
+Imports App.Tests.AccountFormsTests
 
 ''' <summary>The cost books and costing forms (issue 26), on the costs of March 2026: materials (621), labour (622) and overheads (627) of two costing objects SP1 and SP2.</summary>
 Public Class CostFormsTests
@@ -22,41 +23,10 @@ Public Class CostFormsTests
     End Sub
 
     ''' <summary>The messages of the last Run.</summary>
-    Private Shared Refusals As List(Of String)
-
     ''' <summary>Seeds, shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the rows of the report shown (Nothing for none).</summary>
     Private Shared Function Run(f As Form, button As Button, ParamArray sets() As Object) As DataTable
         Seed()
-        AccountForms.AccLastReport = Nothing
-        Using boxes As New MessageBoxes(), shown = f
-            f.Show()
-            For i = 0 To sets.Length - 1 Step 2
-                Dim c = sets(i), v = sets(i + 1)
-                If TypeOf c Is CheckBox Then
-                    c.Checked = v
-                ElseIf TypeOf v Is Integer AndAlso (TypeOf c Is ComboBox OrElse TypeOf c Is DevExpress.XtraEditors.RadioGroup) Then
-                    c.SelectedIndex = v
-                ElseIf TypeOf c Is DevExpress.XtraEditors.GridLookUpEdit Then
-                    c.EditValue = v
-                Else
-                    c.Text = v
-                End If
-            Next
-            button.PerformClick()
-            Refusals = boxes.Texts
-        End Using
-        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
-            p.Close()
-        Next
-        Return If(AccountForms.AccLastReport Is Nothing, Nothing, CType(AccountForms.AccLastReport.DataSource, DataTable))
-    End Function
-
-    Private Shared Function Col(t As DataTable, name As String) As String()
-        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), "", Convert.ToString(r(name)))).ToArray()
-    End Function
-
-    Private Shared Function Amounts(t As DataTable, name As String) As Decimal()
-        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), 0D, CDec(r(name)))).ToArray()
+        Return RunReport(f, button, sets)
     End Function
 
     <Fact>

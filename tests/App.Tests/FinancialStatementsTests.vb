@@ -1,4 +1,5 @@
 Imports App
+Imports App.Tests.AccountFormsTests
 
 ''' <summary>The financial statements' forms (issue 27), on the vouchers of February and March 2026: capital and a credit sale in February; in March a cash sale with its VAT, its cost, an expense paid in cash and a customer's payment to the bank.</summary>
 Public Class FinancialStatementsTests
@@ -24,46 +25,10 @@ Public Class FinancialStatementsTests
     End Sub
 
     ''' <summary>The messages of the last Run.</summary>
-    Private Shared Refusals As List(Of String)
-
     ''' <summary>Seeds, shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the rows of the report shown (Nothing for none).</summary>
     Friend Shared Function Run(f As Form, button As Control, ParamArray sets() As Object) As DataTable
         Seed()
-        Return Click(f, button, sets)
-    End Function
-
-    ''' <summary>As Run, on the database as it is.</summary>
-    Friend Shared Function Click(f As Form, button As Control, ParamArray sets() As Object) As DataTable
-        AccountForms.AccLastReport = Nothing
-        Using boxes As New MessageBoxes(), shown = f
-            f.Show()
-            For i = 0 To sets.Length - 1 Step 2
-                Dim c = sets(i), v = sets(i + 1)
-                If TypeOf c Is CheckBox Then
-                    c.Checked = v
-                ElseIf TypeOf v Is Integer Then
-                    c.SelectedIndex = v
-                ElseIf TypeOf c Is DevExpress.XtraEditors.GridLookUpEdit Then
-                    c.EditValue = v
-                Else
-                    c.Text = v
-                End If
-            Next
-            CType(button, Object).PerformClick()
-            Refusals = boxes.Texts
-        End Using
-        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Xem trước").ToList()
-            p.Close()
-        Next
-        Return If(AccountForms.AccLastReport Is Nothing, Nothing, CType(AccountForms.AccLastReport.DataSource, DataTable))
-    End Function
-
-    Friend Shared Function Col(t As DataTable, name As String) As String()
-        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), "", Convert.ToString(r(name)))).ToArray()
-    End Function
-
-    Friend Shared Function Amounts(t As DataTable, name As String) As Decimal()
-        Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(name)), 0D, CDec(r(name)))).ToArray()
+        Return RunReport(f, button, sets)
     End Function
 
     <Fact>
@@ -107,7 +72,7 @@ Public Class FinancialStatementsTests
         Assert.Equal(1200000D, CDec(TestDatabase.Scalar("SELECT Du_no FROM So_du_tk WHERE Ngay = @p0 AND Tk = '111'", #3/31/2026#)))
         Line("PC0007", #3/20/2026#, "999", "111", 50000)
         Dim g As New LedgerCheckForm()
-        Dim t = Click(g, g.Cmd_KiemTra, g.MonthCombo, 2)
+        Dim t = RunReport(g, g.Cmd_KiemTra, g.MonthCombo, 2)
         Assert.Equal({"111", "999", "999"}, Col(t, "Tk"))
         Assert.Equal({"", "", "PC0007"}, Col(t, "So_ct"))
         Assert.Equal({1150000D, 50000D, 50000D}, Amounts(t, "So_tinh"))
@@ -223,7 +188,7 @@ Public Class FinancialStatementsTests
         Seed()
         Line("HD0008", #3/20/2026#, "131", "511", 300000, "KH02")
         Dim f As New ReportPrintForm3()
-        Dim t = Click(f, f.CmdIn, f.txt_thang, 2, f.TxtMatk, "131", f.OptMau_In, 1)
+        Dim t = RunReport(f, f.CmdIn, f.txt_thang, 2, f.TxtMatk, "131", f.OptMau_In, 1)
         Assert.Equal({"KH01", "KH02", ""}, Col(t, "Ma"))
         Assert.Equal({500000D, 0D, 500000D}, Amounts(t, "Dn_dau"))
         Assert.Equal({0D, 300000D, 300000D}, Amounts(t, "Dn_cuoi"))

@@ -18,7 +18,6 @@ Public NotInheritable Class TestDatabase
         End Using
         ConnectionStrings.ServerName = "localhost"
         ConnectionStrings.DatabaseName = name
-        Ngat_ket_noi_SQL() ' the ADO connection of the database used before
         Using c = NewConnection()
             SchemaErrors = Schema.Apply(c)
         End Using
