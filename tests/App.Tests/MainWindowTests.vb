@@ -233,6 +233,11 @@ Public Class MainWindowTests
                                                                       IO.File.ReadAllText("/proc/" & p.Id & "/stat").Split(" "c)(3) = CStr(Process.GetCurrentProcess().Id)).ToList()
                 m.Bar_CongCu_01.PerformClick()
                 Assert.Empty(Application.OpenForms.OfType(Of ConvertDB.VietFontConverter.frmMain)())
+                ' The child shows its own command line only once it has started mono on ConvertDB.exe.
+                Dim until = Now.AddSeconds(10)
+                While mine().Count = 0 AndAlso Now < until
+                    Threading.Thread.Sleep(100)
+                End While
                 Dim started = Assert.Single(mine())
                 Assert.False(started.WaitForExit(3000))
                 started.Kill()
