@@ -113,7 +113,7 @@ Partial Public Class AssetDetailForm
     Private Sub ShowAsset(code As String)
         TxtMaTS.Text = code
         If TsShow(code, Boxes()) Is Nothing Then CatRefuse("Không có tài sản '" & code & "'.") : Return
-        TxtTentsMe.Text = CatName("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", TxtMatsMe.Text.Trim())
+        TxtTentsMe.Text = VcText("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", TxtMatsMe.Text.Trim())
         TxtVndGtclDauNam.Value = CDec(TxtVndNguyengia.Value) - CDec(TxtVndLkkhDauNam.Value)
         TsShowMonths(code, Boxes(), Months())
     End Sub
@@ -168,12 +168,12 @@ Partial Public Class AssetDetailForm
     End Sub
 
     Private Sub TxtMatsMe_KeyDown(sender As Object, e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then TxtTentsMe.Text = CatName("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", TxtMatsMe.Text.Trim())
+        If e.KeyCode = Keys.Enter Then TxtTentsMe.Text = VcText("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", TxtMatsMe.Text.Trim())
         AccEnterTab(e)
     End Sub
 
     Private Sub TxtMaNhom_KeyDown(sender As Object, e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then TxtTenNhom.Text = CatName("SELECT MAX(Ten_nhom) FROM dmtaisan WHERE Ma_nhom = @p0", TxtMaNhom.Text.Trim())
+        If e.KeyCode = Keys.Enter Then TxtTenNhom.Text = VcText("SELECT MAX(Ten_nhom) FROM dmtaisan WHERE Ma_nhom = @p0", TxtMaNhom.Text.Trim())
         AccEnterTab(e)
     End Sub
 

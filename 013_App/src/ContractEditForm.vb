@@ -78,8 +78,8 @@ Public NotInheritable Class ContractEditForm
     End Sub
 
     Private Sub Totals()
-        DddkEdit.Text = CStr(CatNum(Dddk621Edit) + CatNum(Dddk622Edit) + CatNum(Dddk623Edit) + CatNum(Dddk627Edit))
-        LimitTotalEdit.Text = CStr(CatNum(Limit621Edit) + CatNum(Limit622Edit) + CatNum(Limit623Edit) + CatNum(Limit627Edit))
+        DddkEdit.Text = CStr(VcNum(Dddk621Edit) + VcNum(Dddk622Edit) + VcNum(Dddk623Edit) + VcNum(Dddk627Edit))
+        LimitTotalEdit.Text = CStr(VcNum(Limit621Edit) + VcNum(Limit622Edit) + VcNum(Limit623Edit) + VcNum(Limit627Edit))
     End Sub
 
     ''' <summary>Writes the boxes to the contract chosen; no contract, or a date that is not dd/MM/yyyy, is refused.</summary>
@@ -90,7 +90,7 @@ Public NotInheritable Class ContractEditForm
         Dim bad = bs.FirstOrDefault(Function(b) b(2) = "d" AndAlso b(0).Text.Trim() <> "" AndAlso IsDBNull(CatDate(b(0))))
         If bad IsNot Nothing Then CatRefuse("Ngày không đúng dạng dd/MM/yyyy.") : bad(0).Focus() : Return
         pStrSQL = "UPDATE Vc_hop_dong SET " & String.Join(", ", bs.Select(Function(b, i) b(1) & " = @p" & (i + 1))) & " WHERE So_hop_dong = @p0"
-        AccExec(pStrSQL, New Object() {pStr_So_HD}.Concat(bs.Select(Function(b) If(b(2) = "d", CatDate(b(0)), If(b(2) = "n", CObj(CatNum(b(0))), b(0).Text.Trim())))).ToArray())
+        AccExec(pStrSQL, New Object() {pStr_So_HD}.Concat(bs.Select(Function(b) If(b(2) = "d", CatDate(b(0)), If(b(2) = "n", CObj(VcNum(b(0))), b(0).Text.Trim())))).ToArray())
         Totals()
     End Sub
 

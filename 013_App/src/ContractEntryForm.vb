@@ -5,7 +5,7 @@ Public NotInheritable Class ContractEntryForm
 
     ''' <summary>The partner typed shows its name.</summary>
     Private Sub TxtMadtpn_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TxtMadtpn.Leave
-        TxtTendtpn.Text = CatName("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", TxtMadtpn.Text.Trim())
+        TxtTendtpn.Text = VcText("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", TxtMadtpn.Text.Trim())
     End Sub
 
     ''' <summary>Adds the contract (Vc_hop_dong); an empty number is refused, one already there is not added again but opened to be changed (ContractEditForm).</summary>
@@ -22,7 +22,7 @@ Public NotInheritable Class ContractEntryForm
         End If
         If so = "" Then CatRefuse(CatFault(True, False)) : TxtSoHopdong.Focus() : Return
         AccExec("INSERT INTO Vc_hop_dong (So_hop_dong, Ngay_hop_dong, Ngay_dao_han, Ma_kh, Tk, Noi_dung, Gia_tri, Gia_tri_usd) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7)",
-                so, CatDate(TxtNgayHopDong), CatDate(TxtNgayDaoHan), TxtMadtpn.Text.Trim(), TxtMatk.Text.Trim(), TxtNoidung.Text.Trim(), CatNum(TxtGiatri_Vnd), CatNum(TxtGiaTri_Usd))
+                so, CatDate(TxtNgayHopDong), CatDate(TxtNgayDaoHan), TxtMadtpn.Text.Trim(), TxtMatk.Text.Trim(), TxtNoidung.Text.Trim(), VcNum(TxtGiatri_Vnd), VcNum(TxtGiaTri_Usd))
         For Each b In {TxtSoHopdong, TxtMadtpn, TxtTendtpn, TxtNoidung, TxtGiatri_Vnd, TxtGiaTri_Usd}
             b.Text = ""
         Next

@@ -88,7 +88,7 @@ Public NotInheritable Class ContractGroupForm
         Dim group = AccValue(GroupCodeLookUp), item = AccValue(ItemCodeLookUp)
         If group = "" OrElse Not CatHas("dmvt", "Ma_vt = @p0", item) Then CatRefuse("Chưa nhập mã nhóm hoặc mặt hàng.") : GroupCodeLookUp.Focus() : Return
         CatWrite("Nhom_dg", 2, {"Ma_nhom", "Ma_vt", "Gia1", "Gia2", "Gia3", "Gia4", "Gia5", "So_hop_dong", "Tk"},
-                 {group, item, CatNum(Price1Edit), CatNum(Price2Edit), CatNum(Price3Edit), CatNum(Price4Edit), CatNum(Price5Edit), ContractNumberEdit.Text.Trim(), AccountCodeEdit.Text.Trim()})
+                 {group, item, VcNum(Price1Edit), VcNum(Price2Edit), VcNum(Price3Edit), VcNum(Price4Edit), VcNum(Price5Edit), ContractNumberEdit.Text.Trim(), AccountCodeEdit.Text.Trim()})
         ShowPrices()
         AccFill(GroupCodeLookUp, SqlGroups)
         GroupCodeLookUp.EditValue = group
@@ -110,7 +110,7 @@ Public NotInheritable Class ContractGroupForm
     ''' <summary>Enter in the item shows its unit and the prices it has in the group.</summary>
     Private Sub ItemCodeLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
-            UnitLabel.Text = CatName("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(ItemCodeLookUp))
+            UnitLabel.Text = VcText("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(ItemCodeLookUp))
             Dim r = frm_nhomdg.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) CStr(x("Ma_nhom")) = AccValue(GroupCodeLookUp) AndAlso CStr(x("Ma_vt")) = AccValue(ItemCodeLookUp))
             If r IsNot Nothing Then ShowRow(r)
         End If

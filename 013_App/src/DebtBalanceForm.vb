@@ -91,7 +91,7 @@ Public NotInheritable Class DebtBalanceForm
     ''' <summary>Writes the partner's opening balance on the account; no partner or account of the catalogs, or both a debit and a credit, is refused.</summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         L_Ma_dtpn = AccValue(PartnerLookUp) : L_MA_TK = AccValue(AccountLookUp)
-        l_tkno = CatNum(VndDebtEdit) : l_tkco = CatNum(VndCreditEdit) : l_tkonno = CatNum(UsdDebtEdit) : l_tkonco = CatNum(txt_UsdDuCo)
+        l_tkno = VcNum(VndDebtEdit) : l_tkco = VcNum(VndCreditEdit) : l_tkonno = VcNum(UsdDebtEdit) : l_tkonco = VcNum(txt_UsdDuCo)
         If Not CatHas("dmdtpn", "Ma_dtpn = @p0", L_Ma_dtpn) OrElse Not CatHas("dmtk", "Tk = @p0", L_MA_TK) Then CatRefuse("Chưa chọn đối tượng hoặc tài khoản.") : PartnerLookUp.Focus() : Return
         If l_tkno <> 0 AndAlso l_tkco <> 0 Then CatRefuse("Chỉ nhập dư nợ hoặc dư có.") : VndDebtEdit.Focus() : Return
         CatWrite("So_du_dtpn", 3, {"Ngay", "Tk", "Ma_dtpn", "Du_no", "Du_co", "Du_no_nt", "Du_co_nt"}, {OpeningDay, L_MA_TK, L_Ma_dtpn, l_tkno, l_tkco, l_tkonno, l_tkonco})
@@ -110,7 +110,7 @@ Public NotInheritable Class DebtBalanceForm
         If r Is Nothing Then Return
         If e.KeyCode = Keys.Enter Then
             PartnerLookUp.EditValue = r("Ma_dtpn") : AccountLookUp.EditValue = r("Tk")
-            PartnerNameEdit.EditValue = r("Ten_dtpn") : txt_Tentk.EditValue = CatName("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", r("Tk"))
+            PartnerNameEdit.EditValue = r("Ten_dtpn") : txt_Tentk.EditValue = VcText("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", r("Tk"))
             VndDebtEdit.EditValue = r("Du_no") : VndCreditEdit.EditValue = r("Du_co") : UsdDebtEdit.EditValue = r("Du_no_nt") : txt_UsdDuCo.EditValue = r("Du_co_nt")
             l_XLDL = True
             VndDebtEdit.Focus()
@@ -121,12 +121,12 @@ Public NotInheritable Class DebtBalanceForm
     End Sub
 
     Private Sub PartnerLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then PartnerNameEdit.EditValue = CatName("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", AccValue(PartnerLookUp))
+        If e.KeyCode = Keys.Enter Then PartnerNameEdit.EditValue = VcText("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", AccValue(PartnerLookUp))
         AccEnterTab(e)
     End Sub
 
     Private Sub AccountLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then txt_Tentk.EditValue = CatName("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", AccValue(AccountLookUp))
+        If e.KeyCode = Keys.Enter Then txt_Tentk.EditValue = VcText("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", AccValue(AccountLookUp))
         AccEnterTab(e)
     End Sub
 

@@ -120,8 +120,8 @@ Public NotInheritable Class DebtMatchForm
         If Not CatHas("dmdtpn", "Ma_dtpn = @p0", Madtpn) OrElse Not CatHas("dmtk", "Tk = @p0", Matk_i) OrElse Not CatHas("Vc_hop_dong", "So_hop_dong = @p0", Matk_i_ct) Then
             CatRefuse("Chưa chọn đối tượng, tài khoản hoặc hợp đồng.") : PartnerCodeLookUp.Focus() : Return
         End If
-        USDDuNo_ct = CatNum(UsdDebtNoEdit) : UsdDuCo_ct = CatNum(txt_UsdDuCo)
-        CatWrite("So_du_hd", 4, {"Ngay", "Tk", "Ma_dtpn", "So_hop_dong", "Du_no", "Du_co", "Du_no_nt", "Du_co_nt"}, {OpeningDay, Matk_i, Madtpn, Matk_i_ct, CatNum(VendorDebtNoEdit), CatNum(VendorCreditCoEdit), USDDuNo_ct, UsdDuCo_ct})
+        USDDuNo_ct = VcNum(UsdDebtNoEdit) : UsdDuCo_ct = VcNum(txt_UsdDuCo)
+        CatWrite("So_du_hd", 4, {"Ngay", "Tk", "Ma_dtpn", "So_hop_dong", "Du_no", "Du_co", "Du_no_nt", "Du_co_nt"}, {OpeningDay, Matk_i, Madtpn, Matk_i_ct, VcNum(VendorDebtNoEdit), VcNum(VendorCreditCoEdit), USDDuNo_ct, UsdDuCo_ct})
         ShowBalances()
         NextDetailButton_Click(sender, e)
     End Sub
@@ -146,18 +146,18 @@ Public NotInheritable Class DebtMatchForm
 
     Private Sub PartnerCodeLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If e.KeyCode <> Keys.Enter Then Return
-        PartnerNameEdit.EditValue = CatName("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", AccValue(PartnerCodeLookUp))
+        PartnerNameEdit.EditValue = VcText("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", AccValue(PartnerCodeLookUp))
         ShowBalances()
         AccEnterTab(e)
     End Sub
 
     Private Sub AccountCodeLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then txt_Tentk.EditValue = CatName("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", AccValue(AccountCodeLookUp))
+        If e.KeyCode = Keys.Enter Then txt_Tentk.EditValue = VcText("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", AccValue(AccountCodeLookUp))
         AccEnterTab(e)
     End Sub
 
     Private Sub DocumentCodeLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then DocumentNameEdit.EditValue = CatName("SELECT Noi_dung FROM Vc_hop_dong WHERE So_hop_dong = @p0", AccValue(DocumentCodeLookUp))
+        If e.KeyCode = Keys.Enter Then DocumentNameEdit.EditValue = VcText("SELECT Noi_dung FROM Vc_hop_dong WHERE So_hop_dong = @p0", AccValue(DocumentCodeLookUp))
         AccEnterTab(e)
     End Sub
 

@@ -70,7 +70,7 @@ Public NotInheritable Class DebtRatioForm
 
     ''' <summary>Writes the ratio of the partner and product in the month; a month not yyyyMM, a partner or product not in the catalogs, or a ratio outside 0 to 1 is refused.</summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        MaChuky = MonthBox.Text.Trim() : MadvQl = AccValue(SupplierLookup) : MaSanPham = AccValue(MachineLookup) : TyLe = CatNum(RatioBox)
+        MaChuky = MonthBox.Text.Trim() : MadvQl = AccValue(SupplierLookup) : MaSanPham = AccValue(MachineLookup) : TyLe = VcNum(RatioBox)
         If Not MaChuky Like "######" OrElse Not CatHas("dmdtpn", "Ma_dtpn = @p0", MadvQl) OrElse Not CatHas("dmvt", "Ma_vt = @p0", MaSanPham) Then
             CatRefuse("Chưa nhập tháng (yyyyMM), đối tượng hoặc sản phẩm.") : MonthBox.Focus() : Return
         End If
@@ -99,15 +99,15 @@ Public NotInheritable Class DebtRatioForm
     End Sub
 
     Private Sub SupplierLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then SupplierNameBox.Text = CatName("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", AccValue(SupplierLookup))
+        If e.KeyCode = Keys.Enter Then SupplierNameBox.Text = VcText("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", AccValue(SupplierLookup))
         AccEnterTab(e)
     End Sub
 
     Private Sub MachineLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
-            tensanpham = CatName("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(MachineLookup))
+            tensanpham = VcText("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(MachineLookup))
             MachineNameBox.Text = tensanpham
-            txt_dvt_tp.Text = CatName("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(MachineLookup))
+            txt_dvt_tp.Text = VcText("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(MachineLookup))
         End If
         AccEnterTab(e)
     End Sub
@@ -126,14 +126,14 @@ Public NotInheritable Class DebtRatioForm
     Private Sub RatioBox_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         If Processing = 1 Then Return
         Processing = 1
-        RatioPercentBox.Text = If(RatioBox.Text.Trim() = "", "", CStr(CatNum(RatioBox) * 100))
+        RatioPercentBox.Text = If(RatioBox.Text.Trim() = "", "", CStr(VcNum(RatioBox) * 100))
         Processing = 0
         Du_lieu_thay_doi = RatioBox.Text.Trim() <> ""
     End Sub
 
     ''' <summary>Enter in the percentage sets the ratio from it.</summary>
     Private Sub RatioPercentBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter AndAlso RatioPercentBox.Text.Trim() <> "" Then RatioBox.Text = CStr(CatNum(RatioPercentBox) / 100)
+        If e.KeyCode = Keys.Enter AndAlso RatioPercentBox.Text.Trim() <> "" Then RatioBox.Text = CStr(VcNum(RatioPercentBox) / 100)
         AccEnterTab(e)
     End Sub
 End Class

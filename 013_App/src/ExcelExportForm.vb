@@ -42,7 +42,7 @@ Public NotInheritable Class ExcelExportForm
 
     Private Sub CategoryLookUp_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CategoryLookUp.EditValueChanged, CboMatp_Goc.EditValueChanged
         Dim box = If(sender Is CategoryLookUp, NameTextBox, OriginalNameTextBox)
-        box.Text = CatName("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(sender))
+        box.Text = VcText("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(sender))
     End Sub
 
     ''' <summary>The month, the quarter or the year up to the month's end, as the stage chosen says.</summary>

@@ -125,7 +125,7 @@ Public NotInheritable Class FixedAssetEditForm
     Private Sub ShowAsset(code As String)
         AssetCodeCombo.Text = code
         m_htd = If(TsShow(code, Boxes()) Is Nothing, 0, 1)
-        ParentTentsTextBox.Text = CatName("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", ParentAssetCodeCombo.Text.Trim())
+        ParentTentsTextBox.Text = VcText("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", ParentAssetCodeCombo.Text.Trim())
         VndResidualStartEditor.Value = CDec(VndOriginalCostEditor.Value) - CDec(VndAccumulatedStartEditor.Value)
         TsShowMonths(code, Boxes(), Months())
     End Sub
@@ -184,12 +184,12 @@ Public NotInheritable Class FixedAssetEditForm
     End Sub
 
     Private Sub ParentAssetCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then ParentTentsTextBox.Text = CatName("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", ParentAssetCodeCombo.Text.Trim())
+        If e.KeyCode = Keys.Enter Then ParentTentsTextBox.Text = VcText("SELECT Ten_ts FROM dmtaisan WHERE Ma_ts = @p0", ParentAssetCodeCombo.Text.Trim())
         AccEnterTab(e)
     End Sub
 
     Private Sub GroupCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then GroupNameTextBox.Text = CatName("SELECT MAX(Ten_nhom) FROM dmtaisan WHERE Ma_nhom = @p0", GroupCodeCombo.Text.Trim())
+        If e.KeyCode = Keys.Enter Then GroupNameTextBox.Text = VcText("SELECT MAX(Ten_nhom) FROM dmtaisan WHERE Ma_nhom = @p0", GroupCodeCombo.Text.Trim())
         AccEnterTab(e)
     End Sub
 

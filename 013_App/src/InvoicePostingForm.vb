@@ -110,7 +110,7 @@ Public NotInheritable Class InvoicePostingForm
     End Sub
 
     Private Sub MonthCombo_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
-        SbSetMonth(MonthCombo, FromDateEditor, ToDateEditor)
+        RevSetMonth(MonthCombo.SelectedIndex + 1, FromDateEditor, ToDateEditor)
         If invoices IsNot Nothing Then ShowInvoices()
     End Sub
 

@@ -29,7 +29,7 @@ Public NotInheritable Class ItemDetailForm
         ItemCodeValueLabel.Text = Convert.ToString(Tag)
         If DataTable1.Rows.Count = 0 Then Return
         Dim r = DataTable1.Rows(0)
-        ItemNameLabel.Text = CatName("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", r("Ma_dtpn"))
+        ItemNameLabel.Text = VcText("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", r("Ma_dtpn"))
         Field7Label.Text = AccDateText(CDate(r("ngay_ct")))
         UnitLabel.Text = Format(DataTable1.Compute("SUM(so_tien)", ""), "#,##0")
     End Sub

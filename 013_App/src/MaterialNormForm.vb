@@ -86,7 +86,7 @@ Public NotInheritable Class MaterialNormForm
         Ma_tp = AccValue(ProductCodeLookup)
         If AccValue(ProductNameLookup) <> Ma_tp Then ProductNameLookup.EditValue = Ma_tp
         Ten_tp = ProductNameLookup.Text
-        ProductUnitLabel.Text = CatName("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", Ma_tp)
+        ProductUnitLabel.Text = VcText("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", Ma_tp)
         NormUnitLabel.Text = MaterialUnitLabel.Text & If(ProductUnitLabel.Text = "", "", " / " & ProductUnitLabel.Text)
         ShowNorms()
     End Sub
@@ -99,7 +99,7 @@ Public NotInheritable Class MaterialNormForm
         Ma_nl = AccValue(MaterialCodeLookup)
         If AccValue(MaterialNameLookup) <> Ma_nl Then MaterialNameLookup.EditValue = Ma_nl
         Ten_nl = MaterialNameLookup.Text
-        MaterialUnitLabel.Text = CatName("SELECT dvt FROM timnguyenlieu WHERE Ma_vt = @p0", Ma_nl)
+        MaterialUnitLabel.Text = VcText("SELECT dvt FROM timnguyenlieu WHERE Ma_vt = @p0", Ma_nl)
         NormUnitLabel.Text = MaterialUnitLabel.Text & If(ProductUnitLabel.Text = "", "", " / " & ProductUnitLabel.Text)
     End Sub
 
@@ -149,7 +149,7 @@ Public NotInheritable Class MaterialNormForm
     End Sub
 
     Private Sub NormPerUnitEdit_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
-        DM_1_sp = CatNum(NormPerUnitEdit)
+        DM_1_sp = VcNum(NormPerUnitEdit)
     End Sub
 
     ''' <summary>The product's next material: the material and norm emptied.</summary>
@@ -160,7 +160,7 @@ Public NotInheritable Class MaterialNormForm
 
     ''' <summary>Writes the material's norm per unit of the product in the month (ktmuahangck); no month, a product or material not in the catalogs, or no norm is refused.</summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Ma_tp = AccValue(ProductCodeLookup) : Ma_nl = AccValue(MaterialCodeLookup) : DM_1_sp = CatNum(NormPerUnitEdit)
+        Ma_tp = AccValue(ProductCodeLookup) : Ma_nl = AccValue(MaterialCodeLookup) : DM_1_sp = VcNum(NormPerUnitEdit)
         Dim month = MonthCombo.Text.Trim()
         If month.Length <> 6 OrElse Not CatHas("dmvt", "Ma_vt = @p0", Ma_tp) OrElse Not CatHas("timnguyenlieu", "Ma_vt = @p0", Ma_nl) Then
             CatRefuse("Chưa chọn tháng, thành phẩm hoặc nguyên liệu.") : ProductCodeLookup.Focus() : Return

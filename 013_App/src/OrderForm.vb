@@ -58,7 +58,7 @@ Public NotInheritable Class OrderForm
     ''' <summary>The customer chosen shows its name.</summary>
     Private Sub CustomerLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If e.KeyCode <> Keys.Enter Then Return
-        Txt_TenKH.Text = CatName("SELECT ten_kh FROM dmkh WHERE Ma_kh = @p0", AccValue(CustomerLookup))
+        Txt_TenKH.Text = VcText("SELECT ten_kh FROM dmkh WHERE Ma_kh = @p0", AccValue(CustomerLookup))
         AccEnterTab(e)
     End Sub
 

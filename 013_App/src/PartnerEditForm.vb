@@ -9,7 +9,7 @@ Public NotInheritable Class PartnerEditForm
 
     ''' <summary>A group chosen shows its name.</summary>
     Private Sub GroupCodeCombo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles GroupCodeCombo.ValueChanged
-        If GroupCodeCombo.SelectedIndex >= 0 Then TxtTenNhom.Text = CatName("SELECT MAX(Ten_nhom) FROM dmdtpn WHERE Ma_nhom = @p0", GroupCodeCombo.Text)
+        If GroupCodeCombo.SelectedIndex >= 0 Then TxtTenNhom.Text = VcText("SELECT MAX(Ten_nhom) FROM dmdtpn WHERE Ma_nhom = @p0", GroupCodeCombo.Text)
     End Sub
 
     ''' <summary>Adds the debt partner (dmdtpn) with its group, tax code, addresses, discount and bank; an empty code or one already there is refused.</summary>

@@ -61,15 +61,15 @@ Partial Public NotInheritable Class ProductEditForm
     End Sub
 
     Private Sub TxtMaNhom_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TxtMaNhom.Leave
-        TxtTenNhom.Text = CatName("SELECT Ten_nhom FROM dmnhomvt WHERE Ma_nhom = @p0", TxtMaNhom.Text.Trim())
+        TxtTenNhom.Text = VcText("SELECT Ten_nhom FROM dmnhomvt WHERE Ma_nhom = @p0", TxtMaNhom.Text.Trim())
     End Sub
 
     Private Sub TxtMadmMe_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TxtMadmMe.Leave
-        TxtTendmMe.Text = CatName("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", TxtMadmMe.Text.Trim())
+        TxtTendmMe.Text = VcText("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", TxtMadmMe.Text.Trim())
     End Sub
 
     Private Sub TxtTaiKhoan_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtTaiKhoan.ValueChanged
-        LblTentk.Text = CatName("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", TxtTaiKhoan.Text.Trim())
+        LblTentk.Text = VcText("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", TxtTaiKhoan.Text.Trim())
     End Sub
 
     ''' <summary>The next free code of the prefix typed (VT when none): the prefix and a number of four digits.</summary>

@@ -86,7 +86,7 @@ Partial Public NotInheritable Class ProductEntryForm2
     End Sub
 
     Private Sub CustomerCodeEdit_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then CustomerNameLabel.Text = CatName("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", CustomerCodeEdit.Text.Trim())
+        If e.KeyCode = Keys.Enter Then CustomerNameLabel.Text = VcText("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", CustomerCodeEdit.Text.Trim())
         If sender Is CustomerCodeEdit Then AccEnterTab(e)
     End Sub
 
@@ -96,8 +96,8 @@ Partial Public NotInheritable Class ProductEntryForm2
 
     Private Sub ProductLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
-            ProductNameLabel.Text = CatName("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductLookup))
-            UnitLabel.Text = CatName("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductLookup))
+            ProductNameLabel.Text = VcText("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductLookup))
+            UnitLabel.Text = VcText("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductLookup))
         End If
         AccEnterTab(e)
     End Sub

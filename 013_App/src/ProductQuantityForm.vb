@@ -82,14 +82,14 @@ Public NotInheritable Class ProductQuantityForm
     End Sub
 
     Private Sub TargetCodeLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then LabelControl5.Text = CatName("SELECT Ten_dtgt FROM Dm_dtgt WHERE Ma_dtgt = @p0", AccValue(TargetCodeLookUp))
+        If e.KeyCode = Keys.Enter Then LabelControl5.Text = VcText("SELECT Ten_dtgt FROM Dm_dtgt WHERE Ma_dtgt = @p0", AccValue(TargetCodeLookUp))
         AccEnterTab(e)
     End Sub
 
     Private Sub ProductCodeLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
-            ProductNameLabel.Text = CatName("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductCodeLookUp))
-            ProductUnitLabel.Text = CatName("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductCodeLookUp))
+            ProductNameLabel.Text = VcText("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductCodeLookUp))
+            ProductUnitLabel.Text = VcText("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductCodeLookUp))
         End If
         AccEnterTab(e)
     End Sub
@@ -99,7 +99,7 @@ Public NotInheritable Class ProductQuantityForm
     End Sub
 
     Private Sub CustomerCodeLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then CustomerNameLabel.Text = CatName("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", AccValue(CustomerCodeLookUp))
+        If e.KeyCode = Keys.Enter Then CustomerNameLabel.Text = VcText("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", AccValue(CustomerCodeLookUp))
         AccEnterTab(e)
     End Sub
 

@@ -106,8 +106,8 @@ Public NotInheritable Class ProductRatioForm
 
     Private Sub ProductLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
-            ProductNameEdit.Text = CatName("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductLookup))
-            sDVT_KTTP = CatName("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductLookup)) : UnitLabel.Text = sDVT_KTTP
+            ProductNameEdit.Text = VcText("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductLookup))
+            sDVT_KTTP = VcText("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(ProductLookup)) : UnitLabel.Text = sDVT_KTTP
         End If
         AccEnterTab(e)
     End Sub

@@ -47,7 +47,7 @@ Public NotInheritable Class ProductStockForm
     ''' <summary>The customers, stock accounts (156 first) and products to choose from, and the quotation's empty lines.</summary>
     Private Sub ProductStockForm_Load(ByVal sender As Object, ByVal e As EventArgs)
         AccFill(TpnLookUp, SqlPartners) : AccFill(AccountLookUp, SqlAccounts) : AccFill(CategoryLookUp, SqlMaterials)
-        AccountLookUp.EditValue = "156" : AccountNameEdit.Text = CatName("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", "156")
+        AccountLookUp.EditValue = "156" : AccountNameEdit.Text = VcText("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", "156")
         tbl_Grid_HH = New DataTable()
         For Each c In {"Ma_vt|S", "Ten_vt|S", "Dvt|S", "Ton_kho|D", "So_luong|D", "Don_gia|D", "Thanh_tien|D"}
             tbl_Grid_HH.Columns.Add(c.Split("|"c)(0), If(c.EndsWith("S"), GetType(String), GetType(Decimal)))
@@ -63,12 +63,12 @@ Public NotInheritable Class ProductStockForm
     End Sub
 
     Private Sub TpnLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then txt_tendtpn.Text = CatName("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", AccValue(TpnLookUp))
+        If e.KeyCode = Keys.Enter Then txt_tendtpn.Text = VcText("SELECT Ten_dtpn FROM dmdtpn WHERE Ma_dtpn = @p0", AccValue(TpnLookUp))
         AccEnterTab(e)
     End Sub
 
     Private Sub AccountLookUp_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then AccountNameEdit.Text = CatName("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", AccValue(AccountLookUp)) : ShowStock()
+        If e.KeyCode = Keys.Enter Then AccountNameEdit.Text = VcText("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", AccValue(AccountLookUp)) : ShowStock()
         AccEnterTab(e)
     End Sub
 

@@ -45,7 +45,7 @@ Partial Public NotInheritable Class ProductUnitForm
             If CType(e, KeyEventArgs).KeyCode = Keys.Enter Then ShowItem(ChildCodeLookUp, ChildNameEdit, ChildUnitCodeLabel)
             AccEnterTab(e)
         ElseIf Flag_disableEvent = 0 Then
-            dinhmuc = CatNum(txt_dinhmuc_1_sp)
+            dinhmuc = VcNum(txt_dinhmuc_1_sp)
         End If
     End Sub
 
@@ -97,12 +97,12 @@ Partial Public NotInheritable Class ProductUnitForm
             End If
             Return
         End If
-        madm_me = AccValue(ParentCodeLookUp) : madm_con = AccValue(ChildCodeLookUp) : dinhmuc = CatNum(txt_dinhmuc_1_sp)
+        madm_me = AccValue(ParentCodeLookUp) : madm_con = AccValue(ChildCodeLookUp) : dinhmuc = VcNum(txt_dinhmuc_1_sp)
         If Not CatHas("dmvt", "Ma_vt = @p0", madm_me) OrElse Not CatHas("dmvt", "Ma_vt = @p0", madm_con) OrElse madm_me = madm_con Then
             CatRefuse("Chưa chọn hàng mẹ và hàng con khác nhau.") : ParentCodeLookUp.Focus() : Return
         End If
         If dinhmuc <= 0 Then CatRefuse("Chưa nhập số lượng quy đổi.") : txt_dinhmuc_1_sp.Focus() : Return
-        CatWrite("Quy_doi_dvt", 2, {"Ma_vt_me", "Ma_vt_con", "He_so", "So_le"}, {madm_me, madm_con, dinhmuc, CInt(CatNum(DecimalPlacesEdit))})
+        CatWrite("Quy_doi_dvt", 2, {"Ma_vt_me", "Ma_vt_con", "He_so", "So_le"}, {madm_me, madm_con, dinhmuc, CInt(VcNum(DecimalPlacesEdit))})
         ShowRows()
         OnButtonAction(sender, e)
     End Sub

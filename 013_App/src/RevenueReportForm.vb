@@ -44,7 +44,7 @@ Public Class RevenueReportForm
     End Sub
 
     Private Sub MonthEditor_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MonthEditor.SelectionChanged
-        SbSetMonth(MonthEditor, FromDateEditor, ToDateEditor)
+        RevSetMonth(MonthEditor.SelectedIndex + 1, FromDateEditor, ToDateEditor)
     End Sub
 
     Private Sub ListAllButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListAllButton.Click

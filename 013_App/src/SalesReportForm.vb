@@ -78,7 +78,7 @@ Partial Public NotInheritable Class SalesReportForm
     End Sub
 
     Private Sub MonthCombo_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
-        SbSetMonth(MonthCombo, FromDateEditor, TxtDenNgay)
+        RevSetMonth(MonthCombo.SelectedIndex + 1, FromDateEditor, TxtDenNgay)
     End Sub
 
     ''' <summary>Every customer, contract, voucher code and revenue account: the filters are cleared.</summary>

@@ -64,7 +64,7 @@ Public NotInheritable Class SalesReportForm2
     End Sub
 
     Private Sub MonthComboEditor_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
-        SbSetMonth(MonthComboEditor, FromDateEditor, TxtDenNgay)
+        RevSetMonth(MonthComboEditor.SelectedIndex + 1, FromDateEditor, TxtDenNgay)
     End Sub
 
     ''' <summary>Every customer, contract, voucher code and revenue account: the filters are cleared.</summary>

@@ -48,7 +48,7 @@ Public NotInheritable Class SalesReportForm3
     End Sub
 
     Private Sub MonthComboEditor_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MonthComboEditor.SelectionChanged
-        SbSetMonth(MonthComboEditor, FromDateEditor, ToDateEditor)
+        RevSetMonth(MonthComboEditor.SelectedIndex + 1, FromDateEditor, ToDateEditor)
     End Sub
 
     Private Sub ListAllButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListAllButton.Click

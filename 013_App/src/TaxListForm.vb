@@ -28,7 +28,7 @@ Partial Public Class TaxListForm
     End Sub
 
     Private Sub MonthComboEditor_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MonthComboEditor.SelectionChanged
-        SbSetMonth(MonthComboEditor, FromDateEditor, ToDateEditor)
+        RevSetMonth(MonthComboEditor.SelectedIndex + 1, FromDateEditor, ToDateEditor)
     End Sub
 
     ''' <summary>The list chosen (sales or purchase invoices with their VAT) for the period, or Nothing when the period is refused.</summary>

@@ -153,7 +153,7 @@ Public Class WarrantyEntryForm
         Dim bad = Dates().FirstOrDefault(Function(d) d(0).Text.Trim() <> "" AndAlso IsDBNull(CatDate(d(0))))
         If bad IsNot Nothing Then CatRefuse("Ngày không đúng dạng dd/MM/yyyy.") : bad(0).Focus() : Return
         CatWrite("Bao_hanh", 1, {"Imei", "Ma_vt", "So_luong", "Ma_kho", "Tk", "So_hd", "Ma_kh", "Noi_dung", "Ghi_chu", "Ngay_nhap", "Ngay_xuat", "Ngay_ban", "Han_bh"},
-                 New Object() {imei, item, CatNum(OpeningStockEdit), AccValue(BranchCodeLookup), AccValue(AccountCodeLookup), InvoiceNumberEdit.Text.Trim(), AccValue(CustomerCodeLookup),
+                 New Object() {imei, item, VcNum(OpeningStockEdit), AccValue(BranchCodeLookup), AccValue(AccountCodeLookup), InvoiceNumberEdit.Text.Trim(), AccValue(CustomerCodeLookup),
                                WarrantyContentMemo.Text.Trim(), NoteEdit.Text.Trim()}.Concat(Dates().Select(Function(d) CatDate(d(0)))).ToArray())
         ShowRows()
         NextItemButton_Click(sender, e)
@@ -187,24 +187,24 @@ Public Class WarrantyEntryForm
 
     Private Sub CatalogCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
-            TenDM = CatName("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(CatalogCodeLookup))
-            CatalogNameEdit.Text = TenDM : UnitLabel.Text = CatName("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(CatalogCodeLookup))
+            TenDM = VcText("SELECT Ten_vt FROM dmvt WHERE Ma_vt = @p0", AccValue(CatalogCodeLookup))
+            CatalogNameEdit.Text = TenDM : UnitLabel.Text = VcText("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", AccValue(CatalogCodeLookup))
         End If
         AccEnterTab(e)
     End Sub
 
     Private Sub BranchCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then BranchNameEdit.Text = CatName("SELECT Ten_Kho FROM bDanhMucMaKhoHang WHERE MK_Kho = @p0", AccValue(BranchCodeLookup))
+        If e.KeyCode = Keys.Enter Then BranchNameEdit.Text = VcText("SELECT Ten_Kho FROM bDanhMucMaKhoHang WHERE MK_Kho = @p0", AccValue(BranchCodeLookup))
         AccEnterTab(e)
     End Sub
 
     Private Sub AccountCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then AccountNameEdit.Text = CatName("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", AccValue(AccountCodeLookup))
+        If e.KeyCode = Keys.Enter Then AccountNameEdit.Text = VcText("SELECT Ten_tk FROM dmtk WHERE Tk = @p0", AccValue(AccountCodeLookup))
         AccEnterTab(e)
     End Sub
 
     Private Sub CustomerCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then CustomerNameEdit.Text = CatName("SELECT ten_kh FROM dmkh WHERE Ma_kh = @p0", AccValue(CustomerCodeLookup))
+        If e.KeyCode = Keys.Enter Then CustomerNameEdit.Text = VcText("SELECT ten_kh FROM dmkh WHERE Ma_kh = @p0", AccValue(CustomerCodeLookup))
         AccEnterTab(e)
     End Sub
 

@@ -51,12 +51,6 @@ Friend Module DataCatalog
         End If
     End Sub
 
-    ''' <summary>The value of column for the row whose first column is code, "" when none.</summary>
-    Friend Function CatName(ByVal sql As String, ByVal code As Object) As String
-        Dim t = AccQuery(sql, {code})
-        Return If(t.Rows.Count = 0 OrElse IsDBNull(t.Rows(0)(0)), "", CStr(t.Rows(0)(0)))
-    End Function
-
     ''' <summary>Shows t in the grid, its columns captioned ("field|caption", ...).</summary>
     Friend Sub CatGrid(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal t As Object, ParamArray captions() As String)
         grid.DataSource = t
@@ -78,12 +72,6 @@ Friend Module DataCatalog
     Friend Function CatDate(ByVal box As Control) As Object
         Dim d As Date
         Return If(Date.TryParseExact(box.Text.Trim(), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, d), CObj(d), DBNull.Value)
-    End Function
-
-    ''' <summary>A number typed in a box, 0 when none.</summary>
-    Friend Function CatNum(ByVal box As Control) As Decimal
-        Dim d As Decimal
-        Return If(Decimal.TryParse(box.Text, d), d, 0D)
     End Function
 
     ''' <summary>Fills a combo (an UltraCombo) with the rows of sql: the first column is the value, the second is shown.</summary>

@@ -67,18 +67,11 @@ Friend Module SalesBooks
         Return False
     End Function
 
-    ''' <summary>The month chosen (items 01..12) sets the two date editors to its first and last day in the working year.</summary>
-    Friend Sub SbSetMonth(ByVal month As ComboBox, ByVal fromBox As DateTimePicker, ByVal toBox As DateTimePicker)
-        If month.SelectedIndex < 0 Then Return
-        fromBox.Value = New Date(G.Von_bang_ngay.Year, month.SelectedIndex + 1, 1)
-        toBox.Value = fromBox.Value.AddMonths(1).AddDays(-1)
-    End Sub
-
     ''' <summary>Months in the combo, the working month chosen, today as print date.</summary>
     Friend Sub SbInitPeriod(ByVal month As ComboBox, ByVal fromBox As DateTimePicker, ByVal toBox As DateTimePicker, ByVal printBox As DateTimePicker)
         If month.Items.Count = 0 Then month.Items.AddRange(Enumerable.Range(1, 12).Select(Function(i) CObj(i.ToString("00"))).ToArray())
         month.SelectedIndex = G.Von_bang_ngay.Month - 1
-        SbSetMonth(month, fromBox, toBox)
+        RevSetMonth(month.SelectedIndex + 1, fromBox, toBox)
         If printBox IsNot Nothing Then printBox.Value = Today
     End Sub
 
