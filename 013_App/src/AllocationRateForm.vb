@@ -42,7 +42,7 @@ Public Class AllocationRateForm
 
     ''' <summary>Puts the rate typed against the work chosen in the grid, then goes on to the next.</summary>
     Private Sub Cmd_Tiep_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_Tiep.Click
-        Dim r = frm_dt_ct.Select("Ma_dtgt = '" & m_Macongtrinh.Replace("'", "''") & "'")
+        Dim r = frm_dt_ct.Select("Ma_dtgt = '" & If(m_Macongtrinh, "").Replace("'", "''") & "'")
         If r.Length = 0 OrElse Not Double.TryParse(RateTextBox.Text, m_Tile) Then MsgBox("Chọn công trình và nhập tỷ lệ.", MsgBoxStyle.Exclamation) : Return
         r(0)("Ty_le") = m_Tile
         RateTextBox.Text = "" : ContractLookUp.Focus()

@@ -186,6 +186,14 @@ Public Class AllocationFormsTests
     End Sub
 
     <Fact>
+    Public Sub NextWithNoWorkChosenIsRefused()
+        Seed()
+        Dim f As New AllocationRateForm()
+        Run(f, f.Cmd_Tiep, f.RateTextBox, "30")
+        Assert.Equal({"Chọn công trình và nhập tỷ lệ."}, Refusals)
+    End Sub
+
+    <Fact>
     Public Sub ProductRatiosOfTheMonthAreKept()
         Seed()
         TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt, Dvt) VALUES ('TP1', N'Thành phẩm 1', 'cái')")
