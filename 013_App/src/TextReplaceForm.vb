@@ -21,9 +21,7 @@ Public NotInheritable Class TextReplaceForm
 #Region "----------------------------------------------------------------------------- SUB LOAD"
     Private Sub Frm_XulythayxoaLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         strLastDirectory = System.IO.Directory.GetCurrentDirectory
-        ' Shows everything after the first "].[", so [DB].[T1] gives T1]. If there is no "].[",
-        ' InStr returns 0 and the label shows the text from the third character on.
-        TableNameLabel.Text = Mid(strActiveServerTable, InStr(strActiveServerTable, "].[") + 3, Len(strActiveServerTable))
+        TableNameLabel.Text = ActiveTable()
         ColumnNameLabel.Text = strActiveServerField
 
     End Sub
@@ -46,6 +44,7 @@ Public NotInheritable Class TextReplaceForm
         ProgressBar.Position = 0
         ' The table and column chosen in the table list (its name and strActiveServerField).
         strXacdinhbangcanxuatdenexcel()
+        If strBanggoc = "" OrElse strActiveServerField = "" Then MsgBox("Chọn bảng và cột trong Danh sách bảng dữ liệu (nhấn đúp vào cột).", MsgBoxStyle.Exclamation) : Return
         ' The copy the count below is checked against: made from the table before its first replace.
         If AccQuery("SELECT name FROM sysobjects WHERE name = @p0", {strBanggoc & "_BACKUP"}).Rows.Count = 0 Then AccExec("SELECT * INTO [" & strBanggoc & "_BACKUP] FROM " & strServerTable)
         rs_Get_normal("select " & strCotgoc & " from " & strServerTable, adoConnection)

@@ -157,6 +157,22 @@ Public Class SystemFormsTests
     End Sub
 
     <Fact>
+    Public Sub TextReplaceRefusesNoTableChosenAndShowsTheTablesName()
+        TestDatabase.Create("txt")
+        strActiveServerTable = "" : strActiveServerField = ""
+        Using f As New TextReplaceForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.ProcessButton.PerformClick()
+            Assert.Equal({"Chọn bảng và cột trong Danh sách bảng dữ liệu (nhấn đúp vào cột)."}, boxes.Texts)
+        End Using
+        strActiveServerTable = "[localhost].[KT2026].[dbo].[dmtk]"
+        Using f As New TextReplaceForm()
+            f.Show()
+            Assert.Equal("dmtk", f.TableNameLabel.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CacheCleanupDeletesTheChosenWorkbooksOnlyAndRefusesNone()
         TestDatabase.Create("cache")
         Dim folder = NewExcelFolder()
