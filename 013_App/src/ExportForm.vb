@@ -34,8 +34,9 @@ Public NotInheritable Class ExportForm
         End Using
     End Sub
 
-    ''' <summary>The table's rows to the file: tab-separated text (.txt), comma-separated (.csv) or XML (.xml), the column names first; a table that the database doesn't hold is refused.</summary>
+    ''' <summary>The table's rows to the file: tab-separated text (.txt), comma-separated (.csv) or XML (.xml), the column names first; a table that the database doesn't hold, or no file name, is refused.</summary>
     Private Sub CmdOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdOK.Click
+        If TxtPath.Text.Trim() = "" Then MsgBox("Chưa nhập tên tệp.", MsgBoxStyle.Exclamation) : Return
         Dim t As New DataTable(TxtTenbang.Text)
         connection = NewConnection(TxtTenDaTaBase.Text)
         Try

@@ -122,8 +122,9 @@ Public NotInheritable Class ImportForm
     ''' The file's rows into the table named, as ExportForm writes them: tab-separated text, comma-separated
     ''' or XML (FileTypeOption), the column names first. The table is made anew from the file's columns (as
     ''' text) unless UseExistingTableCheck keeps it, its old rows then cleared or kept (AppendTypeOption).
+    ''' False, with a message, for a file without Ma_BN.
     ''' </summary>
-    Private Sub Subcreate_Table_tempo_Insert(ByVal STR As String)
+    Private Function Subcreate_Table_tempo_Insert(ByVal STR As String) As Boolean
         Dim t As New DataTable, table As String = QuoteSqlName(TableNameTextBox.Text)
         If FileTypeOption.SelectedIndex = 2 Then
             t.ReadXml(STR)
@@ -135,7 +136,7 @@ Public NotInheritable Class ImportForm
         End If
         If Not t.Columns.Contains("Ma_BN") Then
             MsgBox("Tệp " & STR & " không có cột Ma_BN: không nhập.", MsgBoxStyle.Exclamation)
-            Return
+            Return False
         End If
         Dim cols = t.Columns.Cast(Of DataColumn)().Select(Function(c) QuoteSqlName(c.ColumnName))
         If Not UseExistingTableCheck.Checked Then
@@ -155,22 +156,24 @@ Public NotInheritable Class ImportForm
             ProgressBar.Position += 1
         Next
         ProgressLabel.Text = "Đã nhập " & t.Rows.Count & " dòng vào " & table
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' Opens the database named, takes the file into the table when one is named, and makes the temporary
-    ''' list [_OTHER_LIST] anew, dropping what the SELECT INTOs below create.
+    ''' list [_OTHER_LIST] anew, dropping what the SELECT INTOs below create; False when the file is refused.
     ''' </summary>
-    Private Sub CreateTabletemp()
+    Private Function CreateTabletemp() As Boolean
         If Con IsNot Nothing Then Con.Dispose()
         Con = NewConnection(Txttendatabase.Text)
-        If PathTextBox.Text <> "" Then Subcreate_Table_tempo_Insert(PathTextBox.Text)
+        If PathTextBox.Text <> "" AndAlso Not Subcreate_Table_tempo_Insert(PathTextBox.Text) Then Return False
         For Each t In {"_lenhlaymabn", "_MAHOA_LIST", "_OTHER_LIST"}
             AccessSQLReport("IF OBJECT_ID('" & t & "') IS NOT NULL DROP TABLE [" & t & "]", "", 0, Name)
         Next
         AccessSQLReport("CREATE TABLE [_OTHER_LIST] (Ma_BN nvarchar(255) NULL)", "", 0, Name)
         LoadQuestions()
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>The temporary list: each Ma_BN of the table once.</summary>
     Private Sub INSERTwwwwwwww()
@@ -231,7 +234,7 @@ Public NotInheritable Class ImportForm
         ' schema to the default.
         Strxoa = Servername & ".." & "[_lenhlaymabn]"
 
-        CreateTabletemp()
+        If Not CreateTabletemp() Then Return
         Call INSERTwwwwwwww()
         ' ROW_NUMBER, ordered by Ma_BN, is padded to six digits, so row 42 becomes 000042. Past
         ' 999999 rows RIGHT keeps only the last six digits, so row 1000000 gives 000000 again.
@@ -318,7 +321,7 @@ Public NotInheritable Class ImportForm
 
 #Region " ----------------------------------------------------------------------------------SUBISCHECKED------------------------------------------------------- "
     Private Sub Checkbox_Checkedchange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UseExistingTableCheck.CheckedChanged
-
+        AppendTypeOption.Enabled = UseExistingTableCheck.Checked
     End Sub
 #End Region
 #End Region

@@ -310,6 +310,49 @@ Public Class ToolFormsTests
     End Sub
 
     <Fact>
+    Public Sub ImportRefusingAFileEndsTheImport()
+        TestDatabase.Create("answers")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "answers_" & Guid.NewGuid().ToString("N") & ".txt")
+        IO.File.WriteAllLines(file, {"So_BN", "BN09"})
+        Using f As New ImportForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.PathTextBox.Text = file : f.TableNameTextBox.Text = "KhaoSat"
+            f.OkButton.PerformClick()
+            Assert.Single(boxes.Texts)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImportAppendsToTheExistingTable()
+        TestDatabase.Create("answers")
+        TestDatabase.Exec("CREATE TABLE KhaoSat (Ma_BN nvarchar(255) NULL, C1 nvarchar(255) NULL)")
+        TestDatabase.Exec("INSERT INTO KhaoSat VALUES ('BN01', N'Có')")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "answers_" & Guid.NewGuid().ToString("N") & ".txt")
+        IO.File.WriteAllLines(file, {"Ma_BN" & vbTab & "C1", "BN02" & vbTab & "Không"})
+        NewExcelFolder()
+        Using f As New ImportForm()
+            f.Show()
+            f.PathTextBox.Text = file : f.TableNameTextBox.Text = "KhaoSat"
+            f.UseExistingTableCheck.Checked = True
+            Assert.True(f.AppendTypeOption.Enabled)
+            f.AppendTypeOption.SelectedIndex = 1
+            f.OkButton.PerformClick()
+        End Using
+        Assert.Equal(2, TestDatabase.Scalar("SELECT COUNT(*) FROM KhaoSat"))
+    End Sub
+
+    <Fact>
+    Public Sub ExportRefusesAnEmptyFileName()
+        Seed()
+        Using f As New ExportForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.TxtPath.Text = ""
+            f.CmdOK.PerformClick()
+            Assert.Equal({"Chưa nhập tên tệp."}, boxes.Texts)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LayoutExportWritesTheMonthsPostingsWithEachMonthsSumOrTheAccountPairsSumsAndRefusesAReverseRange()
         TestDatabase.Create("layout")
         G.Von_bang_ngay = #3/31/2026#
