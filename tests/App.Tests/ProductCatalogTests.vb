@@ -133,6 +133,18 @@ Public Class ProductCatalogTests
     End Sub
 
     <Fact>
+    Public Sub WarrantyDeletesItsLastRow()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Bao_hanh (Imei, Ma_vt, Ngay_nhap) VALUES ('1', 'TP01', '2026-03-02'), ('2', 'TP01', '2026-03-01')")
+        Using f As New WarrantyEntryForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.WarrantyGridView.FocusedRowHandle = 1
+            PressKey(f.WarrantyGrid, Keys.Delete)
+            Assert.Equal({"1"}, Rows(f.WarrantyGrid, "Imei"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DeductionsAreSavedAsTheUnitsSettingsAndAnUnknownAccountIsRefused()
         Seed()
         TestDatabase.Exec("INSERT INTO Khoan_muc_cp (Ma_kmcp, Ten_kmcp) VALUES ('CP01', N'Điện'), ('CP02', N'Nước')")

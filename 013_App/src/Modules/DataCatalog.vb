@@ -53,8 +53,9 @@ Friend Module DataCatalog
 
     ''' <summary>Shows t in the grid, its columns captioned ("field|caption", ...).</summary>
     Friend Sub CatGrid(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal t As Object, ParamArray captions() As String)
-        grid.DataSource = t
         Dim v = CType(grid.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+        v.FocusedRowHandle = 0 ' Mono's grid fails to keep a position past the end of a shorter list
+        grid.DataSource = t
         For Each c In captions
             Dim p = c.Split("|"c)
             If v.Columns(p(0)) IsNot Nothing Then v.Columns(p(0)).Caption = p(1)
