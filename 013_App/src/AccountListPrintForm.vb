@@ -145,7 +145,7 @@ Partial Public NotInheritable Class AccountListPrintForm
             Next
         End If
         Dim cols As New List(Of String) From {"Tk|Số hiệu|70", "Ten_tk|Tên tài khoản|260", "Tk_me|TK cấp trên|70"}
-        Fdate = AccDate(FromDateEdit) : Tdate = AccDate(ToDateEdit) : Tu_Ngay = AccDate(PrintDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, Fdate, Tdate, Tu_Ngay) Then Return
         If AccountBalancePrintCheck.Checked Then
             a = New List(Of Object)
             Dim b = AccBalances(Fdate, Tdate, "s.Tk", "s.Tk", "", If(TransferPrintCheck.Checked, "", " AND s.ma_ct <> 'KC'"), a, CurrencyComboBox.SelectedIndex = 1).Rows.Cast(Of DataRow)().Where(Function(r) Not IsDBNull(r("Ma"))).ToList()

@@ -56,7 +56,8 @@ Partial Public NotInheritable Class AccountLookupForm
         If tk = "" Then tk = AccValue(AccountCodeLookup)
         If tk = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
         If Not Modal Then
-            Dim a As New List(Of Object), where = " AND s.Tk LIKE " & AccArg(a, tk & "%"), d1 = AccDate(FromDateEdit), d2 = AccDate(ToDateEdit)
+            Dim a As New List(Of Object), where = " AND s.Tk LIKE " & AccArg(a, tk & "%"), d1, d2 As Date
+            If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, d1, d2, Nothing) Then Return
             AccReport("SỐ DƯ TÀI KHOẢN " & tk, AccPeriod(d1, d2, AccDate(PrintDateEdit)), AccBalances(d1, d2, "s.Tk", "k.Ten_tk", " LEFT JOIN dmtk k ON k.Tk = s.Tk", where, a, False),
                       "Ma|Tài khoản|60", "Ten|Tên tài khoản|160", "Dn_dau|Dư nợ đầu kỳ|90", "Dc_dau|Dư có đầu kỳ|90", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90", "Dn_cuoi|Dư nợ cuối kỳ|90", "Dc_cuoi|Dư có cuối kỳ|90")
             Return

@@ -81,7 +81,7 @@ Public NotInheritable Class AccountPrintForm
     Private Sub HandleTuNgayKeyDown(ByVal sender As Object, ByVal e As EventArgs)
         If TypeOf e Is KeyEventArgs Then AccEnterTab(e) : Return
         Para_1 = AccValue(TxtMatk) : Para_2 = AccValue(TxtMadtpn)
-        Para_6 = AccDate(TxtTuNgay) : Para_7 = AccDate(TxtDenNgay) : Para_8 = AccDate(TxtNgayIn)
+        If Not BookPeriod(TxtTuNgay, TxtDenNgay, TxtNgayIn, Para_6, Para_7, Para_8) Then Return
         Para_15 = OptInNhieu.SelectedIndex
         If Para_1 = "" OrElse (Para_15 = 0 AndAlso Para_2 = "") Then
             MsgBox("Chưa chọn tài khoản hoặc đối tượng.", MsgBoxStyle.Exclamation) : Return

@@ -70,7 +70,7 @@ Public NotInheritable Class AccountPrintForm2
     Private Sub CmdIn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdIn.Click
         temp = AccValue(TxtMatk)
         If temp = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
-        tungay = AccDate(TxtTuNgay) : denngay = AccDate(TxtDenNgay) : ngayin = AccDate(TxtNgayIn)
+        If Not BookPeriod(TxtTuNgay, TxtDenNgay, TxtNgayIn, tungay, denngay, ngayin) Then Return
         Dim a As New List(Of Object)
         Dim t = AccLedger(tungay, denngay, " AND s.Tk LIKE " & AccArg(a, temp & "%"), a, OptLoaiTien.SelectedIndex = 1, True)
         f7 = CDbl(t.Rows(0)("Du")) : f8 = CDbl(t.Rows(t.Rows.Count - 1)("Ps_no")) : f9 = CDbl(t.Rows(t.Rows.Count - 1)("Ps_co")) : f10 = CDbl(t.Rows(t.Rows.Count - 1)("Du"))

@@ -149,7 +149,7 @@ Public Class AccountPrintForm3
 
     ''' <summary>Print: partners' balances (per account, or offset across accounts), or their ledger rows.</summary>
     Private Sub CmdIn_Click(ByVal sender As Object, ByVal e As EventArgs)
-        vFromDate = AccDate(TxtTuNgay) : vToDate = AccDate(TxtDenNgay)
+        If Not BookPeriod(TxtTuNgay, TxtDenNgay, TxtNgayIn, vFromDate, vToDate, Nothing) Then Return
         Dim a As New List(Of Object), w = ""
         If Not OptIntatcatkcn.Checked Then
             w = AccCondition("s.Tk", AccValue(TxtMatk), TxtDsTaiKhoanIn.Text, OptIntheoDstk.Checked, OptInCatkCon.Checked, a)

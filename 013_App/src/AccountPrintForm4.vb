@@ -116,7 +116,7 @@ Partial Public NotInheritable Class AccountPrintForm4
 
     ''' <summary>Print: the ledger of the account(s) for the partner and contract chosen, contract by contract or partner by partner.</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        dFromDate = AccDate(FromDateEdit) : dToDate = AccDate(ToDateEdit) : dPrintDate = AccDate(PrintDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, dFromDate, dToDate, dPrintDate) Then Return
         sParam1 = AccValue(txt_Madtpn) : sParam2 = If(OptMau_In.SelectedIndex = 0, AccValue(ContractLookup), "")
         Dim a As New List(Of Object), w = AccCondition("s.Tk", AccValue(AccountLookup), AccountListEdit.Text, PrintByListCheck.Checked, True, a)
         If w = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return

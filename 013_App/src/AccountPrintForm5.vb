@@ -127,7 +127,7 @@ Public NotInheritable Class AccountPrintForm5
 
     ''' <summary>Print: balances by partner (or partner group), per account, or per the account's first characters (Gộp tài khoản).</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        D_NgayCT = AccDate(TuNgayText) : T_NgayCT = AccDate(DenNgayText) : D_NgayCT1 = AccDate(NgayInText)
+        If Not BookPeriod(TuNgayText, DenNgayText, NgayInText, D_NgayCT, T_NgayCT, D_NgayCT1) Then Return
         Dim a As New List(Of Object)
         Sql_Where = ""
         If Not IntatcatkcnOption.Checked Then

@@ -194,7 +194,7 @@ Public NotInheritable Class AccountPrintForm6
 
     ''' <summary>Print: the ledger of the account(s) against the offset account, voucher code, partner and project chosen; or its totals per offset account.</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        tu_ngay = AccDate(FromDateBox) : den_ngay = AccDate(ToDateBox) : NgayCT = AccDate(PrintDateBox)
+        If Not BookPeriod(FromDateBox, ToDateBox, PrintDateBox, tu_ngay, den_ngay, NgayCT) Then Return
         Ma_Data1 = AccValue(OffsetCodeLookup) : Ma_Data2 = AccValue(VoucherCodeLookup) : Ma_Data3 = AccValue(GroupCodeLookup) : Ma_Data4 = AccValue(ProjectCodeLookup)
         Dim a As New List(Of Object), w = AccCondition("s.Tk", AccValue(AccountCodeLookup), AccountListBox.Text, PrintByListCheck.Checked, IncludeSubAccountCheck.Checked, a)
         If w = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return

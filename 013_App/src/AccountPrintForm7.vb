@@ -95,7 +95,6 @@ Partial Public NotInheritable Class AccountPrintForm7
 
     ''' <summary>The condition of the choice: accounts, store, the code's characters and the item groups (prefixes).</summary>
     Private Function Choice(ByVal a As List(Of Object)) As String
-        ndTu_Ngay_Ct = AccDate(FromDateEdit) : ndDen_Ngay_Ct = AccDate(ToDateEdit) : ndNgay_In = AccDate(PrintDateEdit)
         strsql = " AND s.ma_vt <> ''"
         If Not AllAccountsCheck.Checked Then strsql &= AccCondition("s.Tk", AccValue(AccountCodeLookUp), AccountListEdit.Text, ByAccountListCheck.Checked, True, a)
         If Not AllStockCheck.Checked AndAlso AccValue(GroupCodeLookUp) <> "" Then strsql &= " AND s.ma_kho = " & AccArg(a, AccValue(GroupCodeLookUp))
@@ -112,6 +111,7 @@ Partial Public NotInheritable Class AccountPrintForm7
     End Function
 
     Private Sub Cmd_XemTongHop_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_XemTongHop.Click
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, ndTu_Ngay_Ct, ndDen_Ngay_Ct, ndNgay_In) Then Return
         SummaryGrid.DataSource = Summary()
         AccGridColumns(SummaryGridView, StockColumns)
         MainTabControl.SelectedTabPage = SecondTabPage
@@ -120,7 +120,7 @@ Partial Public NotInheritable Class AccountPrintForm7
     ''' <summary>The item's rows of the period and its totals: in, out, closing stock, in the currency and the discount.</summary>
     Private Sub ItemCodeLookUp_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ItemCodeLookUp.EditValueChanged
         ncMa_SP = AccValue(ItemCodeLookUp)
-        If ncMa_SP = "" Then Return
+        If ncMa_SP = "" OrElse Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, ndTu_Ngay_Ct, ndDen_Ngay_Ct, ndNgay_In) Then Return
         Dim a As New List(Of Object), w = Choice(a) & " AND s.ma_vt = " & AccArg(a, ncMa_SP)
         DetailGrid.DataSource = AccLedger(ndTu_Ngay_Ct, ndDen_Ngay_Ct, w, a, False, True)
         AccGridColumns(DetailGridView, StockLedgerColumns)
@@ -140,6 +140,7 @@ Partial Public NotInheritable Class AccountPrintForm7
 
     ''' <summary>Print: the items' ledger (Sổ chi tiết) or their stock summary, as a report or into Excel.</summary>
     Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_In.Click
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, ndTu_Ngay_Ct, ndDen_Ngay_Ct, ndNgay_In) Then Return
         Dim a As New List(Of Object), w = Choice(a), detail = PrintStyleRadio.SelectedIndex = 0
         Dim t = If(detail, AccLedger(ndTu_Ngay_Ct, ndDen_Ngay_Ct, w, a, CurrencyCombo.SelectedIndex = 1, False, If(Opt_InTheoNhom.Checked, "s.ma_vt, s.ngay_ct, s.so_ct", "s.ngay_ct, s.so_ct")), Summary())
         If ExportCheck.Checked Then

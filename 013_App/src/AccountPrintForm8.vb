@@ -79,7 +79,7 @@ Partial Public NotInheritable Class AccountPrintForm8
 
     ''' <summary>Print: the ledger of the account(s) for the item and partner chosen, or the items' totals.</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        ld_Tu_Ngay = AccDate(FromDateText) : ld_Den_Ngay = AccDate(ToDateText) : ld_Ngay_In = AccDate(PrintDateText)
+        If Not BookPeriod(FromDateText, ToDateText, PrintDateText, ld_Tu_Ngay, ld_Den_Ngay, ld_Ngay_In) Then Return
         ls_Ma_Sp = AccValue(MaterialLookup) : ls_Ma_Dtpn = AccValue(PartnerLookup) : ls_Ma_Tk = AccValue(AccountLookup)
         Dim a As New List(Of Object)
         ls_Whe = If(AllAccountsCheckBox.Checked, "", AccCondition("s.Tk", ls_Ma_Tk, AccountListText.Text, AccountListText.Text.Trim() <> "", True, a))

@@ -26,7 +26,8 @@ Public NotInheritable Class AccountReportForm
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click
         Dim tk = AccValue(AccountLookUp)
         If tk = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
-        Dim d1 = AccDate(FromDateEdit), d2 = AccDate(ToDateEdit), a As New List(Of Object)
+        Dim d1, d2 As Date, a As New List(Of Object)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, d1, d2, Nothing) Then Return
         Dim t = AccLedger(d1, d2, " AND s.Tk LIKE " & AccArg(a, tk & "%"), a, OptLoaiTien.SelectedIndex = 1, True)
         If CacheGroupOption.SelectedIndex = 1 Then
             ' One row per day and offset account; the opening and total rows stay.

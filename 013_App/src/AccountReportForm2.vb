@@ -35,7 +35,8 @@ Public NotInheritable Class AccountReportForm2
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click
         Dim vt = AccValue(MaterialLookUp)
         If vt = "" Then MsgBox("Chưa chọn vật tư.", MsgBoxStyle.Exclamation) : Return
-        Dim d1 = AccDate(FromDateEdit), d2 = AccDate(ToDateEdit), a As New List(Of Object)
+        Dim d1, d2 As Date, a As New List(Of Object)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, txt_ngay_in, d1, d2, Nothing) Then Return
         ' The item's stock accounts are those it is debited to (receipts).
         Dim w = " AND s.ma_vt = " & AccArg(a, vt) & " AND s.Tk IN (SELECT tk_no FROM Ct WHERE ma_vt = " & AccArg(a, vt) & ")"
         Dim t = AccLedger(d1, d2, w, a, CurrencyRadio.SelectedIndex = 1, True, If(MergeCheck.Checked, "s.ngay_ct", "s.ngay_ct, s.so_ct"))

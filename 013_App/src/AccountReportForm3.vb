@@ -116,7 +116,7 @@ Public Class AccountReportForm3
 
     ''' <summary>Print: the items' stock summary (or ledger) for the accounts, store, item, partner and code cut chosen; totals per account, group or parent item if asked.</summary>
     Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs)
-        TU_NGAY = AccDate(txt_tu_ngay) : DEN_NGAY = AccDate(txt_den_ngay) : lv_ngay = AccDate(txt_ngay_in)
+        If Not BookPeriod(txt_tu_ngay, txt_den_ngay, txt_ngay_in, TU_NGAY, DEN_NGAY, lv_ngay) Then Return
         Dim a As New List(Of Object)
         sql = " AND s.ma_vt <> ''"
         If Not Opt_IntatCatkHH.Checked Then

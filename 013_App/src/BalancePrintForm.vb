@@ -129,7 +129,7 @@ Public NotInheritable Class BalancePrintForm
 
     ''' <summary>The spare parts issued (the stock accounts credited) in the period for the choice, each line or summed by part, into a workbook.</summary>
     Private Sub Process_Bao_Cao()
-        tu_ngay = AccDate(txt_tu_ngay) : den_ngay = AccDate(txt_den_ngay)
+        If Not BookPeriod(txt_tu_ngay, txt_den_ngay, Nothing, tu_ngay, den_ngay, Nothing) Then Return
         MA_CT = AccValue(Txt_MA_CT) : So_hopdong = AccValue(txt_So_hopdong) : Matk = AccValue(txt_Matk) : Madtpn = AccValue(txt_Madtpn) : Soct = AccValue(txt_Soct_U)
         Dim a As New List(Of Object), w = StockCondition(a, Matk, "") & StockIn("s.ma_ct", MA_CT, a) & StockIn("s.so_hop_dong", So_hopdong, a) & StockIn("s.ma_kh", Madtpn, a) & StockIn("s.so_ct", Soct, a)
         Dim t = StockIssues(tu_ngay, den_ngay, w, a, If(Opt_chon_mau_in.SelectedIndex = 1, "s.ma_vt", ""))

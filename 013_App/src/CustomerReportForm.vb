@@ -107,7 +107,7 @@ Public NotInheritable Class CustomerReportForm
 
     ''' <summary>Print: the customers' debts on the account(s) chosen (every account with partners when asked): each customer's balances, or the customer's vouchers with the running balance.</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        vTu_ngay = AccDate(FromDateText) : vDen_ngay = AccDate(ToDateText) : vNgay_ct = AccDate(PrintDateText)
+        If Not BookPeriod(FromDateText, ToDateText, PrintDateText, vTu_ngay, vDen_ngay, vNgay_ct) Then Return
         vMadtpn = AccValue(CustomerCodeLookup) : vSo_hd = AccValue(InvoiceNumberLookup)
         vDs_tk = If(PrintAllAccountsCheck.Checked, AccAll(True), AccountListText.Text)
         Dim a As New List(Of Object), w = AccCondition("s.Tk", AccValue(AccountCodeLookupEdit), vDs_tk, InterestByAccountCheck.Checked OrElse PrintAllAccountsCheck.Checked, PrintSubAccountsCheck.Checked, a)

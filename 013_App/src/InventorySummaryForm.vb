@@ -45,7 +45,7 @@ Public NotInheritable Class InventorySummaryForm
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OkButton.Click
         mKyhieu = String.Join(",", {MaterialStockText.Text.Trim(), ProductStockText.Text.Trim()}.Where(Function(x) x <> ""))
         If mKyhieu = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
-        mtungay = AccDate(FromDateText) : mdenngay = AccDate(ToDateText)
+        If Not BookPeriod(FromDateText, ToDateText, Nothing, mtungay, mdenngay, Nothing) Then Return
         Dim a As New List(Of Object)
         AccReport("BẢNG TỔNG HỢP NHẬP XUẤT TỒN", AccPeriod(mtungay, mdenngay, Today, " - TK " & mKyhieu), AccBalances(mtungay, mdenngay, "s.ma_vt", "v.Ten_vt", " LEFT JOIN dmvt v ON v.Ma_vt = s.ma_vt", StockCondition(a, mKyhieu, ""), a, False), StockColumns)
     End Sub

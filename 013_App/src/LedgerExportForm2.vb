@@ -205,7 +205,7 @@ Public NotInheritable Class LedgerExportForm2
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim tk = AccValue(Txt_MATK)
         If tk = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
-        TuNgay_ = AccDate(FromDateEdit) : DenNgay_ = AccDate(ToDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, Nothing, TuNgay_, DenNgay_, Nothing) Then Return
         Dim a As New List(Of Object), w = " AND s.Tk LIKE " & AccArg(a, tk & "%") & " AND s.Ma_dtpn <> ''"
         For Each f In {({"s.Ma_dtpn", AccValue(DebtCodeLookup)}), ({"s.ma_ct", AccValue(VoucherCodeLookup)}), ({"s.so_hop_dong", AccValue(ContractNoLookup)}), ({"s.so_hoadon", AccValue(DocNoLookup)}), ({"s.ma_vv", AccValue(BudgetCodeLookup)})}
             If f(1) <> "" Then w &= " AND " & f(0) & " = " & AccArg(a, f(1))

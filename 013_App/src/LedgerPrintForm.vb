@@ -82,7 +82,8 @@ Public NotInheritable Class LedgerPrintForm
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         strMa_ct = AccValue(CategoryLookup)
         If strMa_ct = "" Then MsgBox("Chưa chọn loại chứng từ.", MsgBoxStyle.Exclamation) : Return
-        ngay1 = AccDate(FromDateEdit) : ngay2 = AccDate(ToDateEdit) : dsoatdau = Val(FromNumberEdit.Text) : dsocuoi = Val(ToNumberEdit.Text)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, Nothing, ngay1, ngay2, Nothing) Then Return
+        dsoatdau = Val(FromNumberEdit.Text) : dsocuoi = Val(ToNumberEdit.Text)
         If dsocuoi > 0 AndAlso dsoatdau > dsocuoi Then MsgBox("Số đầu lớn hơn số cuối.", MsgBoxStyle.Exclamation) : Return
         Dim a As New List(Of Object)
         Dim t = DebtVouchers(ngay1, ngay2, " AND c.ma_ct = " & AccArg(a, strMa_ct), a, dsoatdau, dsocuoi, "c.so_ct, c.ngay_ct")

@@ -92,7 +92,7 @@ Partial Public NotInheritable Class LedgerPrintForm2
     ''' when given): the journal's lines, or their sums by debit and credit account; to Excel, or to the screen when asked.
     ''' </summary>
     Private Sub CmdOK_Click(ByVal sender As Object, ByVal e As EventArgs)
-        ngay_bd = AccDate(FromDateEdit) : ngay_kt = AccDate(ToDateEdit) : ngay_ks = AccDate(PrintDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, ngay_bd, ngay_kt, ngay_ks) Then Return
         Dim a As New List(Of Object), tk = AccountCodeEdit.Text.Trim(), kind = AccValue(VoucherCodeLookup)
         Dim w = If(tk = "", "", " AND (c.tk_no LIKE " & AccArg(a, tk & "%") & " OR c.tk_co LIKE " & AccArg(a, tk & "%") & ")") & If(kind = "", "", " AND c.ma_ct = " & AccArg(a, kind))
         Dim t = DebtVouchers(ngay_bd, ngay_kt, w, a, 0, 0), cols = {"ngay_ct|Ngày|70", "so_ct|Số CT|80", "dien_giai|Diễn giải|200", "tk_no|TK nợ|50", "tk_co|TK có|50", "so_tien|Số tiền|100"}

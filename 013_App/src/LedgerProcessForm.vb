@@ -40,7 +40,8 @@ Public NotInheritable Class LedgerProcessForm
     Private Sub RunButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim tk = AccValue(Txt_Matk), tg = AccValue(AccountLookup)
         If tk = "" OrElse (ProcessTypeOption.SelectedIndex = 1 AndAlso tg = "") Then MsgBox("Chưa chọn tài khoản" & If(tk = "", "", " trung gian") & ".", MsgBoxStyle.Exclamation) : Return
-        Dim d1 = AccDate(txt_tu_ngay), d2 = AccDate(ToDateEdit)
+        Dim d1, d2 As Date
+        If Not BookPeriod(txt_tu_ngay, ToDateEdit, Nothing, d1, d2, Nothing) Then Return
         If ProcessTypeOption.SelectedIndex = 0 Then
             Dim t = BalancesAt(d2, tk & If(LedgerCheck.Checked, "%", ""), False)
             KeepBalances(d2, t)

@@ -139,6 +139,7 @@ Partial Public NotInheritable Class LotEntryForm2
     Private Sub AddItemButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Madm = AccValue(ItemCodeLookup)
         If Madm = "" OrElse txt_Lo.Text.Trim() = "" OrElse VcNum(StockOnHandEdit) <= 0 Then MsgBox("Chưa nhập vật tư, số lô hoặc số lượng.", MsgBoxStyle.Exclamation) : Return
+        If Not BookPeriod(LotDateEdit, LotDateEdit, If(ExpiryDateEdit.Text.Trim() = "", Nothing, ExpiryDateEdit), Nothing, Nothing, Nothing) Then Return
         Dtb_Grid_ktbphieunhap.Rows.Add(Madm, ItemNameEdit.Text, txt_Lo.Text.Trim(), AccDate(LotDateEdit), If(ExpiryDateEdit.Text.Trim() = "", CObj(DBNull.Value), AccDate(ExpiryDateEdit)),
             VcNum(StockOnHandEdit), VcNum(ExportPriceEdit), Math.Round(VcNum(StockOnHandEdit) * VcNum(ExportPriceEdit), 0))
         txt_Lo.Text = "" : StockOnHandEdit.Text = "" : txt_Lo.Focus()

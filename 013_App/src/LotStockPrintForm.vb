@@ -49,7 +49,6 @@ Public Class LotStockPrintForm
 
     ''' <summary>The choice: accounts, item, lot and warehouse (each unless its "all" is ticked), on the lines that carry a lot.</summary>
     Private Function Choice(ByVal a As List(Of Object)) As String
-        FronTime = AccDate(_txt_tu_ngay) : ToiTime = AccDate(_txt_den_ngay) : ScanTime = AccDate(_txt_ngay_in)
         Mh_Matk = AccValue(_txt_Matk) : Mh_dsMadm = If(CheckAllMadm.Checked, "", If(_txt_dsMadmIn.Text.Trim() <> "", _txt_dsMadmIn.Text, AccValue(_txt_Madm)))
         Mh_dsMalo = If(CheckAllLo.Checked, "", AccValue(txt_lo)) : Mh_dsMakho = If(CheckAllMaKho.Checked, "", AccValue(_txt_Makho))
         Return StockCondition(a, Mh_Matk, Mh_dsMakho) & StockIn("s.ma_vt", Mh_dsMadm, a) & StockIn("c.so_lo", Mh_dsMalo, a) & " AND c.so_lo <> ''"
@@ -57,6 +56,7 @@ Public Class LotStockPrintForm
 
     ''' <summary>Each lot's opening stock, receipts, issues and closing stock in the period.</summary>
     Private Sub Cmd_XemTongHop_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_XemTongHop.Click
+        If Not BookPeriod(_txt_tu_ngay, _txt_den_ngay, _txt_ngay_in, FronTime, ToiTime, ScanTime) Then Return
         Dim a As New List(Of Object), w = Choice(a)
         Grid_Ktdmlo_TongHop.DataSource = AccBalances(FronTime, ToiTime, "s.ma_vt + ' / ' + c.so_lo", "v.Ten_vt", " JOIN Ct c ON c.Id = s.Id LEFT JOIN dmvt v ON v.Ma_vt = s.ma_vt", w, a, _txt_LoaiTien.SelectedIndex = 1)
         AccGridColumns(Grid_Ktdmlo_TongHop_View, StockColumns)
@@ -65,6 +65,7 @@ Public Class LotStockPrintForm
 
     ''' <summary>Print: the book of each lot chosen (opening, receipts and issues with the running stock), one lot after another; to Excel if asked.</summary>
     Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_In.Click
+        If Not BookPeriod(_txt_tu_ngay, _txt_den_ngay, _txt_ngay_in, FronTime, ToiTime, ScanTime) Then Return
         Dim a As New List(Of Object), w = Choice(a)
         Dim lots = AccQuery("SELECT DISTINCT s.ma_vt, c.so_lo FROM v_so_cai s JOIN Ct c ON c.Id = s.Id WHERE s.ngay_ct <= " & AccArg(a, ToiTime) & w &
             If(_chb_NoInMaKoPs.Checked, " AND s.ngay_ct >= " & AccArg(a, FronTime), "") & " ORDER BY s.ma_vt, c.so_lo", a)

@@ -67,7 +67,7 @@ Public NotInheritable Class OpeningBalanceForm
     Private Function Choice() As Boolean
         msql = AccValue(AccountCodeLookup)
         If msql = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return False
-        mtungay = AccDate(FromDateEdit) : mdenngay = AccDate(ToDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, Nothing, mtungay, mdenngay, Nothing) Then Return False
         Return True
     End Function
 

@@ -168,7 +168,7 @@ Public NotInheritable Class PrintReportForm
         sTag_Name_Ma_Tk = AccValue(TxtMatk) : sTag_Name_Ma_Dt = AccValue(TxtMadtpn) : chon_In = OptKieuMotNhieu.SelectedIndex
         If sTag_Name_Ma_Tk = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
         If chon_In = 0 AndAlso sTag_Name_Ma_Dt = "" Then MsgBox("Chưa chọn đối tượng.", MsgBoxStyle.Exclamation) : Return
-        tungay = AccDate(TxtTuNgay) : denngay = AccDate(TxtDenNgay)
+        If Not BookPeriod(TxtTuNgay, TxtDenNgay, TxtNgayIn, tungay, denngay, Nothing) Then Return
         Dim t = DebtBook(tungay, denngay, sTag_Name_Ma_Tk, If(chon_In = 0, {sTag_Name_Ma_Dt}, DebtPartners(sTag_Name_Ma_Tk, denngay)), OptLoaiTien.SelectedIndex = 1, ProgressBar)
         If t Is Nothing Then MsgBox("Không có số liệu.", MsgBoxStyle.Information) : Return
         duno_dauky = CDbl(t.Rows(0)("Du")) : duno_cuoiky = CDbl(t.Rows(t.Rows.Count - 1)("Du"))

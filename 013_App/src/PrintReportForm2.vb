@@ -111,7 +111,7 @@ Public NotInheritable Class PrintReportForm2
     ''' <summary>Print: each partner's debts on every account (or the account chosen), to the report or to Excel.</summary>
     Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim tk = AccValue(TxtMatk), many = OptInNhieu.SelectedIndex = 1
-        TU_Ngay = AccDate(TxtTuNgay) : den_ngay = AccDate(TxtDenNgay)
+        If Not BookPeriod(TxtTuNgay, TxtDenNgay, TxtNgayIn, TU_Ngay, den_ngay, Nothing) Then Return
         Dim partners = If(many, TxtDsDtpnIn.Text.Split(","c).Select(Function(x) x.Trim()).Where(Function(x) x <> "").ToArray(), {AccValue(TxtMadtpn)}.Where(Function(x) x <> "").ToArray())
         If partners.Length = 0 AndAlso Not many Then MsgBox("Chưa chọn đối tượng.", MsgBoxStyle.Exclamation) : Return
         If partners.Length = 0 Then partners = DebtPartners(tk, den_ngay)

@@ -132,7 +132,7 @@ Public NotInheritable Class ProductQuantityForm
             CatRefuse("Chưa nhập đối tượng, thành phẩm hoặc số lượng.") : Return
         End If
         Dim ngay As Object = Nothing
-        If ContractDateEdit.Text.Trim() <> "" Then ngay = AccDate(ContractDateEdit)
+        If ContractDateEdit.Text.Trim() <> "" AndAlso Not BookPeriod(ContractDateEdit, ContractDateEdit, Nothing, ngay, Nothing, Nothing) Then Return
         CatWrite("Sl_thanh_pham", 4, {"Thang", "Giai_doan", "Ma_dtgt", "Ma_vt", "So_luong", "Don_gia", "Thanh_tien", "Ma_kh", "So_hop_dong", "Ngay_hop_dong"},
                  {lthang, sGiaidoan, Ma_doitacgiacong, Ma_ThanhPham, SoLuong, DonGia, ThanhTien, AccValue(CustomerCodeLookUp), If(lsohopdong = "", Nothing, lsohopdong), ngay})
         ShowQuantities()

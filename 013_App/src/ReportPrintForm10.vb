@@ -99,7 +99,7 @@ Public NotInheritable Class ReportPrintForm10
 
     ''' <summary>Print: the finished goods sold to the partner against the materials bought from them in the period, each with its total, and the difference.</summary>
     Private Sub CmdIn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdIn.Click
-        ValNgayCT1 = AccDate(TxtTuNgay) : ValNgayCT2 = AccDate(TxtDenNgay) : ValNgayIn = AccDate(TxtNgayIn)
+        If Not BookPeriod(TxtTuNgay, TxtDenNgay, TxtNgayIn, ValNgayCT1, ValNgayCT2, ValNgayIn) Then Return
         Dim t As New DataTable
         Dim tp = Section(t, "Thành phẩm", AccValue(TxtTknoTp), AccValue(TxtMadtpnNoTp), AccValue(TxtTkcoTp), AccValue(TxtMadtpnCoTp))
         Dim nl = Section(t, "Nguyên liệu", AccValue(TxtTknoNl), AccValue(TxtMadtpnNoNl), AccValue(TxtTkcoNl), AccValue(TxtMadtpnCoNl))

@@ -48,7 +48,8 @@ Public NotInheritable Class ReportPrintForm11
 
     ''' <summary>Print: the debt detail book of the account (with its sub-accounts) for the partner chosen (all when none), opening balance first, by date or partner by partner.</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim d1 = AccDate(FromDateEdit), d2 = AccDate(ToDateEdit), a As New List(Of Object), dt = AccValue(txt_Madtpn)
+        Dim d1, d2 As Date, a As New List(Of Object), dt = AccValue(txt_Madtpn)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, txt_ngay_in, d1, d2, Nothing) Then Return
         Dim w = AccCondition("s.Tk", AccValue(AccountLookup), "", False, True, a)
         If w = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
         w &= " AND s.Ma_dtpn " & If(dt = "", "<> ''", "= " & AccArg(a, dt))

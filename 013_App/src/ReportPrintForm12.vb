@@ -92,7 +92,7 @@ Public NotInheritable Class ReportPrintForm12
 
     ''' <summary>Print: each partner's (or group's) opening balance, movements and closing balance on the account(s) chosen, for the partner, group and code characters chosen.</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        mv_DauKy = AccDate(FromDateEdit) : mv_CuoiKy = AccDate(ToDateEdit) : mv_NgayLamViec = AccDate(PrintDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, mv_DauKy, mv_CuoiKy, mv_NgayLamViec) Then Return
         mv_MaDTPN = AccValue(MadmLookUp) : mv_Manhom = AccValue(txt_MaNhom) : mv_DsTaiKhoan_In = AccountListEdit.Text
         Dim a As New List(Of Object), w = AccCondition("s.Tk", AccValue(AccountCodeLookUp), mv_DsTaiKhoan_In, PrintByListCheck.Checked, True, a)
         If w = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return

@@ -46,7 +46,7 @@ Partial Public Class ReportPrintForm14
 
     ''' <summary>Print: the partners' balances on the account(s), group by group with each group's total, or the groups' totals alone.</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click
-        Tu_ngay = AccDate(FromDateEdit) : Den_ngay = AccDate(ToDateEdit) : _ngayct = AccDate(PrintDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, Tu_ngay, Den_ngay, _ngayct) Then Return
         Dim a As New List(Of Object), w = AccCondition("s.Tk", AccValue(AccountCodeEdit), AccAll(True), AllAccountsCheck.Checked, True, a)
         If w = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
         w &= AccPartnerCondition(a, AccValue(GroupCodeEdit), AccValue(ObjectCodeEdit), "", AccValue(BranchCodeEdit), "")

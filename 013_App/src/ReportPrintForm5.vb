@@ -105,7 +105,7 @@ Partial Public NotInheritable Class ReportPrintForm5
 
     ''' <summary>Print: each item's ledger on the account (opening, receipts and issues, running stock), one after another.</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        gc_tu_ngay = AccDate(FromDateEdit) : gc_den_ngay = AccDate(ToDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, gc_tu_ngay, gc_den_ngay, Nothing) Then Return
         Gc_noidung = AccValue(AccountLookUp)
         Dim items As New List(Of String)
         If MultiPrintRadioGroup.SelectedIndex = 0 Then

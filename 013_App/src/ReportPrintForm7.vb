@@ -124,7 +124,7 @@ Public NotInheritable Class ReportPrintForm7
 
     ''' <summary>The condition for the account(s) and partner chosen, its values in args; "" with a message when no account is chosen.</summary>
     Private Function Condition(ByVal args As List(Of Object)) As String
-        mTu_ngay = AccDate(FromDateEdit) : mDen_ngay = AccDate(ToDateEdit) : mNgay = AccDate(PrintDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, mTu_ngay, mDen_ngay, mNgay) Then Return ""
         mTk = AccValue(AccountLookup) : mDtpn = If(MultiPrintOptions.SelectedIndex = 0, AccValue(PartnerLookup), "")
         Dim w = AccCondition("s.Tk", mTk, MergeColumnsEdit.Text, MergeOptions.SelectedIndex = 1, True, args)
         If w = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return ""

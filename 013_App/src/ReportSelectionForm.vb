@@ -168,7 +168,8 @@ Partial Public NotInheritable Class ReportSelectionForm
     Private Sub CmdOk_Click(ByVal sender As Object, ByVal e As EventArgs)
         Chon_tk_xuathang = TxtDstkKtdm.Text.Trim() : Chon_tk_doanhthu = TxtDstkDoanhthu.Text.Trim()
         If Chon_tk_xuathang = "" Then MsgBox("Chưa chọn tài khoản kho.", MsgBoxStyle.Exclamation) : Return
-        Dim d1 = AccDate(TxtTuNgay), d2 = AccDate(TxtDenNgay), a As New List(Of Object)
+        Dim d1, d2 As Date, a As New List(Of Object)
+        If Not BookPeriod(TxtTuNgay, TxtDenNgay, TxtNgayIn, d1, d2, Nothing) Then Return
         Dim kho = If(CheckAllMaKho.Checked, "", If(Dim_Strma_kho <> "", Dim_Strma_kho, AccValue(Cbo_Ma_kho)))
         Dim kh = If(Check_all_MaKh.Checked, "", If(Dim_Strmakh <> "", Dim_Strmakh, AccValue(CboMakh)))
         Dim w = StockCondition(a, Chon_tk_xuathang, kho) & StockIn("s.ma_kh", kh, a)

@@ -77,7 +77,8 @@ Partial Public Class StockReportForm2
     Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_In.Click
         MaLoc = txt_Mahh.Text.Trim()
         If MaLoc = "" Then MsgBox("Chưa chọn vật tư.", MsgBoxStyle.Exclamation) : Return
-        Dim d1 = AccDate(FromDateEdit), d2 = AccDate(ToDateEdit), a As New List(Of Object)
+        Dim d1, d2 As Date, a As New List(Of Object)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, d1, d2, Nothing) Then Return
         Makhos = If(CheckAllWarehousesCheck.Checked, "", If(PrintByWarehousesCheck.Checked, WarehouseListEdit.Text, AccValue(WarehouseEdit)))
         sMaTaiKhoan = If(CheckAllAccountsCheck.Checked, "", If(PrintByAccountsCheck.Checked, AccountListEdit.Text, AccValue(AccountCodeEdit)))
         Dim t = StockLedger(d1, d2, StockCondition(a, sMaTaiKhoan, Makhos, MaLoc), a, CurrencyTypeEdit.SelectedIndex = 1)

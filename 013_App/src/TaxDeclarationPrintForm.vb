@@ -79,7 +79,7 @@ Partial NotInheritable Class TaxDeclarationPrintForm
     ''' indicators at 0 only when asked.
     ''' </summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        gv_FromD = AccDate(FromDateEdit) : gv_ToD = AccDate(ToDateEdit) : gv_RepD = AccDate(PrintDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, gv_FromD, gv_ToD, gv_RepD) Then Return
         vlpd_InLuyKe = If(CumulativeCheck.Checked, 1, 0)
         If vlpd_InLuyKe = 1 Then gv_FromD = New Date(gv_ToD.Year, 1, 1)
         If PrevYearCheck.Checked Then gv_FromD = gv_FromD.AddYears(-1) : gv_ToD = gv_ToD.AddYears(-1)

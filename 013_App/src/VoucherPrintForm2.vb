@@ -92,7 +92,7 @@ Public Class VoucherPrintForm2
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         iTuso = Val(FromNumberEdit.Text) : iDenSo = Val(ToNumberEdit.Text)
         If iDenSo > 0 AndAlso iTuso > iDenSo Then MsgBox("Số đầu lớn hơn số cuối.", MsgBoxStyle.Exclamation) : Return
-        Tu_Ngay = AccDate(FromDateEdit) : Den_Ngay = AccDate(ToDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, Nothing, Tu_Ngay, Den_Ngay, Nothing) Then Return
         Dim a As New List(Of Object), kind = AccValue(VoucherTypeLookup)
         Dim t = DebtVouchers(Tu_Ngay, Den_Ngay, " AND COALESCE(NULLIF(c.ma_dtpn_no, ''), c.ma_dtpn_co, '') <> ''" & If(kind = "", "", " AND c.ma_ct = " & AccArg(a, kind)), a, iTuso, iDenSo)
         PrintProgress.Position = PrintProgress.Properties.Maximum

@@ -84,7 +84,8 @@ Partial Public Class VoucherPrintForm6
     ''' </summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         If Not PrintReceiptCheck.Checked AndAlso Not PrintPaymentCheck.Checked Then MsgBox("Chưa chọn phiếu thu hay phiếu chi.", MsgBoxStyle.Exclamation) : Return
-        m_tu_ngay = AccDate(FromDateInput) : m_den_ngay = AccDate(ToDateInput) : mGop = MergeTypeCombo.SelectedIndex
+        If Not BookPeriod(FromDateInput, ToDateInput, PrintDateInput, m_tu_ngay, m_den_ngay, Nothing) Then Return
+        mGop = MergeTypeCombo.SelectedIndex
         Dim a As New List(Of Object), both = PrintReceiptCheck.Checked AndAlso PrintPaymentCheck.Checked
         sSQL = " AND s.Tk LIKE " & AccArg(a, "111%") & If(both, "", If(PrintReceiptCheck.Checked, " AND s.Ps_no <> 0", " AND s.Ps_co <> 0"))
         Dim t = AccLedger(m_tu_ngay, m_den_ngay, sSQL, a, CurrencyChoice.SelectedIndex = 1, both)

@@ -173,7 +173,7 @@ Partial Public NotInheritable Class VoucherSummaryForm
 
     ''' <summary>Saves the description, invoice number and serial typed onto the voucher's lines; refused in a locked month.</summary>
     Private Sub Cmd_save_Click(ByVal sender As Object, ByVal e As EventArgs)
-        If so_ct = "" OrElse VcRefused(VcDateFault(AccDate(TxtNgayctChitiet))) Then Return
+        If so_ct = "" OrElse Not BookPeriod(TxtNgayctChitiet, TxtNgayctChitiet, Nothing, Nothing, Nothing, Nothing) OrElse VcRefused(VcDateFault(AccDate(TxtNgayctChitiet))) Then Return
         AccExec("UPDATE Ct SET dien_giai = @p0, so_hoadon = @p1, serial_hd = @p2 WHERE so_ct = @p3", TxtDiengiai.Text.Trim(), TxtSoHd.Text.Trim(), TxtSrHd.Text.Trim(), so_ct)
         Go(current_row_C_DoanhThu)
     End Sub

@@ -84,7 +84,7 @@ Public NotInheritable Class WarehouseProcessForm
     ''' </summary>
     Private Sub ProcessButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim accounts = AccountCodeEdit.Text.Split(","c).Select(Function(a) a.Trim()).Where(Function(a) a <> "").ToList()
-        ngayLV = AccDate(FromDateEdit) : Ngayclv = AccDate(ToDateEdit)
+        If Not BookPeriod(FromDateEdit, ToDateEdit, Nothing, ngayLV, Ngayclv, Nothing) Then Return
         If accounts.Count = 0 Then MsgBox("Chưa chọn tài khoản kho.", MsgBoxStyle.Exclamation) : Return
         If MonthLocked(Ngayclv) Then MsgBox("Tháng đã khóa.", MsgBoxStyle.Exclamation) : Return
         Dim skip = UnprocessedWarehouseEdit.Text.Split(","c).Select(Function(k) k.Trim()).Where(Function(k) k <> "").ToList()

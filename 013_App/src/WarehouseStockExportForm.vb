@@ -169,7 +169,7 @@ Partial Public NotInheritable Class WarehouseStockExportForm
     Private Sub CmdOk_Click(ByVal sender As Object, ByVal e As EventArgs)
         m_str_list_chontkxk = TxtDstkKtdm.Text.Trim()
         If m_str_list_chontkxk = "" Then MsgBox("Chưa chọn tài khoản xuất kho.", MsgBoxStyle.Exclamation) : Return
-        m_date_tu_ngay = AccDate(TxtTuNgay) : m_date_den_ngay = AccDate(TxtDenNgay) : m_Date_ngay_in = AccDate(TxtNgayIn)
+        If Not BookPeriod(TxtTuNgay, TxtDenNgay, TxtNgayIn, m_date_tu_ngay, m_date_den_ngay, m_Date_ngay_in) Then Return
         m_v_ma_kho = If(CheckAllMaKho.Checked, "", If(m_Listmakho.Count > 0, String.Join(",", m_Listmakho), AccValue(CboMaKho)))
         m_v_ma_kh = If(CheckAllMaKh.Checked, "", If(m_Listmadtpn.Count > 0, String.Join(",", m_Listmadtpn), AccValue(CboMakh)))
         Dim a As New List(Of Object), w = StockCondition(a, m_str_list_chontkxk, m_v_ma_kho) & StockIn("s.ma_kh", m_v_ma_kh, a)

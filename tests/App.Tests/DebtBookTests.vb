@@ -27,6 +27,17 @@ Public Class DebtBookTests
     End Sub
 
     <Fact>
+    Public Sub DetailBookRefusesADateThatDoesNotReadAndAnEndBeforeTheStart()
+        AccountFormsTests.Seed()
+        Dim f As New ReportPrintForm11()
+        Assert.Null(RunReport(f, f.PrintButton, f.AccountLookup, "131", f.FromDateEdit, "01/13/2026"))
+        Assert.Equal({"Ngày phải ghi dạng dd/MM/yyyy"}, Refusals)
+        Dim g As New ReportPrintForm11()
+        Assert.Null(RunReport(g, g.PrintButton, g.AccountLookup, "131", g.FromDateEdit, "31/12/2026", g.ToDateEdit, "01/12/2026"))
+        Assert.Equal({"Từ ngày phải trước đến ngày"}, Refusals)
+    End Sub
+
+    <Fact>
     Public Sub SummaryNetsEachPartnersAccountsOfTheList()
         Dim f As New ReportPrintForm12()
         Dim t = Print(f, f.PrintButton, f.PrintByListCheck, True, f.AccountListEdit, "131,331")
