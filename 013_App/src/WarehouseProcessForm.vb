@@ -78,8 +78,8 @@ Public NotInheritable Class WarehouseProcessForm
     End Sub
 
     ''' <summary>
-    ''' The month's issue price of each item (per warehouse, or across all): (opening value + receipts) / (opening
-    ''' quantity + receipts quantity), written on the month's issues of the accounts chosen (foreign currency too
+    ''' The month's issue price of each item (per warehouse, or across all): (opening value + receipts, the purchase
+    ''' costs shared onto them without quantity included) / (opening quantity + receipts quantity), written on the month's issues of the accounts chosen (foreign currency too
     ''' when asked); the warehouses listed as not processed are left. No account, or a locked month, is refused.
     ''' </summary>
     Private Sub ProcessButton_Click(ByVal sender As Object, ByVal e As EventArgs)
@@ -95,7 +95,7 @@ Public NotInheritable Class WarehouseProcessForm
         ProgressBar.Properties.Maximum = Math.Max(groups.Count(), 1) : ProgressBar.Position = 0
         iCal = 0
         For Each g In groups
-            Dim inn = g.Where(Function(r) CDate(r("ngay_ct")) < ngayLV OrElse CDec(r("Sl_no")) <> 0).ToList()
+            Dim inn = g.Where(Function(r) CDate(r("ngay_ct")) < ngayLV OrElse CDec(r("Sl_no")) <> 0 OrElse CDec(r("Ps_no")) <> 0).ToList()
             Dim qty = inn.Sum(Function(r) CDec(r("Sl_no")) - If(CDate(r("ngay_ct")) < ngayLV, CDec(r("Sl_co")), 0D))
             Dim value = inn.Sum(Function(r) CDec(r("Ps_no")) - If(CDate(r("ngay_ct")) < ngayLV, CDec(r("Ps_co")), 0D))
             Dim valueNt = inn.Sum(Function(r) CDec(r("Ps_no_nt")) - If(CDate(r("ngay_ct")) < ngayLV, CDec(r("Ps_co_nt")), 0D))

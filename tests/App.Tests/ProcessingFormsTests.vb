@@ -173,6 +173,22 @@ Public Class ProcessingFormsTests
     End Sub
 
     <Fact>
+    Public Sub WarehouseProcessingAveragesInThePurchaseCostSharedOntoTheReceipts()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, ma_vt, ma_kho, so_luong, so_tien) VALUES ('PN', 'PN01', @p0, '152', '331', 'VT01', 'K1', 10, 1000000), ('PN', 'PN02', @p0, '152', '331', 'VT01', 'K1', 10, 1400000), ('PX', 'PX01', @p1, '621', '152', 'VT01', 'K1', 5, 0)", #3/5/2026#, #3/20/2026#)
+        Using f As New VoucherProcessingForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.TxtTTVND.Text = "200000" : f.TxtTkco.Text = "111"
+            f.CmdXuLy.PerformClick()
+        End Using
+        Using f As New WarehouseProcessForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.ProcessButton.PerformClick()
+        End Using
+        Assert.Equal(650000D, CDec(TestDatabase.Scalar("SELECT so_tien FROM Ct WHERE so_ct = 'PX01'")))
+    End Sub
+
+    <Fact>
     Public Sub MonthEndClosesProductionCostsToWorkInProgressAndThenToFinishedGoods()
         Seed()
         TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PX', 'PX01', @p0, '621', '152', 800), ('PC', 'PC09', @p0, '627', '111', 200)", #3/10/2026#)
