@@ -61,10 +61,10 @@ Partial Public NotInheritable Class BankAccountForm
         Return dbTable.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) String.Equals(CStr(r("Ma_dtpn")), code, StringComparison.OrdinalIgnoreCase))
     End Function
 
-    ''' <summary>Enter in the receiving unit, or the focus reaching Save, shows the receiving unit's bank.</summary>
+    ''' <summary>Enter in the receiving unit, or the focus reaching Save while its name, bank and account are empty, shows the receiving unit's bank.</summary>
     Private Sub HandleUnitCodeNt(ByVal sender As Object, ByVal e As EventArgs)
         If TypeOf e Is KeyEventArgs AndAlso CType(e, KeyEventArgs).KeyCode <> Keys.Enter Then Return
-        If TypeOf e Is KeyEventArgs OrElse UnitNameNtTextBox.Text = "" Then ShowUnit(UnitCodeNtCombo, UnitNameNtTextBox, BankNameCoTextBox, TxtTKNHCO)
+        If TypeOf e Is KeyEventArgs OrElse UnitNameNtTextBox.Text & BankNameCoTextBox.Text & TxtTKNHCO.Text = "" Then ShowUnit(UnitCodeNtCombo, UnitNameNtTextBox, BankNameCoTextBox, TxtTKNHCO)
         AccEnterTab(If(TryCast(e, KeyEventArgs), New KeyEventArgs(Keys.None)))
     End Sub
 
