@@ -62,14 +62,24 @@ Public Class FormatSettingsForm
             MsgBox("Phân cách thập phân và phân cách nhóm phải khác nhau; không để trống định dạng.", MsgBoxStyle.Exclamation)
             Return
         End If
-        Dim c = CType(Globalization.CultureInfo.CurrentCulture.Clone(), Globalization.CultureInfo)
-        c.NumberFormat.NumberDecimalSeparator = dec : c.NumberFormat.NumberGroupSeparator = grp : c.DateTimeFormat.ShortDatePattern = dt
-        Threading.Thread.CurrentThread.CurrentCulture = c
-        Globalization.CultureInfo.DefaultThreadCurrentCulture = c
+        UseFormats(dec, grp, dt)
         For Each kv In {({"PHAN_CACH_THAP_PHAN", dec}), ({"PHAN_CACH_NHOM", grp}), ({"DINH_DANG_NGAY", dt})}
             AccExec("DELETE FROM HT_ThietLap WHERE Ma_Thiet_Lap = @p0; INSERT INTO HT_ThietLap (Ma_Thiet_Lap, Gia_Tri) VALUES (@p0, @p1)", kv(0), kv(1))
         Next
         Close()
+    End Sub
+
+    Private Shared Sub UseFormats(ByVal dec As String, ByVal grp As String, ByVal dt As String)
+        Dim c = CType(Globalization.CultureInfo.CurrentCulture.Clone(), Globalization.CultureInfo)
+        c.NumberFormat.NumberDecimalSeparator = dec : c.NumberFormat.NumberGroupSeparator = grp : c.DateTimeFormat.ShortDatePattern = dt
+        Threading.Thread.CurrentThread.CurrentCulture = c
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = c
+    End Sub
+
+    ''' <summary>The formats kept in HT_ThietLap, in force again when the main window reads the session; none kept leaves the culture.</summary>
+    Friend Shared Sub UseKeptFormats()
+        Dim f = {"PHAN_CACH_THAP_PHAN", "PHAN_CACH_NHOM", "DINH_DANG_NGAY"}.Select(Function(k) CStr(MenuForms.Scalar("SELECT Gia_Tri FROM HT_ThietLap WHERE Ma_Thiet_Lap = @p0", k))).ToArray()
+        If Not f.Any(Function(v) String.IsNullOrEmpty(v)) Then UseFormats(f(0), f(1), f(2))
     End Sub
 
     Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs)

@@ -391,7 +391,7 @@ Partial Public NotInheritable Class RibbonForm
 
     ''' <summary>
     ''' The server and database chosen at the login, the user signed in (else the server's login),
-    ''' the company and the working month.
+    ''' the company and the working month; the number and date formats kept for the database come into force.
     ''' </summary>
     Friend Sub ShowSession()
         LblTenServer.Text = ConnectionStrings.ServerName
@@ -400,6 +400,7 @@ Partial Public NotInheritable Class RibbonForm
         LblUserName.Text = MenuForms.UserName()
         LblTenCty.Text = MenuForms.CompanyName()
         LblKy.Text = Format(G.Von_bang_ngay, "MM/yyyy")
+        FormatSettingsForm.UseKeptFormats()
     End Sub
 
     ''' <summary>

@@ -238,6 +238,26 @@ Public Class SystemFormsTests
     End Sub
 
     <Fact>
+    Public Sub FormatsKeptApplyAgainAtTheNextStart()
+        TestDatabase.Create("fmt2")
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture, def = Globalization.CultureInfo.DefaultThreadCurrentCulture
+        Dim m = MainMenuAlias.f_L_Menu
+        Try
+            Using f As New FormatSettingsForm()
+                f.Show()
+                f._txt_KieuDinhDang.SelectedIndex = 1
+                f.Cmd_OK.PerformClick()
+            End Using
+            App.My.MyApplication.UseCulture()
+            m.Show()
+            Assert.Equal("1,234.5 12/31/2026", (1234.5).ToString("#,##0.0") & " " & #12/31/2026#.ToShortDateString())
+        Finally
+            m.Dispose()
+            Threading.Thread.CurrentThread.CurrentCulture = culture : Globalization.CultureInfo.DefaultThreadCurrentCulture = def
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CustomerInformationIsKeptAndAnEmptyNameIsRefused()
         TestDatabase.Create("cus")
         Using f As New CustomerInfoForm(), boxes As New MessageBoxes()
