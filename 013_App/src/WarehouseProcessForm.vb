@@ -81,8 +81,9 @@ Public NotInheritable Class WarehouseProcessForm
     ''' The month's issue price of each item (per warehouse, or across all): (opening value + receipts, the purchase
     ''' costs shared onto them without quantity included) / (opening quantity + receipts quantity), written on the month's issues of the accounts chosen (foreign currency too
     ''' when asked); the warehouses listed as not processed are left. No account, or a locked month, is refused.
+    ''' WarehouseTransferForm's "Xử lý" runs it too (through mm).
     ''' </summary>
-    Private Sub ProcessButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Friend Sub ProcessButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim accounts = AccountCodeEdit.Text.Split(","c).Select(Function(a) a.Trim()).Where(Function(a) a <> "").ToList()
         ngayLV = AccDate(FromDateEdit) : Ngayclv = AccDate(ToDateEdit)
         If accounts.Count = 0 Then MsgBox("Chưa chọn tài khoản kho.", MsgBoxStyle.Exclamation) : Return

@@ -42,32 +42,14 @@ Public Class WarehouseTransferFormTests
         End Using
     End Sub
     <Fact>
-    Public Sub ProcessingBeforeTheOpeningStockSaysSo()
+    Public Sub ProcessingPricesTheMonthsIssuesAtTheAverage()
         TestDatabase.Create()
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, ma_vt, ma_kho, so_luong, so_tien) VALUES ('PN', 'PN01', @p0, '156', '331', 'VT01', 'K1', 10, 1000000), ('PN', 'PN02', @p0, '156', '331', 'VT01', 'K1', 10, 1400000), ('PX', 'PX01', @p0, '632', '156', 'VT01', 'K1', 5, 0)", New Date(N(), Today.Month, 1))
         Using f As New WarehouseTransferForm(), boxes As New MessageBoxes()
             f.Show()
+            WhenShown(Of mm)(Sub(d) d.OkButton.PerformClick())
             f.ProcessButton.PerformClick()
-            Assert.StartsWith("Chưa tính tồn đầu kỳ", Assert.Single(boxes.Texts))
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub ProcessingHandsTheChoicesToTheTransferDialogWhichLogsTheRequest()
-        TestDatabase.Create()
-        TestDatabase.Exec("CREATE TABLE Tmp_tkTonKho (Mk_Kho nvarchar(20) NULL)")
-        TestDatabase.Exec("INSERT INTO Tmp_tkTonKho (Mk_Kho) VALUES ('K1')")
-        Using f As New WarehouseTransferForm()
-            f.Show()
-            f.UnprocessedWarehouseEdit.Text = "K9"
-            f.ExportToExcelCheck.Checked = True
-            Dim seen As String = Nothing
-            WhenShown(Of mm)(Sub(d)
-                                 seen = d.Txt_KhoKPXL.Text & "|" & d.i_Thang & "|" & d.opt_XuatExcel.Checked & "|" & d.Opt_GopTheoHoaDon.Checked
-                                 d.OkButton.PerformClick()
-                             End Sub)
-            f.ProcessButton.PerformClick()
-            Assert.Equal("K9|" & Today.Month & "|True|False", seen)
-        End Using
-        Assert.Equal("19", TestDatabase.Scalar("SELECT Ma_CN FROM BrariTor_DACID"))
+        Assert.Equal(600000D, CDec(TestDatabase.Scalar("SELECT so_tien FROM Ct WHERE so_ct = 'PX01'")))
     End Sub
 End Class

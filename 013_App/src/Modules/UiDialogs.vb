@@ -72,8 +72,9 @@ End Class
 
 ''' <summary>
 ''' The dialog WarehouseTransferForm hands its choices to before the transfer is processed (no form of
-''' the program takes them): it shows the choices; the processing itself did not come with the program,
-''' so OK only records the request in the action log (code 19).
+''' the program takes them): it shows the choices; OK prices the month's issues as WarehouseProcessForm does
+''' (the accounts picked, else all stock accounts; the warehouses not processed; the average across all
+''' warehouses) and records the request in the action log (code 19).
 ''' </summary>
 Public Class mm
     Inherits DevExpress.XtraEditors.XtraForm
@@ -103,6 +104,13 @@ Public Class mm
     End Sub
 
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OkButton.Click
+        Dim d As New Date(N(), i_Thang, 1)
+        Using f As New WarehouseProcessForm()
+            f.FromDateEdit.Text = AccDateText(d) : f.ToDateEdit.Text = AccDateText(d.AddMonths(1).AddDays(-1))
+            f.AccountCodeEdit.Text = If(opt_CoTkKho.Checked, s_Matk, "152,153,155,156,157")
+            f.UnprocessedWarehouseEdit.Text = Txt_KhoKPXL.Text : f.AllWarehousesOption.Checked = opt_bq.Checked
+            f.ProcessButton_Click(Me, e)
+        End Using
         LuuInBrariTorDACID("'" & i_Nam & "'", "'" & Format(Now, "d/M/yyyy") & "'", "'" & Time().ToString & "'", "'19'", 2, "'Chuyển kho tháng " & i_Thang & "'")
         DialogResult = DialogResult.OK
     End Sub

@@ -150,7 +150,7 @@ IF @SC IS NULL
 ELSE
   EXEC Lay_Chi_Tiet_Lien_Quan @SC = @SC, @Ma_ct_lq = @Ma_ct_lq, @So_trang_lq = @So_trang_lq, @MD_lq = @MD_lq
 GO
--- WarehouseTransferForm: accounts and warehouses. Tmp_tkTonKho is made by the opening-stock job; until then the form says so.
+-- WarehouseTransferForm: accounts and warehouses; its opening stock Tmp_tkTonKho follows v_so_cai.
 CREATE TABLE bDanhMucTaiKhoanKhoan (Matkhoan nvarchar(20) NOT NULL PRIMARY KEY, Tenkhoan nvarchar(255) NULL)
 GO
 CREATE TABLE bDanhMucMaKhoHang (MK_Kho nvarchar(20) NOT NULL PRIMARY KEY, Ten_Kho nvarchar(255) NULL, Ren_Dong nvarchar(255) NULL)
@@ -202,6 +202,12 @@ SELECT Id, ma_ct, so_ct, ngay_ct, dien_giai, tk_no AS Tk, tk_co AS Tk_du, ma_dtp
 UNION ALL
 SELECT Id, ma_ct, so_ct, ngay_ct, dien_giai, tk_co, tk_no, ma_dtpn_co, ma_kh, so_hop_dong, so_hoadon, nguoigiao, ma_vt,
   ma_kho, ma_vv, 0, so_luong, 0, so_tien, 0, tien_nt, 0, nguoi_lap FROM Ct
+GO
+-- WarehouseTransferForm's opening stock per warehouse and item: the stock lines before this month, the one the form processes.
+CREATE VIEW Tmp_tkTonKho AS
+SELECT ISNULL(ma_kho, '') AS Mk_Kho, ma_vt AS Ma_vt, SUM(Sl_no - Sl_co) AS So_luong, SUM(Ps_no - Ps_co) AS Tien FROM v_so_cai
+WHERE LEFT(Tk, 3) IN ('152', '153', '155', '156', '157') AND ma_vt <> '' AND YEAR(ngay_ct) * 12 + MONTH(ngay_ct) < YEAR(GETDATE()) * 12 + MONTH(GETDATE())
+GROUP BY ISNULL(ma_kho, ''), ma_vt
 GO
 CREATE TABLE Khoa_so (Ngay_khoa datetime NOT NULL PRIMARY KEY, Nguoi_khoa nvarchar(50) NULL, Ngay_thuc_hien datetime NOT NULL DEFAULT (GETDATE()))
 GO
