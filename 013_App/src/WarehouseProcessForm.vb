@@ -79,9 +79,9 @@ Public NotInheritable Class WarehouseProcessForm
 
     ''' <summary>
     ''' The month's issue price of each item (per warehouse, or across all): (opening value + receipts, the purchase
-    ''' costs shared onto them without quantity included) / (opening quantity + receipts quantity), written on the month's issues of the accounts chosen (foreign currency too
-    ''' when asked); the warehouses listed as not processed are left. No account, or a locked month, is refused.
-    ''' WarehouseTransferForm's "Xử lý" runs it too (through mm).
+    ''' costs shared onto them without quantity included) / (opening quantity + receipts quantity), written on the
+    ''' month's issues of the accounts chosen (foreign currency too when asked); the warehouses listed as not
+    ''' processed are left. No account, or a locked month, is refused. WarehouseTransferForm runs it too (mm).
     ''' </summary>
     Friend Sub ProcessButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim accounts = AccountCodeEdit.Text.Split(","c).Select(Function(a) a.Trim()).Where(Function(a) a <> "").ToList()
