@@ -182,7 +182,7 @@ CREATE TEMP VIEW INFORMATION_SCHEMA_COLUMNS AS SELECT {dbl} AS TABLE_CATALOG, 'd
         return (n, col.Ty == Ty.Decimal ? col.Prec : col.Len, col.Ty == Ty.Decimal ? col.Scale : null);
     }
 
-    static object Conv(string type, object v, int style)
+    internal static object Conv(string type, object v, int style)
     {
         if (v == null) return null;
         var col = Values.FromDecl(type);

@@ -452,7 +452,9 @@ sealed class Session
         {
             var pn = args[k].n != null ? VN(args[k].n) : k < ps.Count ? ps[k].name : throw new SqlErr(8144, $"Procedure or function {name} has too many arguments specified.");
             if (!ps.Any(p => p.name == pn)) throw new SqlErr(8145, $"{pn} is not a parameter for procedure {name}.");
-            nv[pn] = args[k].v;
+            // Text given for a datetime parameter is converted to it, as SQL Server converts an argument to its parameter's type.
+            var ty = ps.First(p => p.name == pn).type;
+            nv[pn] = args[k].v is string && Values.FromDecl(ty)?.Ty == Ty.DateTime ? Server.Conv(ty, args[k].v, 0) : args[k].v;
         }
         var (sv, st, snc) = (vars, types, noCount);
         vars = nv; types = nt; procDepth++; retStatus = 0;

@@ -16,6 +16,8 @@ sealed class Col
 static class Values
 {
     static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
+    /// <summary>Date text in the program's culture (vi-VN: day first, the time's SA/CH), read as a day-first session of its users reads it.</summary>
+    static readonly CultureInfo Vi = CultureInfo.GetCultureInfo("vi-VN");
     static readonly Regex DateText = new(@"^\d{4}-\d{2}-\d{2}( \d{2}:\d{2}(:\d{2}(\.\d+)?)?)?$");
     static readonly string[] DateFormats = { "yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm", "yyyy-MM-dd", "yyyyMMdd", "yyyy-MM-ddTHH:mm:ss.FFFFFFF", "yyyy-MM-ddTHH:mm:ss" };
 
@@ -30,7 +32,7 @@ static class Values
         s = s.Trim();
         if (style == 103 || style == 3) return DateTime.TryParseExact(s, new[] { "dd/MM/yyyy", "d/M/yyyy", "dd/MM/yy", "dd/MM/yyyy HH:mm:ss" }, Inv, DateTimeStyles.None, out d);
         if (style == 101 || style == 1) return DateTime.TryParseExact(s, new[] { "MM/dd/yyyy", "M/d/yyyy", "MM/dd/yy" }, Inv, DateTimeStyles.None, out d);
-        return DateTime.TryParseExact(s, DateFormats, Inv, DateTimeStyles.None, out d) || DateTime.TryParse(s, Inv, DateTimeStyles.None, out d);
+        return DateTime.TryParseExact(s, DateFormats, Inv, DateTimeStyles.None, out d) || DateTime.TryParse(s, Vi, DateTimeStyles.None, out d) || DateTime.TryParse(s, Inv, DateTimeStyles.None, out d);
     }
 
     /// <summary>A value as SQLite stores it (long, double, string, byte[] or null).</summary>

@@ -24,6 +24,24 @@ Public Class VoucherReversalFormTests
     End Sub
 
     <Fact>
+    Public Sub F3ListsTheMonthsVouchersFromTheDatesAsTheProgramsCultureShowsThem()
+        Seed()
+        TestDatabase.Exec("INSERT INTO BP_CHUNG_TU (SC, ma_ct, so_ct, ngay_ct) VALUES ('S0', 'HD', 'HD000', @p0)", New Date(Today.Year, Today.Month, 1).AddDays(-1))
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        App.My.MyApplication.UseCulture()
+        Try
+            Using f As New VoucherReversalForm(), boxes As New MessageBoxes()
+                f.Show()
+                f.OpenFixedAssetButton.PerformClick()
+                Assert.Empty(boxes.Texts)
+                Assert.Equal(1, f.DmGridView.RowCount)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture : Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CtrlEOpensTheRelatedReceiptWithItsLines()
         Seed()
         TestDatabase.Exec("INSERT INTO BP_CHUNG_TU_LQ (SC, ma_ct_lq, So_trang, Md_lq) VALUES ('S1', 'PN', 'P7', '')")

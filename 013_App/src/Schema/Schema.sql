@@ -92,7 +92,7 @@ CREATE TABLE BP_BH_CHI_TIET (ID int IDENTITY(1,1) PRIMARY KEY, SC nvarchar(30) N
 GO
 CREATE PROCEDURE Lay_Danh_Muc_Nguoc @t_ngay datetime, @d_ngay datetime AS
 SELECT ma_ct, ngay_ct, gio_ct, mau_in, kieu_in, so_ct, so_ct_goc, ma_kho, ma_qs, SC, ma_dt FROM BP_CHUNG_TU
-WHERE ngay_ct >= @t_ngay AND ngay_ct < DATEADD(day, 1, @d_ngay) ORDER BY ngay_ct, so_ct
+WHERE DATEDIFF(day, @t_ngay, ngay_ct) >= 0 AND DATEDIFF(day, ngay_ct, @d_ngay) >= 0 ORDER BY ngay_ct, so_ct
 GO
 CREATE PROCEDURE Lay_Chi_tiet_Table @Ma_ct nvarchar(10), @SC nvarchar(30) AS
 SELECT l.So_trang, l.ma_ct_lq, l.Md_lq FROM BP_CHUNG_TU_LQ l INNER JOIN BP_CHUNG_TU c ON c.SC = l.SC
