@@ -278,6 +278,21 @@ sealed class Session
         Server.Exec(c, $"CREATE TRIGGER {new Tok(K.Q, table + "_round_i")} AFTER INSERT ON {tb} {body}; CREATE TRIGGER {new Tok(K.Q, table + "_round_u")} AFTER UPDATE ON {tb} {body}");
     }
 
+    /// <summary>SQL Server inserts through a view whose columns are each a column of one table; SQLite through the INSTEAD OF trigger made here.</summary>
+    void ViewInsert(string view)
+    {
+        var v = new Tok(K.Q, view); List<(string n, string t, string b)> cols;
+        using (var cmd = c.CreateCommand())
+        {
+            cmd.CommandText = $"SELECT * FROM {v} LIMIT 0";
+            using var r = cmd.ExecuteReader();
+            cols = r.GetSchemaTable().Rows.Cast<System.Data.DataRow>().Select(x => ((string)x["ColumnName"], x["BaseTableName"] as string, x["BaseColumnName"] as string)).ToList();
+        }
+        if (cols.Any(x => string.IsNullOrEmpty(x.t) || x.t != cols[0].t) || cols.Select(x => x.b).Distinct(IC).Count() < cols.Count) return;
+        Server.Exec(c, $"CREATE TRIGGER {new Tok(K.Q, view + "_insert")} INSTEAD OF INSERT ON {v} BEGIN INSERT INTO {new Tok(K.Q, cols[0].t)} ({string.Join(", ", cols.Select(x => new Tok(K.Q, x.b)))})" +
+            $" VALUES ({string.Join(", ", cols.Select(x => "NEW." + new Tok(K.Q, x.n)))}); END");
+    }
+
     void Query(string sql, IEnumerable<string> used)
     {
         using var cmd = Cmd(sql, used); using var r = cmd.ExecuteReader();
@@ -652,7 +667,10 @@ sealed class Session
                 var tn = t[t.FindIndex(i, x => x.Op("(")) - 1].S;
                 if (!tn.StartsWith('#')) Rounding(tn);
                 break;
-            case "VIEW": NonQuery(t.Where((x, k) => !(x.Is("SCHEMABINDING") || (x.Is("WITH") && k + 1 < t.Count && t[k + 1].Is("SCHEMABINDING")))).ToList()); break;
+            case "VIEW":
+                NonQuery(t.Where((x, k) => !(x.Is("SCHEMABINDING") || (x.Is("WITH") && k + 1 < t.Count && t[k + 1].Is("SCHEMABINDING")))).ToList());
+                int vn = i + 1; while (t[vn + 1].Op(".")) vn += 2;
+                ViewInsert(t[vn].S); break;
             case "INDEX": NonQuery(Schema.Index(t, i, unique)); break;
             case "PROC": case "PROCEDURE": case "FUNCTION": SaveProc(t, i, t[1].Is("OR")); break;
             case "SCHEMA": break; // names take any schema: dbsys.x is x

@@ -4,7 +4,6 @@ Imports App
 Public Class CatalogFormsTests
     Private Shared Sub Seed()
         TestDatabase.Create("cat")
-        TestDatabase.Exec("INSERT INTO dmkh (Ma_kh, ten_kh) VALUES ('KH01', N'Công ty A')")
         TestDatabase.Exec("INSERT INTO dmdtpn (Ma_dtpn, Ten_dtpn) VALUES ('KH01', N'Công ty A')")
     End Sub
 

@@ -61,4 +61,24 @@ Public Class InvoiceEntryFormTests
         Dim t = TestDatabase.Table("SELECT tk_no, tk_co, ma_dtpn_co, so_tien FROM Ct ORDER BY Id")
         Assert.Equal({"152|331|NCC1|2000", "133|331|NCC1|200"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) If(TypeOf x Is Decimal, CDec(x).ToString("0"), Convert.ToString(x))))))
     End Sub
+
+    <Fact>
+    Public Sub CustomerEnteredInTheCatalogShowsInTheInvoiceFormAndTheSalesBook()
+        VoucherFormsTests.Seed()
+        Using f As New PartnerEditForm()
+            f.Show()
+            f.PartnerCodeEditor.Text = "KH09" : f.TxtTendtpn.Text = "Công ty Chín" : f.TaxCodeEditor.Text = "0109"
+            f.AddButton.PerformClick()
+        End Using
+        Using f As New InvoiceEntryForm()
+            f.Show()
+            f.CustomerCodeCombo.Value = "KH09"
+            Assert.Equal("Công ty Chín|0109", f.TxtTENKH.Text & "|" & f.TaxCodeEditor.Text)
+            f.DebitAccountCombo.Text = "131" : f.CreditAccountCombo.Text = "511" : f.TaxAccountEditor.Text = "3331"
+            Line(f, "VT01", "1", "1000", "10")
+            f.SaveButton.PerformClick()
+        End Using
+        Dim s As New SalesReportForm()
+        Assert.Equal({"Công ty Chín", ""}, SalesBooksTests.Col(SalesBooksTests.Print(s, s.OkButton), "ten_kh"))
+    End Sub
 End Class

@@ -47,9 +47,6 @@ SELECT t.Ten_Thang + CASE WHEN EXISTS (SELECT 1 FROM BrariTor_ThangDaoDong_Cho_S
 FROM BrariTor_Thang t ORDER BY t.Thang
 GO
 -- Catalogs: Load_Combo (ReportPrintForm9), ChargeReportForm, frmLapSoKeToan.
-CREATE TABLE dmkh (Ma_kh nvarchar(20) NOT NULL PRIMARY KEY, ten_kh nvarchar(255) NULL, ten_kh_viet_tat nvarchar(100) NULL,
-  Nhom_Kh_char01 nvarchar(50) NULL, ma_so_thue nvarchar(30) NULL, dia_chi nvarchar(255) NULL)
-GO
 CREATE TABLE dmbp (Ma_tt nvarchar(20) NOT NULL PRIMARY KEY, Ma_tt_Ten nvarchar(255) NULL)
 GO
 CREATE TABLE Dmco (Madmco nvarchar(20) NOT NULL PRIMARY KEY, Ten_Dmco nvarchar(255) NULL)
@@ -312,6 +309,12 @@ GO
 ALTER TABLE dmdtpn ADD Ten_nhom nvarchar(200) NULL, Ma_so_thue nvarchar(30) NULL, Dien_thoai nvarchar(50) NULL, Dia_chi nvarchar(255) NULL,
   Dia_chi_gh nvarchar(255) NULL, Nguoi_lh nvarchar(100) NULL, Pt_ck decimal(18, 2) NULL, Ghi_chu nvarchar(255) NULL, Ten_nh nvarchar(200) NULL,
   So_tk_nh nvarchar(50) NULL, Ma_tham_chieu nvarchar(50) NULL, Chu_tk nvarchar(200) NULL
+GO
+-- The customers (dmkh) are the debt partners of the catalog under the names the sales forms read.
+ALTER TABLE dmdtpn ADD Ten_viet_tat nvarchar(100) NULL
+GO
+CREATE VIEW dmkh AS SELECT Ma_dtpn AS Ma_kh, Ten_dtpn AS ten_kh, Ten_viet_tat AS ten_kh_viet_tat, Ma_nhom AS Nhom_Kh_char01, Ma_so_thue AS ma_so_thue, Dia_chi AS dia_chi FROM dmdtpn
+GO
 -- Shared dialogs (issue 17): LedgerEntryForm's opening cost balances of a year by account, cost factor and
 -- voucher code (ktcp), and the cost factors (dmytcp).
 CREATE TABLE dmytcp (Ma_ytcp nvarchar(20) NOT NULL PRIMARY KEY, Ten_ytcp nvarchar(255) NULL)
