@@ -41,11 +41,11 @@ Public NotInheritable Class InvoicePostingForm
         ShowInvoices()
     End Sub
 
-    ''' <summary>The invoices (code HD) of the period, of the customer when one is typed: goods amount, discount and VAT of their goods lines, to be checked.</summary>
+    ''' <summary>The invoices (code HD) of the period, of the customer when one is typed: goods amount, discount and VAT of their goods lines, to be checked, and the voucher (PK) that posted them.</summary>
     Private Sub ShowInvoices()
         VoucherDateEditor.Value = ToDateEditor.Value
         invoices = AccQuery("SELECT c.so_ct, MIN(c.ngay_ct) AS ngay_ct, MAX(c.so_hoadon) AS so_hoadon, MAX(c.ma_kh) AS ma_kh, SUM(c.so_tien) AS tien_hang," &
-            " SUM(c.chiet_khau) AS chiet_khau, SUM(c.tien_thue) AS tien_thue FROM Ct c WHERE c.ma_ct = 'HD' AND ISNULL(c.kieu_ct, '') <> @p0 AND c.ngay_ct >= @p1 AND c.ngay_ct <= @p2 AND (@p3 = '' OR c.ma_kh = @p3)" &
+            " SUM(c.chiet_khau) AS chiet_khau, SUM(c.tien_thue) AS tien_thue, (SELECT MAX(p.so_ct) FROM Ct p WHERE p.ma_ct = 'PK' AND p.dien_giai LIKE N'%(' + c.so_ct + ')') AS so_pk FROM Ct c WHERE c.ma_ct = 'HD' AND ISNULL(c.kieu_ct, '') <> @p0 AND c.ngay_ct >= @p1 AND c.ngay_ct <= @p2 AND (@p3 = '' OR c.ma_kh = @p3)" &
             " GROUP BY c.so_ct ORDER BY c.so_ct", {SbTaxKind, FromDateEditor.Value.Date, ToDateEditor.Value.Date, CustomerCodeCombo.Text.Trim()})
         For Each c As DataColumn In invoices.Columns
             c.ReadOnly = True
@@ -60,9 +60,10 @@ Public NotInheritable Class InvoicePostingForm
         ShowTotals()
     End Sub
 
+    ''' <summary>The invoices checked that no voucher has posted yet.</summary>
     Private Function Checked() As List(Of DataRow)
         InvoiceGrid.EndEdit()
-        Return invoices.Rows.Cast(Of DataRow)().Where(Function(r) Not IsDBNull(r("Chon")) AndAlso CBool(r("Chon"))).ToList()
+        Return invoices.Rows.Cast(Of DataRow)().Where(Function(r) Not IsDBNull(r("Chon")) AndAlso CBool(r("Chon")) AndAlso IsDBNull(r("so_pk"))).ToList()
     End Function
 
     Private Shared Function Total(ByVal r As DataRow) As Decimal

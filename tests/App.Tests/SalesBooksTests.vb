@@ -92,7 +92,7 @@ Public Class SalesBooksTests
     <Fact>
     Public Sub RevenueReportTotalsTheRevenueAccountsSalesByCustomerGroup()
         Seed()
-        TestDatabase.Exec("UPDATE dmkh SET Nhom_Kh_char01 = 'SI' WHERE Ma_kh = 'KH02'")
+        TestDatabase.Exec("UPDATE dmdtpn SET Ma_nhom = 'SI' WHERE Ma_dtpn = 'KH02'")
         Dim f As New RevenueReportForm()
         Dim t = Print(f, f.OkButton, Sub() f.RevenueAccountEditor.Text = "511")
         Assert.Equal({"KH01|500000", "KH02|100000", "|600000"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("Ma").ToString() & "|" & CDec(r("so_tien")).ToString("0")))
@@ -116,6 +116,22 @@ Public Class SalesBooksTests
         Dim r = TestDatabase.Table("SELECT ma_ct, tk_no, tk_co, ma_dtpn_co, so_hoadon, so_tien FROM Ct WHERE ma_ct = 'PK'").Rows
         Assert.Equal("PK|111|131|KH01|0000101|550000", String.Join("|", r(0).ItemArray.Select(Function(x) If(TypeOf x Is Decimal, CDec(x).ToString("0"), x.ToString()))))
         Assert.Equal(1, r.Count)
+    End Sub
+
+    <Fact>
+    Public Sub InvoicesPostedAreShownWithTheirVoucherAndNotPostedAgain()
+        Seed()
+        Using f As New InvoicePostingForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.AccountNoCombo.Text = "111" : f.AccountCoCombo.Text = "131"
+            f.SelectAllCheck.Checked = True
+            f.PostButton.PerformClick()
+            f.SelectAllCheck.Checked = True
+            f.PostButton.PerformClick()
+            Assert.Equal({"PK0000000001", "PK0000000001"}, Col(CType(f.InvoiceGrid.DataSource, DataTable), "so_pk"))
+            Assert.Equal({"Chưa chọn hoá đơn nào."}, boxes.Texts)
+        End Using
+        Assert.Equal(2, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM Ct WHERE ma_ct = 'PK'")))
     End Sub
 
     <Fact>
