@@ -105,8 +105,8 @@ Public NotInheritable Class MonthlySalesReportForm
     End Sub
 
     ''' <summary>
-    ''' Copies the dates, per-user table name, "print all" flags and sort text into form fields.
-    ''' PR_sql reads them from there.
+    ''' Copies the dates, per-user table name, "print all" flags and sort text into form fields,
+    ''' then runs PR_sql, which reads them from there.
     ''' </summary>
     Private Sub CmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
         Dim Pr_Dong_form_truoc As Boolean
@@ -125,6 +125,14 @@ Public NotInheritable Class MonthlySalesReportForm
         Pra_sapxep = SortEditor.Text
         ' 2. Xu li du lieu
         Pr_Dong_form_truoc = True
+        ' PR_sql reads the revenue accounts typed from a row of its own connection, as the contract summary expects them.
+        sqlCon = NewConnection()
+        xp_sql = New SqlCommand("SELECT @p0 AS tk_doanhthu", sqlCon)
+        xp_sql.Parameters.AddWithValue("@p0", RevenueListEditor.Text.Trim())
+        Using rd = xp_sql.ExecuteReader(CommandBehavior.CloseConnection)
+            rd.Read()
+            PR_sql(rd)
+        End Using
     End Sub
 
     ''' <summary>

@@ -234,10 +234,16 @@ SELECT ma_phong_ban, ten_phong_ban FROM HT_PhongBan_NSD WHERE nguoi_su_dung = @n
 GO
 CREATE PROCEDURE sp_baocao_bangke_hop_dong @bang nvarchar(128), @tk_doanhthu nvarchar(20), @tat_ca_nhomhh nvarchar(10), @tat_ca_matiepthi nvarchar(10),
   @tat_ca_mavung nvarchar(10), @tat_ca_madmco nvarchar(10), @tat_ca_makh nvarchar(10), @tu_ngay datetime, @den_ngay datetime, @sap_xep nvarchar(100) AS
-SELECT h.So_hop_dong, h.Ma_kh, k.ten_kh, h.Ngay_hop_dong, h.Gia_tri, ISNULL(SUM(c.so_tien), 0) AS Doanh_thu
-FROM Vc_hop_dong h LEFT JOIN dmkh k ON k.Ma_kh = h.Ma_kh
-  LEFT JOIN Ct c ON c.so_hop_dong = h.So_hop_dong AND c.tk_co LIKE @tk_doanhthu + '%' AND c.ngay_ct >= @tu_ngay AND c.ngay_ct < DATEADD(day, 1, @den_ngay)
-GROUP BY h.So_hop_dong, h.Ma_kh, k.ten_kh, h.Ngay_hop_dong, h.Gia_tri ORDER BY h.So_hop_dong
+-- The period's invoices (goods lines of HD on the revenue accounts) summed per contract into the user's table @bang, then its rows.
+DECLARE @sql nvarchar(max)
+SET @sql = N'IF OBJECT_ID(N''[' + @bang + N']'') IS NOT NULL DROP TABLE [' + @bang + N']
+SELECT c.so_hop_dong AS So_hop_dong, MAX(c.ma_kh) AS Ma_kh, MAX(k.ten_kh) AS Ten_kh, COUNT(DISTINCT c.so_ct) AS So_hoa_don, SUM(c.so_tien) AS Tien_hang,
+  SUM(c.chiet_khau) AS Chiet_khau, SUM(c.tien_thue) AS Tien_thue, SUM(c.so_tien - c.chiet_khau + c.tien_thue) AS Thanh_toan
+INTO [' + @bang + N'] FROM Ct c LEFT JOIN dmkh k ON k.Ma_kh = c.ma_kh
+WHERE c.ma_ct = ''HD'' AND ISNULL(c.kieu_ct, '''') <> N''Thuế GTGT'' AND c.so_hop_dong <> '''' AND c.tk_co LIKE @tk + ''%'' AND c.ngay_ct >= @tu AND c.ngay_ct < DATEADD(day, 1, @den)
+GROUP BY c.so_hop_dong
+SELECT * FROM [' + @bang + N'] ORDER BY So_hop_dong'
+EXEC sp_executesql @sql, N'@tk nvarchar(20), @tu datetime, @den datetime', @tk = @tk_doanhthu, @tu = @tu_ngay, @den = @den_ngay
 GO
 -- ProductNormForm3: a month's bill of materials (the period's products times their norms, at the material's average receipt
 -- price up to that month) and the month-end balance of work in progress (account 154) per material.
