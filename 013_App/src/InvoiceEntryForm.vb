@@ -350,6 +350,10 @@ Public NotInheritable Class InvoiceEntryForm
                        (VatRateEditor, "thue_suat"), (TaxDongEditor, "tien_thue"), (DiscountRateEditor, "ty_le_ck"), (DiscountVndEditor, "chiet_khau"), (ImportRateEditor, "ts_nk"), (ImportTaxEditor, "thue_nk"),
                        (UsdTotalEditor, "tien_nt"), (ExchangeRateEditor, "ty_gia"), (TxtTTVND_TT, "thanh_toan"), (DebitAccountCombo, "tk_no"), (DebitPartnerCombo, "ma_dtpn_no"), (CreditAccountCombo, "tk_co"), (CreditPartnerCombo, "ma_dtpn_co")}
             b.Item1.DataBindings.Add("Text", bs, b.Item2, True, DataSourceUpdateMode.OnPropertyChanged)
+            If TypeOf b.Item1 Is ComboBox Then ' shown by ShowTotals only; an item chosen is written even where Mono raises no TextChanged
+                b.Item1.DataBindings(0).ControlUpdateMode = ControlUpdateMode.Never
+                AddHandler CType(b.Item1, ComboBox).SelectedIndexChanged, Sub(o, ev) If Not loading AndAlso CType(o, ComboBox).SelectedIndex >= 0 Then CType(o, Control).DataBindings(0).WriteValue()
+            End If
             bound.Add(b.Item1)
         Next
         AddHandler bs.PositionChanged, Sub() ShowTotals()
@@ -388,8 +392,11 @@ Public NotInheritable Class InvoiceEntryForm
         SttEditor.Value = bs.Position + 1
         If Not loading AndAlso bs.Current IsNot Nothing Then
             For Each c In bound
-                c.DataBindings(0).ReadValue()
-                If c.Text = "" AndAlso TypeOf c Is ComboBox Then CType(c, ComboBox).SelectedIndex = -1 ' Mono keeps the item chosen when the text is cleared
+                Dim b = c.DataBindings(0), v = CType(bs.Current, DataRowView)(b.BindingMemberInfo.BindingField), cb = TryCast(c, ComboBox)
+                If c.Text = v.ToString() Then Continue For ' a box showing its value keeps it, and the cursor of what is typed (set again, Mono moves it to the start)
+                If cb Is Nothing OrElse Not IsDBNull(v) Then b.ReadValue() : Continue For
+                ' An empty field empties its combo, and stays empty: Mono's list keeps a combo on an item, the first after another, let go only from the first.
+                loading = True : cb.SelectedIndex = Math.Min(0, cb.Items.Count - 1) : cb.SelectedIndex = -1 : CType(bs.Current, DataRowView)(b.BindingMemberInfo.BindingField) = v : loading = False
             Next
         End If
         refreshing = False

@@ -81,4 +81,15 @@ Public Class InvoiceEntryFormTests
         Dim s As New SalesReportForm()
         Assert.Equal({"Công ty Chín", ""}, SalesBooksTests.Col(SalesBooksTests.Print(s, s.OkButton), "ten_kh"))
     End Sub
+
+    <Fact>
+    Public Sub NewVoucherStartsWithItsChoicesEmpty()
+        VoucherFormsTests.Seed()
+        Using f As New InvoiceEntryForm()
+            f.Show()
+            f.DebitAccountCombo.Text = "131" : f.CreditPartnerCombo.Text = "NCC1"
+            PressKey(f, Keys.F5)
+            Assert.Equal("||", f.DebitAccountCombo.Text & "|" & f.CreditPartnerCombo.Text & "|" & f.CreditAccountCombo.Text)
+        End Using
+    End Sub
 End Class
