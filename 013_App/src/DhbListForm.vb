@@ -13,11 +13,12 @@ Public Class DhbListForm
         InitializeComponent()
     End Sub
 
-    ''' <summary>The sales orders that the voucher lines (Ct) name by their order number: date, partner, quantity and amount.</summary>
+    ''' <summary>The sales orders that the invoices' goods lines (HD, VAT lines left out) name by their order number: date, partner, quantity and amount.</summary>
     Private Sub DhbListForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         taoketnoi(Sqlconnect)
         Sqlcommand = New System.Data.SqlClient.SqlCommand("SELECT lenhsx, MIN(ngay_ct) AS ngay_ct, MAX(COALESCE(ma_dtpn_no, ma_dtpn_co)) AS Ma_dtpn, SUM(so_luong) AS so_luong, SUM(so_tien) AS so_tien " &
-            "FROM Ct WHERE lenhsx <> '' GROUP BY lenhsx ORDER BY lenhsx", Sqlconnect)
+            "FROM Ct WHERE lenhsx <> '' AND ma_ct = 'HD' AND ISNULL(kieu_ct, '') <> @p0 GROUP BY lenhsx ORDER BY lenhsx", Sqlconnect)
+        Sqlcommand.Parameters.AddWithValue("@p0", VcTaxKind)
         Dataadapter = New SqlDataAdapter(Sqlcommand)
         Datatable = New System.Data.DataTable
         Dataadapter.Fill(Datatable)
