@@ -100,8 +100,8 @@ Public NotInheritable Class VoucherEntryForm2
         If two Then accs.AddRange({AccValue(DebitAccountLookup2), AccValue(CreditAccountLookup2)})
         If VcLinesRefused(ngay, accs.ToArray()) Then Return
         Dim tax1 = If(Tien_He_Thong = 0, 0, Math.Round(Tien_Thue * Tien_Hang_Sau_KC1 / Tien_He_Thong))
-        Dim line = Function(i As Integer, amount As Double, disc As Double, tax As Double, text As String) New Dictionary(Of String, Object) From {
-            {"ngay_ct", ngay}, {"kieu_ct", Text}, {"dien_giai", text}, {"tk_no", accs(i)}, {"tk_co", accs(i + 1)}, {"so_tien", amount}, {"chiet_khau", disc}, {"tien_thue", tax}}
+        Dim line = Function(i As Integer, amount As Double, disc As Double, tax As Double, note As String) New Dictionary(Of String, Object) From {
+            {"ngay_ct", ngay}, {"kieu_ct", Text}, {"dien_giai", note}, {"tk_no", accs(i)}, {"tk_co", accs(i + 1)}, {"so_tien", amount}, {"chiet_khau", disc}, {"tien_thue", tax}}
         Dim lines As New List(Of Dictionary(Of String, Object)) From {line(0, Tien_Hang_Sau_KC1, Tien_Hang_KC1, tax1, DescriptionEdit1.Text)}
         If two Then lines.Add(line(2, Tien_Hang_Sau_KC2, Tien_Hang_KC2, Tien_Thue - tax1, DescriptionEdit2.Text))
         Dim so = VcNextNumber("GT")
