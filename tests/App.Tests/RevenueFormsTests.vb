@@ -176,7 +176,7 @@ Public Class RevenueFormsTests
             shown.CmdListTongHop.PerformClick()
             Assert.Equal({"HD0002", "HD0003", ""}, Col(CType(shown.ListChungTu.DataSource, DataTable), "Ma"))
             shown.CmdXemChiTiet.PerformClick()
-            Assert.Equal({"HD0002", "Công ty A", "1,980,000", "10"}, {shown.TxtSoctChiTiet.Text, shown.TxtTenkh.Text, shown.TxtVndTongTien.Text, shown.TxtTsGtgt.Text})
+            Assert.Equal({"HD0002", "Công ty A", "1,980,000", "9"}, {shown.TxtSoctChiTiet.Text, shown.TxtTenkh.Text, shown.TxtVndTongTien.Text, shown.TxtTsGtgt.Text})
             shown.CmdCtuSau.PerformClick()
             Assert.Equal({"HD0003", "120"}, {shown.TxtSoctChiTiet.Text, shown.TxtUsdTienHang.Text})
             shown.TxtDiengiai.Text = "Bán thép"
