@@ -79,7 +79,7 @@ Public Class InvoiceEntryFormTests
             f.SaveButton.PerformClick()
         End Using
         Dim s As New SalesReportForm()
-        Assert.Equal({"Công ty Chín", ""}, SalesBooksTests.Col(SalesBooksTests.Print(s, s.OkButton), "ten_kh"))
+        Assert.Equal({"Công ty Chín", "Cộng"}, SalesBooksTests.Col(SalesBooksTests.Print(s, s.OkButton), "ten_kh"))
     End Sub
 
     <Fact>

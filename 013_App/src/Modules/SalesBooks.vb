@@ -24,7 +24,7 @@ Friend Module SalesBooks
     Friend Function SbLines(ByVal maCt As String, ByVal where As String, ByVal args As List(Of Object)) As DataTable
         Dim t = AccQuery("SELECT c.ngay_ct, c.so_ct, c.so_hoadon, c.serial_hd, c.ma_kh, k.ten_kh, c.so_hop_dong, c.ma_vt, v.Ten_vt, c.ma_kho, c.dien_giai, c.tk_no, c.tk_co, c.so_luong, c.so_tien, c.chiet_khau, c.tien_thue," &
             " c.so_tien - c.chiet_khau + c.tien_thue AS thanh_toan" & String.Format(Lines, "c.tk_co") & SbEq("c.ma_ct", If(maCt = "", "HD", maCt), args) & where & " ORDER BY c.ngay_ct, c.so_ct, c.Id", args)
-        Return SbTotalRow(t, "dien_giai")
+        Return SbTotalRow(t, "ten_kh")
     End Function
 
     ''' <summary>The goods lines summed by key (name beside it) under the conditions, and a total row.</summary>
