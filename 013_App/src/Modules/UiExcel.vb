@@ -64,7 +64,7 @@ Public Module UiExcel
         Dim xl As Excel.Application = Nothing
         Dim book As Excel.Workbook = NewBook(xl)
         WriteTable(book.ActiveSheet, t, 1)
-        SaveBook(book, table.Trim("["c, "]"c) & ".xls")
+        SaveBook(book, table.Trim("["c, "]"c).Replace("\", "_") & ".xls") ' a user "domain\name" names no folder
     End Sub
 
     ''' <summary>The revenue ledger: unit and period on top, then the table's rows; "0" in colorMode prints in black.</summary>
