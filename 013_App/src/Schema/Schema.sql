@@ -47,9 +47,6 @@ SELECT t.Ten_Thang + CASE WHEN EXISTS (SELECT 1 FROM BrariTor_ThangDaoDong_Cho_S
 FROM BrariTor_Thang t ORDER BY t.Thang
 GO
 -- Catalogs: Load_Combo (ReportPrintForm9), ChargeReportForm, frmLapSoKeToan.
-CREATE TABLE dmkh (Ma_kh nvarchar(20) NOT NULL PRIMARY KEY, ten_kh nvarchar(255) NULL, ten_kh_viet_tat nvarchar(100) NULL,
-  Nhom_Kh_char01 nvarchar(50) NULL, ma_so_thue nvarchar(30) NULL, dia_chi nvarchar(255) NULL)
-GO
 CREATE TABLE dmbp (Ma_tt nvarchar(20) NOT NULL PRIMARY KEY, Ma_tt_Ten nvarchar(255) NULL)
 GO
 CREATE TABLE Dmco (Madmco nvarchar(20) NOT NULL PRIMARY KEY, Ten_Dmco nvarchar(255) NULL)
@@ -243,10 +240,16 @@ SELECT ma_phong_ban, ten_phong_ban FROM HT_PhongBan_NSD WHERE nguoi_su_dung = @n
 GO
 CREATE PROCEDURE sp_baocao_bangke_hop_dong @bang nvarchar(128), @tk_doanhthu nvarchar(20), @tat_ca_nhomhh nvarchar(10), @tat_ca_matiepthi nvarchar(10),
   @tat_ca_mavung nvarchar(10), @tat_ca_madmco nvarchar(10), @tat_ca_makh nvarchar(10), @tu_ngay datetime, @den_ngay datetime, @sap_xep nvarchar(100) AS
-SELECT h.So_hop_dong, h.Ma_kh, k.ten_kh, h.Ngay_hop_dong, h.Gia_tri, ISNULL(SUM(c.so_tien), 0) AS Doanh_thu
-FROM Vc_hop_dong h LEFT JOIN dmkh k ON k.Ma_kh = h.Ma_kh
-  LEFT JOIN Ct c ON c.so_hop_dong = h.So_hop_dong AND c.tk_co LIKE @tk_doanhthu + '%' AND c.ngay_ct >= @tu_ngay AND c.ngay_ct < DATEADD(day, 1, @den_ngay)
-GROUP BY h.So_hop_dong, h.Ma_kh, k.ten_kh, h.Ngay_hop_dong, h.Gia_tri ORDER BY h.So_hop_dong
+-- The period's invoices (goods lines of HD on the revenue accounts) summed per contract into the user's table @bang, then its rows.
+DECLARE @sql nvarchar(max)
+SET @sql = N'IF OBJECT_ID(N''[' + @bang + N']'') IS NOT NULL DROP TABLE [' + @bang + N']
+SELECT c.so_hop_dong AS So_hop_dong, MAX(c.ma_kh) AS Ma_kh, MAX(k.ten_kh) AS Ten_kh, COUNT(DISTINCT c.so_ct) AS So_hoa_don, SUM(c.so_tien) AS Tien_hang,
+  SUM(c.chiet_khau) AS Chiet_khau, SUM(c.tien_thue) AS Tien_thue, SUM(c.so_tien - c.chiet_khau + c.tien_thue) AS Thanh_toan
+INTO [' + @bang + N'] FROM Ct c LEFT JOIN dmkh k ON k.Ma_kh = c.ma_kh
+WHERE c.ma_ct = ''HD'' AND ISNULL(c.kieu_ct, '''') <> N''Thuế GTGT'' AND c.so_hop_dong <> '''' AND c.tk_co LIKE @tk + ''%'' AND c.ngay_ct >= @tu AND c.ngay_ct < DATEADD(day, 1, @den)
+GROUP BY c.so_hop_dong
+SELECT * FROM [' + @bang + N'] ORDER BY So_hop_dong'
+EXEC sp_executesql @sql, N'@tk nvarchar(20), @tu datetime, @den datetime', @tk = @tk_doanhthu, @tu = @tu_ngay, @den = @den_ngay
 GO
 -- ProductNormForm3: a month's bill of materials (the period's products times their norms, at the material's average receipt
 -- price up to that month) and the month-end balance of work in progress (account 154) per material.
@@ -318,6 +321,12 @@ GO
 ALTER TABLE dmdtpn ADD Ten_nhom nvarchar(200) NULL, Ma_so_thue nvarchar(30) NULL, Dien_thoai nvarchar(50) NULL, Dia_chi nvarchar(255) NULL,
   Dia_chi_gh nvarchar(255) NULL, Nguoi_lh nvarchar(100) NULL, Pt_ck decimal(18, 2) NULL, Ghi_chu nvarchar(255) NULL, Ten_nh nvarchar(200) NULL,
   So_tk_nh nvarchar(50) NULL, Ma_tham_chieu nvarchar(50) NULL, Chu_tk nvarchar(200) NULL
+GO
+-- The customers (dmkh) are the debt partners of the catalog under the names the sales forms read.
+ALTER TABLE dmdtpn ADD Ten_viet_tat nvarchar(100) NULL
+GO
+CREATE VIEW dmkh AS SELECT Ma_dtpn AS Ma_kh, Ten_dtpn AS ten_kh, Ten_viet_tat AS ten_kh_viet_tat, Ma_nhom AS Nhom_Kh_char01, Ma_so_thue AS ma_so_thue, Dia_chi AS dia_chi FROM dmdtpn
+GO
 -- Shared dialogs (issue 17): LedgerEntryForm's opening cost balances of a year by account, cost factor and
 -- voucher code (ktcp), and the cost factors (dmytcp).
 CREATE TABLE dmytcp (Ma_ytcp nvarchar(20) NOT NULL PRIMARY KEY, Ten_ytcp nvarchar(255) NULL)
