@@ -6,7 +6,7 @@ Public Class ChargeReportFormTests
         TestDatabase.Create()
         Dim folder = NewExcelFolder()
         TestDatabase.Exec("INSERT INTO tb_nh_thuong_mai (ma_nh_thuong_mai, ten_nh_thuong_mai, hang_muc) VALUES ('818', N'Cơ quan 818', 'CO_QUAN'), ('M1', N'Máy 1', 'MAY_NH')")
-        TestDatabase.Exec("INSERT INTO tb_tai_khoan (ma_tk, ten_tk) VALUES ('6271', N'Chi phí'), ('6272', N'Vật liệu')")
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('6271', N'Chi phí'), ('6272', N'Vật liệu')")
         TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PC', '1', @p0, '6271', '111', 300)", Today)
         Using f As New ChargeReportForm()
             f.Show()
@@ -19,5 +19,23 @@ Public Class ChargeReportFormTests
         Dim text = WorkbookText(IO.Path.Combine(folder, "8612.xls"))
         Assert.StartsWith("Cty CPTM WeldaLix|", text)
         Assert.Contains("|6271|111|300|", text)
+    End Sub
+
+    <Fact>
+    Public Sub AccountListIsTheChartAndDecemberGivesItsCosts()
+        TestDatabase.Create()
+        Dim folder = NewExcelFolder()
+        G.Von_bang_ngay = #12/31/2026#
+        TestDatabase.Exec("INSERT INTO tb_nh_thuong_mai (ma_nh_thuong_mai, ten_nh_thuong_mai, hang_muc) VALUES ('818', N'Cơ quan 818', 'CO_QUAN')")
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('334', N'Lương'), ('621', N'NVL'), ('622', N'Nhân công'), ('627', N'Sản xuất chung')")
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PC', '1', @p0, '622', '334', 8000000), ('PC', '2', @p0, '627', '334', 5600000)", #12/20/2026#)
+        Using f As New ChargeReportForm()
+            f.Show()
+            Assert.Equal(5, f.Txt_Matk.Properties.GetDataSourceRowCount())
+            f._txt_tu_ngay.Text = #12/1/2026# : f._txt_den_ngay.Text = #12/31/2026# : f._txt_dstk_chiphi.Text = "621;622;627"
+            f.CmdOK.PerformClick()
+        End Using
+        Dim text = WorkbookText(IO.Path.Combine(folder, "8612.xls"))
+        Assert.Contains("|Phanbochiphitrongthangnay|622|334|8000000|627|334|5600000|", text)
     End Sub
 End Class

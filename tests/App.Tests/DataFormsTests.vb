@@ -5,8 +5,8 @@ Public Class DataFormsTests
     <Fact>
     Public Sub LedgerDialogFillsItsListsAndTakesAMonthOfTheWorkingYear()
         TestDatabase.Create()
-        TestDatabase.Exec("INSERT INTO tb_tai_khoan (ma_tk, ten_tk) VALUES ('621', N'Chi phí NVL')")
-        TestDatabase.Exec("INSERT INTO tb_tai_khoan (ma_tk, ten_tk) VALUES ('627', N'Chi phí SXC')")
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('621', N'Chi phí NVL')")
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('627', N'Chi phí SXC')")
         TestDatabase.Exec("INSERT INTO tb_nh_thuong_mai (ma_nh_thuong_mai, ten_nh_thuong_mai, hang_muc) VALUES ('818', N'Cửa hàng 1', 'CO_QUAN')")
         Using f As New frmLapSoKeToan(), boxes As New MessageBoxes()
             f.Show()

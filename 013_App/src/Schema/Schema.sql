@@ -60,8 +60,6 @@ CREATE TABLE Vc_hop_dong (So_hop_dong nvarchar(30) NOT NULL PRIMARY KEY, Ma_kh n
 GO
 CREATE TABLE dmct (ma_ct nvarchar(10) NOT NULL PRIMARY KEY, ten_ct nvarchar(255) NULL)
 GO
-CREATE TABLE tb_tai_khoan (ma_tk nvarchar(20) NOT NULL PRIMARY KEY, ten_tk nvarchar(255) NULL)
-GO
 CREATE TABLE tb_nh_thuong_mai (ma_nh_thuong_mai nvarchar(20) NOT NULL, ten_nh_thuong_mai nvarchar(255) NULL, hang_muc nvarchar(20) NOT NULL,
   PRIMARY KEY (hang_muc, ma_nh_thuong_mai))
 GO
@@ -179,6 +177,8 @@ GO
 -- view over them (one row per account side), period closings and their balances, and the tables that
 -- AccountPostingForm's month-end SQL names.
 CREATE TABLE dmtk (Tk nvarchar(20) NOT NULL PRIMARY KEY, Ten_tk nvarchar(200) NOT NULL, Tk_me nvarchar(20) NULL)
+GO
+CREATE VIEW tb_tai_khoan AS SELECT Tk AS ma_tk, Ten_tk AS ten_tk FROM dmtk
 GO
 CREATE TABLE dmdtpn (Ma_dtpn nvarchar(20) NOT NULL PRIMARY KEY, Ten_dtpn nvarchar(200) NULL, Ma_nhom nvarchar(20) NULL,
   Ma_nhom1 nvarchar(20) NULL, Ma_tiep_thi nvarchar(20) NULL)
