@@ -68,6 +68,7 @@ Public NotInheritable Class AllocationForm
         For Each r In basis.Select("He_so IS NULL OR He_so <= 0")
             basis.Rows.Remove(r)
         Next
+        If PbNoBasis(basis, acct) Then Return
         AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND tk_co LIKE @p2 AND ngay_ct >= @p3 AND ngay_ct <= @p4", PbCode, debit, acct & "%", d1, d2)
         PbAllocate(d1, d2, debit, acct, basis)
         ShowVouchers()

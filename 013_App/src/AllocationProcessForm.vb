@@ -75,9 +75,9 @@ Friend Module CostAllocation
                 PbCode, PbCode & d.ToString("MMyy"), d, "Kết chuyển " & credit & " sang " & debit, debit, credit, If(obj = "", Nothing, obj), v)
     End Sub
 
-    ''' <summary>Deletes the allocation vouchers of the period (to allocate it again).</summary>
+    ''' <summary>Deletes the period's lines of the 621/622/627 allocation (to the costing account), to allocate it again.</summary>
     Friend Sub PbClear(ByVal d1 As Date, ByVal d2 As Date)
-        AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND ngay_ct >= @p1 AND ngay_ct <= @p2", PbCode, d1, d2)
+        AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND (tk_co LIKE '621%' OR tk_co LIKE '622%' OR tk_co LIKE '627%') AND ngay_ct >= @p2 AND ngay_ct <= @p3", PbCode, PbDebit(), d1, d2)
     End Sub
 
     ''' <summary>Carries the balance of credit's accounts to debit: per costing object (lines without one stay) or per account alone. Gives the lines written.</summary>
@@ -113,12 +113,18 @@ Friend Module CostAllocation
     ''' <summary>Writes amount from credit to debit split over the basis's objects (object, weight), the last taking what rounding leaves; refuses an empty basis.</summary>
     Friend Function PbSplit(ByVal d As Date, ByVal debit As String, ByVal credit As String, ByVal amount As Decimal, ByVal basis As DataTable) As Integer
         Dim total = basis.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r(1))), rest = amount
-        If total = 0 Then MsgBox("Chưa có tiêu thức (chi phí NVL trực tiếp 621 hay hệ số) theo đối tượng giá thành để phân bổ TK " & credit & ".", MsgBoxStyle.Exclamation) : Return 0
+        If PbNoBasis(basis, credit) Then Return 0
         For i = 0 To basis.Rows.Count - 1
             Dim part = If(i = basis.Rows.Count - 1, rest, Math.Round(amount * CDec(basis.Rows(i)(1)) / total, 0))
             PbLine(d, debit, credit, CStr(basis.Rows(i)(0)), part) : rest -= part
         Next
         Return basis.Rows.Count
+    End Function
+
+    ''' <summary>Refuses a basis (object, weight) that weighs nothing, naming the account to allocate; True when refused.</summary>
+    Friend Function PbNoBasis(ByVal basis As DataTable, ByVal credit As String) As Boolean
+        If basis.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r(1))) <> 0 Then Return False
+        MsgBox("Chưa có tiêu thức (chi phí NVL trực tiếp 621 hay hệ số) theo đối tượng giá thành để phân bổ TK " & credit & ".", MsgBoxStyle.Exclamation) : Return True
     End Function
 
     ''' <summary>621, 622 and 627 of the period to 154, each as its option group says (0 per object, 1 by 621, 2 left); first deletes the period's allocation when asked.</summary>
@@ -163,20 +169,26 @@ Friend Module CostAllocation
         Return "Đã phân bổ: " & PbRun(d1, d2, modes, clear, bar) & " dòng"
     End Function
 
-    ''' <summary>Per costing object (or all for ""), months m1 to m2: the costs (621, 622, 623, 627 debits) and, as Dd_, the work in progress left: opening at m1 (Dd_dau_ky) + costs - work accepted (Gt_nghiem_thu).</summary>
+    ''' <summary>Per costing object (or all for ""), months m1 to m2: the costs (621, 622, 623, 627 of PbCosts) and, as Dd_, the work in progress left: opening at m1 (Dd_dau_ky) + costs - work accepted (Gt_nghiem_thu).</summary>
     Friend Function PbWip(ByVal obj As String, ByVal m1 As Integer, ByVal m2 As Integer) As DataTable
         Dim d1 As New Date(G.Von_bang_ngay.Year, m1, 1), d2 = New Date(G.Von_bang_ngay.Year, m2, 1).AddMonths(1)
         Dim t = AccQuery("SELECT g.Ma_dtgt AS CTCP_MACTCP, g.Ten_dtgt AS CTCP_TENCT, COALESCE(c.Nvl, 0) AS Nvl, COALESCE(c.Nc, 0) AS Nc, COALESCE(c.Mtc, 0) AS Mtc, COALESCE(c.Sxc, 0) AS Sxc," &
             " COALESCE(d.Dd_nvl, 0) + COALESCE(c.Nvl, 0) - COALESCE(a.Nvl, 0) AS Dd_Nvl, COALESCE(d.Dd_nc, 0) + COALESCE(c.Nc, 0) - COALESCE(a.Nc, 0) AS Dd_Nc," &
             " COALESCE(c.Mtc, 0) - COALESCE(a.Mtc, 0) AS Dd_Mtc, COALESCE(d.Dd_sxc, 0) + COALESCE(c.Sxc, 0) - COALESCE(a.Sxc, 0) AS Dd_Sxc FROM Dm_dtgt g" &
-            " LEFT JOIN (SELECT ma_dtgt, SUM(CASE WHEN tk_no LIKE '621%' THEN so_tien ELSE 0 END) AS Nvl, SUM(CASE WHEN tk_no LIKE '622%' THEN so_tien ELSE 0 END) AS Nc," &
-            " SUM(CASE WHEN tk_no LIKE '623%' THEN so_tien ELSE 0 END) AS Mtc, SUM(CASE WHEN tk_no LIKE '627%' THEN so_tien ELSE 0 END) AS Sxc FROM Ct WHERE ngay_ct >= @p1 AND ngay_ct < @p2 GROUP BY ma_dtgt) c ON c.ma_dtgt = g.Ma_dtgt" &
+            " LEFT JOIN (SELECT ma_dtgt, SUM(CASE WHEN tk LIKE '621%' THEN so_tien ELSE 0 END) AS Nvl, SUM(CASE WHEN tk LIKE '622%' THEN so_tien ELSE 0 END) AS Nc," &
+            " SUM(CASE WHEN tk LIKE '623%' THEN so_tien ELSE 0 END) AS Mtc, SUM(CASE WHEN tk LIKE '627%' THEN so_tien ELSE 0 END) AS Sxc FROM " & PbCosts("ngay_ct >= @p1 AND ngay_ct < @p2") & " GROUP BY ma_dtgt) c ON c.ma_dtgt = g.Ma_dtgt" &
             " LEFT JOIN Dd_dau_ky d ON d.Ma_dtgt = g.Ma_dtgt AND d.Giai_doan = @p3 LEFT JOIN (SELECT Ma_dtgt, SUM(Cp_nvl) AS Nvl, SUM(Cp_nc) AS Nc, SUM(Cp_mtc) AS Mtc, SUM(Cp_sxc) AS Sxc" &
             " FROM Gt_nghiem_thu WHERE Thang >= @p3 AND Thang <= @p4 GROUP BY Ma_dtgt) a ON a.Ma_dtgt = g.Ma_dtgt WHERE g.Ma_dtgt = @p0 OR @p0 = '' ORDER BY g.Ma_dtgt",
             {obj, d1, d2, d1.ToString("yyyyMM"), d2.AddDays(-1).ToString("yyyyMM")})
         t.Columns.Add("Tong", GetType(Decimal), "Nvl + Nc + Mtc + Sxc")
         t.Columns.Add("Dd_Tong", GetType(Decimal), "Dd_Nvl + Dd_Nc + Dd_Mtc + Dd_Sxc")
         Return t
+    End Function
+
+    ''' <summary>The costing objects' costs (ma_dtgt, tk, so_tien) in the dates' condition: what the allocation carried to each (by the account it credits), and the lines entered on an object with an account not carried for it.</summary>
+    Friend Function PbCosts(ByVal dates As String) As String
+        Return "(SELECT ma_dtgt, tk_co AS tk, so_tien FROM Ct WHERE ma_ct = '" & PbCode & "' AND " & dates & " UNION ALL SELECT ma_dtgt, tk_no, so_tien FROM Ct c WHERE " & dates &
+            " AND NOT EXISTS (SELECT 1 FROM Ct WHERE ma_ct = '" & PbCode & "' AND ma_dtgt = c.ma_dtgt AND tk_co = c.tk_no AND " & dates & ")) x"
     End Function
 
     ''' <summary>The sums of PbWip's costs (prefix "") or work in progress ("Dd_") in five boxes.</summary>

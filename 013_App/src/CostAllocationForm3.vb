@@ -57,9 +57,11 @@ Public Class CostAllocationForm3
     ''' <summary>The month's balance of the account chosen over the projects by their rates (kept first) or by 621, in place of its earlier allocation.</summary>
     Private Sub ProcessAllocationButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ProcessAllocationButton.Click
         Dim d1 = PbMonth(MonthComboBox), d2 = d1.AddMonths(1).AddDays(-1), acct = PbAccounts(Math.Max(AllocationOptions.SelectedIndex, 0))
+        Dim basis = If(CostModeOptions.SelectedIndex = 1, PbBasis(d1, d2), New DataView(dt_opbc, "Ty_le > 0", "Ma_dtgt", DataViewRowState.CurrentRows).ToTable(False, "Ma_dtgt", "Ty_le"))
+        If PbNoBasis(basis, acct) Then Return
         SaveToAssetsButton_Click(sender, e)
         AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND tk_co LIKE @p2 AND ngay_ct >= @p3 AND ngay_ct <= @p4", PbCode, PbDebit(), acct & "%", d1, d2)
-        PbAllocate(d1, d2, PbDebit(), acct, If(CostModeOptions.SelectedIndex = 1, Nothing, AccQuery("SELECT Ma_dtgt, Ty_le FROM Dm_dtgt WHERE Ty_le > 0 ORDER BY Ma_dtgt", {})))
+        PbAllocate(d1, d2, PbDebit(), acct, basis)
         CatGrid(Grid_bravalia_sau_pb, AccQuery("SELECT tk_no, tk_co, ma_dtgt, so_tien FROM Ct WHERE ma_ct = @p0 AND tk_co LIKE @p1 AND ngay_ct >= @p2 AND ngay_ct <= @p3 ORDER BY tk_co, ma_dtgt", {PbCode, acct & "%", d1, d2}),
                 "tk_no|TK nợ", "tk_co|TK có", "ma_dtgt|Công trình", "so_tien|Số tiền")
         ProgressBar.Position = ProgressBar.Properties.Maximum

@@ -34,14 +34,14 @@ Public NotInheritable Class DataSummaryForm
     End Sub
 
     ''' <summary>
-    ''' Each costing object at the stage: its opening work in progress (Dk_), the month's costs (Cp_: 621, 622, 627), what went to
+    ''' Each costing object at the stage: its opening work in progress (Dk_), the month's costs (Cp_: 621, 622, 627 of PbCosts, the allocation's included), what went to
     ''' finished goods (155 from 154) and the closing work in progress (Ck_, kept as the next stage's opening), which alone is typed in.
     ''' </summary>
     Private Sub CmdTongHopSoLieu_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim d1 = New Date(G.Von_bang_ngay.Year, G.Von_bang_ngay.Month, 1)
         g_Thang = d1.ToString("MM") : g_Nam = d1.Year.ToString() : G_GD = CInt(d1.ToString("yyyyMM")) : g_TK = Str_tkn155
         TxtThang.Text = g_Thang : TxtGiaidoan.Text = G_GD.ToString() : TxtTk155.Text = g_TK
-        Dim cp = Function(tk As String, col As String) "(SELECT ISNULL(SUM(so_tien), 0) FROM Ct WHERE ma_dtgt = g.Ma_dtgt AND tk_no LIKE '" & tk & "%' AND ngay_ct >= @p2 AND ngay_ct <= @p3" & If(col = "Thanh_pham", " AND tk_co LIKE '" & Str_tkc155 & "%'", "") & ") AS " & col
+        Dim cp = Function(tk As String, col As String) "(SELECT ISNULL(SUM(so_tien), 0) FROM " & If(col = "Thanh_pham", "Ct WHERE tk_co LIKE '" & Str_tkc155 & "%' AND ngay_ct >= @p2 AND ngay_ct <= @p3 AND tk_no", PbCosts("ngay_ct >= @p2 AND ngay_ct <= @p3") & " WHERE tk") & " LIKE '" & tk & "%' AND ma_dtgt = g.Ma_dtgt) AS " & col
         Tb = AccQuery("SELECT g.Ma_dtgt, g.Ten_dtgt, ISNULL(d.Dd_nvl, 0) AS Dk_nvl, ISNULL(d.Dd_nc, 0) AS Dk_nc, ISNULL(d.Dd_sxc, 0) AS Dk_sxc, " & cp("621", "Cp_nvl") & ", " & cp("622", "Cp_nc") & ", " & cp("627", "Cp_sxc") & ", " & cp(Str_tkn155, "Thanh_pham") &
             ", ISNULL(k.Dd_nvl, 0) AS Ck_nvl, ISNULL(k.Dd_nc, 0) AS Ck_nc, ISNULL(k.Dd_sxc, 0) AS Ck_sxc FROM Dm_dtgt g LEFT JOIN Dd_dau_ky d ON d.Ma_dtgt = g.Ma_dtgt AND d.Giai_doan = @p0" &
             " LEFT JOIN Dd_dau_ky k ON k.Ma_dtgt = g.Ma_dtgt AND k.Giai_doan = @p1 ORDER BY g.Ma_dtgt", {G_GD.ToString(), d1.AddMonths(1).ToString("yyyyMM"), d1, d1.AddMonths(1).AddDays(-1)})

@@ -81,6 +81,7 @@ Partial Public NotInheritable Class ExpenseAllocationForm
         For Each r In basis.Select().Where(Function(x) Not works.Contains(CStr(x(0))))
             basis.Rows.Remove(r)
         Next
+        If PbNoBasis(basis, String.Join(", ", t_B.Select("Chon = true").Select(Function(r) r("Tk")))) Then Return
         ProgressBar.Properties.Maximum = t_B.Rows.Count : ProgressBar.Position = 0
         For Each r As DataRow In t_B.Rows
             If CBool(r("Chon")) Then

@@ -62,6 +62,56 @@ Public Class AllocationFormsTests
     End Sub
 
     <Fact>
+    Public Sub CostingReadsWhatTheAllocationWrote()
+        Seed()
+        Dim p As New AllocationProcessForm()
+        Run(p, p.ProcessButton, p.MonthEdit, 2, p.AllocationMode622, 1, p.AllocationMode627, 1)
+        Using boxes As New MessageBoxes(), f As New DataSummaryForm()
+            f.Show()
+            Dim t = CType(f.GridNhapDd.DataSource, DataTable)
+            Assert.Equal({600000D, 400000D, 300000D, 200000D, 180000D, 120000D}, {"nvl", "nc", "sxc"}.SelectMany(Function(x) t.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("Cp_" & x)))))
+        End Using
+        Dim c As New CostSummaryForm()
+        Run(c, c.ProcessSummaryButton, c.VoucherCodeLookup, "CT1", c.FromMonthCombo, 2, c.ToMonthCombo, 2)
+        Assert.Equal({"600,000", "300,000", "180,000", "1,080,000"}, {c.CumulativeNvlText.Text, c.CumulativeNcText.Text, c.CumulativeSxcText.Text, c.CumulativeTotalText.Text})
+    End Sub
+
+    <Fact>
+    Public Sub RefusalsComeBeforeAnythingIsDeletedOrSaved()
+        Seed()
+        TestDatabase.Exec("UPDATE Dm_dtgt SET Ty_le = 50")
+        Line(#1/10/2026#, "242", "111", 1200000, Nothing)
+        Dim e As New ExpenseAllocationForm(), p As New AllocationProcessForm()
+        Run(e, e.SelectAllCostsButton)
+        Dim before = Run(p, p.ProcessButton, p.MonthEdit, 2, p.AllocationMode622, 1, p.AllocationMode627, 1)
+        Using boxes As New MessageBoxes(), a As New AllocationForm(), x As New ExpenseAllocationForm(), c As New CostAllocationForm3()
+            a.Show() : x.Show() : c.Show()
+            For Each r As DataRow In CType(a.PnkGrid.DataSource, DataTable).Rows : r("He_so") = 0 : Next
+            a.ProcessButton.PerformClick()
+            x.ListCostsButton.PerformClick() : x.ProjectMarkCheck.Checked = True
+            For Each r As DataRow In CType(x.ProjectGrid.DataSource, DataTable).Rows : r("Chon") = False : Next
+            x.SelectAllCostsButton.PerformClick()
+            For Each r As DataRow In CType(c.ProjectGrid.DataSource, DataTable).Rows : r("Ty_le") = 0 : Next
+            c.ProcessAllocationButton.PerformClick()
+            Assert.Equal(3, boxes.Texts.Count)
+        End Using
+        Assert.Equal(before, Lines())
+        Assert.Equal(100D, CDec(TestDatabase.Scalar("SELECT SUM(Ty_le) FROM Dm_dtgt")))
+    End Sub
+
+    <Fact>
+    Public Sub SecondAllocationKeepsThePrepaidExpensesLines()
+        Seed()
+        Line(#1/10/2026#, "242", "111", 1200000, Nothing)
+        Dim x As New ExpenseAllocationForm()
+        Run(x, x.SelectAllCostsButton)
+        Dim p As New AllocationProcessForm(), p2 As New AllocationProcessForm()
+        Dim first = Run(p, p.ProcessButton, p.MonthEdit, 2, p.AllocationMode622, 1, p.AllocationMode627, 1)
+        Assert.Contains("627/242 CT1 72000", first)
+        Assert.Equal(first, Run(p2, p2.ProcessButton, p2.MonthEdit, 2, p2.AllocationMode622, 1, p2.AllocationMode627, 1))
+    End Sub
+
+    <Fact>
     Public Sub AllocationWithoutDirectMaterialIsRefused()
         Seed(False)
         Dim f As New AllocationProcessForm()
