@@ -26,7 +26,6 @@ Public Class ChargeReportFormTests
         TestDatabase.Create()
         Dim folder = NewExcelFolder()
         G.Von_bang_ngay = #12/31/2026#
-        TestDatabase.Exec("INSERT INTO tb_nh_thuong_mai (ma_nh_thuong_mai, ten_nh_thuong_mai, hang_muc) VALUES ('818', N'Cơ quan 818', 'CO_QUAN')")
         TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('334', N'Lương'), ('621', N'NVL'), ('622', N'Nhân công'), ('627', N'Sản xuất chung')")
         TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PC', '1', @p0, '622', '334', 8000000), ('PC', '2', @p0, '627', '334', 5600000)", #12/20/2026#)
         Using f As New ChargeReportForm()
@@ -35,7 +34,7 @@ Public Class ChargeReportFormTests
             f._txt_tu_ngay.Text = #12/1/2026# : f._txt_den_ngay.Text = #12/31/2026# : f._txt_dstk_chiphi.Text = "621;622;627"
             f.CmdOK.PerformClick()
         End Using
-        Dim text = WorkbookText(IO.Path.Combine(folder, "8612.xls"))
-        Assert.Contains("|Phanbochiphitrongthangnay|622|334|8000000|627|334|5600000|", text)
+        Dim text = WorkbookText(IO.Path.Combine(folder, "so_chi_phi 12-2026.xls"))
+        Assert.Contains("|Phanbochiphitrongthangnay|622|334|8000000|627|334|5600000", text)
     End Sub
 End Class

@@ -83,7 +83,7 @@ Public Module UiExcel
     ''' <summary>
     ''' The monthly cost ledger in Excel: the unit's name and address, the month and period, the accounts,
     ''' the grids that fill_to_Grid_vw filled (GridControl1, GridControl2), the place and date; saved as
-    ''' the template's file name. Progress runs to its end.
+    ''' the template's file name (a unit without one: "so_chi_phi month-year.xls"). Progress runs to its end.
     ''' </summary>
     Public Sub THUC_HIEN_IN_1_THANG(ByVal toDate As String, ByVal accounts As String, ByVal fromDate As String, ByVal year As String, ByVal month As String, ByVal progress As DevExpress.XtraEditors.ProgressBarControl, ByVal printDate As String, ByRef book As Excel.Workbook, ByVal unitName As String, ByVal template As String, ByVal placeAndDate As String, ByVal unitCode As String, ByVal address As String)
         Dim xl As Excel.Application = Nothing
@@ -104,7 +104,7 @@ Public Module UiExcel
             End If
         Next
         ws.Cells(row, 1).Value = placeAndDate
-        SaveBook(book, template)
+        SaveBook(book, If(template, "so_chi_phi " & month & "-" & year & ".xls"))
         progress.Position = progress.Properties.Maximum
     End Sub
 End Module
