@@ -32,7 +32,7 @@ namespace Infragistics.Win
         public void AddRange(ValueListItem[] items) { foreach (var i in items) Add(i); }
     }
 
-    /// <summary>Value of a combo: the selected item's data value (ValueListItem, or ValueMember of a bound row), else the typed text.</summary>
+    /// <summary>Value of a combo: the data value (ValueListItem, or ValueMember of a bound row) of the item selected or whose text is shown (Mono's list drops the index when an item is picked by keys), else the typed text.</summary>
     internal static class ComboValue
     {
         static object Of(ComboBox c, object item)
@@ -42,7 +42,7 @@ namespace Infragistics.Win
             var p = item == null || string.IsNullOrEmpty(c.ValueMember) ? null : TypeDescriptor.GetProperties(item)[c.ValueMember];
             return p == null ? item : p.GetValue(item);
         }
-        internal static object Get(ComboBox c) { return c.SelectedIndex >= 0 ? Of(c, c.SelectedItem) : (c.Text.Length == 0 ? null : c.Text); }
+        internal static object Get(ComboBox c) { int i = c.SelectedIndex >= 0 || c.Text.Length == 0 ? c.SelectedIndex : c.FindStringExact(c.Text); return i >= 0 ? Of(c, c.Items[i]) : (c.Text.Length == 0 ? null : c.Text); }
         internal static void Set(ComboBox c, object value)
         {
             for (int i = 0; i < c.Items.Count; i++)

@@ -89,6 +89,21 @@ Public Class PayrollTests
     End Sub
 
     <Fact>
+    Public Sub MonthlyPayrollTakesTheLinesOfTheTypePickedByKeys()
+        Seed()
+        NewExcelFolder()
+        Line("TV", 3, "NV01", 4000000D, 1D) : Line("VP", 3, "NV03", 9000000D, 1D)
+        Using f As New PayrollMonthForm(), boxes As New MessageBoxes()
+            f.Show()
+            f.PayrollTypeCombo.SelectedIndex = 0
+            ' The Enter that picks it from the list reaches Mono's text box of the combo, which drops the index.
+            Raise(CType(GetType(ComboBox).GetField("textbox_ctrl", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f.PayrollTypeCombo), Control), "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+            f.OkButton.PerformClick()
+        End Using
+        Assert.Contains("Nguyễn An", Book("Bang_luong_TV_2026_3"))
+    End Sub
+
+    <Fact>
     Public Sub DepartmentPayrollTakesTheSelectedDepartmentsAndRefusesNone()
         Seed()
         NewExcelFolder()
