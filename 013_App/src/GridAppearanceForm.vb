@@ -74,6 +74,7 @@ Public NotInheritable Class GridAppearanceForm
         Target.DefaultCellStyle.Font = New Font(Target.Font.FontFamily, Size(GridFontSizeEdit))
         Target.DefaultCellStyle.SelectionBackColor = FocusRowBackColor1.Color : Target.DefaultCellStyle.SelectionForeColor = FocusRowTextColor.Color
         If Val(RowHeightEdit.Text) > 0 Then Target.RowTemplate.Height = CInt(Val(RowHeightEdit.Text))
+        For Each r As DataGridViewRow In Target.Rows : r.Height = Target.RowTemplate.Height : Next
         Target.Invalidate()
     End Sub
 

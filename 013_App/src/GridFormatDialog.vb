@@ -75,6 +75,7 @@ Partial Public Class GridFormatDialog
             End If
         End If
         If CInt(RowHeightEditor.Value) > 0 Then g.RowTemplate.Height = CInt(RowHeightEditor.Value)
+        For Each r As DataGridViewRow In g.Rows : r.Height = g.RowTemplate.Height : Next
         g.DefaultCellStyle.Font = New Font(g.Font.FontFamily, size(FontSizeEditor))
         g.ColumnHeadersDefaultCellStyle.Font = New Font(g.Font.FontFamily, size(HeaderFontSizeEditor), FontStyle.Bold)
         pick(GridTextColorEditor, Sub(c) g.DefaultCellStyle.ForeColor = c) : pick(GridBackColorEditor, Sub(c) g.DefaultCellStyle.BackColor = c)
