@@ -294,7 +294,7 @@ Partial Public NotInheritable Class RibbonForm
         Wire(Bar_CongCu_18, "ColumnMergeForm")
         Wire(Bar_CongCu_19, "ColumnFilterForm2")
         Wire(Bar_CongCu_20, "SearchForm")
-        Wire(Bar_CongCu_21, "PagedDataView")
+        AddHandler Bar_CongCu_21.ItemClick, AddressOf MenuItem_ItemClick
         Wire(Bar_congcu_01_01, "ColumnSelectForm")
         Wire(Bar_congcu_01_02, "ColumnFilterForm")
         Wire(Bar_congcu_01_03, "ColumnFilterEditorForm")
@@ -334,6 +334,8 @@ Partial Public NotInheritable Class RibbonForm
             OpenContractLedger()
         ElseIf e.Item Is Bar_CongCu_01 Then
             MenuForms.StartConvertDB()
+        ElseIf e.Item Is Bar_CongCu_21 Then
+            OpenPagedDataView()
         Else
             MenuForms.Run(e.Item)
         End If
@@ -346,6 +348,13 @@ Partial Public NotInheritable Class RibbonForm
         report.Controls.Add(grid)
         report.Show()
         Call New ReportPrintForm9().loadform("so_cai_chi_tiet_doanh_thu", report, grid)
+    End Sub
+
+    ' The paged view (a UserControl) of the table chosen in the table list, in a window of its own.
+    Private Sub OpenPagedDataView()
+        Dim f As New Form With {.Text = Bar_CongCu_21.Caption, .Size = New Size(780, 480)}
+        f.Controls.Add(New PagedDataView With {.Dock = DockStyle.Fill})
+        f.Show()
     End Sub
 
     ''' <summary>

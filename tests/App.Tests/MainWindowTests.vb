@@ -105,6 +105,28 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub PagedDataViewShowsTheTableChosenInTheTableListAPageAtATime()
+        WithMainWindow(
+            Sub(m)
+                TestDatabase.Exec("INSERT INTO dmvt (Ma_vt, Ten_vt) VALUES ('VT1', N'A'), ('VT2', N'B'), ('VT3', N'C'), ('VT4', N'D'), ('VT5', N'E')")
+                strActiveServerTable = "[localhost].[x].[dbo].[dmvt]"
+                m.Bar_CongCu_21.PerformClick()
+                Dim v = Application.OpenForms.Cast(Of Form)().SelectMany(Function(f) f.Controls.OfType(Of PagedDataView)()).Single()
+                Dim codes = Function() String.Join(",", CType(v.GridControl.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) r("Ma_vt")))
+                Assert.Equal({"dmvt", "Tổng số dòng: 5", "VT1,VT2,VT3,VT4,VT5"}, {v.TableNameLabel.Text, v.RowsTotalLabel.Text, codes()})
+                v.RowNumberEdit.Text = "2"
+                v.FirstPageButton.PerformClick() : v.NextPageButton.PerformClick()
+                Assert.Equal({"VT3,VT4", "2", "3", "3"}, {codes(), v.CurrentPageEdit.Text, v.TotalPagesEdit.Text, v.CurrentRowEdit.Text})
+                v.LastRowButton.PerformClick()
+                Assert.Equal({"VT5", "3", "5"}, {codes(), v.CurrentPageEdit.Text, v.CurrentRowEdit.Text})
+                v.PreviousPageButton.PerformClick()
+                Assert.Equal("VT3,VT4", codes())
+                v.ShowAllButton.PerformClick()
+                Assert.Equal({"VT1,VT2,VT3,VT4,VT5", "1"}, {codes(), v.TotalPagesEdit.Text})
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ExitClosesTheProgramsWindows()
         WithMainWindow(
             Sub(m)
