@@ -76,7 +76,15 @@ namespace DevExpress.XtraGrid
         public event KeyEventHandler ProcessGridKey;
         KeyEventArgs _last;
         bool GridKey(KeyEventArgs e) { if (e != _last) { _last = e; ProcessGridKey?.Invoke(this, e); } return e.Handled; }
-        protected override bool ProcessDataGridViewKey(KeyEventArgs e) => GridKey(e) || base.ProcessDataGridViewKey(e);
+        // Mono's CancelEdit (Escape in a cell) drops the cell's text box while it has the focus, so that the next keys reach
+        // no control: the grid takes the focus back.
+        protected override bool ProcessDataGridViewKey(KeyEventArgs e)
+        {
+            if (GridKey(e)) return true;
+            bool done = base.ProcessDataGridViewKey(e);
+            if (done && !IsCurrentCellInEditMode && !Focused) Focus();
+            return done;
+        }
         protected override void OnKeyDown(KeyEventArgs e) { if (GridKey(e)) return; base.OnKeyDown(e); _view?.RaiseKey(e); }
         protected override void OnDoubleClick(EventArgs e) { base.OnDoubleClick(e); _view?.RaiseDoubleClick(e); }
         protected override void OnClick(EventArgs e) { base.OnClick(e); _view?.RaiseClick(e); }

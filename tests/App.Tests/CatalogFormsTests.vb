@@ -27,6 +27,37 @@ Public Class CatalogFormsTests
         Assert.Equal("Thứ nhất|Thứ hai", String.Join("|", TestDatabase.Table("SELECT * FROM " & table & " ORDER BY " & key).Rows.Cast(Of DataRow)().Select(Function(r) r(1))))
     End Sub
 
+    ''' <summary>A key as Mono's message loop hands it to the grid or the text box its cells are edited in, whichever has the focus (none: the key is lost).</summary>
+    Private Shared Sub KeyToFocus(ByVal g As DataGridView, ByVal key As Keys)
+        Dim target = {CType(g, Control)}.Concat(g.Controls.Cast(Of Control)()).FirstOrDefault(Function(c) c.Focused)
+        If target Is Nothing Then Return
+        Dim m = Message.Create(target.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+        If Not target.PreProcessMessage(m) Then GetType(Control).GetMethod("ProcessKeyMessage", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {m})
+    End Sub
+
+    ''' <summary>Delete on a row asks and deletes it, also after an edit of a cell is cancelled with Escape; the table keeps the others.</summary>
+    <Theory>
+    <InlineData("ProductGroupForm", "dmnhomvt", "Ma_nhom")>
+    <InlineData("StockGroupForm", "bDanhMucMaKhoHang", "MK_Kho")>
+    <InlineData("CostCenterForm", "Khoan_muc_cp", "Ma_kmcp")>
+    Public Sub GridCatalogDeletesTheRowAskedForByTheDeleteKey(form As String, table As String, key As String)
+        Seed()
+        TestDatabase.Exec("INSERT INTO " & table & " (" & key & ") VALUES ('A1'), ('B2')")
+        Dim f = CType(Activator.CreateInstance(GetType(AccountEntryForm).Assembly.GetType("App." & form)), Form)
+        Using boxes As New MessageBoxes()
+            f.Show()
+            Dim g = CType(f.Controls(0), DevExpress.XtraGrid.GridControl)
+            g.Focus()
+            g.CurrentCell = g(1, 1)
+            g.BeginEdit(True)
+            KeyToFocus(g, Keys.Escape)
+            KeyToFocus(g, Keys.Delete)
+            Assert.Equal({"Xóa B2?"}, boxes.Texts)
+            f.Close()
+        End Using
+        Assert.Equal("A1", TestDatabase.Scalar("SELECT " & key & " FROM " & table))
+    End Sub
+
     <Fact>
     Public Sub GridCatalogWithARepeatedOrEmptyCodeStaysOpenAndSavesNothing()
         Seed()
