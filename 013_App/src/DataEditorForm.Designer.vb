@@ -27,7 +27,7 @@ Partial Class DataEditorForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        TitleLabel = New UltraLabel() : ItemGrid = New DataGridView() : UpdateButton = New UltraButton() : ExitButton = New UltraButton()
+        TitleLabel = New UltraLabel() : ItemGrid = New DevExpress.XtraGrid.GridControl() With {.AllowUserToAddRows = True, .AllowUserToDeleteRows = True} : UpdateButton = New UltraButton() : ExitButton = New UltraButton()
         SuspendLayout()
         TitleLabel.Bounds = New Rectangle(12, 8, 560, 22)
         TitleLabel.Font = New Font("Tahoma", 10!, FontStyle.Bold)

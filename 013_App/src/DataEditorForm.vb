@@ -29,14 +29,14 @@ Public NotInheritable Class DataEditorForm
         SQLDataAdapter = New SqlDataAdapter(SqlCommand)
         cmBuilder.DataAdapter = SQLDataAdapter
         SQLDataAdapter.Fill(table)
-        ItemGrid.DataSource = table
+        CType(ItemGrid, DevExpress.XtraGrid.GridControl).DataSource = table
         TitleLabel.Text = "Bảng " & strBanggoc
     End Sub
 
     ''' <summary>Writes the grid's added, changed and deleted rows back to the table.</summary>
     Private Sub UpdateButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles UpdateButton.Click
         If SQLDataAdapter Is Nothing Then Return
-        ItemGrid.EndEdit()
+        CatEndEdit(CType(ItemGrid, DevExpress.XtraGrid.GridControl))
         MsgBox("Đã cập nhật " & SQLDataAdapter.Update(table) & " dòng.", MsgBoxStyle.Information)
     End Sub
 

@@ -86,6 +86,18 @@ namespace DevExpress.XtraGrid
             return done;
         }
         protected override void OnKeyDown(KeyEventArgs e) { if (GridKey(e)) return; base.OnKeyDown(e); _view?.RaiseKey(e); }
+        // Mono adds a bound row as soon as its new row is entered, and moves off that row while it removes it, which cancels
+        // the add and runs a second one: a blank row is added and the next new row is left unbound, its cells refused. Instead
+        // the row is added to the list as the new row's first cell is edited (Mono puts it above the new row and moves onto it).
+        protected override void OnUserAddedRow(DataGridViewRowEventArgs e) { if (base.DataSource == null) base.OnUserAddedRow(e); }
+        protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e)
+        {
+            base.OnCellBeginEdit(e);
+            if (e.Cancel || base.DataSource == null || e.RowIndex != NewRowIndex) return;
+            e.Cancel = true;
+            ((CurrencyManager)BindingContext[base.DataSource, base.DataMember]).AddNew();
+            BeginEdit(true);
+        }
         protected override void OnDoubleClick(EventArgs e) { base.OnDoubleClick(e); _view?.RaiseDoubleClick(e); }
         protected override void OnClick(EventArgs e) { base.OnClick(e); _view?.RaiseClick(e); }
     }
@@ -199,10 +211,23 @@ namespace DevExpress.XtraGrid.Views.Base
         public void Clear() { foreach (var c in _view.Columns) c.FilterInfo = null; }
     }
 
+    /// <summary>A view's rows. Mono's DataView raises ItemAdded again as a new row is committed, which would show the row twice: an
+    /// ItemAdded that adds no row is dropped.</summary>
+    internal sealed class ViewSource : BindingSource
+    {
+        int _count;
+        protected override void OnListChanged(ListChangedEventArgs e)
+        {
+            if (e.ListChangedType == ListChangedType.ItemAdded && Count == _count) return;
+            _count = Count;
+            base.OnListChanged(e);
+        }
+    }
+
     /// <summary>Rows of the data source (row handle = position in the filtered, sorted list) and the columns shown.</summary>
     public partial class ColumnView : BaseView
     {
-        internal readonly BindingSource Source = new BindingSource();
+        internal readonly BindingSource Source = new ViewSource();
         string _baseFilter; int _prev = GridControl.InvalidRowHandle;
         public ColumnView()
         {

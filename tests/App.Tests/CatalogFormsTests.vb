@@ -58,6 +58,26 @@ Public Class CatalogFormsTests
         Assert.Equal("A1", TestDatabase.Scalar("SELECT " & key & " FROM " & table))
     End Sub
 
+    ''' <summary>Two rows typed in the grid's new row, Tab after each cell, are saved as Escape closes the form.</summary>
+    <Fact>
+    Public Sub GridCatalogSavesTwoRowsTypedInItsNewRow()
+        Seed()
+        Using f As New ProductGroupForm(), boxes As New MessageBoxes()
+            f.Show()
+            Dim g = f.GridControl
+            g.Focus()
+            g.CurrentCell = g(0, g.NewRowIndex)
+            For Each typed In {"N1", "Một", "N2", "Hai"}
+                g.BeginEdit(True)
+                g.EditingControl.Text = typed
+                KeyToFocus(g, Keys.Tab)
+            Next
+            KeyToFocus(g, Keys.Escape)
+            Assert.True(f.IsDisposed)
+        End Using
+        Assert.Equal("N1 Một|N2 Hai", String.Join("|", TestDatabase.Table("SELECT Ma_nhom, Ten_nhom FROM dmnhomvt ORDER BY Ma_nhom").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & r(1))))
+    End Sub
+
     <Fact>
     Public Sub GridCatalogWithARepeatedOrEmptyCodeStaysOpenAndSavesNothing()
         Seed()

@@ -34,7 +34,7 @@ Public Class ToolFormsTests
         End Using
         Using f As New DataEditorForm(), boxes As New MessageBoxes()
             f.Show()
-            Dim t = CType(f.ItemGrid.DataSource, DataTable)
+            Dim t = CType(CType(f.ItemGrid, DevExpress.XtraGrid.GridControl).DataSource, DataTable)
             t.Select("Ma_vt = 'VT02'")(0)("Ten_vt") = "Sắt cây"
             f.UpdateButton.PerformClick()
         End Using
