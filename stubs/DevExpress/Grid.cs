@@ -85,7 +85,16 @@ namespace DevExpress.XtraGrid
             if (done && !IsCurrentCellInEditMode && !Focused) Focus();
             return done;
         }
-        protected override void OnKeyDown(KeyEventArgs e) { if (GridKey(e)) return; base.OnKeyDown(e); _view?.RaiseKey(e); }
+        // A message box that a view's handler shows keeps the focus as it closes (Mono with no window manager), so that no
+        // further key reaches the form: the grid takes the focus back unless the handler opened a form.
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            if (GridKey(e)) return;
+            base.OnKeyDown(e);
+            int forms = Application.OpenForms.Count;
+            _view?.RaiseKey(e);
+            if (!IsDisposed && !Focused && Application.OpenForms.Count == forms) Focus();
+        }
         // Mono adds a bound row as soon as its new row is entered, and moves off that row while it removes it, which cancels
         // the add and runs a second one: a blank row is added and the next new row is left unbound, its cells refused. Instead
         // the row is added to the list as the new row's first cell is edited (Mono puts it above the new row and moves onto it).

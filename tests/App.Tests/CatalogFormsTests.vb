@@ -35,7 +35,7 @@ Public Class CatalogFormsTests
         If Not target.PreProcessMessage(m) Then GetType(Control).GetMethod("ProcessKeyMessage", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {m})
     End Sub
 
-    ''' <summary>Delete on a row asks and deletes it, also after an edit of a cell is cancelled with Escape; the table keeps the others.</summary>
+    ''' <summary>Delete on a row asks and deletes it, also after an edit of a cell is cancelled with Escape; Escape then closes the form, which saves the table.</summary>
     <Theory>
     <InlineData("ProductGroupForm", "dmnhomvt", "Ma_nhom")>
     <InlineData("StockGroupForm", "bDanhMucMaKhoHang", "MK_Kho")>
@@ -53,7 +53,8 @@ Public Class CatalogFormsTests
             KeyToFocus(g, Keys.Escape)
             KeyToFocus(g, Keys.Delete)
             Assert.Equal({"Xóa B2?"}, boxes.Texts)
-            f.Close()
+            KeyToFocus(g, Keys.Escape)
+            Assert.True(f.IsDisposed)
         End Using
         Assert.Equal("A1", TestDatabase.Scalar("SELECT " & key & " FROM " & table))
     End Sub
