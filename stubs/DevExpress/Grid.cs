@@ -98,13 +98,21 @@ namespace DevExpress.XtraGrid
         // Mono adds a bound row as soon as its new row is entered, and moves off that row while it removes it, which cancels
         // the add and runs a second one: a blank row is added and the next new row is left unbound, its cells refused. Instead
         // the row is added to the list as the new row's first cell is edited (Mono puts it above the new row and moves onto it).
-        protected override void OnUserAddedRow(DataGridViewRowEventArgs e) { if (base.DataSource == null) base.OnUserAddedRow(e); }
+        // Entering the new row moves the list's position past its end, which Mono keeps within the list by moving the current
+        // cell back onto the last row: it goes back to the new row.
+        protected override void OnUserAddedRow(DataGridViewRowEventArgs e)
+        {
+            if (base.DataSource == null) base.OnUserAddedRow(e);
+            else if (CurrentCellAddress.Y != NewRowIndex) CurrentCell = this[Math.Max(CurrentCellAddress.X, 0), NewRowIndex];
+        }
         protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e)
         {
             base.OnCellBeginEdit(e);
             if (e.Cancel || base.DataSource == null || e.RowIndex != NewRowIndex) return;
             e.Cancel = true;
-            ((CurrencyManager)BindingContext[base.DataSource, base.DataMember]).AddNew();
+            var rows = (CurrencyManager)BindingContext[base.DataSource, base.DataMember];
+            rows.AddNew();
+            rows.Position = rows.Count - 1;
             BeginEdit(true);
         }
         protected override void OnDoubleClick(EventArgs e) { base.OnDoubleClick(e); _view?.RaiseDoubleClick(e); }

@@ -63,6 +63,7 @@ Public Class CatalogFormsTests
     <Fact>
     Public Sub GridCatalogSavesTwoRowsTypedInItsNewRow()
         Seed()
+        TestDatabase.Exec("INSERT INTO dmnhomvt (Ma_nhom, Ten_nhom) VALUES ('A1', N'Không'), ('A2', N'Một không')")
         Using f As New ProductGroupForm(), boxes As New MessageBoxes()
             f.Show()
             Dim g = f.GridControl
@@ -76,7 +77,7 @@ Public Class CatalogFormsTests
             KeyToFocus(g, Keys.Escape)
             Assert.True(f.IsDisposed)
         End Using
-        Assert.Equal("N1 Một|N2 Hai", String.Join("|", TestDatabase.Table("SELECT Ma_nhom, Ten_nhom FROM dmnhomvt ORDER BY Ma_nhom").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & r(1))))
+        Assert.Equal("A1 Không|A2 Một không|N1 Một|N2 Hai", String.Join("|", TestDatabase.Table("SELECT Ma_nhom, Ten_nhom FROM dmnhomvt ORDER BY Ma_nhom").Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & r(1))))
     End Sub
 
     <Fact>
