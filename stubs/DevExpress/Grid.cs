@@ -76,8 +76,45 @@ namespace DevExpress.XtraGrid
         public event KeyEventHandler ProcessGridKey;
         KeyEventArgs _last;
         bool GridKey(KeyEventArgs e) { if (e != _last) { _last = e; ProcessGridKey?.Invoke(this, e); } return e.Handled; }
-        protected override bool ProcessDataGridViewKey(KeyEventArgs e) => GridKey(e) || base.ProcessDataGridViewKey(e);
-        protected override void OnKeyDown(KeyEventArgs e) { if (GridKey(e)) return; base.OnKeyDown(e); _view?.RaiseKey(e); }
+        // Mono's CancelEdit (Escape in a cell) drops the cell's text box while it has the focus, so that the next keys reach
+        // no control: the grid takes the focus back.
+        protected override bool ProcessDataGridViewKey(KeyEventArgs e)
+        {
+            if (GridKey(e)) return true;
+            bool done = base.ProcessDataGridViewKey(e);
+            if (done && !IsCurrentCellInEditMode && !Focused) Focus();
+            return done;
+        }
+        // A message box that a view's handler shows keeps the focus as it closes (Mono with no window manager), so that no
+        // further key reaches the form: the grid takes the focus back unless the handler opened a form.
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            if (GridKey(e)) return;
+            base.OnKeyDown(e);
+            int forms = Application.OpenForms.Count;
+            _view?.RaiseKey(e);
+            if (!IsDisposed && !Focused && Application.OpenForms.Count == forms) Focus();
+        }
+        // Mono adds a bound row as soon as its new row is entered, and moves off that row while it removes it, which cancels
+        // the add and runs a second one: a blank row is added and the next new row is left unbound, its cells refused. Instead
+        // the row is added to the list as the new row's first cell is edited (Mono puts it above the new row and moves onto it).
+        // Entering the new row moves the list's position past its end, which Mono keeps within the list by moving the current
+        // cell back onto the last row: it goes back to the new row.
+        protected override void OnUserAddedRow(DataGridViewRowEventArgs e)
+        {
+            if (base.DataSource == null) base.OnUserAddedRow(e);
+            else if (CurrentCellAddress.Y != NewRowIndex) CurrentCell = this[Math.Max(CurrentCellAddress.X, 0), NewRowIndex];
+        }
+        protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e)
+        {
+            base.OnCellBeginEdit(e);
+            if (e.Cancel || base.DataSource == null || e.RowIndex != NewRowIndex) return;
+            e.Cancel = true;
+            var rows = (CurrencyManager)BindingContext[base.DataSource, base.DataMember];
+            rows.AddNew();
+            rows.Position = rows.Count - 1;
+            BeginEdit(true);
+        }
         protected override void OnDoubleClick(EventArgs e) { base.OnDoubleClick(e); _view?.RaiseDoubleClick(e); }
         protected override void OnClick(EventArgs e) { base.OnClick(e); _view?.RaiseClick(e); }
     }
@@ -191,10 +228,23 @@ namespace DevExpress.XtraGrid.Views.Base
         public void Clear() { foreach (var c in _view.Columns) c.FilterInfo = null; }
     }
 
+    /// <summary>A view's rows. Mono's DataView raises ItemAdded again as a new row is committed, which would show the row twice: an
+    /// ItemAdded that adds no row is dropped.</summary>
+    internal sealed class ViewSource : BindingSource
+    {
+        int _count;
+        protected override void OnListChanged(ListChangedEventArgs e)
+        {
+            if (e.ListChangedType == ListChangedType.ItemAdded && Count == _count) return;
+            _count = Count;
+            base.OnListChanged(e);
+        }
+    }
+
     /// <summary>Rows of the data source (row handle = position in the filtered, sorted list) and the columns shown.</summary>
     public partial class ColumnView : BaseView
     {
-        internal readonly BindingSource Source = new BindingSource();
+        internal readonly BindingSource Source = new ViewSource();
         string _baseFilter; int _prev = GridControl.InvalidRowHandle;
         public ColumnView()
         {
