@@ -16,6 +16,7 @@ Public NotInheritable Class ImportForm
 
     Dim strBangCheDo3 As String
     Dim Con As SqlConnection
+    Dim fileRefused As Boolean
 
     Public Sub New()
         InitializeComponent()
@@ -122,9 +123,9 @@ Public NotInheritable Class ImportForm
     ''' The file's rows into the table named, as ExportForm writes them: tab-separated text, comma-separated
     ''' or XML (FileTypeOption), the column names first. The table is made anew from the file's columns (as
     ''' text) unless UseExistingTableCheck keeps it, its old rows then cleared or kept (AppendTypeOption).
-    ''' False, with a message, for a file without Ma_BN.
+    ''' A file without Ma_BN is refused with a message (fileRefused).
     ''' </summary>
-    Private Function Subcreate_Table_tempo_Insert(ByVal STR As String) As Boolean
+    Private Sub Subcreate_Table_tempo_Insert(ByVal STR As String)
         Dim t As New DataTable, table As String = QuoteSqlName(TableNameTextBox.Text)
         If FileTypeOption.SelectedIndex = 2 Then
             t.ReadXml(STR)
@@ -136,7 +137,8 @@ Public NotInheritable Class ImportForm
         End If
         If Not t.Columns.Contains("Ma_BN") Then
             MsgBox("Tệp " & STR & " không có cột Ma_BN: không nhập.", MsgBoxStyle.Exclamation)
-            Return False
+            fileRefused = True
+            Return
         End If
         Dim cols = t.Columns.Cast(Of DataColumn)().Select(Function(c) QuoteSqlName(c.ColumnName))
         If Not UseExistingTableCheck.Checked Then
@@ -156,24 +158,24 @@ Public NotInheritable Class ImportForm
             ProgressBar.Position += 1
         Next
         ProgressLabel.Text = "Đã nhập " & t.Rows.Count & " dòng vào " & table
-        Return True
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Opens the database named, takes the file into the table when one is named, and makes the temporary
-    ''' list [_OTHER_LIST] anew, dropping what the SELECT INTOs below create; False when the file is refused.
+    ''' list [_OTHER_LIST] anew, dropping what the SELECT INTOs below create; nothing more once the file is refused.
     ''' </summary>
-    Private Function CreateTabletemp() As Boolean
+    Private Sub CreateTabletemp()
         If Con IsNot Nothing Then Con.Dispose()
         Con = NewConnection(Txttendatabase.Text)
-        If PathTextBox.Text <> "" AndAlso Not Subcreate_Table_tempo_Insert(PathTextBox.Text) Then Return False
+        fileRefused = False
+        If PathTextBox.Text <> "" Then Subcreate_Table_tempo_Insert(PathTextBox.Text)
+        If fileRefused Then Return
         For Each t In {"_lenhlaymabn", "_MAHOA_LIST", "_OTHER_LIST"}
             AccessSQLReport("IF OBJECT_ID('" & t & "') IS NOT NULL DROP TABLE [" & t & "]", "", 0, Name)
         Next
         AccessSQLReport("CREATE TABLE [_OTHER_LIST] (Ma_BN nvarchar(255) NULL)", "", 0, Name)
         LoadQuestions()
-        Return True
-    End Function
+    End Sub
 
     ''' <summary>The temporary list: each Ma_BN of the table once.</summary>
     Private Sub INSERTwwwwwwww()
@@ -234,7 +236,8 @@ Public NotInheritable Class ImportForm
         ' schema to the default.
         Strxoa = Servername & ".." & "[_lenhlaymabn]"
 
-        If Not CreateTabletemp() Then Return
+        CreateTabletemp()
+        If fileRefused Then Return ' the refusal ends the import
         Call INSERTwwwwwwww()
         ' ROW_NUMBER, ordered by Ma_BN, is padded to six digits, so row 42 becomes 000042. Past
         ' 999999 rows RIGHT keeps only the last six digits, so row 1000000 gives 000000 again.

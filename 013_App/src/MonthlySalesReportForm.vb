@@ -105,8 +105,9 @@ Public NotInheritable Class MonthlySalesReportForm
     End Sub
 
     ''' <summary>
-    ''' Copies the dates, per-user table name, "print all" flags and sort text into form fields,
-    ''' then runs PR_sql, which reads them from there.
+    ''' Copies the dates, per-user table name, "print all" flags and sort text into form fields.
+    ''' PR_sql reads them from there.
+    ''' Then runs PR_sql.
     ''' </summary>
     Private Sub CmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
         Dim Pr_Dong_form_truoc As Boolean

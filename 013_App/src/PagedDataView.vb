@@ -19,10 +19,7 @@ Public NotInheritable Class PagedDataView
     Private Sub RefreshButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshButton.Click
         TableNameLabel.Text = If(ActiveTable() = "", "chọn bảng trong Danh sách bảng dữ liệu", ActiveTable())
         If ActiveTable() = "" Then Return
-        all = New DataTable(ActiveTable())
-        Using cn = NewConnection()
-            Call New SqlClient.SqlDataAdapter("SELECT * FROM [" & ActiveTable() & "]", cn).Fill(all)
-        End Using
+        all = AccQuery("SELECT * FROM [" & ActiveTable() & "]", {})
         RowsTotalLabel.Text = "Tổng số dòng: " & all.Rows.Count
         ShowPage(page)
     End Sub
