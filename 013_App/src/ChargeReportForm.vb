@@ -128,14 +128,14 @@ Public NotInheritable Class ChargeReportForm
 
         ' sodong is one less than the lookup's data source row count.
         sodong = Txt_Matk.Properties.GetDataSourceRowCount - 1
-        For i = 0 To sodong - 1
+        For i = 0 To sodong
 
             testtemp = Txt_Matk.Properties.View.GetRowCellValue(i, "ma_tk")
 
             ' The typed account list is split on ";" and then cleaned entry by entry.
             ten_phong_chuc_nang = Split(CStr(_txt_dstk_chiphi.Text), ";")
 
-            For arr = 0 To ten_phong_chuc_nang.Length - 3
+            For arr = 0 To ten_phong_chuc_nang.Length - 1
                 ' Dashes, colons and commas are stripped and the entry is trimmed before
                 ' comparing, so " 627-1: " matches "6271".
                 ten_phong_chuc_nang(arr) = Replace(ten_phong_chuc_nang(arr), "-", "")
@@ -149,7 +149,7 @@ Public NotInheritable Class ChargeReportForm
                 End If
             Next
 
-            If arr > ten_phong_chuc_nang.Length Then
+            If arr < ten_phong_chuc_nang.Length Then
                 dstk_chiphi = dstk_chiphi + testtemp + ";"
             End If
             Application.DoEvents()

@@ -20,6 +20,7 @@ Public NotInheritable Class PagedDataView
         TableNameLabel.Text = If(ActiveTable() = "", "chọn bảng trong Danh sách bảng dữ liệu", ActiveTable())
         If ActiveTable() = "" Then Return
         all = AccQuery("SELECT * FROM [" & ActiveTable() & "]", {})
+        MainGridView.Columns.Clear() ' the columns of the table chosen now, not the last one's
         RowsTotalLabel.Text = "Tổng số dòng: " & all.Rows.Count
         ShowPage(page)
     End Sub

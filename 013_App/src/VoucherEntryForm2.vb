@@ -91,7 +91,7 @@ Public NotInheritable Class VoucherEntryForm2
         End Try
     End Sub
 
-    ''' <summary>Saves the invoice's lines (code GT, working date) with their share of the tax. Refused: no goods amount, an unknown account, a locked date.</summary>
+    ''' <summary>Saves the invoice's lines (code GT, working date): the goods before the discount with the discount beside it, as the invoice form, and their share of the tax. Refused: no goods amount, an unknown account, a locked date.</summary>
     Private Sub OkButton_Click(sender As Object, e As EventArgs)
         Recalc(Nothing)
         If Tien_Hang_Truoc_KC1 <= 0 Then MsgBox("Nhập tiền hàng.", MsgBoxStyle.Exclamation) : TxtTienhang1.Focus() : Return
@@ -102,8 +102,8 @@ Public NotInheritable Class VoucherEntryForm2
         Dim tax1 = If(Tien_He_Thong = 0, 0, Math.Round(Tien_Thue * Tien_Hang_Sau_KC1 / Tien_He_Thong))
         Dim line = Function(i As Integer, amount As Double, disc As Double, tax As Double, note As String) New Dictionary(Of String, Object) From {
             {"ngay_ct", ngay}, {"kieu_ct", Text}, {"dien_giai", note}, {"tk_no", accs(i)}, {"tk_co", accs(i + 1)}, {"so_tien", amount}, {"chiet_khau", disc}, {"tien_thue", tax}}
-        Dim lines As New List(Of Dictionary(Of String, Object)) From {line(0, Tien_Hang_Sau_KC1, Tien_Hang_KC1, tax1, DescriptionEdit1.Text)}
-        If two Then lines.Add(line(2, Tien_Hang_Sau_KC2, Tien_Hang_KC2, Tien_Thue - tax1, DescriptionEdit2.Text))
+        Dim lines As New List(Of Dictionary(Of String, Object)) From {line(0, Tien_Hang_Truoc_KC1, Tien_Hang_KC1, tax1, DescriptionEdit1.Text)}
+        If two Then lines.Add(line(2, Tien_Hang_Truoc_KC2, Tien_Hang_KC2, Tien_Thue - tax1, DescriptionEdit2.Text))
         Dim so = VcNextNumber("GT")
         VcSave("GT", so, lines)
         MsgBox("Đã lưu chứng từ " & so & ".", MsgBoxStyle.Information)

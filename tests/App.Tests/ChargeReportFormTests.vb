@@ -26,15 +26,16 @@ Public Class ChargeReportFormTests
         TestDatabase.Create()
         Dim folder = NewExcelFolder()
         G.Von_bang_ngay = #12/31/2026#
-        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('334', N'Lương'), ('621', N'NVL'), ('622', N'Nhân công'), ('627', N'Sản xuất chung')")
-        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PC', '1', @p0, '622', '334', 8000000), ('PC', '2', @p0, '627', '334', 5600000)", #12/20/2026#)
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('152', N'NVL kho'), ('331', N'Phải trả'), ('334', N'Lương'), ('621', N'NVL'), ('622', N'Nhân công'), ('627', N'Sản xuất chung')")
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PC', '1', @p0, '622', '334', 8000000), ('PC', '2', @p0, '627', '334', 5600000), ('PN', '3', @p0, '152', '331', 9000000)", #12/20/2026#)
         Using f As New ChargeReportForm()
             f.Show()
-            Assert.Equal(5, f.Txt_Matk.Properties.GetDataSourceRowCount())
-            f._txt_tu_ngay.Text = #12/1/2026# : f._txt_den_ngay.Text = #12/31/2026# : f._txt_dstk_chiphi.Text = "621;622;627"
+            Assert.Equal(7, f.Txt_Matk.Properties.GetDataSourceRowCount())
+            f._txt_tu_ngay.Text = #12/1/2026# : f._txt_den_ngay.Text = #12/31/2026# : f._txt_dstk_chiphi.Text = "621; 62-2;627"
             f.CmdOK.PerformClick()
         End Using
         Dim text = WorkbookText(IO.Path.Combine(folder, "so_chi_phi 12-2026.xls"))
         Assert.Contains("|Phanbochiphitrongthangnay|622|334|8000000|627|334|5600000", text)
+        Assert.DoesNotContain("|152|331|", text) ' only the pairs of the accounts typed
     End Sub
 End Class

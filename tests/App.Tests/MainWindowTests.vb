@@ -123,6 +123,9 @@ Public Class MainWindowTests
                 Assert.Equal("VT3,VT4", codes())
                 v.ShowAllButton.PerformClick()
                 Assert.Equal({"VT1,VT2,VT3,VT4,VT5", "1"}, {codes(), v.TotalPagesEdit.Text})
+                strActiveServerTable = "[localhost].[x].[dbo].[dmnhomvt]"
+                v.RefreshButton.PerformClick()
+                Assert.Equal(CType(v.GridControl.DataSource, DataTable).Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName), v.MainGridView.Columns.Select(Function(c) c.FieldName))
             End Sub)
     End Sub
 

@@ -53,7 +53,7 @@ Public Class VoucherFormsTests
             Assert.Equal({"Đã lưu chứng từ GT0000000001."}, boxes.Texts)
         End Using
         Dim t = VoucherFormsTests.Lines("GT")
-        Assert.Equal({900000D, 100000D}, t.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("so_tien"))))
+        Assert.Equal({1000000D, 100000D}, t.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("so_tien")))) ' before the discount, as the invoice form
         Assert.Equal({90000D, 10000D}, t.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r("tien_thue"))))
         Assert.Equal(100000D, CDec(t.Rows(0)("chiet_khau")))
     End Sub
