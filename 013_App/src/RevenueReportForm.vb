@@ -38,6 +38,7 @@ Public Class RevenueReportForm
         AccFill(ContractLookUp, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong")
         AccFill(VoucherLookUp, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
         AccFill(CustomerGroupLookUp, "SELECT DISTINCT Nhom_Kh_char01 FROM dmkh WHERE Nhom_Kh_char01 <> '' ORDER BY Nhom_Kh_char01")
+        AccFill(ProductGroupLookUp, SqlItemGroups)
         RevenueAccountEditor.Items.AddRange(AccQuery(SqlRevenueAccounts, {}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
         DebitAccountEditor.Items.AddRange(AccQuery("SELECT Tk FROM dmtk WHERE Tk LIKE '11%' OR Tk LIKE '13%' ORDER BY Tk", {}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
         TemplateOptionSet.CheckedIndex = 0
@@ -48,7 +49,7 @@ Public Class RevenueReportForm
     End Sub
 
     Private Sub ListAllButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListAllButton.Click
-        For Each c In {PrintAllCustomersCheck, PrintAllContractsCheck, PrintAllVouchersCheck, PrintAllCustomerGroupsCheck}
+        For Each c In {PrintAllCustomersCheck, PrintAllContractsCheck, PrintAllVouchersCheck, PrintAllCustomerGroupsCheck, PrintAllProductGroupsCheck}
             c.Checked = True
         Next
     End Sub
@@ -66,11 +67,11 @@ Public Class RevenueReportForm
         If Not SbPeriod(FromDateEditor, ToDateEditor, d1, d2) Then Return
         Dim a = SbArgs(d1, d2), pick = Function(l As DevExpress.XtraEditors.GridLookUpEdit, all As CheckBox) If(all.Checked, "", AccValue(l))
         Dim w = SbSales & SbEq("c.tk_co", RevenueAccountEditor.Text, a, True) & SbEq("c.tk_no", DebitAccountEditor.Text, a, True) & SbEq("c.ma_kh", pick(CustomerLookUp, PrintAllCustomersCheck), a) &
-            SbEq("c.so_hop_dong", pick(ContractLookUp, PrintAllContractsCheck), a) & SbEq("k.Nhom_Kh_char01", pick(CustomerGroupLookUp, PrintAllCustomerGroupsCheck), a)
+            SbEq("c.so_hop_dong", pick(ContractLookUp, PrintAllContractsCheck), a) & SbEq("k.Nhom_Kh_char01", pick(CustomerGroupLookUp, PrintAllCustomerGroupsCheck), a) & SbEq("v.Ma_nhom", pick(ProductGroupLookUp, PrintAllProductGroupsCheck), a)
         Dim code = pick(VoucherLookUp, PrintAllVouchersCheck), period = AccPeriod(d1, d2, PrintDateEditor.Value)
         Select Case TemplateOptionSet.CheckedIndex
             Case 1 : AccReport("BÁO CÁO DOANH THU THEO MẶT HÀNG", period, SbTotals(code, "c.ma_vt", "v.Ten_vt", w, a), SbTotalColumns)
-            Case 2 : AccReport("BẢNG KÊ DOANH THU", period, SbLines(code, w, a), SbLineColumns)
+            Case 2 : AccReport("BẢNG KÊ DOANH THU", period, SbLines(code, w, a), SbColumns(PrintCustomerCheck, PrintContractCheck, PrintProductGroupCheck, PrintProjectCheck))
             Case Else : AccReport("BÁO CÁO DOANH THU THEO KHÁCH HÀNG", period, SbTotals(code, "c.ma_kh", "k.ten_kh", w, a), SbTotalColumns)
         End Select
     End Sub

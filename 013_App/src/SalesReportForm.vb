@@ -100,9 +100,9 @@ Partial Public NotInheritable Class SalesReportForm
         Dim w = SbSales & SbEq("c.ma_kh", CustomerCombo.Text, a) & SbEq("c.so_hop_dong", Cbo_So_hopdong.Text, a) & SbEq("c.tk_co", RevenueListCombo.Text, a, True)
         Dim period = AccPeriod(d1, d2, PrintDateEditor.Value)
         Select Case PrintTemplateOptions.CheckedIndex
-            Case 1 : AccReport("DOANH SỐ BÁN HÀNG THEO KHÁCH HÀNG", period, SbTotals(code, "c.ma_kh", "k.ten_kh", w, a), SbTotalColumns)
-            Case 2 : AccReport("DOANH SỐ BÁN HÀNG THEO MẶT HÀNG", period, SbTotals(code, "c.ma_vt", "v.Ten_vt", w, a), SbTotalColumns)
-            Case Else : AccReport("BẢNG KÊ BÁN HÀNG", period, SbLines(code, w, a), SbLineColumns)
+            Case 1 : AccReport("DOANH SỐ BÁN HÀNG THEO KHÁCH HÀNG", period, SbSort(SbTotals(code, "c.ma_kh", "k.ten_kh", w, a), SortTextEdit.Text, SbTotalColumns), SbTotalColumns)
+            Case 2 : AccReport("DOANH SỐ BÁN HÀNG THEO MẶT HÀNG", period, SbSort(SbTotals(code, "c.ma_vt", "v.Ten_vt", w, a), SortTextEdit.Text, SbTotalColumns), SbTotalColumns)
+            Case Else : AccReport("BẢNG KÊ BÁN HÀNG", period, SbSort(SbLines(code, w, a), SortTextEdit.Text, SbLineColumns), SbLineColumns)
         End Select
     End Sub
 

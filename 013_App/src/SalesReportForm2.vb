@@ -84,7 +84,7 @@ Public NotInheritable Class SalesReportForm2
         If Not SbPeriod(FromDateEditor, TxtDenNgay, d1, d2) Then Return
         Dim a = SbArgs(d1, d2), byDebit = PrintTemplateOptions.CheckedIndex = 1, key = If(byDebit, "c.tk_no", "c.tk_co")
         Dim w = SbSales & SbEq("c.ma_kh", CustomerCombo.Text, a) & SbEq("c.so_hop_dong", ContractCombo.Text, a) & SbEq("c.tk_co", RevenueListEditor.Text, a, True)
-        Dim t = SbTotals(VoucherCombo.Text.Trim(), key, "t.Ten_tk", w, a)
+        Dim t = SbSort(SbTotals(VoucherCombo.Text.Trim(), key, "t.Ten_tk", w, a), SortTextEdit.Text, SbTotalColumns)
         AccReport("DOANH SỐ BÁN HÀNG THEO " & If(byDebit, "TÀI KHOẢN NỢ", "TÀI KHOẢN DOANH THU"), AccPeriod(d1, d2, PrintDateEditor.Value), t, SbTotalColumns)
     End Sub
 

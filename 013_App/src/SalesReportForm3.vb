@@ -43,6 +43,7 @@ Public NotInheritable Class SalesReportForm3
         AccFill(ContractLookUp, "SELECT So_hop_dong, Ma_kh FROM Vc_hop_dong ORDER BY So_hop_dong")
         AccFill(CustomerLookUp, "SELECT Ma_kh, ten_kh FROM dmkh ORDER BY Ma_kh")
         AccFill(DocumentLookUp, "SELECT ma_ct, ten_ct FROM dmct ORDER BY ma_ct")
+        AccFill(GoodsGroupLookUp, SqlItemGroups)
         RevenueListCombo.Items.AddRange(AccQuery(SqlRevenueAccounts, {}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
         TemplateOptionSet.CheckedIndex = 0
     End Sub
@@ -52,7 +53,7 @@ Public NotInheritable Class SalesReportForm3
     End Sub
 
     Private Sub ListAllButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListAllButton.Click
-        For Each c In {PrintAllContractsCheck, PrintAllCustomersCheck, PrintAllDocumentsCheck}
+        For Each c In {PrintAllContractsCheck, PrintAllCustomersCheck, PrintAllDocumentsCheck, PrintAllGoodsGroupsCheck}
             c.Checked = True
         Next
     End Sub
@@ -66,11 +67,10 @@ Public NotInheritable Class SalesReportForm3
         Dim d1, d2 As Date
         If Not SbPeriod(FromDateEditor, ToDateEditor, d1, d2) Then Return
         Dim a = SbArgs(d1, d2), pick = Function(l As DevExpress.XtraEditors.GridLookUpEdit, all As CheckBox) If(all.Checked, "", AccValue(l))
-        Dim w = SbSales & " AND ISNULL(c.so_hop_dong, '') <> ''" & SbEq("c.so_hop_dong", pick(ContractLookUp, PrintAllContractsCheck), a) & SbEq("c.ma_kh", pick(CustomerLookUp, PrintAllCustomersCheck), a) & SbEq("c.tk_co", RevenueListCombo.Text, a, True)
+        Dim w = SbSales & " AND ISNULL(c.so_hop_dong, '') <> ''" & SbEq("c.so_hop_dong", pick(ContractLookUp, PrintAllContractsCheck), a) & SbEq("c.ma_kh", pick(CustomerLookUp, PrintAllCustomersCheck), a) & SbEq("c.tk_co", RevenueListCombo.Text, a, True) & SbEq("v.Ma_nhom", pick(GoodsGroupLookUp, PrintAllGoodsGroupsCheck), a)
         Dim code = pick(DocumentLookUp, PrintAllDocumentsCheck), period = AccPeriod(d1, d2, PrintDateEditor.Value)
         If TemplateOptionSet.CheckedIndex = 1 Then
-            Dim cols = SbLineColumns.Where(Function(c) Not ((c.StartsWith("ma_kh") OrElse c.StartsWith("ten_kh")) AndAlso Not PrintCustomerCheck.Checked) AndAlso Not (c.StartsWith("ma_vt") AndAlso Not PrintGoodsGroupCheck.Checked)).ToList()
-            If PrintContractCheck.Checked Then cols.Insert(2, "so_hop_dong|Hợp đồng|70")
+            Dim cols = SbColumns(PrintCustomerCheck, PrintContractCheck, Nothing, PrintProjectCheck).Where(Function(c) PrintGoodsGroupCheck.Checked OrElse Not c.StartsWith("ma_vt"))
             AccReport("BẢNG KÊ BÁN HÀNG THEO HỢP ĐỒNG", period, SbLines(code, w, a), cols.ToArray())
         Else
             AccReport("DOANH SỐ BÁN HÀNG THEO HỢP ĐỒNG", period, SbTotals(code, "c.so_hop_dong", "k.ten_kh", w, a), SbTotalColumns)

@@ -41,19 +41,21 @@ Public Class SalesBooksTests
     End Function
 
     <Fact>
-    Public Sub SalesReportListsTheMonthsGoodsLinesOrTotalsThemByCustomer()
+    Public Sub SalesReportListsTheMonthsGoodsLinesOrTotalsThemByCustomerInTheOrderTyped()
         Seed()
         Dim f As New SalesReportForm()
         Dim t = Print(f, f.OkButton)
         Assert.Equal({"HD0001", "HD0002", ""}, Col(t, "so_ct"))
         Assert.Equal({"550000", "110000", "660000"}, Col(t, "thanh_toan"))
         f = New SalesReportForm()
-        t = Print(f, f.OkButton, Sub() f.PrintTemplateOptions.CheckedIndex = 1)
-        Assert.Equal({"KH01|Công ty An|500000", "KH02|Công ty Bình|100000", "|Cộng|600000"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("Ma").ToString() & "|" & r("Ten").ToString() & "|" & CDec(r("so_tien")).ToString("0")))
+        t = Print(f, f.OkButton, Sub()
+                                     f.PrintTemplateOptions.CheckedIndex = 1 : f.SortTextEdit.Text = "Tiền hàng"
+                                 End Sub)
+        Assert.Equal({"KH02|Công ty Bình|100000", "KH01|Công ty An|500000", "|Cộng|600000"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("Ma").ToString() & "|" & r("Ten").ToString() & "|" & CDec(r("so_tien")).ToString("0")))
     End Sub
 
     <Fact>
-    Public Sub SalesByAccountTotalsEachRevenueAccountOfTheFilter()
+    Public Sub SalesByAccountTotalsEachRevenueAccountOfTheFilterInTheOrderTyped()
         Seed()
         Dim f As New SalesReportForm2()
         Dim t = Print(f, f.OkButton, Sub() f.MonthComboEditor.SelectedIndex = 3)
@@ -62,6 +64,8 @@ Public Class SalesBooksTests
         f = New SalesReportForm2()
         t = Print(f, f.OkButton, Sub() f.RevenueListEditor.Text = "5111")
         Assert.Equal({"5111|Doanh thu hàng hoá|100000", "|Cộng|100000"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("Ma").ToString() & "|" & r("Ten").ToString() & "|" & CDec(r("so_tien")).ToString("0")))
+        f = New SalesReportForm2()
+        Assert.Equal({"5111", "511", ""}, Col(Print(f, f.OkButton, Sub() f.SortTextEdit.Text = "so_tien"), "Ma"))
     End Sub
 
     <Fact>
@@ -74,20 +78,32 @@ Public Class SalesBooksTests
         End Using
     End Sub
     <Fact>
-    Public Sub SalesByContractTotalsEachContractOrListsTheContractsLinesWithTheColumnsChecked()
-        Seed()
+    Public Sub SalesByContractTotalsEachContractOfTheItemGroupOrListsTheContractsLinesWithTheColumnsChecked()
+        Seed() : ItemGroups()
         Dim f As New SalesReportForm3()
         Dim t = Print(f, f.OkButton, Sub() f.ToDateEditor.Value = #4/30/2026#)
         Assert.Equal({"HĐ-01|700000", "HĐ-02|100000", "|800000"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r("Ma").ToString() & "|" & CDec(r("so_tien")).ToString("0")))
         f = New SalesReportForm3()
+        Assert.Equal({"HĐ-02", ""}, Col(Print(f, f.OkButton, Sub() f.GoodsGroupLookUp.EditValue = "VL"), "Ma"))
+        f = New SalesReportForm3()
         t = Print(f, f.OkButton, Sub()
-                                     f.ToDateEditor.Value = #4/30/2026# : f.ContractLookUp.EditValue = "HĐ-01" : f.TemplateOptionSet.CheckedIndex = 1 : f.PrintContractCheck.Checked = True
+                                     f.ToDateEditor.Value = #4/30/2026# : f.ContractLookUp.EditValue = "HĐ-01" : f.TemplateOptionSet.CheckedIndex = 1 : f.PrintContractCheck.Checked = True : f.PrintProjectCheck.Checked = True
                                  End Sub)
         Assert.Equal({"HD0001", "HD0003", ""}, Col(t, "so_ct"))
-        Dim captions = CType(AccountForms.AccLastReport.Bands(1), DevExpress.XtraReports.UI.Band).Controls
-        Assert.Contains(captions, Function(c) c.Text = "Hợp đồng")
-        Assert.DoesNotContain(captions, Function(c) c.Text = "Khách hàng")
+        Assert.Equal({"CT01", "", ""}, Col(t, "ma_dtgt"))
+        Assert.Equal("Ngày|Số CT|Số HĐ|Hợp đồng|Công trình|SL|Tiền hàng|Chiết khấu|Thuế GTGT|Thanh toán", Captions())
     End Sub
+
+    ''' <summary>Two item groups, KL holding VT01 and VL holding VT02; the first invoice on project CT01.</summary>
+    Private Shared Sub ItemGroups()
+        TestDatabase.Exec("INSERT INTO dmnhomvt (Ma_nhom, Ten_nhom) VALUES ('KL', N'Kim loại'), ('VL', N'Vật liệu')")
+        TestDatabase.Exec("UPDATE dmvt SET Ma_nhom = CASE Ma_vt WHEN 'VT01' THEN 'KL' ELSE 'VL' END")
+        TestDatabase.Exec("UPDATE Ct SET ma_dtgt = 'CT01' WHERE so_ct = 'HD0001'")
+    End Sub
+
+    Private Shared Function Captions() As String
+        Return String.Join("|", CType(AccountForms.AccLastReport.Bands(1), DevExpress.XtraReports.UI.Band).Controls.Cast(Of DevExpress.XtraReports.UI.XRControl)().Select(Function(c) c.Text))
+    End Function
 
     <Fact>
     Public Sub RevenueReportTotalsTheRevenueAccountsSalesByCustomerGroup()
@@ -99,6 +115,24 @@ Public Class SalesBooksTests
         f = New RevenueReportForm()
         t = Print(f, f.OkButton, Sub() f.CustomerGroupLookUp.EditValue = "SI")
         Assert.Equal({"KH02", ""}, Col(t, "Ma"))
+    End Sub
+
+    <Fact>
+    Public Sub RevenueReportTakesTheItemGroupChosenOrAllAndListsTheColumnsChecked()
+        Seed() : ItemGroups()
+        Dim f As New RevenueReportForm()
+        Dim t = Print(f, f.OkButton, Sub()
+                                         Assert.Equal({"KL", "VL"}, Col(CType(f.ProductGroupLookUp.Properties.DataSource, DataTable), "Ma_nhom"))
+                                         f.ProductGroupLookUp.EditValue = "VL"
+                                     End Sub)
+        Assert.Equal({"KH02", ""}, Col(t, "Ma"))
+        f = New RevenueReportForm()
+        t = Print(f, f.OkButton, Sub()
+                                     f.ProductGroupLookUp.EditValue = "VL" : f.PrintAllProductGroupsCheck.Checked = True : f.TemplateOptionSet.CheckedIndex = 2
+                                     For Each c In {f.PrintCustomerCheck, f.PrintContractCheck, f.PrintProductGroupCheck, f.PrintProjectCheck} : c.Checked = True : Next
+                                 End Sub)
+        Assert.Equal({"KH01|HĐ-01|KL|CT01", "KH02|HĐ-02|VL|"}, t.Rows.Cast(Of DataRow)().Take(2).Select(Function(r) String.Join("|", {"ma_kh", "so_hop_dong", "Ma_nhom", "ma_dtgt"}.Select(Function(c) r(c).ToString()))))
+        Assert.Equal("Ngày|Số CT|Số HĐ|Mã KH|Khách hàng|Mã hàng|Hợp đồng|Nhóm hàng|Công trình|SL|Tiền hàng|Chiết khấu|Thuế GTGT|Thanh toán", Captions())
     End Sub
 
     <Fact>

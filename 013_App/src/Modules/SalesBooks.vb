@@ -23,8 +23,27 @@ Friend Module SalesBooks
     ''' <summary>The goods lines of the invoices (code maCt, HD when empty) under the conditions, with the customer's, the item's and the account's (t) names, and a total row.</summary>
     Friend Function SbLines(ByVal maCt As String, ByVal where As String, ByVal args As List(Of Object)) As DataTable
         Dim t = AccQuery("SELECT c.ngay_ct, c.so_ct, c.so_hoadon, c.serial_hd, c.ma_kh, k.ten_kh, c.so_hop_dong, c.ma_vt, v.Ten_vt, c.ma_kho, c.dien_giai, c.tk_no, c.tk_co, c.so_luong, c.so_tien, c.chiet_khau, c.tien_thue," &
-            " c.so_tien - c.chiet_khau + c.tien_thue AS thanh_toan" & String.Format(Lines, "c.tk_co") & SbEq("c.ma_ct", If(maCt = "", "HD", maCt), args) & where & " ORDER BY c.ngay_ct, c.so_ct, c.Id", args)
+            " c.so_tien - c.chiet_khau + c.tien_thue AS thanh_toan, v.Ma_nhom, c.ma_dtgt" & String.Format(Lines, "c.tk_co") & SbEq("c.ma_ct", If(maCt = "", "HD", maCt), args) & where & " ORDER BY c.ngay_ct, c.so_ct, c.Id", args)
         Return SbTotalRow(t, "ten_kh")
+    End Function
+
+    ''' <summary>The line columns, the customer's only when its box is checked, and after the item the contract, item group and project columns whose box (or Nothing) is checked.</summary>
+    Friend Function SbColumns(ByVal customer As CheckBox, ParamArray more As CheckBox()) As String()
+        Dim cols = SbLineColumns.Where(Function(c) customer.Checked OrElse Not c.Contains("_kh|")).ToList()
+        cols.InsertRange(cols.FindIndex(Function(c) c.StartsWith("so_luong")), {"so_hop_dong|Hợp đồng|70", "Ma_nhom|Nhóm hàng|60", "ma_dtgt|Công trình|60"}.Where(Function(c, i) more(i) IsNot Nothing AndAlso more(i).Checked))
+        Return cols.ToArray()
+    End Function
+
+    ''' <summary>The rows ordered by the column typed (its name or caption among cols), the total row kept last; as they were when it is none of them.</summary>
+    Friend Function SbSort(ByVal t As DataTable, ByVal typed As String, ByVal cols As String()) As DataTable
+        Dim c = cols.Select(Function(x) x.Split("|"c)).FirstOrDefault(Function(x) typed.Trim() <> "" AndAlso (x(0).Equals(typed.Trim(), StringComparison.OrdinalIgnoreCase) OrElse x(1).Equals(typed.Trim(), StringComparison.OrdinalIgnoreCase)))
+        If c Is Nothing Then Return t
+        Dim total = t.Rows(t.Rows.Count - 1).ItemArray
+        t.Rows.RemoveAt(t.Rows.Count - 1)
+        t.DefaultView.Sort = c(0)
+        t = t.DefaultView.ToTable()
+        t.Rows.Add(total)
+        Return t
     End Function
 
     ''' <summary>The goods lines summed by key (name beside it) under the conditions, and a total row.</summary>
@@ -84,4 +103,6 @@ Friend Module SalesBooks
 
     ''' <summary>The revenue accounts (511...) of the chart.</summary>
     Friend Const SqlRevenueAccounts As String = "SELECT Tk, Ten_tk FROM dmtk WHERE Tk LIKE '511%' ORDER BY Tk"
+    ''' <summary>The item groups (dmnhomvt) of the catalog.</summary>
+    Friend Const SqlItemGroups As String = "SELECT Ma_nhom, Ten_nhom FROM dmnhomvt ORDER BY Ma_nhom"
 End Module
