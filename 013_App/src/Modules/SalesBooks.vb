@@ -30,7 +30,7 @@ Friend Module SalesBooks
     ''' <summary>The line columns, the customer's only when its box is checked, and after the item the contract, item group and project columns whose box (or Nothing) is checked.</summary>
     Friend Function SbColumns(ByVal customer As CheckBox, ParamArray more As CheckBox()) As String()
         Dim cols = SbLineColumns.Where(Function(c) customer.Checked OrElse Not c.Contains("_kh|")).ToList()
-        cols.InsertRange(cols.FindIndex(Function(c) c.StartsWith("so_luong")), {"so_hop_dong|Hợp đồng|70", "Ma_nhom|Nhóm hàng|60", "ma_dtgt|Công trình|60"}.Where(Function(c, i) more(i) IsNot Nothing AndAlso more(i).Checked))
+        cols.InsertRange(cols.FindIndex(Function(c) c.StartsWith("so_luong")), {"so_hop_dong|Hợp đồng|70", "Ma_nhom|Nhóm hàng|70", "ma_dtgt|Công trình|70"}.Where(Function(c, i) more(i) IsNot Nothing AndAlso more(i).Checked))
         Return cols.ToArray()
     End Function
 
