@@ -239,11 +239,11 @@ Friend Module AccountForms
 
     ''' <summary>
     ''' The ledger's rows (v_so_cai s, partner d) from d1 to d2 under the condition where (values in args), ordered as
-    ''' asked; with opening, the balance before d1 first and the running balance Du; a total row last.
+    ''' asked; with opening, the balance before d1 first and the running balance Du; a total row last. more: further columns (", expr AS name").
     ''' </summary>
-    Friend Function AccLedger(ByVal d1 As Date, ByVal d2 As Date, ByVal where As String, ByVal args As List(Of Object), ByVal nt As Boolean, ByVal opening As Boolean, Optional ByVal order As String = "s.ngay_ct, s.so_ct") As DataTable
+    Friend Function AccLedger(ByVal d1 As Date, ByVal d2 As Date, ByVal where As String, ByVal args As List(Of Object), ByVal nt As Boolean, ByVal opening As Boolean, Optional ByVal order As String = "s.ngay_ct, s.so_ct", Optional ByVal more As String = "") As DataTable
         Dim sfx = If(nt, "_nt", ""), a1 = AccArg(args, d1), a2 = AccArg(args, d2)
-        Dim t = AccQuery("SELECT s.ngay_ct, s.so_ct, s.ma_ct, s.dien_giai, s.Tk, s.Tk_du, s.Ma_dtpn, d.Ten_dtpn, s.ma_kh, s.so_hop_dong, s.so_hoadon, s.nguoigiao, s.nguoi_lap, s.ma_vt, s.ma_kho, s.Sl_no, s.Sl_co, s.Ps_no" & sfx & " AS Ps_no, s.Ps_co" & sfx & " AS Ps_co, 0.0 AS Du" &
+        Dim t = AccQuery("SELECT s.ngay_ct, s.so_ct, s.ma_ct, s.dien_giai, s.Tk, s.Tk_du, s.Ma_dtpn, d.Ten_dtpn, s.ma_kh, s.so_hop_dong, s.so_hoadon, s.nguoigiao, s.nguoi_lap, s.ma_vt, s.ma_kho, s.Sl_no, s.Sl_co, s.Ps_no" & sfx & " AS Ps_no, s.Ps_co" & sfx & " AS Ps_co, 0.0 AS Du" & more &
             " FROM v_so_cai s LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn WHERE s.ngay_ct >= " & a1 & " AND s.ngay_ct <= " & a2 & where & " ORDER BY " & order, args)
         For Each c As DataColumn In t.Columns
             c.ReadOnly = False : c.AllowDBNull = True
@@ -265,13 +265,13 @@ Friend Module AccountForms
     ''' <summary>
     ''' Balances grouped by key (v_so_cai s, joined as asked) up to d2 under the condition where: opening (before d1),
     ''' debit (less the discount if asked) and credit from d1, closing, split into debit (Dn_) and credit (Dc_) sides;
-    ''' quantities likewise. A total row last.
+    ''' quantities likewise. A total row last. apart (", column"): the balances split per that column within each key, their sides summed.
     ''' </summary>
-    Friend Function AccBalances(ByVal d1 As Date, ByVal d2 As Date, ByVal key As String, ByVal name As String, ByVal join As String, ByVal where As String, ByVal args As List(Of Object), ByVal nt As Boolean, Optional ByVal lessDiscount As Boolean = False) As DataTable
+    Friend Function AccBalances(ByVal d1 As Date, ByVal d2 As Date, ByVal key As String, ByVal name As String, ByVal join As String, ByVal where As String, ByVal args As List(Of Object), ByVal nt As Boolean, Optional ByVal lessDiscount As Boolean = False, Optional ByVal apart As String = "") As DataTable
         Dim sfx = If(nt, "_nt", ""), a1 = AccArg(args, d1), a2 = AccArg(args, d2)
         Dim sums = Function(no As String, co As String) "SUM(CASE WHEN s.ngay_ct < " & a1 & " THEN s." & no & " - s." & co & " ELSE 0 END), SUM(CASE WHEN s.ngay_ct >= " & a1 & " THEN s." & no & " ELSE 0 END), SUM(CASE WHEN s.ngay_ct >= " & a1 & " THEN s." & co & " ELSE 0 END)"
         Dim t = AccQuery("SELECT " & key & " AS Ma, MAX(" & name & ") AS Ten, " & sums("Ps_no" & sfx & If(lessDiscount, " - s.chiet_khau", ""), "Ps_co" & sfx) & ", " & sums("Sl_no", "Sl_co") &
-            " FROM v_so_cai s" & join & " WHERE s.ngay_ct <= " & a2 & where & " GROUP BY " & key & " ORDER BY " & key, args)
+            " FROM v_so_cai s" & join & " WHERE s.ngay_ct <= " & a2 & where & " GROUP BY " & key & apart & " ORDER BY " & key, args)
         Dim r As New DataTable
         For Each c In "Ma Ten Dn_dau Dc_dau Ps_no Ps_co Dn_cuoi Dc_cuoi Sl_dau Sl_no Sl_co Sl_cuoi".Split(" "c)
             r.Columns.Add(c, If(c.StartsWith("Ma") OrElse c.StartsWith("Ten"), GetType(String), GetType(Decimal)))
@@ -281,7 +281,12 @@ Friend Module AccountForms
             Dim v = Enumerable.Range(2, 6).Select(Function(i) If(IsDBNull(x(i)), 0D, CDec(x(i)))).ToArray(), du = v(0) + v(1) - v(2)
             Dim row = New Object() {x(0), x(1), Math.Max(v(0), 0), Math.Max(-v(0), 0), v(1), v(2), Math.Max(du, 0), Math.Max(-du, 0), v(3), v(4), v(5), v(3) + v(4) - v(5)}
             For i = 2 To 11 : tot(i) += CDec(row(i)) : Next
-            r.Rows.Add(row)
+            Dim last = If(apart <> "" AndAlso r.Rows.Count > 0, r.Rows(r.Rows.Count - 1), Nothing)
+            If last IsNot Nothing AndAlso Equals(last(0), x(0)) Then
+                For i = 2 To 11 : last(i) = CDec(last(i)) + CDec(row(i)) : Next
+            Else
+                r.Rows.Add(row)
+            End If
         Next
         Dim total = r.Rows.Add() : total("Ten") = "Cộng"
         For i = 2 To 11 : total(i) = tot(i) : Next

@@ -51,11 +51,12 @@ Public Class LedgerExportForm
         Close()
     End Sub
 
-    ''' <summary>Print: each account's opening balance, debit, credit and closing balance of the period (a year earlier when asked) into a workbook.</summary>
+    ''' <summary>Print: each account's (or level-1 account's, books merged) opening balance, debit, credit and closing balance of the period (a year earlier when asked) into a workbook; without offset, the balances' sides summed per partner.</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click
         If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, From_Date, To_Date, Ngay_Ky_Bao_Cao) Then Return
         If PrintPriorYearCheck.Checked Then From_Date = From_Date.AddYears(-1) : To_Date = To_Date.AddYears(-1)
-        Dt_QLHMTC = AccBalances(From_Date, To_Date, "s.Tk", "k.Ten_tk", " LEFT JOIN dmtk k ON k.Tk = s.Tk", "", New List(Of Object), False)
+        Dim key = If(MergeBravaliaCheck.Checked, "SUBSTRING(s.Tk, 1, 3)", "s.Tk")
+        Dt_QLHMTC = AccBalances(From_Date, To_Date, key, "k.Ten_tk", " LEFT JOIN dmtk k ON k.Tk = " & key, "", New List(Of Object), False, apart:=If(NoOffsetCheck.Checked, ", s.Ma_dtpn", ""))
         For Each c In {"Sl_dau", "Sl_no", "Sl_co", "Sl_cuoi"} : Dt_QLHMTC.Columns.Remove(c) : Next
         Dim xl As Excel.Application = Nothing
         AccExcel(xl, Dt_QLHMTC, "So_cai")

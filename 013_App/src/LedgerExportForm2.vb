@@ -83,6 +83,8 @@ Public NotInheritable Class LedgerExportForm2
         AddHandler CostCodeLookup.Enter, AddressOf CostCodeLookup_Enter
         AddHandler CostCodeLookup.KeyDown, AddressOf CostCodeLookup_KeyDown
         AddHandler CostCodeLookup.EditValueChanged, AddressOf CostCodeLookup_EditValueChanged
+        AddHandler LotLookup.Enter, AddressOf LotLookup_Enter
+        AddHandler LotLookup.EditValueChanged, AddressOf LotLookup_EditValueChanged
         AddHandler OkButton.Click, AddressOf OkButton_Click
         AddHandler ExitButton.Click, AddressOf ExitButton_Click
     End Sub
@@ -146,6 +148,10 @@ Public NotInheritable Class LedgerExportForm2
         Fill(CostCodeLookup, "SELECT DISTINCT lenhsx FROM Ct WHERE lenhsx <> '' ORDER BY lenhsx")
     End Sub
 
+    Private Sub LotLookup_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        Fill(LotLookup, "SELECT Solo, Madm FROM ktdmlo ORDER BY Solo")
+    End Sub
+
     Private Sub Txt_MATK_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         Changed(Txt_MATK, FirstTextEdit)
     End Sub
@@ -171,6 +177,10 @@ Public NotInheritable Class LedgerExportForm2
     End Sub
 
     Private Sub CostCodeLookup_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Changed()
+    End Sub
+
+    Private Sub LotLookup_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         Changed()
     End Sub
 
@@ -200,7 +210,7 @@ Public NotInheritable Class LedgerExportForm2
 
     ''' <summary>
     ''' The partners' balances on the account (with its sub-accounts) for the period, under the codes chosen (partner, voucher
-    ''' kind, contract, invoice, job, production order): into the grid and into an Excel workbook.
+    ''' kind, contract, invoice, job, production order, lot): into the grid and into an Excel workbook.
     ''' </summary>
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim tk = AccValue(Txt_MATK)
@@ -210,8 +220,9 @@ Public NotInheritable Class LedgerExportForm2
         For Each f In {({"s.Ma_dtpn", AccValue(DebtCodeLookup)}), ({"s.ma_ct", AccValue(VoucherCodeLookup)}), ({"s.so_hop_dong", AccValue(ContractNoLookup)}), ({"s.so_hoadon", AccValue(DocNoLookup)}), ({"s.ma_vv", AccValue(BudgetCodeLookup)})}
             If f(1) <> "" Then w &= " AND " & f(0) & " = " & AccArg(a, f(1))
         Next
-        Ma_KMP = AccValue(CostCodeLookup)
-        If Ma_KMP <> "" Then w &= " AND s.Id IN (SELECT Id FROM Ct WHERE lenhsx = " & AccArg(a, Ma_KMP) & ")"
+        For Each f In {({"lenhsx", AccValue(CostCodeLookup)}), ({"so_lo", AccValue(LotLookup)})}
+            If f(1) <> "" Then w &= " AND s.Id IN (SELECT Id FROM Ct WHERE " & f(0) & " = " & AccArg(a, f(1)) & ")"
+        Next
         tmpTable = AccBalances(TuNgay_, DenNgay_, "s.Ma_dtpn", "d.Ten_dtpn", " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, CashInRadio.SelectedIndex = 1)
         For Each c In tmpTable.Columns.Cast(Of DataColumn)().Where(Function(x) x.ColumnName.StartsWith("Sl_")).ToList()
             tmpTable.Columns.Remove(c)

@@ -75,11 +75,13 @@ Public NotInheritable Class ReportPrintForm
         Close()
     End Sub
 
-    ''' <summary>Print: the general journal of the period; without "all vouchers", the closing entries (KC) are left out.</summary>
+    ''' <summary>Print: the general journal of the period; without "all vouchers", the closing entries (KC) are left out; without "no offset", the lines on one account both sides.</summary>
     Private Sub CmdIn_Click(ByVal sender As Object, ByVal e As EventArgs)
         If Not BookPeriod(TxtTuNgay, TxtDenNgay, TxtNgayIn, Tu_Ngay_CTu_No, Den_Ngay_CTU_No, NgayCT) Then Return
+        check_XuLy_KhongBuTru = OptXuLyKhongBuTru.Checked
         BookPrint("SỔ NHẬT KÝ CHUNG", "GENERAL JOURNAL", OptNgonNgu.SelectedIndex, OptLoaiTien.SelectedIndex = 1, OptMauIn.SelectedIndex,
-                  If(OptInTatCaCT.Checked, "", " AND s.ma_ct <> 'KC'"), New List(Of Object), Tu_Ngay_CTu_No, Den_Ngay_CTU_No, NgayCT)
+                  If(OptInTatCaCT.Checked, "", " AND s.ma_ct <> 'KC'") & If(check_XuLy_KhongBuTru, "", If(OptMauIn.SelectedIndex = 1, " AND s.Tk <> s.Tk_du", " AND s.tk_no <> s.tk_co")),
+                  New List(Of Object), Tu_Ngay_CTu_No, Den_Ngay_CTU_No, NgayCT)
     End Sub
 End Class
 

@@ -58,7 +58,7 @@ Public Class ReportPrintForm3
     ' No constructor wires these: the form's WithEvents controls do, through Handles.
     Private Sub ReportPrintForm3_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         AccFill(TxtMatk, SqlAccounts) : AccFill(TxtMadtpn, SqlPartners)
-        OptLoaiTien.SelectedIndex = 0 : OptNgonNgu.SelectedIndex = 0 : OptMau_In.SelectedIndex = 0 : OptInNhieu.SelectedIndex = 0 : OptChonBtGopBravalia.SelectedIndex = 0
+        OptLoaiTien.SelectedIndex = 0 : OptNgonNgu.SelectedIndex = 0 : OptMau_In.SelectedIndex = 0 : OptInNhieu.SelectedIndex = 0 : OptChonBtGopBravalia.SelectedIndex = 0 : OptGopTuTkcon.Checked = True
         AccInitPeriod(txt_thang, TxtTuNgay, txt_den_ngay, TxtNgayIn)
     End Sub
 
@@ -78,9 +78,9 @@ Public Class ReportPrintForm3
         Return " AND s.Tk LIKE " & AccArg(a, m_matk & "%") & " AND s.Ma_dtpn <> ''" & AccCondition("s.Ma_dtpn", m_dtpn_in, m_List_Dtpn, OptInNhieu.SelectedIndex = 1, False, a)
     End Function
 
-    ''' <summary>The partners' balances of the account (only those with turnover when asked), a total row last.</summary>
+    ''' <summary>The partners' balances of the account (per sub-account unless merged; only those with turnover when asked), a total row last.</summary>
     Private Function Summary(ByVal a As List(Of Object), ByVal w As String) As DataTable
-        Dim t = AccBalances(m_tu_ngay_dt, m_den_ngay_dt, "s.Ma_dtpn", "d.Ten_dtpn", " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, OptLoaiTien.SelectedIndex = 1)
+        Dim t = AccBalances(m_tu_ngay_dt, m_den_ngay_dt, If(OptGopTuTkcon.Checked, "s.Ma_dtpn", "s.Ma_dtpn + ' / ' + s.Tk"), "d.Ten_dtpn", " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, OptLoaiTien.SelectedIndex = 1)
         If OptChiInDtCoPs.Checked Then
             For Each r In t.Select("Ps_no = 0 AND Ps_co = 0 AND Ma IS NOT NULL") : t.Rows.Remove(r) : Next
         End If
@@ -98,25 +98,43 @@ Public Class ReportPrintForm3
     Private Sub GridKtcnTongHopView_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles GridKtcnTongHopView.DoubleClick
         Dim r = GridKtcnTongHopView.GetFocusedDataRow()
         If r Is Nothing OrElse IsDBNull(r("Ma")) Then Return
-        TxtMakh.Text = CStr(r("Ma")) : TxtTenkh.Text = r("Ten").ToString()
+        Dim k = CStr(r("Ma")).Split({" / "}, StringSplitOptions.None)
+        TxtMakh.Text = k(0) : TxtTenkh.Text = r("Ten").ToString()
         TxtVndduNo.Text = r("Dn_dau").ToString() : TxtVndduCo.Text = r("Dc_dau").ToString() : TxtVndpsNo.Text = r("Ps_no").ToString()
         TxtVndpsCo.Text = r("Ps_co").ToString() : TxtVndckNo.Text = r("Dn_cuoi").ToString() : txt_VndckCo.Text = r("Dc_cuoi").ToString()
-        Dim a As New List(Of Object), w = " AND s.Tk LIKE " & AccArg(a, m_matk & "%") & " AND s.Ma_dtpn = " & AccArg(a, TxtMakh.Text)
+        Dim a As New List(Of Object), w = " AND s.Tk LIKE " & AccArg(a, If(k.Length > 1, k(1), m_matk & "%")) & " AND s.Ma_dtpn = " & AccArg(a, TxtMakh.Text)
         GridKtcnChiTiet.DataSource = AccLedger(m_tu_ngay_dt, m_den_ngay_dt, w, a, OptLoaiTien.SelectedIndex = 1, True)
         AccGridColumns(Grid_Ktcn_ChiTiet_View, BookColumns(LedgerColumns, 0, "ngay_ct", "so_ct", "dien_giai", "Tk_du", "Ps_no", "Ps_co", "Du"))
         XtraTabControl1.SelectedTabPage = XtraTabPage3
     End Sub
 
-    ''' <summary>Print: the partners' ledger of the account (Chi tiết) or their balances (Tổng hợp), as a report or into Excel.</summary>
+    ''' <summary>Chọn: the partner chosen joins the list of partners to print.</summary>
+    Private Sub CmdChonDsDtpn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdChonDsDtpn.Click
+        TxtDsDtpnIn.Text = String.Join(",", {TxtDsDtpnIn.Text.Trim(), AccValue(TxtMadtpn)}.Where(Function(x) x <> ""))
+    End Sub
+
+    ''' <summary>
+    ''' Print: the partners' ledger of the account (Chi tiết; when asked, with the credit-side partner, the partner's name as the
+    ''' description and a subtotal after each voucher) or their balances (Tổng hợp), as a report or into Excel.
+    ''' </summary>
     Private Sub CmdIn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdIn.Click
-        Dim a As New List(Of Object), w = Choice(a), detail = OptMau_In.SelectedIndex = 0, lang = OptNgonNgu.SelectedIndex
+        Dim a As New List(Of Object), w = Choice(a), detail = OptMau_In.SelectedIndex = 0, lang = OptNgonNgu.SelectedIndex, co = Opt_In_DTPNCO.Checked
         If w Is Nothing Then Return
-        Dim t = If(detail, AccLedger(m_tu_ngay_dt, m_den_ngay_dt, w, a, OptLoaiTien.SelectedIndex = 1, False, "s.Ma_dtpn, s.ngay_ct, s.so_ct"), Summary(a, w))
+        Dim t = If(detail, AccLedger(m_tu_ngay_dt, m_den_ngay_dt, w, a, OptLoaiTien.SelectedIndex = 1, False, "s.Ma_dtpn, s.ngay_ct, s.so_ct", If(co, ", (SELECT c.ma_dtpn_co FROM Ct c WHERE c.Id = s.Id) AS ma_dtpn_co", "")), Summary(a, w))
+        If detail AndAlso OptThayDiengiaiByTendm.Checked Then
+            For Each r In t.Select("Ten_dtpn IS NOT NULL") : r("dien_giai") = r("Ten_dtpn") : Next
+        End If
+        If detail AndAlso OptSubtotalSoct.Checked Then
+            For Each g In t.Select("so_ct IS NOT NULL").GroupBy(Function(r) r("Ma_dtpn") & "|" & r("so_ct")).ToList()
+                Dim s = t.NewRow() : s("dien_giai") = "Cộng " & g.First()("so_ct") : s("Ps_no") = g.Sum(Function(r) CDec(r("Ps_no"))) : s("Ps_co") = g.Sum(Function(r) CDec(r("Ps_co")))
+                t.Rows.InsertAt(s, t.Rows.IndexOf(g.Last()) + 1)
+            Next
+        End If
         If OptExportToExcel.Checked Then
             AccExcel(exApp, t, If(detail, "ChiTietCongNo", "TongHopCongNo"))
         Else
             BookShow(If(detail, BookText("SỔ CHI TIẾT CÔNG NỢ", "PARTNER LEDGER", lang), BookText("THUYẾT MINH CÔNG NỢ", "RECEIVABLES AND PAYABLES", lang)), AccPeriod(m_tu_ngay_dt, m_den_ngay_dt, m_ngay_lct_dt, " - TK " & m_matk), t,
-                     If(detail, {"Ma_dtpn|" & BookText("Đối tượng", "Partner", lang) & "|70"}.Concat(BookColumns(LedgerColumns, lang, "ngay_ct", "so_ct", "dien_giai", "Tk_du", "Ps_no", "Ps_co")).ToArray(), BalanceColumns), False)
+                     If(detail, {"Ma_dtpn|" & BookText("Đối tượng", "Partner", lang) & "|70"}.Concat(BookColumns(LedgerColumns, lang, "ngay_ct", "so_ct", "dien_giai", "Tk_du", "Ps_no", "Ps_co")).Concat(If(co, {"ma_dtpn_co|" & BookText("Đối tượng có", "Credit partner", lang) & "|70"}, New String() {})).ToArray(), BalanceColumns), False)
         End If
         Prg.Position = Prg.Properties.Maximum
     End Sub
