@@ -134,7 +134,7 @@ Public Class ReportPrintForm3
             AccExcel(exApp, t, If(detail, "ChiTietCongNo", "TongHopCongNo"))
         Else
             BookShow(If(detail, BookText("SỔ CHI TIẾT CÔNG NỢ", "PARTNER LEDGER", lang), BookText("THUYẾT MINH CÔNG NỢ", "RECEIVABLES AND PAYABLES", lang)), AccPeriod(m_tu_ngay_dt, m_den_ngay_dt, m_ngay_lct_dt, " - TK " & m_matk), t,
-                     If(detail, {"Ma_dtpn|" & BookText("Đối tượng", "Partner", lang) & "|70"}.Concat(BookColumns(LedgerColumns, lang, "ngay_ct", "so_ct", "dien_giai", "Tk_du", "Ps_no", "Ps_co")).Concat(If(co, {"ma_dtpn_co|" & BookText("Đối tượng có", "Credit partner", lang) & "|70"}, New String() {})).ToArray(), BalanceColumns), False)
+                     If(detail, {"Ma_dtpn|" & BookText("Đối tượng", "Partner", lang) & "|70"}.Concat(BookColumns(LedgerColumns, lang, "ngay_ct", "so_ct", "dien_giai", "Tk_du", "Ps_no", "Ps_co")).Concat(If(co, {"ma_dtpn_co|" & BookText("Đối tượng có", "Credit partner", lang) & "|85"}, New String() {})).ToArray(), BalanceColumns), False)
         End If
         Prg.Position = Prg.Properties.Maximum
     End Sub
