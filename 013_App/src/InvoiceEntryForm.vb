@@ -237,6 +237,7 @@ Public NotInheritable Class InvoiceEntryForm
         AddHandler CopyButton.Click, AddressOf CopyButton_Click
         AddHandler PreviewCopyButton.Click, AddressOf PreviewCopyButton_Click
         AddHandler CopyTransactionCodeCombo.KeyDown, AddressOf CopyTransactionCodeCombo_KeyDown
+        AddHandler CopyLoadButton.Click, AddressOf CopyLoadButton_Click
         AddHandler CopyDateEditor.KeyDown, AddressOf CopyDateEditor_KeyDown
         AddHandler CopyCustomerCodeEditor.KeyDown, AddressOf CopyCustomerCodeEditor_KeyDown
         AddHandler CopyVoucherCombo.KeyDown, AddressOf CopyVoucherCombo_KeyDown
@@ -660,13 +661,15 @@ Public NotInheritable Class InvoiceEntryForm
         ShowTotals()
     End Sub
 
-    ''' <summary>Enter in the source's code or customer lists that code's vouchers (of that customer).</summary>
+    ''' <summary>Enter in the source's code or customer lists that code's vouchers (of that customer), as "Nạp" does.</summary>
     Private Sub CopyTransactionCodeCombo_KeyDown(sender As Object, e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then
-            Fill(CopyVoucherCombo, "SELECT DISTINCT so_ct FROM Ct WHERE ma_ct = @p0 AND (@p1 = '' OR ma_kh = @p1) ORDER BY so_ct", CopyTransactionCodeCombo.Text.Trim(), CopyCustomerCodeEditor.Text.Trim())
-            CopyCustomerNameEditor.Text = Lookup("SELECT ten_kh FROM dmkh WHERE Ma_kh = @p0", CopyCustomerCodeEditor.Text)
-        End If
+        If e.KeyCode = Keys.Enter Then CopyLoadButton.PerformClick()
         AccEnterTab(e)
+    End Sub
+
+    Private Sub CopyLoadButton_Click(sender As Object, e As EventArgs)
+        Fill(CopyVoucherCombo, "SELECT DISTINCT so_ct FROM Ct WHERE ma_ct = @p0 AND (@p1 = '' OR ma_kh = @p1) ORDER BY so_ct", CopyTransactionCodeCombo.Text.Trim(), CopyCustomerCodeEditor.Text.Trim())
+        CopyCustomerNameEditor.Text = Lookup("SELECT ten_kh FROM dmkh WHERE Ma_kh = @p0", CopyCustomerCodeEditor.Text)
     End Sub
 
     Private Sub CopyCustomerCodeEditor_KeyDown(sender As Object, e As KeyEventArgs)

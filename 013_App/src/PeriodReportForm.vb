@@ -38,7 +38,7 @@ Partial Public NotInheritable Class PeriodReportForm
         Close()
     End Sub
 
-    ''' <summary>The invoices of the period, sold (lines crediting 51x) or bought, one row each, for the invoice numbers from..to and the account chosen (on either side); the total row when asked.</summary>
+    ''' <summary>The invoices of the period, sold (lines crediting 51x) or bought, one row each, for the invoice numbers from..to and the account chosen (on either side); the total row and the warehouse column when asked.</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click
         Dim d1, d2, dp As Date
         If Not BookPeriod(FromDateEdit, ToDateEdit, Nothing, d1, d2, dp) Then Return
@@ -49,6 +49,6 @@ Partial Public NotInheritable Class PeriodReportForm
         If tk <> "" Then w &= " AND (c.tk_no LIKE " & AccArg(a, tk & "%") & " OR c.tk_co LIKE @p" & (a.Count - 1) & ")"
         Dim t = SbInvoices(w, a)
         If Not TotalCheck.Checked Then t.Rows.RemoveAt(t.Rows.Count - 1)
-        AccReport(If(PrintChoiceGroup.SelectedIndex = 1, "BẢNG KÊ HOÁ ĐƠN MUA VÀO", "BẢNG KÊ HOÁ ĐƠN BÁN RA"), AccPeriod(d1, d2, Today), t, SbInvoiceColumns)
+        AccReport(If(PrintChoiceGroup.SelectedIndex = 1, "BẢNG KÊ HOÁ ĐƠN MUA VÀO", "BẢNG KÊ HOÁ ĐƠN BÁN RA"), AccPeriod(d1, d2, Today), t, If(WarehouseCheck.Checked, SbInvoiceColumns.Concat({"ma_kho|Kho|50"}).ToArray(), SbInvoiceColumns))
     End Sub
 End Class

@@ -60,13 +60,13 @@ Public NotInheritable Class TaxReportForm
         CmdIn.Focus()
     End Sub
 
-    ''' <summary>The invoices of the period (sales or purchases) at the rate chosen (all when none), with their tax and, when asked, the total, into Excel.</summary>
+    ''' <summary>The invoices of the period (sales or purchases; one row per invoice number when asked) at the rate chosen (all when none), with their tax and, when asked, the address, discount and total (goods less discount plus VAT), into Excel.</summary>
     Private Sub CmdIn_Click(ByVal sender As Object, ByVal e As EventArgs)
         If Not BookPeriod(FromDateEdit, ToDateEdit, InDateEdit, Tu_ngay, Den_ngay, Den_ng) Then Return
         Dim rate = AccValue(TaxRateLookUp)
-        Dim t = TaxInvoices(Tu_ngay, Den_ngay, OptMauIn.SelectedIndex = 1, If(rate = "", Nothing, CObj(CDec(rate))))
+        Dim more = {"dia_chi", "chiet_khau", "thanh_toan"}.Where(Function(c, i) {AddressIncludedCheck, DiscountIncludedCheck, TaxIncludedCheck}(i).Checked).ToArray()
+        Dim t = TaxInvoices(Tu_ngay, Den_ngay, OptMauIn.SelectedIndex = 1, If(rate = "", Nothing, CObj(CDec(rate))), "", False, Opt_GopTheoSohd.Checked, more)
         t.Columns("ten_kh").ReadOnly = False
-        If TaxIncludedCheck.Checked Then t.Columns.Add("thanh_toan", GetType(Decimal), "tien_hang + tien_thue")
         AccExcel(xlApp, t, "thue_theo_thue_suat")
         Prg.Position = Prg.Properties.Maximum
     End Sub

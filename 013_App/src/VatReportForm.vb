@@ -97,9 +97,9 @@ Partial Public NotInheritable Class VatReportForm
         Close()
     End Sub
 
-    ''' <summary>The sales or purchase invoices of the period, VAT on the account chosen.</summary>
+    ''' <summary>The sales or purchase invoices of the period, VAT on the account chosen, the goods less the discount when ticked.</summary>
     Private Function List(ByVal purchases As Boolean) As DataTable
-        Return TaxInvoices(Ids_Tu_ngay, Ids_Den_ngay, purchases, Nothing, If(purchases, If(InTaxCheck.Checked, AccValue(InTaxAccountLookUp), ""), AccValue(OutTaxAccountLookUp)))
+        Return TaxInvoices(Ids_Tu_ngay, Ids_Den_ngay, purchases, Nothing, If(purchases, If(InTaxCheck.Checked, AccValue(InTaxAccountLookUp), ""), AccValue(OutTaxAccountLookUp)), If(purchases, DiscountInCheck, DiscountOutCheck).Checked)
     End Function
 
     ''' <summary>The lists ticked (sales, purchases) into Excel, a workbook each; refused when none is ticked.</summary>

@@ -68,7 +68,7 @@ Partial Class VoucherForm
         OptionsLabel.Location = New Point(10, 110) : OptionsLabel.Text = "Tuỳ chọn"
         NoInvoiceCheck.Bounds = New Rectangle(10, 130, 300, 20) : NoInvoiceCheck.Text = "Trả lại không theo hoá đơn"
         AutoProcessCheck.Bounds = New Rectangle(10, 154, 300, 20) : AutoProcessCheck.Text = "Lấy đơn giá của hoá đơn (không sửa)" : AutoProcessCheck.Checked = True
-        UpdateQuantityCheck.Bounds = New Rectangle(10, 178, 300, 20) : UpdateQuantityCheck.Text = "Cập nhật số lượng"
+        UpdateQuantityCheck.Bounds = New Rectangle(10, 178, 300, 20) : UpdateQuantityCheck.Text = "Cập nhật số lượng" : UpdateQuantityCheck.Checked = True
         AutoPostReceiptCheck.Bounds = New Rectangle(10, 202, 300, 20) : AutoPostReceiptCheck.Text = "Tự động hạch toán phiếu nhập"
         SecondTabPage.Controls.AddRange(New Control() {OptionsLabel, NoInvoiceCheck, AutoProcessCheck, UpdateQuantityCheck, AutoPostReceiptCheck})
         ViewButton.Bounds = New Rectangle(524, 538, 85, 26) : ViewButton.Text = "Xem"

@@ -106,7 +106,7 @@ Public Class VoucherForm
 
     ''' <summary>
     ''' Posts the returned goods (code TL): each line debit the returns account, credit the customer's
-    ''' account; their VAT back on the invoice's tax account; their discount back on the discount
+    ''' account, with the quantity returned when "Cập nhật số lượng" is ticked; their VAT back on the invoice's tax account; their discount back on the discount
     ''' account when one is given. Refused: no customer, nothing returned, more than was sold, an
     ''' unknown account, a date not dd/MM/yyyy or locked.
     ''' </summary>
@@ -125,7 +125,7 @@ Public Class VoucherForm
             {"nguoigiao", VendorNameEdit.Text}, {"so_hop_dong", If(ReturnHdEdit.Text = "", Nothing, ReturnHdEdit.Text)}}
         Dim rows = lines.Select(Function(r)
                                     Dim l = line(DebitAccountEdit.Text.Trim(), CreditAccountEdit.Text.Trim(), CDec(r("tien_tra")))
-                                    l("ma_vt") = r("ma_vt") : l("so_luong") = r("sl_tra") : l("tien_thue") = r("thue_tra") : l("chiet_khau") = r("ck_tra")
+                                    l("ma_vt") = r("ma_vt") : l("so_luong") = If(UpdateQuantityCheck.Checked, r("sl_tra"), 0D) : l("tien_thue") = r("thue_tra") : l("chiet_khau") = r("ck_tra")
                                     Return l
                                 End Function).ToList()
         If thue > 0 AndAlso tkThue <> "" Then rows.Add(line(tkThue, CreditAccountEdit.Text.Trim(), thue)) : rows.Last()("kieu_ct") = VcTaxKind

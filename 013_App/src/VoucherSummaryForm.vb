@@ -134,8 +134,8 @@ Partial Public NotInheritable Class VoucherSummaryForm
         TxtLctgChitiet.Text = s("ma_ct") : TxtSoctChiTiet.Text = so_ct : TxtNgayctChitiet.Text = AccDateText(CDate(r("ngay_ct"))) : TxtNgayHd.Text = TxtNgayctChitiet.Text
         TxtDiengiai.Text = s("dien_giai") : TxtTenkh.Text = s("ten_kh") : TxtSoHd.Text = s("so_hoadon") : TxtSrHd.Text = s("serial_hd")
         TxtVndTienHang.Text = n("so_tien") : TxtVndChietkhau.Text = n("chiet_khau") : TxtVndTienThue.Text = n("tien_thue") : TxtVndTongTien.Text = n("tong")
-        Dim tien = CDec(tot("so_tien")), ck = CDec(tot("chiet_khau"))
-        TxtPtCk.Text = If(tien = 0, "0", (ck / tien * 100).ToString("0.##")) : TxtTsGtgt.Text = If(tien = 0, "0", (CDec(tot("tien_thue")) / tien * 100).ToString("0.##"))
+        Dim tien = CDec(tot("so_tien")), ck = CDec(tot("chiet_khau")), goods = If(s("ma_ct") = "GT", tien - ck, tien) ' VoucherEntryForm2 (GT) reckons the VAT on the goods after the discount, the invoice form on the goods before it
+        TxtPtCk.Text = If(tien = 0, "0", (ck / tien * 100).ToString("0.##")) : TxtTsGtgt.Text = If(goods = 0, "0", (CDec(tot("tien_thue")) / goods * 100).ToString("0.##"))
         Dim u = AccQuery("SELECT SUM(tien_nt), SUM(chiet_khau_nt), SUM(thue_nt) FROM Ct WHERE so_ct = @p0 AND tk_co LIKE '511%'", {so_ct}).Rows(0)
         Dim un = Function(k As Integer) If(IsDBNull(u(k)), 0D, CDec(u(k)))
         TxtUsdTienHang.Text = un(0).ToString("#,##0.##") : TxtUsdChietkhau.Text = un(1).ToString("#,##0.##") : TxtUsdTienThue.Text = un(2).ToString("#,##0.##") : TxtUsdTongTien.Text = (un(0) - un(1) + un(2)).ToString("#,##0.##")

@@ -43,6 +43,22 @@ Public Class InvoiceEntryFormTests
                      t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) If(TypeOf x Is Decimal, CDec(x).ToString("0"), Convert.ToString(x))))))
         Assert.Equal(660000D, CDec(TestDatabase.Scalar("SELECT SUM(Ps_no) FROM v_so_cai WHERE Tk = '131'")))
     End Sub
+
+    <Fact>
+    Public Sub LoadListsTheCustomersVouchersOfTheCodeToCopy()
+        VoucherFormsTests.Seed()
+        For Each v In {"HD0000000001|KH01", "HD0000000002|NCC1", "HD0000000003|KH01"}
+            TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, ma_kh, so_tien) VALUES ('HD', @p0, '2026-04-02', '131', '511', @p1, 1000)", v.Split("|"c))
+        Next
+        Using f As New InvoiceEntryForm()
+            f.Show()
+            f.CommandTabs.SelectedTab = f.UltraTabPageControl4
+            f.CopyTransactionCodeCombo.Text = "HD" : f.CopyCustomerCodeEditor.Text = "KH01"
+            f.CopyLoadButton.PerformClick()
+            Assert.Equal({"HD0000000001", "HD0000000003"}, CType(f.CopyVoucherCombo.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+            Assert.Equal("Công ty A", f.CopyCustomerNameEditor.Text)
+        End Using
+    End Sub
     <Fact>
     Public Sub InvoiceWithTaxButNoTaxAccountOrInALockedMonthIsRefused()
         VoucherFormsTests.Seed()

@@ -190,6 +190,16 @@ Public Class SalesBooksTests
     End Sub
 
     <Fact>
+    Public Sub InvoiceListWithTheWarehouseGivesEachInvoicesWarehouse()
+        Seed()
+        TestDatabase.Exec("UPDATE Ct SET ma_kho = CASE so_ct WHEN 'HD0001' THEN 'K1' ELSE 'K2' END WHERE ma_vt IS NOT NULL")
+        Dim f As New PeriodReportForm()
+        Dim t = Print(f, f.PrintButton, Sub() f.WarehouseCheck.Checked = True)
+        Assert.Equal({"K1", "K2", ""}, Col(t, "ma_kho"))
+        Assert.Contains(CType(AccountForms.AccLastReport.Bands(1), DevExpress.XtraReports.UI.Band).Controls, Function(c) c.Text = "Kho")
+    End Sub
+
+    <Fact>
     Public Sub InvoiceListByVoucherGivesTheLinesOfTheVoucherNumbersWithTheWarehouse()
         Seed()
         Dim f As New ReportPrintForm2()

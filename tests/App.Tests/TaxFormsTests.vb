@@ -124,6 +124,50 @@ Public Class TaxFormsTests
         Assert.Contains("15000", purchases)
     End Sub
 
+    ''' <summary>Invoice 004 of KH02 (12 Lê Lợi) on two vouchers: HD0004, 3,000,000 less 100,000 discount with 300,000 VAT, and HD1004, 1,000,000 with 100,000 VAT; PN0003 with 20,000 discount.</summary>
+    Private Shared Sub DiscountSeed()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmdtpn (Ma_dtpn, Ten_dtpn, Dia_chi) VALUES ('KH02', N'Công ty B', N'12 Lê Lợi')")
+        For Each v In {("HD0004", 3000000D), ("HD1004", 1000000D)}
+            Line(v.Item1, "", "511", v.Item2, v.Item2 / 10)
+            Line(v.Item1, "Thuế GTGT", "3331", v.Item2 / 10, 0)
+        Next
+        TestDatabase.Exec("UPDATE Ct SET ma_kh = 'KH02' WHERE so_hoadon = '004'")
+        TestDatabase.Exec("UPDATE Ct SET chiet_khau = CASE so_ct WHEN 'HD0004' THEN 100000 ELSE 20000 END WHERE so_tien IN (3000000, 300000) AND kieu_ct <> N'Thuế GTGT'")
+    End Sub
+
+    <Fact>
+    Public Sub TaxByRateAddsTheDiscountAddressAndPayableColumnsAndMergesAnInvoicesVouchers()
+        DiscountSeed()
+        Dim file = IO.Path.Combine(NewExcelFolder(), "thue_theo_thue_suat.xls"), texts As New List(Of String)
+        Dim f As New TaxReportForm()
+        Run(f, Sub()
+                   f.TaxIncludedCheck.Checked = True : f.DiscountIncludedCheck.Checked = True : f.AddressIncludedCheck.Checked = True
+                   f.CmdIn.PerformClick()
+                   texts.Add(WorkbookText(file))
+                   f.Opt_GopTheoSohd.Checked = True
+                   f.CmdIn.PerformClick()
+                   texts.Add(WorkbookText(file))
+               End Sub)
+        Assert.Contains("|HD0004|004|KH02|Công ty B|12 Lê Lợi|3000000|100000|10|300000|3200000|", texts(0))
+        Assert.Contains("|HD1004|004|KH02|Công ty B|12 Lê Lợi|1000000|0|10|100000|1100000|", texts(0))
+        Assert.Contains("|HD1004|004|KH02|Công ty B|12 Lê Lợi|4000000|100000|10|400000|4300000|", texts(1))
+        Assert.DoesNotContain("HD0004", texts(1))
+    End Sub
+
+    <Fact>
+    Public Sub VatListsLessTheDiscountWhenTicked()
+        DiscountSeed()
+        Dim folder = NewExcelFolder()
+        Dim f As New VatReportForm()
+        Run(f, Sub()
+                   f.DiscountOutCheck.Checked = True : f.DiscountInCheck.Checked = True
+                   f.ExportExcelButton.PerformClick()
+               End Sub)
+        Assert.Contains("|HD0004|004|KH02|Công ty B|2900000|10|300000|", WorkbookText(IO.Path.Combine(folder, "bang_ke_ban_ra.xls")))
+        Assert.Contains("|PN0003|003|280000|5|15000|", WorkbookText(IO.Path.Combine(folder, "bang_ke_mua_vao.xls")))
+    End Sub
+
     <Fact>
     Public Sub VatListsWithNoListTickedAreRefused()
         Seed()

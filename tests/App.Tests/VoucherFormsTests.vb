@@ -152,11 +152,35 @@ Public Class VoucherFormsTests
             f.AccountingButton.PerformClick()
             f.DetailGridView.SetRowCellValue(0, "sl_tra", 2D)
             f.AccountingButton.PerformClick()
-            Assert.Equal({"Số lượng trả lại của VT01 vượt số lượng bán.", "Đã hạch toán chứng từ TL0000000001."}, boxes.Texts)
+            f.UpdateQuantityCheck.Checked = False : f.ViewButton.PerformClick()
+            f.DetailGridView.SetRowCellValue(0, "sl_tra", 1D)
+            f.AccountingButton.PerformClick()
+            Assert.Equal({"Số lượng trả lại của VT01 vượt số lượng bán.", "Đã hạch toán chứng từ TL0000000001.", "Đã hạch toán chứng từ TL0000000002."}, boxes.Texts)
         End Using
         Dim t = TestDatabase.Table("SELECT tk_no, ma_dtpn_no, tk_co, ma_dtpn_co, so_tien, so_luong FROM Ct WHERE ma_ct = 'TL' ORDER BY Id")
-        Assert.Equal({"5212||131|KH01|100000|2", "3331||131|KH01|10000|0", "131|KH01|5211||2000|0"},
+        Assert.Equal({"5212||131|KH01|100000|2", "3331||131|KH01|10000|0", "131|KH01|5211||2000|0", "5212||131|KH01|50000|0", "3331||131|KH01|5000|0", "131|KH01|5211||1000|0"},
                      t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) If(TypeOf x Is Decimal, CDec(x).ToString("0"), Convert.ToString(x))))))
+    End Sub
+
+    ''' <summary>Issue 46 item 7: the VAT rate of a GT voucher (VAT on the goods after the discount) and of an invoice of the invoice form (on the goods before it).</summary>
+    <Fact>
+    Public Sub VoucherSummaryShowsTheVatRateOnTheGoodsTheVatWasReckonedOn()
+        Seed()
+        SalesInvoice()
+        Using f As New VoucherEntryForm2(), boxes As New MessageBoxes()
+            f.Show()
+            f.DebitAccountLookup1.EditValue = "131" : f.CreditAccountLookup1.EditValue = "511" : f.TxtTienhang1.EditValue = "1000000" : f.DiscountRate1.EditValue = "5"
+            f.DebitAccountLookup2.EditValue = "131" : f.CreditAccountLookup2.EditValue = "511" : f.GoodsAmountEdit2.EditValue = "500000"
+            f.OkButton.PerformClick()
+        End Using
+        Using f As New VoucherSummaryForm()
+            f.Show()
+            f.CmdListTongHop.PerformClick()
+            f.CmdXemChiTiet.PerformClick()
+            Dim gt = f.TxtSoctChiTiet.Text & "|" & f.TxtTsGtgt.Text
+            f.CmdCtuSau.PerformClick()
+            Assert.Equal({"GT0000000001|10", "HD0000000001|10"}, {gt, f.TxtSoctChiTiet.Text & "|" & f.TxtTsGtgt.Text})
+        End Using
     End Sub
     <Fact>
     Public Sub ReceiptTakesOpenInvoicesAndMoreThanOwedIsRefused()

@@ -53,7 +53,7 @@ Friend Module SalesBooks
 
     ''' <summary>The invoices (code HD) whose lines meet the conditions, one row each with their sums, and a total row.</summary>
     Friend Function SbInvoices(ByVal where As String, ByVal args As List(Of Object)) As DataTable
-        Dim t = AccQuery("SELECT MIN(c.ngay_ct) AS ngay_ct, c.so_ct, MAX(c.so_hoadon) AS so_hoadon, MAX(c.serial_hd) AS serial_hd, MAX(c.ma_kh) AS ma_kh, MAX(k.ten_kh) AS ten_kh, SUM(c.so_luong) AS so_luong," &
+        Dim t = AccQuery("SELECT MIN(c.ngay_ct) AS ngay_ct, c.so_ct, MAX(c.so_hoadon) AS so_hoadon, MAX(c.serial_hd) AS serial_hd, MAX(c.ma_kh) AS ma_kh, MAX(k.ten_kh) AS ten_kh, MAX(c.ma_kho) AS ma_kho, SUM(c.so_luong) AS so_luong," &
             " SUM(c.so_tien) AS so_tien, SUM(c.chiet_khau) AS chiet_khau, SUM(c.tien_thue) AS tien_thue, SUM(c.so_tien - c.chiet_khau + c.tien_thue) AS thanh_toan" & String.Format(Lines, "c.tk_co") &
             " AND c.ma_ct = 'HD'" & where & " GROUP BY c.so_ct ORDER BY MIN(c.ngay_ct), c.so_ct", args)
         Return SbTotalRow(t, "ten_kh")
