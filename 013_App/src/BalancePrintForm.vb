@@ -127,12 +127,24 @@ Public NotInheritable Class BalancePrintForm
         AccInitPeriod(CboThang, txt_tu_ngay, txt_den_ngay, txt_ngay_in_so)
     End Sub
 
-    ''' <summary>The spare parts issued (the stock accounts credited) in the period for the choice, each line or summed by part, into a workbook.</summary>
+    ''' <summary>The workbook's columns that the summary can be grouped by (before the part).</summary>
+    Private ReadOnly GroupColumns As String() = {"ma_kh", "ma_kho", "so_hop_dong", "ma_ct", "Tk_du", "so_ct"}
+
+    ''' <summary>Chọn cột: the columns to group by, into the list of Cột gộp.</summary>
+    Private Sub SimpleButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SimpleButton1.Click
+        Cbo_DsCot_Gop.Properties.Items.Clear() : Cbo_DsCot_Gop.Properties.Items.AddRange(GroupColumns)
+    End Sub
+
+    ''' <summary>
+    ''' The spare parts issued (the stock accounts credited) in the period for the choice, each line (with the voucher kind
+    ''' and the contract unless hidden) or summed by the columns of Cột gộp and part, into a workbook.
+    ''' </summary>
     Private Sub Process_Bao_Cao()
         If Not BookPeriod(txt_tu_ngay, txt_den_ngay, Nothing, tu_ngay, den_ngay, Nothing) Then Return
         MA_CT = AccValue(Txt_MA_CT) : So_hopdong = AccValue(txt_So_hopdong) : Matk = AccValue(txt_Matk) : Madtpn = AccValue(txt_Madtpn) : Soct = AccValue(txt_Soct_U)
         Dim a As New List(Of Object), w = StockCondition(a, Matk, "") & StockIn("s.ma_ct", MA_CT, a) & StockIn("s.so_hop_dong", So_hopdong, a) & StockIn("s.ma_kh", Madtpn, a) & StockIn("s.so_ct", Soct, a)
-        Dim t = StockIssues(tu_ngay, den_ngay, w, a, If(Opt_chon_mau_in.SelectedIndex = 1, "s.ma_vt", ""))
+        Dim g = String.Join(", ", Cbo_DsCot_Gop.Text.Split(","c).Select(Function(c) c.Trim()).Where(Function(c) GroupColumns.Contains(c)).Concat({"ma_vt"}).Select(Function(c) "s." & c))
+        Dim t = StockIssues(tu_ngay, den_ngay, w, a, If(Opt_chon_mau_in.SelectedIndex = 1, g, ""), "", If(Opt_Hide_Ma_ct.Checked, "", ", s.ma_ct") & If(Opt_Hide_So_hopdong.Checked, "", ", s.so_hop_dong"))
         If t.Rows.Count = 1 Then MsgBox("Không có phụ tùng xuất trong kỳ.", MsgBoxStyle.Exclamation) : Return
         AccExcel(appExcel, t, "BaoCaoXuatPhuTung")
     End Sub

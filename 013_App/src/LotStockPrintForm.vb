@@ -47,6 +47,21 @@ Public Class LotStockPrintForm
         End Using
     End Sub
 
+    ''' <summary>DS vật tư: the lot list (BatchGridForm) as for the lots; the item of the lot chosen there is the one printed.</summary>
+    Private Sub CmdListHH_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdListHH.Click
+        Using f As New BatchGridForm()
+            If f.ShowDialog() = DialogResult.OK AndAlso f.Tag IsNot Nothing Then _txt_Madm.EditValue = f.BatchGridView.GetFocusedDataRow()("ma_vt") : CheckAllMadm.Checked = False
+        End Using
+    End Sub
+
+    ''' <summary>DS kho: the warehouses in the list (LookupListForm2); the one double-clicked is the one printed.</summary>
+    Private Sub CmdListKho_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdListKho.Click
+        Using f As New LookupListForm2()
+            f.ItemList.Items.AddRange(AccQuery(SqlWarehouses, {}).Rows.Cast(Of DataRow)().Select(Function(r) r(0)).ToArray())
+            If f.ShowDialog() = DialogResult.OK Then _txt_Makho.EditValue = f.Tag : CheckAllMaKho.Checked = False
+        End Using
+    End Sub
+
     ''' <summary>The choice: accounts, item, lot and warehouse (each unless its "all" is ticked), on the lines that carry a lot.</summary>
     Private Function Choice(ByVal a As List(Of Object)) As String
         Mh_Matk = AccValue(_txt_Matk) : Mh_dsMadm = If(CheckAllMadm.Checked, "", If(_txt_dsMadmIn.Text.Trim() <> "", _txt_dsMadmIn.Text, AccValue(_txt_Madm)))
@@ -63,11 +78,11 @@ Public Class LotStockPrintForm
         XtraTabControl1.SelectedTabPage = XtraTabPage2
     End Sub
 
-    ''' <summary>Print: the book of each lot chosen (opening, receipts and issues with the running stock), one lot after another; to Excel if asked.</summary>
+    ''' <summary>Print: the book of each lot chosen (opening, receipts and issues with the running stock), one lot after another, with the lot's date and use-by date (ktdmlo) if asked; to Excel if asked.</summary>
     Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_In.Click
         If Not BookPeriod(_txt_tu_ngay, _txt_den_ngay, _txt_ngay_in, FronTime, ToiTime, ScanTime) Then Return
         Dim a As New List(Of Object), w = Choice(a)
-        Dim lots = AccQuery("SELECT DISTINCT s.ma_vt, c.so_lo FROM v_so_cai s JOIN Ct c ON c.Id = s.Id WHERE s.ngay_ct <= " & AccArg(a, ToiTime) & w &
+        Dim lots = AccQuery("SELECT DISTINCT s.ma_vt, c.so_lo, l.Ngaylo, l.Hansudung FROM v_so_cai s JOIN Ct c ON c.Id = s.Id LEFT JOIN ktdmlo l ON l.Madm = s.ma_vt AND l.Solo = c.so_lo WHERE s.ngay_ct <= " & AccArg(a, ToiTime) & w &
             If(_chb_NoInMaKoPs.Checked, " AND s.ngay_ct >= " & AccArg(a, FronTime), "") & " ORDER BY s.ma_vt, c.so_lo", a)
         If lots.Rows.Count = 0 Then MsgBox("Không có lô hàng nào theo điều kiện đã chọn.", MsgBoxStyle.Exclamation) : Return
         Dim t As DataTable = Nothing
@@ -75,13 +90,16 @@ Public Class LotStockPrintForm
             Dim b As New List(Of Object)
             Dim lw = StockCondition(b, Mh_Matk, Mh_dsMakho) & " AND s.ma_vt = " & AccArg(b, l(0)) & " AND s.Id IN (SELECT Id FROM Ct WHERE so_lo = " & AccArg(b, l(1)) & ")"
             Dim one = StockLedger(FronTime, ToiTime, lw, b, _txt_LoaiTien.SelectedIndex = 1)
-            one.Columns.Add("so_lo", GetType(String))
-            For Each r As DataRow In one.Rows : r("so_lo") = l(1) : r("ma_vt") = l(0) : Next
+            For Each c As DataColumn In lots.Columns
+                If Not one.Columns.Contains(c.ColumnName) Then one.Columns.Add(c.ColumnName, c.DataType)
+                For Each r As DataRow In one.Rows : r(c.ColumnName) = l(c) : Next
+            Next
             If t Is Nothing Then t = one Else t.Merge(one)
         Next
         Grid_ktdmlo_ChiTiet.DataSource = t
         Dim cols = {"ma_vt|Vật tư|60", "so_lo|Số lô|60", "ngay_ct|Ngày|70", "so_ct|Số CT|70", "dien_giai|Diễn giải|150", "Tk_du|TK ĐƯ|45", "Sl_no|Nhập|55", "Sl_co|Xuất|55", "Sl_ton|Tồn|55", "Ps_no|Tiền nhập|80", "Ps_co|Tiền xuất|80", "Du|Tồn (tiền)|80"}
         If _chb_ChiInSoLuong.Checked OrElse OptMau_In.SelectedIndex = 1 Then cols = cols.Take(9).ToArray()
+        cols = cols.Take(2).Concat(LotColumns.Where(Function(c) (CheckEdit1.Checked AndAlso c.StartsWith("Ngaylo")) OrElse (chb_CoInHanDung.Checked AndAlso c.StartsWith("Hansudung")))).Concat(cols.Skip(2)).ToArray()
         AccGridColumns(Grid_Ktdmlo_ChiTiet_View, cols)
         If _chb_ExToExcel.Checked Then AccExcel(Nothing, t, "SoChiTietLoHang") Else AccReport("SỔ CHI TIẾT LÔ HÀNG", AccPeriod(FronTime, ToiTime, ScanTime), t, cols)
     End Sub

@@ -43,7 +43,7 @@ Partial Public Class StockReportForm2
     End Sub
     ' No constructor wires these: the form's WithEvents controls do, through Handles.
     Private Sub StockReportForm2_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        AccFill(AccountCodeEdit, SqlAccounts) : AccFill(WarehouseEdit, SqlWarehouses)
+        AccFill(AccountCodeEdit, SqlAccounts) : AccFill(WarehouseEdit, SqlWarehouses) : AccFill(ItemGroupEdit, "SELECT Ma_nhom, Ten_nhom FROM dmnhomvt ORDER BY Ma_nhom")
         TemplateRadio.SelectedIndex = 0 : CurrencyTypeEdit.SelectedIndex = 0 : SubtotalGroupEdit.SelectedIndex = 0 : QuantityEdit.SelectedIndex = 0
         CheckAllAccountsCheck.Checked = True
         AccInitPeriod(MonthEdit, FromDateEdit, ToDateEdit, PrintDateEdit)
@@ -73,17 +73,28 @@ Partial Public Class StockReportForm2
         PrintByWarehousesCheck.Checked = True
     End Sub
 
-    ''' <summary>Print: the item's stock card in the warehouse(s) chosen: each receipt and issue with the running quantity (and the amounts with the second template).</summary>
+    ''' <summary>Print: the stock card of the item, or of each item whose code fits the filter (characters from..to equal to the group, the symbol it starts with) one after another: each receipt and issue with the running quantity (and the amounts with the second template); the unit and the warehouse's name if asked.</summary>
     Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_In.Click
         MaLoc = txt_Mahh.Text.Trim()
-        If MaLoc = "" Then MsgBox("Chưa chọn vật tư.", MsgBoxStyle.Exclamation) : Return
-        Dim d1, d2 As Date, a As New List(Of Object)
+        Dim d1, d2 As Date, a As New List(Of Object), cut = AccCutCondition("s.ma_vt", TxtTuSoKyTu.Text, ToCharCountEdit.Text, AccValue(ItemGroupEdit), SymbolEdit.Text, a)
+        If MaLoc = "" AndAlso cut = "" Then MsgBox("Chưa chọn vật tư.", MsgBoxStyle.Exclamation) : Return
         If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, d1, d2, Nothing) Then Return
         Makhos = If(CheckAllWarehousesCheck.Checked, "", If(PrintByWarehousesCheck.Checked, WarehouseListEdit.Text, AccValue(WarehouseEdit)))
         sMaTaiKhoan = If(CheckAllAccountsCheck.Checked, "", If(PrintByAccountsCheck.Checked, AccountListEdit.Text, AccValue(AccountCodeEdit)))
-        Dim t = StockLedger(d1, d2, StockCondition(a, sMaTaiKhoan, Makhos, MaLoc), a, CurrencyTypeEdit.SelectedIndex = 1)
-        Dim cols = StockCardColumns.Concat(If(TemplateRadio.SelectedIndex = 1, {"Ps_no|Tiền nhập|80", "Ps_co|Tiền xuất|80", "Du|Tồn (tiền)|80"}, {})).ToArray()
-        AccReport("THẺ KHO", AccPeriod(d1, d2, AccDate(PrintDateEdit), " - " & MaLoc & If(Makhos = "", "", " - Kho " & Makhos)), t, cols)
+        Dim items = If(MaLoc <> "", {MaLoc}, AccQuery("SELECT DISTINCT s.ma_vt FROM v_so_cai s WHERE s.ngay_ct <= " & AccArg(a, d2) & cut & StockCondition(a, sMaTaiKhoan, Makhos) & " ORDER BY s.ma_vt", a).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+        If items.Length = 0 Then MsgBox("Không có vật tư nào theo điều kiện đã chọn.", MsgBoxStyle.Exclamation) : Return
+        Dim t As DataTable = Nothing
+        For Each vt In items
+            Dim b As New List(Of Object), one = StockLedger(d1, d2, StockCondition(b, sMaTaiKhoan, Makhos, vt), b, CurrencyTypeEdit.SelectedIndex = 1), dvt = VcText("SELECT Dvt FROM dmvt WHERE Ma_vt = @p0", vt)
+            one.Columns.Add("Dvt") : one.Columns.Add("Ten_kho")
+            For Each r As DataRow In one.Rows
+                r("ma_vt") = vt : r("Dvt") = dvt : r("Ten_kho") = VcText("SELECT Ten_Kho FROM bDanhMucMaKhoHang WHERE MK_Kho = @p0", r("ma_kho"))
+            Next
+            If t Is Nothing Then t = one Else t.Merge(one)
+        Next
+        Dim cols = If(items.Length > 1, {"ma_vt|Vật tư|60"}, {}).Concat(StockCardColumns).Concat(If(PrintUnit2Check.Checked, {"Dvt|ĐVT|40"}, {})).Concat(If(PrintWarehouseNameCheck.Checked, {"ma_kho|Kho|40", "Ten_kho|Tên kho|100"}, {}))
+        cols = cols.Concat(If(TemplateRadio.SelectedIndex = 1, {"Ps_no|Tiền nhập|80", "Ps_co|Tiền xuất|80", "Du|Tồn (tiền)|80"}, {}))
+        AccReport("THẺ KHO", AccPeriod(d1, d2, AccDate(PrintDateEdit), If(MaLoc = "", "", " - " & MaLoc) & If(Makhos = "", "", " - Kho " & Makhos)), t, cols.ToArray())
     End Sub
 End Class
 
@@ -134,11 +145,11 @@ Friend Module StockForms
     ''' <summary>
     ''' The issues from stock (rows where the stock account is credited) from d1 to d2 under where: each line, or summed by
     ''' the columns of group, with the revenue (the revenue accounts' credits for the item and customer) when accounts are
-    ''' given; a total row last.
+    ''' given; a total row last. More columns of the lines (", s.ma_ct ...") go after the amount when given.
     ''' </summary>
-    Friend Function StockIssues(ByVal d1 As Date, ByVal d2 As Date, ByVal where As String, ByVal args As List(Of Object), ByVal group As String, Optional ByVal revenue As String = "") As DataTable
+    Friend Function StockIssues(ByVal d1 As Date, ByVal d2 As Date, ByVal where As String, ByVal args As List(Of Object), ByVal group As String, Optional ByVal revenue As String = "", Optional ByVal more As String = "") As DataTable
         Dim a1 = AccArg(args, d1), a2 = AccArg(args, d2), period = " ngay_ct >= " & a1 & " AND ngay_ct <= " & a2
-        Dim cols = If(group = "", "s.ngay_ct, s.so_ct, s.dien_giai, s.Tk_du, s.ma_kh, s.ma_kho, s.ma_vt, v.Ten_vt, s.Sl_co, s.Ps_co",
+        Dim cols = If(group = "", "s.ngay_ct, s.so_ct, s.dien_giai, s.Tk_du, s.ma_kh, s.ma_kho, s.ma_vt, v.Ten_vt, s.Sl_co, s.Ps_co" & more,
             group & ", MAX(v.Ten_vt) AS Ten_vt, SUM(s.Sl_co) AS Sl_co, SUM(s.Ps_co) AS Ps_co")
         If revenue <> "" Then cols &= ", (SELECT ISNULL(SUM(r.so_tien), 0) FROM Ct r WHERE r." & period & " AND r.ma_vt = s.ma_vt" & If(group.Split(","c).Select(Function(g) g.Trim()).Contains("s.ma_kh"), " AND r.ma_kh = s.ma_kh", "") & AccCondition("r.tk_co", "", revenue, True, True, args) & ") AS Doanh_thu"
         Dim t = AccQuery("SELECT " & cols & " FROM v_so_cai s LEFT JOIN dmvt v ON v.Ma_vt = s.ma_vt WHERE s." & period & " AND (s.Sl_co <> 0 OR s.Ps_co <> 0)" & where &

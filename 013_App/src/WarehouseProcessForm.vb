@@ -81,7 +81,7 @@ Public NotInheritable Class WarehouseProcessForm
     ''' The month's issue price of each item (per warehouse, or across all): (opening value + receipts, the purchase
     ''' costs shared onto them without quantity included) / (opening quantity + receipts quantity), written on the
     ''' month's issues of the accounts chosen (foreign currency too when asked); the warehouses listed as not
-    ''' processed are left. No account, or a locked month, is refused. WarehouseTransferForm runs it too (mm).
+    ''' processed are left; the issues of an item with no stock are cleared if asked. No account, or a locked month, is refused. WarehouseTransferForm runs it too (mm).
     ''' </summary>
     Friend Sub ProcessButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim accounts = AccountCodeEdit.Text.Split(","c).Select(Function(a) a.Trim()).Where(Function(a) a <> "").ToList()
@@ -100,6 +100,8 @@ Public NotInheritable Class WarehouseProcessForm
             Dim qty = inn.Sum(Function(r) CDec(r("Sl_no")) - If(CDate(r("ngay_ct")) < ngayLV, CDec(r("Sl_co")), 0D))
             Dim value = inn.Sum(Function(r) CDec(r("Ps_no")) - If(CDate(r("ngay_ct")) < ngayLV, CDec(r("Ps_co")), 0D))
             Dim valueNt = inn.Sum(Function(r) CDec(r("Ps_no_nt")) - If(CDate(r("ngay_ct")) < ngayLV, CDec(r("Ps_co_nt")), 0D))
+            ' Xóa số liệu xử lý cũ: an item with no stock to price from has its issues cleared (priced at 0).
+            If qty <= 0 AndAlso DeletePackageOption.Checked Then qty = 1 : value = 0 : valueNt = 0
             If qty > 0 Then
                 For Each r In g.Where(Function(x) CDate(x("ngay_ct")) >= ngayLV AndAlso CDec(x("Sl_co")) <> 0)
                     AccExec("UPDATE Ct SET so_tien = ROUND(@p0, 0)" & If(ProcessUsdOption.Checked, ", tien_nt = ROUND(@p2, 2)", "") & " WHERE Id = @p1", CDec(r("Sl_co")) * value / qty, r("Id"), CDec(r("Sl_co")) * valueNt / qty)

@@ -189,6 +189,20 @@ Public Class ProcessingFormsTests
     End Sub
 
     <Fact>
+    Public Sub WarehouseProcessingClearsTheIssuesOfAnItemWithoutStockWhenAsked()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, ma_vt, ma_kho, so_luong, so_tien) VALUES ('PN', 'PN01', @p0, '152', '331', 'VT01', 'K1', 10, 1000000), ('PX', 'PX01', @p1, '621', '152', 'VT01', 'K1', 5, 0), ('PX', 'PX02', @p1, '621', '152', 'VT02', 'K1', 2, 70000)", #3/5/2026#, #3/20/2026#)
+        For Each clear In {False, True}
+            Using f As New WarehouseProcessForm(), boxes As New MessageBoxes()
+                f.Show()
+                f.DeletePackageOption.Checked = clear
+                f.ProcessButton.PerformClick()
+            End Using
+            Assert.Equal({500000D, If(clear, 0D, 70000D)}, TestDatabase.Table("SELECT so_tien FROM Ct WHERE ma_ct = 'PX' ORDER BY so_ct").Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0))).ToArray())
+        Next
+    End Sub
+
+    <Fact>
     Public Sub MonthEndClosesProductionCostsToWorkInProgressAndThenToFinishedGoods()
         Seed()
         TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PX', 'PX01', @p0, '621', '152', 800), ('PC', 'PC09', @p0, '627', '111', 200)", #3/10/2026#)

@@ -190,4 +190,70 @@ Public Class StockFormsTests
         Assert.Equal(-1D, Amounts(t, "Chenh_lech")(0))
         Assert.Equal(5D, CDec(TestDatabase.Scalar("SELECT Sl_thuc_te FROM Kiem_ke WHERE Ma_kho = 'K1' AND Ma_vt = 'VT01'")))
     End Sub
+
+    ''' <summary>The fields the report shown prints (a number or date through its text column).</summary>
+    Private Shared Function Printed() As String()
+        Return AccountForms.AccLastReport.Bands.OfType(Of DevExpress.XtraReports.UI.DetailBand)().Single().Controls.Cast(Of DevExpress.XtraReports.UI.XRControl)().Select(Function(c) c.DataBindings(0).DataMember.Replace("_s", "")).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub StockCardTakesTheItemsOfTheCodeFilterWithTheirUnitAndWarehouseName()
+        Seed()
+        TestDatabase.Exec("INSERT INTO dmnhomvt (Ma_nhom, Ten_nhom) VALUES ('01', N'Thép'), ('02', N'Ốc')")
+        Dim f As New StockReportForm2()
+        Dim t = RunReport(f, f.Cmd_In, f.SymbolEdit, "VT", f.PrintUnit2Check, True, f.PrintWarehouseNameCheck, True)
+        Assert.Equal({"VT01", "VT01", "VT01", "VT01", "VT01", "VT02", "VT02", "VT02"}, Col(t, "ma_vt"))
+        Assert.Equal({0D, 10D, 15D, 11D, 11D, 3D, 2D, 2D}, Amounts(t, "Sl_ton"))
+        Assert.Equal({"kg", "kg", "kg", "kg", "kg", "cái", "cái", "cái"}, Col(t, "Dvt"))
+        Assert.Equal({"", "Kho chính", "Kho phụ", "Kho chính", "", "", "Kho chính", ""}, Col(t, "Ten_kho"))
+        Assert.Subset(Printed().ToHashSet(), {"ma_vt", "Dvt", "ma_kho", "Ten_kho"}.ToHashSet())
+        Dim f2 As New StockReportForm2()
+        t = RunReport(f2, f2.Cmd_In, f2.TxtTuSoKyTu, "3", f2.ToCharCountEdit, "4", f2.ItemGroupEdit, "02")
+        Assert.Equal({"", "PX0006", ""}, Col(t, "so_ct"))
+        Assert.DoesNotContain("Dvt", Printed())
+    End Sub
+
+    <Fact>
+    Public Sub LotBookPrintsTheLotsDatesAndItsListButtonsFillTheItemAndWarehouse()
+        SeedLots()
+        TestDatabase.Exec("INSERT INTO ktdmlo (Madm, Solo, Ngaylo, Hansudung) VALUES ('VT02', 'L3', @p0, @p1)", #3/8/2026#, #9/8/2026#)
+        Voucher("PN0010", #3/8/2026#, "152", "331", "VT02", "K2", 6, 60000, lo:="L3")
+        Dim f As New LotStockPrintForm()
+        f.Show()
+        WhenShown(Of BatchGridForm)(Sub(d)
+                                        d.BatchGridView.FocusedRowHandle = 2
+                                        PressKey(d.BatchGrid, Keys.Enter)
+                                    End Sub)
+        f.CmdListHH.PerformClick()
+        WhenShown(Of LookupListForm2)(Sub(d)
+                                          d.ItemList.SelectedIndex = 1
+                                          Raise(d.ItemList, "OnDoubleClick", EventArgs.Empty)
+                                      End Sub)
+        f.CmdListKho.PerformClick()
+        Assert.Equal({"VT02", "K2"}, {AccValue(f._txt_Madm), AccValue(f._txt_Makho)})
+        Dim t = RunReport(f, f.Cmd_In, f.CheckEdit1, True, f.chb_CoInHanDung, True)
+        Assert.Equal({"", "PN0010", ""}, Col(t, "so_ct"))
+        Assert.Equal({#3/8/2026#, #9/8/2026#}, {CDate(t.Rows(1)("Ngaylo")), CDate(t.Rows(1)("Hansudung"))})
+        Assert.Equal({"ma_vt", "so_lo", "Ngaylo", "Hansudung", "ngay_ct"}, Printed().Take(5))
+    End Sub
+
+    <Fact>
+    Public Sub SparePartsWorkbookShowsTheVoucherKindUnlessHiddenAndGroupsByTheColumnChosen()
+        Seed()
+        Dim folder = NewExcelFolder()
+        Using f As New BalancePrintForm()
+            f.Show()
+            f.Opt_Hide_So_hopdong.Checked = True
+            f.CmdOK.PerformClick()
+            Dim text = WorkbookText(IO.Path.Combine(folder, "BaoCaoXuatPhuTung.xls"))
+            Assert.Contains("|ma_ct|", text)
+            Assert.DoesNotContain("so_hop_dong", text)
+            folder = NewExcelFolder()
+            f.SimpleButton1.PerformClick()
+            f.Cbo_DsCot_Gop.SelectedIndex = 1
+            f.Opt_chon_mau_in.SelectedIndex = 1
+            f.CmdOK.PerformClick()
+        End Using
+        Assert.StartsWith("ma_kho|ma_vt|Ten_vt|Sl_co|Ps_co|K1|VT01|", WorkbookText(IO.Path.Combine(folder, "BaoCaoXuatPhuTung.xls")))
+    End Sub
 End Class
