@@ -73,12 +73,27 @@ Public Class LotStockPrintForm
     Private Sub Cmd_XemTongHop_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_XemTongHop.Click
         If Not BookPeriod(_txt_tu_ngay, _txt_den_ngay, _txt_ngay_in, FronTime, ToiTime, ScanTime) Then Return
         Dim a As New List(Of Object), w = Choice(a)
-        Grid_Ktdmlo_TongHop.DataSource = AccBalances(FronTime, ToiTime, "s.ma_vt + ' / ' + c.so_lo", "v.Ten_vt", " JOIN Ct c ON c.Id = s.Id LEFT JOIN dmvt v ON v.Ma_vt = s.ma_vt", w, a, _txt_LoaiTien.SelectedIndex = 1)
+        Grid_Ktdmlo_TongHop.DataSource = LotSummary(w, a)
         AccGridColumns(Grid_Ktdmlo_TongHop_View, StockColumns)
         XtraTabControl1.SelectedTabPage = XtraTabPage2
     End Sub
 
-    ''' <summary>Print: the book of each lot chosen (opening, receipts and issues with the running stock), one lot after another, with the lot's date and use-by date (ktdmlo) if asked; to Excel if asked.</summary>
+    Private Function LotSummary(ByVal w As String, ByVal a As List(Of Object)) As DataTable
+        Return AccBalances(FronTime, ToiTime, "s.ma_vt + ' / ' + c.so_lo", "v.Ten_vt", " JOIN Ct c ON c.Id = s.Id LEFT JOIN dmvt v ON v.Ma_vt = s.ma_vt", w, a, _txt_LoaiTien.SelectedIndex = 1)
+    End Function
+
+    ''' <summary>The F12 panel: the focused lot's opening, receipts, issues and closing stock (quantity and amount) from the summary, and its use-by date.</summary>
+    Private Sub Grid_Ktdmlo_ChiTiet_View_FocusedRowChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles Grid_Ktdmlo_ChiTiet_View.FocusedRowChanged
+        Dim r = Grid_Ktdmlo_ChiTiet_View.GetFocusedDataRow(), a As New List(Of Object)
+        If r Is Nothing Then Return
+        Dim x = LotSummary(StockCondition(a, Mh_Matk, Mh_dsMakho) & " AND s.ma_vt = " & AccArg(a, r("ma_vt")) & " AND c.so_lo = " & AccArg(a, r("so_lo")), a).Rows(0)
+        Dim v = {x("Sl_dau"), x("Dn_dau") - x("Dc_dau"), x("Sl_no"), x("Ps_no"), x("Sl_co"), x("Ps_co"), x("Sl_cuoi"), x("Dn_cuoi") - x("Dc_cuoi")}
+        Dim boxes = {_txt_Ton_tF12, _txt_VndTon_tF12, Txt_Nhap_tF12, _txt_VndNhap_tF12, _txt_Xuat_TF12, _txt_VndXuat_tF12, _txt_Ton_CkF12, _txt_VndTon_CkF12}
+        For i = 0 To 7 : boxes(i).Text = CDec(v(i)).ToString("#,##0.##") : Next
+        _txt_HansudungF12.Text = If(IsDBNull(r("Hansudung")), "", AccDateText(CDate(r("Hansudung"))))
+    End Sub
+
+    ''' <summary>Print: the book of each lot chosen (opening, receipts and issues with the running stock), one lot after another; if asked, with the lot's date and use-by date (ktdmlo), the lot's unit price (its running value ÷ quantity) and the customer's name for the description; to Excel if asked.</summary>
     Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_In.Click
         If Not BookPeriod(_txt_tu_ngay, _txt_den_ngay, _txt_ngay_in, FronTime, ToiTime, ScanTime) Then Return
         Dim a As New List(Of Object), w = Choice(a)
@@ -94,12 +109,19 @@ Public Class LotStockPrintForm
                 If Not one.Columns.Contains(c.ColumnName) Then one.Columns.Add(c.ColumnName, c.DataType)
                 For Each r As DataRow In one.Rows : r(c.ColumnName) = l(c) : Next
             Next
+            one.Columns.Add("Gia", GetType(Decimal))
+            For Each r As DataRow In one.Rows
+                If CDec(r("Sl_ton")) <> 0 Then r("Gia") = Math.Round(CDec(r("Du")) / CDec(r("Sl_ton")), 2)
+                Dim kh = If(Chb_ThayDiengiaiBTenkh.Checked, VcText("SELECT ten_kh FROM dmkh WHERE Ma_kh = @p0", r("ma_kh")), "")
+                If kh <> "" Then r("dien_giai") = kh
+            Next
             If t Is Nothing Then t = one Else t.Merge(one)
         Next
         Grid_ktdmlo_ChiTiet.DataSource = t
         Dim cols = {"ma_vt|Vật tư|60", "so_lo|Số lô|60", "ngay_ct|Ngày|70", "so_ct|Số CT|70", "dien_giai|Diễn giải|150", "Tk_du|TK ĐƯ|45", "Sl_no|Nhập|55", "Sl_co|Xuất|55", "Sl_ton|Tồn|55", "Ps_no|Tiền nhập|80", "Ps_co|Tiền xuất|80", "Du|Tồn (tiền)|80"}
         If _chb_ChiInSoLuong.Checked OrElse OptMau_In.SelectedIndex = 1 Then cols = cols.Take(9).ToArray()
-        cols = cols.Take(2).Concat(LotColumns.Where(Function(c) (CheckEdit1.Checked AndAlso c.StartsWith("Ngaylo")) OrElse (chb_CoInHanDung.Checked AndAlso c.StartsWith("Hansudung")))).Concat(cols.Skip(2)).ToArray()
+        Dim lotCols = {If(CheckEdit1.Checked, "Ngaylo", ""), If(chb_CoInHanDung.Checked, "Hansudung", ""), If(Chb_CoXuLyDgLo.Checked, "Gia", "")}
+        cols = cols.Take(2).Concat(LotColumns.Where(Function(c) lotCols.Contains(c.Split("|"c)(0)))).Concat(cols.Skip(2)).ToArray()
         AccGridColumns(Grid_Ktdmlo_ChiTiet_View, cols)
         If _chb_ExToExcel.Checked Then AccExcel(Nothing, t, "SoChiTietLoHang") Else AccReport("SỔ CHI TIẾT LÔ HÀNG", AccPeriod(FronTime, ToiTime, ScanTime), t, cols)
     End Sub

@@ -214,27 +214,34 @@ Public Class StockFormsTests
     End Sub
 
     <Fact>
-    Public Sub LotBookPrintsTheLotsDatesAndItsListButtonsFillTheItemAndWarehouse()
+    Public Sub LotBookPrintsTheLotsDatesPriceAndCustomerAndItsListButtonsFillTheItemAndWarehouse()
         SeedLots()
         TestDatabase.Exec("INSERT INTO ktdmlo (Madm, Solo, Ngaylo, Hansudung) VALUES ('VT02', 'L3', @p0, @p1)", #3/8/2026#, #9/8/2026#)
         Voucher("PN0010", #3/8/2026#, "152", "331", "VT02", "K2", 6, 60000, lo:="L3")
-        Dim f As New LotStockPrintForm()
-        f.Show()
-        WhenShown(Of BatchGridForm)(Sub(d)
-                                        d.BatchGridView.FocusedRowHandle = 2
-                                        PressKey(d.BatchGrid, Keys.Enter)
-                                    End Sub)
-        f.CmdListHH.PerformClick()
-        WhenShown(Of LookupListForm2)(Sub(d)
-                                          d.ItemList.SelectedIndex = 1
-                                          Raise(d.ItemList, "OnDoubleClick", EventArgs.Empty)
-                                      End Sub)
-        f.CmdListKho.PerformClick()
-        Assert.Equal({"VT02", "K2"}, {AccValue(f._txt_Madm), AccValue(f._txt_Makho)})
-        Dim t = RunReport(f, f.Cmd_In, f.CheckEdit1, True, f.chb_CoInHanDung, True)
-        Assert.Equal({"", "PN0010", ""}, Col(t, "so_ct"))
+        Voucher("PX0011", #3/25/2026#, "632", "152", "VT02", "K2", 2, 20000, "KH01", "L3")
+        Using f As New LotStockPrintForm(), boxes As New MessageBoxes()
+            f.Show()
+            WhenShown(Of BatchGridForm)(Sub(d)
+                                            d.BatchGridView.FocusedRowHandle = 2
+                                            PressKey(d.BatchGrid, Keys.Enter)
+                                        End Sub)
+            f.CmdListHH.PerformClick()
+            WhenShown(Of LookupListForm2)(Sub(d)
+                                              d.ItemList.SelectedIndex = 1
+                                              Raise(d.ItemList, "OnDoubleClick", EventArgs.Empty)
+                                          End Sub)
+            f.CmdListKho.PerformClick()
+            Assert.Equal({"VT02", "K2"}, {AccValue(f._txt_Madm), AccValue(f._txt_Makho)})
+            f.CheckEdit1.Checked = True : f.chb_CoInHanDung.Checked = True : f.Chb_CoXuLyDgLo.Checked = True : f.Chb_ThayDiengiaiBTenkh.Checked = True
+            f.Cmd_In.PerformClick()
+            f.Grid_Ktdmlo_ChiTiet_View.FocusedRowHandle = 2
+            Assert.Equal({"0", "0", "6", "60,000", "2", "20,000", "4", "40,000", "08/09/2026"}, {f._txt_Ton_tF12, f._txt_VndTon_tF12, f.Txt_Nhap_tF12, f._txt_VndNhap_tF12, f._txt_Xuat_TF12, f._txt_VndXuat_tF12, f._txt_Ton_CkF12, f._txt_VndTon_CkF12, f._txt_HansudungF12}.Select(Function(b) b.Text))
+        End Using
+        Dim t = CType(AccountForms.AccLastReport.DataSource, DataTable)
+        Assert.Equal({"Số dư đầu kỳ", "PN0010", "Công ty A", "Cộng phát sinh"}, Col(t, "dien_giai"))
+        Assert.Equal({0D, 10000D, 10000D, 10000D}, Amounts(t, "Gia"))
         Assert.Equal({#3/8/2026#, #9/8/2026#}, {CDate(t.Rows(1)("Ngaylo")), CDate(t.Rows(1)("Hansudung"))})
-        Assert.Equal({"ma_vt", "so_lo", "Ngaylo", "Hansudung", "ngay_ct"}, Printed().Take(5))
+        Assert.Equal({"ma_vt", "so_lo", "Ngaylo", "Hansudung", "Gia", "ngay_ct"}, Printed().Take(6))
     End Sub
 
     <Fact>
