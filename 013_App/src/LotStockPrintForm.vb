@@ -117,7 +117,7 @@ Public Class LotStockPrintForm
             Next
             If t Is Nothing Then t = one Else t.Merge(one)
         Next
-        Grid_ktdmlo_ChiTiet.DataSource = t
+        Grid_ktdmlo_ChiTiet.DataSource = t : Grid_Ktdmlo_ChiTiet_View_FocusedRowChanged(Nothing, Nothing)
         Dim cols = {"ma_vt|Vật tư|60", "so_lo|Số lô|60", "ngay_ct|Ngày|70", "so_ct|Số CT|70", "dien_giai|Diễn giải|150", "Tk_du|TK ĐƯ|45", "Sl_no|Nhập|55", "Sl_co|Xuất|55", "Sl_ton|Tồn|55", "Ps_no|Tiền nhập|80", "Ps_co|Tiền xuất|80", "Du|Tồn (tiền)|80"}
         If _chb_ChiInSoLuong.Checked OrElse OptMau_In.SelectedIndex = 1 Then cols = cols.Take(9).ToArray()
         Dim lotCols = {If(CheckEdit1.Checked, "Ngaylo", ""), If(chb_CoInHanDung.Checked, "Hansudung", ""), If(Chb_CoXuLyDgLo.Checked, "Gia", "")}

@@ -94,7 +94,7 @@ Partial Public Class StockReportForm2
         Next
         Dim cols = If(items.Length > 1, {"ma_vt|Vật tư|60"}, {}).Concat(StockCardColumns).Concat(If(PrintUnit2Check.Checked, {"Dvt|ĐVT|40"}, {})).Concat(If(PrintWarehouseNameCheck.Checked, {"ma_kho|Kho|40", "Ten_kho|Tên kho|100"}, {}))
         cols = cols.Concat(If(TemplateRadio.SelectedIndex = 1, {"Ps_no|Tiền nhập|80", "Ps_co|Tiền xuất|80", "Du|Tồn (tiền)|80"}, {}))
-        AccReport("THẺ KHO", AccPeriod(d1, d2, AccDate(PrintDateEdit), If(MaLoc = "", "", " - " & MaLoc) & If(Makhos = "", "", " - Kho " & Makhos)), t, cols.ToArray())
+        AccReport("THẺ KHO", AccPeriod(d1, d2, AccDate(PrintDateEdit), If(items.Length = 1, " - " & items(0), "") & If(Makhos = "", "", " - Kho " & Makhos)), t, cols.ToArray())
     End Sub
 End Class
 
