@@ -30,6 +30,7 @@ Public NotInheritable Class OpeningBalanceForm
         AddHandler txt_thang.KeyDown, AddressOf txt_thang_KeyDown
         AddHandler ProcessBalanceButton.Click, AddressOf ProcessBalanceButton_Click
         AddHandler ImportButton.Click, AddressOf ImportButton_Click
+        AddHandler Cmd_LuuToTable.Click, AddressOf ImportButton_Click
         AddHandler DeleteOldButton.Click, AddressOf DeleteOldButton_Click
         AddHandler ExitButton.Click, AddressOf ExitButton_Click
         AddHandler LoadGridButton.Click, AddressOf LoadGridButton_Click

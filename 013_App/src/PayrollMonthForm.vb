@@ -32,7 +32,7 @@ Public Class PayrollMonthForm
 
     ''' <summary>The month's payroll of the type chosen, to Excel.</summary>
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OkButton.Click
-        PayrollPrint(PayrollTypeCombo, YearCombo, MonthCombo, MonthCombo, Nothing, ProgressBar)
+        PayrollPrint(PayrollTypeCombo, YearCombo, MonthCombo, MonthCombo, Nothing, ProgressBar, PrintDateEditor.Value)
     End Sub
 
     Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click

@@ -37,7 +37,7 @@ Public Class PayrollRangeForm
     ''' <summary>The payroll of the months from..to: line by line and month, or one line per employee with the months' salaries added.</summary>
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OkButton.Click
         If PrintOptionGroup.SelectedIndex = 0 OrElse CInt(StartMonthCombo.Value) > CInt(EndMonthCombo.Value) Then
-            PayrollPrint(PayrollTypeCombo, Cbo_Nam, StartMonthCombo, EndMonthCombo, Nothing, Prg)
+            PayrollPrint(PayrollTypeCombo, Cbo_Nam, StartMonthCombo, EndMonthCombo, Nothing, Prg, PrintDateEditor.Value)
             Return
         End If
         Dim t = PayrollRows(PayrollTypeCombo.Value, CInt(Cbo_Nam.Value), CInt(StartMonthCombo.Value), CInt(EndMonthCombo.Value))
@@ -47,7 +47,7 @@ Public Class PayrollRangeForm
         For Each g In t.Rows.Cast(Of DataRow)().GroupBy(Function(r) CStr(r("Ma_nv")))
             sum.Rows.Add(g.Key, g.First()("Ho_va_Ten"), g.First()("Ma_bp"), g.Sum(Function(r) If(IsDBNull(r("Luong")), 0D, CDec(r("Luong")))))
         Next
-        PayrollExport(sum, Prg)
+        PayrollExport(sum, Prg, PrintDateEditor.Value)
     End Sub
 
     Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click

@@ -43,6 +43,7 @@ Public Class ProductNormForm3
     Private Sub ProductNormForm3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.NormGrid.Text = G.NameDtbHienHanh & "\HDDT_Setting"
         Call Load_thanhpham()
+        AccFill(ProductCodeLookUp, "SELECT DISTINCT mahang, tenhang FROM v_dsthanhpham1 ORDER BY mahang")
         Call Load_nguyenlieu()
         Call LOAD_TABLE_nguyenlieu()
         Call loadngaythang_muahang()
@@ -247,9 +248,10 @@ where  sophat>'200706' order by sophat desc "
     Private Sub Save_ktmuahangck()
         Dim ngay_tam, Van_ghi, thang, nam, ma_tp, giaidoan As String
 
-        thang = Month("15")
-        nam = Year("15")
-        ma_tp = "RRNV-002"
+        thang = Mid(Ky(), 5, 2)
+        nam = Mid(Ky(), 1, 4)
+        ma_tp = AccValue(ProductCodeLookUp)
+        id_nguyenlieu = AccValue(MaterialCodeLookUp)
 
         ' Year 2007 and month 12 give 200712. Multiplying by "01" converts it to 1, so ngay_tam
         ' equals giaidoan.
@@ -257,6 +259,7 @@ where  sophat>'200706' order by sophat desc "
         ngay_tam = giaidoan * "01"
         Dim msgloi As Long
         msgloi = taoketnoi(CONNECT)
+        AccExec("DELETE FROM ktmuahangck WHERE giaidoan = @p0 AND ma_tp = @p1 AND ma_nl = @p2", giaidoan, ma_tp, id_nguyenlieu)
 
         ' CDbl throws on empty or non-numeric text. Under a comma-decimal culture, 1,5
         ' concatenates as "1,5" and is written as 1.5. Single quotes in id_nguyenlieu are doubled.

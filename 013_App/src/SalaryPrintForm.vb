@@ -80,24 +80,25 @@ Friend Module Payroll
         AccExec("INSERT INTO Bang_luong (Loai_luong, Nam, Thang, Ma_nv, Luong_ctu, He_so, Luong) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)", type, nam, thang, code, base, coefficient, salary)
     End Sub
 
-    ''' <summary>A payroll table to a new workbook (named after the table); refused with a message when it has no line.</summary>
-    Friend Function PayrollExport(ByVal t As DataTable, Optional ByVal progress As ProgressBar = Nothing) As Boolean
+    ''' <summary>A payroll table to a new workbook (named after the table), under a line "Ngày in" when a print date is given; refused with a message when it has no line.</summary>
+    Friend Function PayrollExport(ByVal t As DataTable, Optional ByVal progress As ProgressBar = Nothing, Optional ByVal printed As Date = Nothing) As Boolean
         If t.Rows.Count = 0 Then
             MsgBox("Không có số liệu lương cho lựa chọn này.", MsgBoxStyle.Exclamation)
             Return False
         End If
         Dim xl As Microsoft.Office.Interop.Excel.Application = Nothing
-        Sd_xls_with_format_through_datatable(xl, t, t.Rows.Count + 1, t.Columns.Count, 1)
+        Sd_xls_with_format_through_datatable(xl, t, t.Rows.Count + 1, t.Columns.Count, If(printed = Nothing, 1, 3))
+        If printed <> Nothing Then Sd_Add_title_to_excel(xl, "A", 1, "Tahoma", "Ngày in " & AccDateText(printed), t.Columns.Count, 20, False, True, "1")
         If progress IsNot Nothing Then progress.Value = progress.Maximum
         Return True
     End Function
 
     ''' <summary>The payroll of the type and months chosen (departments: only those), to Excel.</summary>
-    Friend Function PayrollPrint(ByVal type As Object, ByVal year As Object, ByVal fromMonth As Object, ByVal toMonth As Object, Optional ByVal departments As IEnumerable(Of String) = Nothing, Optional ByVal progress As ProgressBar = Nothing) As Boolean
+    Friend Function PayrollPrint(ByVal type As Object, ByVal year As Object, ByVal fromMonth As Object, ByVal toMonth As Object, Optional ByVal departments As IEnumerable(Of String) = Nothing, Optional ByVal progress As ProgressBar = Nothing, Optional ByVal printed As Date = Nothing) As Boolean
         If CInt(fromMonth.Value) > CInt(toMonth.Value) Then
             MsgBox("Từ tháng phải trước đến tháng.", MsgBoxStyle.Exclamation)
             Return False
         End If
-        Return PayrollExport(PayrollRows(type.Value, CInt(year.Value), CInt(fromMonth.Value), CInt(toMonth.Value), departments), progress)
+        Return PayrollExport(PayrollRows(type.Value, CInt(year.Value), CInt(fromMonth.Value), CInt(toMonth.Value), departments), progress, printed)
     End Function
 End Module

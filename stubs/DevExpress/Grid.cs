@@ -260,6 +260,8 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             var list = DataHelper.List(ds, member);
             _baseFilter = (list as DataView)?.RowFilter;
+            // Mono's grid keeps its current row through the rebinding and refuses one past the new list's end: the focus goes to the first row.
+            if (list is IList l && Source.Position >= l.Count) Source.Position = 0;
             Source.DataSource = list;
             if (Columns.Count == 0 && list != null)
                 foreach (PropertyDescriptor p in Source.GetItemProperties(null)) Columns.Add(new GridColumn { FieldName = p.Name, VisibleIndex = Columns.Count });

@@ -62,7 +62,7 @@ Public Class DebtBookTests
             f.Show()
             f.AccountCodeLookup.EditValue = "131"
             f.ProcessBalanceButton.PerformClick()
-            f.ImportButton.PerformClick()
+            f.TabControl.SelectedTabPage = f.SecondTabPage : f.Cmd_LuuToTable.PerformClick()
         End Using
         Assert.Equal(2, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM So_du_dtpn WHERE Ngay = @p0 AND Tk = '131'", #4/1/2026#)))
         Using f As New OpeningBalanceForm()

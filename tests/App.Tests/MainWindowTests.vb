@@ -123,6 +123,8 @@ Public Class MainWindowTests
                 Assert.Equal("VT3,VT4", codes())
                 v.ShowAllButton.PerformClick()
                 Assert.Equal({"VT1,VT2,VT3,VT4,VT5", "1"}, {codes(), v.TotalPagesEdit.Text})
+                v.MainGridView.FocusedRowHandle = 4 : v.RowNumberEdit.Text = "2" : v.FirstPageButton.PerformClick()
+                Assert.Equal({"VT1,VT2", "1", "3"}, {codes(), v.CurrentPageEdit.Text, v.TotalPagesEdit.Text})
                 strActiveServerTable = "[localhost].[x].[dbo].[dmnhomvt]"
                 v.RefreshButton.PerformClick()
                 Assert.Equal(CType(v.GridControl.DataSource, DataTable).Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName), v.MainGridView.Columns.Select(Function(c) c.FieldName))

@@ -82,9 +82,11 @@ Public Class PayrollTests
         Line("TV", 3, "NV01", 4000000D, 1D) : Line("VP", 3, "NV03", 9000000D, 1D)
         Using f As New PayrollMonthForm()
             f.Show()
+            f.PrintDateEditor.Value = #3/31/2026#
             f.OkButton.PerformClick()
         End Using
         Dim text = Book("Bang_luong_VP_2026_3")
+        Assert.StartsWith("Ngày in 31/03/2026|", text)
         Assert.Contains("Lê Chi", text) : Assert.DoesNotContain("Nguyễn An", text)
     End Sub
 
@@ -128,10 +130,10 @@ Public Class PayrollTests
         Line("TV", 1, "NV01", 1000000D, 1D) : Line("TV", 2, "NV01", 2000000D, 1D) : Line("TV", 3, "NV01", 4000000D, 1D) : Line("TV", 2, "NV02", 500000D, 1D)
         Using f As New PayrollRangeForm()
             f.Show()
-            f.StartMonthCombo.Value = 2 : f.EndMonthCombo.Value = 3 : f.PrintOptionGroup.SelectedIndex = 1
+            f.StartMonthCombo.Value = 2 : f.EndMonthCombo.Value = 3 : f.PrintOptionGroup.SelectedIndex = 1 : f.PrintDateEditor.Value = #3/31/2026#
             f.OkButton.PerformClick()
         End Using
-        Assert.Equal("Ma_nv|Ho_va_Ten|Ma_bp|Luong|NV01|Nguyễn An|BP1|6000000.00|NV02|Trần Bình|BP1|500000.00", Book("Bang_luong_TV_2026_2_3_TH"))
+        Assert.Equal("Ngày in 31/03/2026|Ma_nv|Ho_va_Ten|Ma_bp|Luong|NV01|Nguyễn An|BP1|6000000.00|NV02|Trần Bình|BP1|500000.00", Book("Bang_luong_TV_2026_2_3_TH"))
     End Sub
 
     <Fact>
