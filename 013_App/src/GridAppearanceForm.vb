@@ -64,7 +64,7 @@ Public NotInheritable Class GridAppearanceForm
             Return
         End If
         Dim t = TryCast(Target.DataSource, DataTable), caption = t?.Columns.Cast(Of DataColumn)().FirstOrDefault(Function(c) c.DataType Is GetType(String))
-        If TotalCheck.Checked AndAlso caption IsNot Nothing Then RevTotal(t, caption.ColumnName).Rows(t.Rows.Count - 1).AcceptChanges()
+        If TotalCheck.Checked AndAlso caption IsNot Nothing AndAlso t.Select("[" & caption.ColumnName & "] = 'Cộng'").Length = 0 Then RevTotal(t, caption.ColumnName).Rows(t.Rows.Count - 1).AcceptChanges()
         If DefaultCheck.Checked Then
             Target.DefaultCellStyle = New DataGridViewCellStyle() : Target.ColumnHeadersDefaultCellStyle = New DataGridViewCellStyle()
             Return

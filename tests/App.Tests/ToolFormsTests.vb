@@ -240,7 +240,7 @@ Public Class ToolFormsTests
             items.Show() : f.Show()
             Assert.Equal("dmvt", f.SourceTableNameEdit.Text)
             f.GridBackColor.Color = Drawing.Color.LightYellow : f.FocusRowTextColor.Color = Drawing.Color.Red : f.HeaderFontSizeEdit.Text = "12" : f.TotalCheck.Checked = True
-            f.SaveButton.PerformClick()
+            f.SaveButton.PerformClick() : f.SaveButton.PerformClick()
             Assert.Equal({"VT01", "VT02", "Cộng"}, Enumerable.Range(0, items.MainGridView.RowCount).Select(Function(i) items.MainGridView.GetRowCellValue(i, "Ma_vt")))
             Assert.Equal(Drawing.Color.LightYellow, items.MainGrid.DefaultCellStyle.BackColor)
             Assert.Equal(Drawing.Color.Red, items.MainGrid.DefaultCellStyle.SelectionForeColor)
