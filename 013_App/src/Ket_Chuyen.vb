@@ -83,7 +83,7 @@ Public NotInheritable Class Ket_Chuyen
         Me.Close()
     End Sub
 
-    ''' <summary>Takes the period, print date and options; a date that is not one, or a period that ends before it starts, is refused.</summary>
+    ''' <summary>Prints the period's closing-transfer vouchers (KC; every voucher when asked), from 1 January when cumulative, a year back when asked; a date that is not one, or a period that ends before it starts, is refused.</summary>
     Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs)
         If Not (IsDate(txt_tu_ngay.Text) AndAlso IsDate(txt_den_ngay.Text) AndAlso IsDate(txt_ngay_in.Text)) OrElse CDate(txt_tu_ngay.Text) > CDate(txt_den_ngay.Text) Then
             MessageBox.Show("Ngày không hợp lệ, xin nhập lại.", "Kết chuyển", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -92,6 +92,9 @@ Public NotInheritable Class Ket_Chuyen
         NgayNX_TU = CDate(txt_tu_ngay.Text) : ngayNX_DEN = CDate(txt_den_ngay.Text) : NgayIn = CDate(txt_ngay_in.Text)
         Ngan_Ngu = CStr(OptNgonNgu.EditValue) : Loai_Ct = CStr(OptLoaiTien.EditValue) : Ky_Hieu = CStr(OptMau_In.EditValue)
         TonG = OptInTatCT.Checked
+        If opt_InLuyKe.Checked Then NgayNX_TU = New Date(ngayNX_DEN.Year, 1, 1)
+        If Opt_InPSNamTruoc.Checked Then NgayNX_TU = NgayNX_TU.AddYears(-1) : ngayNX_DEN = ngayNX_DEN.AddYears(-1)
+        BookPrint("SỔ KẾT CHUYỂN", "CLOSING TRANSFER BOOK", OptNgonNgu.SelectedIndex, OptLoaiTien.SelectedIndex = 1, OptMau_In.SelectedIndex, If(TonG, "", " AND s.ma_ct = 'KC'"), New List(Of Object), NgayNX_TU, ngayNX_DEN, NgayIn)
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub

@@ -86,7 +86,7 @@ Public NotInheritable Class Tonghop_ngay
         Me.Close()
     End Sub
 
-    ''' <summary>Takes the period and the voucher numbers; a date that is not one, or a period that ends before it starts, is refused.</summary>
+    ''' <summary>Shows the period's journal (between the voucher numbers typed): totalled per day and account pair, or line by line; a date that is not one, or a period that ends before it starts, is refused.</summary>
     Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs)
         If Not (IsDate(txt_tu_ngay.Text) AndAlso IsDate(txt_den_ngay.Text)) OrElse CDate(txt_tu_ngay.Text) > CDate(txt_den_ngay.Text) Then
             MessageBox.Show("Ngày không hợp lệ, xin nhập lại.", "Tổng hợp theo ngày", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -94,6 +94,18 @@ Public NotInheritable Class Tonghop_ngay
         End If
         NgayNX_TU = CDate(txt_tu_ngay.Text) : ngayNX_DEN = CDate(txt_den_ngay.Text)
         Sql_SoCT1 = Txt_TuSo.Text.Trim() : Sql_SoCT2 = Txt_DenSo.Text.Trim()
+        Dim a As New List(Of Object)
+        Sql_SoCT = If(Sql_SoCT1 = "", "", " AND s.so_ct >= " & AccArg(a, Sql_SoCT1)) & If(Sql_SoCT2 = "", "", " AND s.so_ct <= " & AccArg(a, Sql_SoCT2))
+        Dim t = BookJournal(NgayNX_TU, ngayNX_DEN, Sql_SoCT, a, False), cols = BookColumns(JournalColumns, 0)
+        If OptChonIn.SelectedIndex = 0 Then
+            ' One row per day and debit/credit pair (the total row is a group of its own).
+            Dim g = t.Clone()
+            For Each p In t.Rows.Cast(Of DataRow)().GroupBy(Function(r) String.Join("|", r("ngay_ct"), r("tk_no"), r("tk_co")))
+                g.Rows.Add(p.First().ItemArray)("so_tien") = p.Sum(Function(r) CDec(r("so_tien")))
+            Next
+            t = g : cols = BookColumns(JournalColumns, 0, "ngay_ct", "tk_no", "tk_co", "so_tien")
+        End If
+        BookShow("SỔ NHẬT KÝ TỔNG HỢP THEO NGÀY", AccPeriod(NgayNX_TU, ngayNX_DEN, Today), t, cols, False)
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub

@@ -146,7 +146,7 @@ Public NotInheritable Class frmLapSoKeToan
         txt_dstk_chiphi.Text = String.Concat(t.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ma_tk")) & ";"))
     End Sub
 
-    ''' <summary>Takes the period, print date, codes ("" for all), columns and the ledger chosen; a wrong period is refused.</summary>
+    ''' <summary>Takes the period, print date, codes ("" for all), columns and the ledger chosen and builds its book; a wrong period is refused.</summary>
     Private Sub CmdOK_Click(ByVal sender As Object, ByVal e As EventArgs)
         If Not (IsDate(txt_tu_ngay.Text) AndAlso IsDate(txt_den_ngay.Text) AndAlso IsDate(txt_ngay_in_so.Text)) OrElse CDate(txt_tu_ngay.Text) > CDate(txt_den_ngay.Text) Then
             MessageBox.Show("Ngày không hợp lệ, xin nhập lại.", "Lập sổ kế toán", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -158,9 +158,35 @@ Public NotInheritable Class frmLapSoKeToan
         Maytcp = If(CheckEdit_Maytcp.Checked, "", CStr(Txt_Maytcp.EditValue))
         Thang = CboThang.Text : dstk_chiphi = txt_dstk_chiphi.Text : dscot_gop = txt_dsCot_gop.Text
         lua_chon_kieu_BC = CStr(Opt_chon_mau_in.EditValue)
+        If Book() Is Nothing Then Return
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
+
+    ''' <summary>
+    ''' The book of the template chosen over the period's postings under the filters chosen (account with its sub-accounts, partner, costing
+    ''' object, voucher code), its columns those listed to print (all when none): 1 voucher list, 2 debt vouchers, 3 ledger by level-1
+    ''' account, 4 account ledger with its opening balance, 5 account balances, 6 cost-account ledger of the typed list, 8 ledger by account.
+    ''' </summary>
+    Private Function Book() As DevExpress.XtraReports.UI.XtraReport
+        Dim a As New List(Of Object), w = AccCondition("s.Tk", Matk, "", False, True, a), mact = If(CheckEdit_Ma_ct.Checked, "", AccValue(txt_Ma_ct))
+        If madmco <> "" Then w &= " AND s.Ma_dtpn = " & AccArg(a, madmco)
+        If Maytcp <> "" Then w &= " AND s.Id IN (SELECT Id FROM Ct WHERE ma_dtgt = " & AccArg(a, Maytcp) & ")"
+        If mact <> "" Then w &= " AND s.ma_ct = " & AccArg(a, mact)
+        If lua_chon_kieu_BC = "2" Then w &= " AND s.Ma_dtpn <> ''"
+        ' The voucher lines (Ct) of a posting that meets the filters.
+        Dim lines = " AND " & If(lua_chon_kieu_BC = "2", "c", "s") & ".Id IN (SELECT s.Id FROM v_so_cai s WHERE 1 = 1" & w & ")"
+        Dim title = Opt_chon_mau_in.Properties.Items(Opt_chon_mau_in.SelectedIndex).Description, period = AccPeriod(ngay_tu_so, ngay_den_so, ngay_in_so)
+        Dim cols = txt_dsCot_In.Text.Split({";"c, ","c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(c) c.Trim()).ToArray()
+        Select Case lua_chon_kieu_BC
+            Case "1" : Return BookShow(title, period, BookJournal(ngay_tu_so, ngay_den_so, lines, a, False), BookColumns(JournalColumns, 0, cols), False)
+            Case "2" : Return BookShow(title, period, DebtVouchers(ngay_tu_so, ngay_den_so, lines, a, 0, 0), BookColumns(JournalColumns, 0, cols).Concat({"Ma_dtpn|Đối tượng|70"}).ToArray(), False)
+            Case "5" : Return BookShow(title, period, AccBalances(ngay_tu_so, ngay_den_so, "s.Tk", "k.Ten_tk", " LEFT JOIN dmtk k ON k.Tk = s.Tk", w, a, False), BalanceColumns, False)
+            Case "6" : Return CostBook(title, ngay_tu_so, ngay_den_so, ngay_in_so, "", dstk_chiphi.Replace(";", ","), True, Maytcp, 0)
+        End Select
+        Dim order = If(lua_chon_kieu_BC = "3", "SUBSTRING(s.Tk, 1, 3), ", If(lua_chon_kieu_BC = "8", "s.Tk, ", "")) & "s.ngay_ct, s.so_ct"
+        Return BookShow(title, period, AccLedger(ngay_tu_so, ngay_den_so, w, a, False, lua_chon_kieu_BC = "4", order), BookColumns(LedgerColumns, 0, cols), False)
+    End Function
 
     Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs)
         Me.DialogResult = DialogResult.Cancel

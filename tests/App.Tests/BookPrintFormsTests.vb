@@ -149,4 +149,72 @@ Public Class BookPrintFormsTests
         Assert.Contains("|111|Tiền mặt|0|0|3000000|400000|2600000|0|131|Phải thu của khách hàng|5000000|0|0|3000000|2000000|0|", text)
         Assert.EndsWith("|Cộng|5000000|5000000|10400000|10400000|6000000|6000000", text)
     End Sub
+
+    ''' <summary>Sales on two days of December 2026, a receipt, a cost, two closing transfers (KC), a KC in November and one a year earlier.</summary>
+    Private Shared Sub December()
+        TestDatabase.Create("book")
+        G.Von_bang_ngay = #12/31/2026#
+        Voucher("HD0101", #12/10/2026#, "131", "511", 1000000, "KH01", Nothing, Nothing)
+        Voucher("HD0102", #12/10/2026#, "131", "511", 500000, "KH02", Nothing, Nothing)
+        Voucher("PT0103", #12/11/2026#, "111", "131", 700000, Nothing, Nothing, Nothing)
+        Voucher("PC0104", #12/15/2026#, "621", "111", 200000, Nothing, Nothing, Nothing)
+        Voucher("KC0105", #12/31/2026#, "511", "911", 1500000, Nothing, Nothing, Nothing)
+        Voucher("KC0106", #12/31/2026#, "154", "621", 200000, Nothing, Nothing, Nothing)
+        Voucher("KC0001", #11/30/2026#, "511", "911", 900000, Nothing, Nothing, Nothing)
+        Voucher("KC0098", #12/31/2025#, "511", "911", 300000, Nothing, Nothing, Nothing)
+        TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) SELECT tk_no, tk_no FROM Ct UNION SELECT tk_co, tk_co FROM Ct")
+    End Sub
+
+    <Fact>
+    Public Sub DailyJournalTotalsEachDayAndAccountPairOrListsEachLineBetweenTheNumbersTyped()
+        December()
+        Dim f As New Tonghop_ngay()
+        Dim t = RunReport(f, f.Cmd_In)
+        Assert.Equal({"10/12/2026", "11/12/2026", "15/12/2026", "31/12/2026", "31/12/2026", ""}, Col(t, "ngay_ct_s"))
+        Assert.Equal({"131", "111", "621", "511", "154", ""}, Col(t, "tk_no"))
+        Assert.Equal({1500000D, 700000D, 200000D, 1500000D, 200000D, 4100000D}, Amounts(t, "so_tien"))
+        f = New Tonghop_ngay()
+        Assert.Equal({"HD0101", "HD0102", "PT0103", "PC0104", "KC0105", "KC0106", ""}, Col(RunReport(f, f.Cmd_In, f.OptChonIn, 1), "so_ct"))
+        f = New Tonghop_ngay()
+        Assert.Equal({"HD0102", "KC0105", ""}, Col(RunReport(f, f.Cmd_In, f.OptChonIn, 1, f.Txt_TuSo, "HD0102", f.Txt_DenSo, "KC0105"), "so_ct"))
+        f = New Tonghop_ngay()
+        Assert.Null(RunReport(f, f.Cmd_In, f.txt_tu_ngay, "x"))
+        Assert.Single(Refusals)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTransferBookHoldsTheKcVouchersOrAllFromJanuaryOrAYearBackInTheLanguageAndTemplateChosen()
+        December()
+        Dim k As New Ket_Chuyen()
+        Assert.Equal({"KC0105", "KC0106", ""}, Col(RunReport(k, k.Cmd_In), "so_ct"))
+        k = New Ket_Chuyen()
+        Assert.Equal(7, RunReport(k, k.Cmd_In, k.OptInTatCT, True).Rows.Count)
+        k = New Ket_Chuyen()
+        Assert.Equal({"KC0001", "KC0105", "KC0106", ""}, Col(RunReport(k, k.Cmd_In, k.opt_InLuyKe, True), "so_ct"))
+        k = New Ket_Chuyen()
+        Assert.Equal({"KC0098", ""}, Col(RunReport(k, k.Cmd_In, k.Opt_InPSNamTruoc, True), "so_ct"))
+        k = New Ket_Chuyen()
+        Assert.Equal({"511", "911", "154", "621", ""}, Col(RunReport(k, k.Cmd_In, k.OptNgonNgu, 1, k.OptMau_In, 1), "Tk"))
+        Assert.Equal("CLOSING TRANSFER BOOK", Title())
+    End Sub
+
+    <Fact>
+    Public Sub LedgerBuilderBuildsTheBookOfEachTemplateAndAnAccountNarrowsIt()
+        December()
+        Dim book = Function(template As Integer, tk As String) As DataTable
+                       Dim f As New frmLapSoKeToan()
+                       Return RunReport(f, f.CmdOK, f.Opt_chon_mau_in, template, f.CheckEdit_Matk, tk = "", f.Txt_Matk, tk, f.txt_dstk_chiphi, "621;")
+                   End Function
+        Assert.Equal({"HD0101", "HD0102", "PT0103", "PC0104", "KC0105", "KC0106", ""}, Col(book(0, ""), "so_ct"))
+        Assert.Equal({"HD0101", "HD0102", "PT0103", ""}, Col(book(0, "131"), "so_ct"))
+        Assert.Equal({"HD0101", "HD0102", ""}, Col(book(1, ""), "so_ct"))
+        Assert.Equal({"111", "111", "131", "131", "131", "154", "511", "511", "511", "621", "621", "911", ""}, Col(book(2, ""), "Tk"))
+        Dim t = book(3, "131")
+        Assert.Equal({"", "HD0101", "HD0102", "PT0103", ""}, Col(t, "so_ct"))
+        Assert.Equal({0D, 1000000D, 1500000D, 800000D, 800000D}, Amounts(t, "Du"))
+        Assert.Equal({"131", ""}, Col(book(4, "131"), "Ma"))
+        Assert.Equal(7, book(4, "").Rows.Count)
+        Assert.Equal({"", "PC0104", "KC0106", ""}, Col(book(5, ""), "so_ct"))
+        Assert.Equal({"131", "131", "131", ""}, Col(book(6, "131"), "Tk"))
+    End Sub
 End Class
