@@ -182,7 +182,7 @@ Public NotInheritable Class frmLapSoKeToan
             Case "1" : Return BookShow(title, period, BookJournal(ngay_tu_so, ngay_den_so, lines, a, False), BookColumns(JournalColumns, 0, cols), False)
             Case "2" : Return BookShow(title, period, DebtVouchers(ngay_tu_so, ngay_den_so, lines, a, 0, 0), BookColumns(JournalColumns, 0, cols).Concat({"Ma_dtpn|Đối tượng|70"}).ToArray(), False)
             Case "5" : Return BookShow(title, period, AccBalances(ngay_tu_so, ngay_den_so, "s.Tk", "k.Ten_tk", " LEFT JOIN dmtk k ON k.Tk = s.Tk", w, a, False), BalanceColumns, False)
-            Case "6" : Return CostBook(title, ngay_tu_so, ngay_den_so, ngay_in_so, "", dstk_chiphi.Replace(";", ","), True, Maytcp, 0)
+            Case "6" : Return CostBook(title, ngay_tu_so, ngay_den_so, ngay_in_so, "", dstk_chiphi.Replace(";", ",").Trim(","c), True, Maytcp, 0)
         End Select
         Dim order = If(lua_chon_kieu_BC = "3", "SUBSTRING(s.Tk, 1, 3), ", If(lua_chon_kieu_BC = "8", "s.Tk, ", "")) & "s.ngay_ct, s.so_ct"
         Return BookShow(title, period, AccLedger(ngay_tu_so, ngay_den_so, w, a, False, lua_chon_kieu_BC = "4", order), BookColumns(LedgerColumns, 0, cols), False)
