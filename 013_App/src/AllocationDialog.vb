@@ -63,7 +63,7 @@ Public NotInheritable Class AllocationDialog
 
     ''' <summary>Allocates 621, 622 and 627 of the dates as the option groups say, then reports per account the costs that arose (less allocations), what was allocated and, when asked, the difference.</summary>
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        ProgressTaskLabel.Text = PbRange(FromDateEdit, ToDateEdit, {Allocation621Options.SelectedIndex, Allocation622Options.SelectedIndex, Allocation627Options.SelectedIndex}, True, ProgressBar)
+        ProgressTaskLabel.Text = PbRange(FromDateEdit, ToDateEdit, {Allocation621Options.SelectedIndex, Allocation622Options.SelectedIndex, Allocation627Options.SelectedIndex}, True, ProgressBar, If(MergeByAccountCheck.Checked, PbAccounts, Nothing))
         If ProgressTaskLabel.Text = "" Then Return
         StrTu_ngay = FromDateEdit.Text : StrDen_ngay = ToDateEdit.Text
         Dim cost(3), done(3) As Decimal

@@ -60,7 +60,7 @@ Public NotInheritable Class AllocationForm
         Close()
     End Sub
 
-    ''' <summary>Allocates the working month's balance of the account chosen to the costing objects in proportion to their coefficients, in place of its earlier allocation to that debit account.</summary>
+    ''' <summary>Allocates the working month's balance of the account chosen to the costing objects in proportion to their coefficients, in place of its earlier allocation to that debit account, with the transfer's description or none.</summary>
     Private Sub ProcessButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim d1 As New Date(G.Von_bang_ngay.Year, G.Von_bang_ngay.Month, 1), d2 = d1.AddMonths(1).AddDays(-1)
         Dim debit = If(TknoOption.SelectedIndex = 1, "631", "154"), acct = PbAccounts(Math.Max(PhanBoOption.SelectedIndex, 0))
@@ -71,6 +71,7 @@ Public NotInheritable Class AllocationForm
         If PbNoBasis(basis, acct) Then Return
         AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND tk_co LIKE @p2 AND ngay_ct >= @p3 AND ngay_ct <= @p4", PbCode, debit, acct & "%", d1, d2)
         PbAllocate(d1, d2, debit, acct, basis)
+        If LayDienGiaiOption.SelectedIndex = 1 Then AccExec("UPDATE Ct SET dien_giai = NULL WHERE ma_ct = @p0 AND tk_no = @p1 AND tk_co LIKE @p2 AND ngay_ct >= @p3 AND ngay_ct <= @p4", PbCode, debit, acct & "%", d1, d2)
         ShowVouchers()
     End Sub
 End Class

@@ -29,7 +29,7 @@ Public NotInheritable Class AllocationForm2
 
     ''' <summary>Allocates 621, 622 and 627 of the month chosen to the costing objects, each as its option group says.</summary>
     Private Sub Cmd_Xuly_Click(ByVal sender As Object, ByVal e As EventArgs)
-        PbMonths(CboMonth, False, {OptAllocation621, OptAllocation622, OptAllocation627}, Opt_Xoa_Madtgt.Checked, ProgressBar)
+        PbMonths(CboMonth, False, {OptAllocation621, OptAllocation622, OptAllocation627}, Opt_Xoa_Madtgt.Checked, ProgressBar, If(ChkGroupByAccount.Checked, PbAccounts, Nothing), ChkQuantityAndRate.Checked)
     End Sub
 End Class
 

@@ -44,6 +44,6 @@ Public NotInheritable Class AllocationForm4
 
     ''' <summary>Allocates 621, 622 and 627 of the stage's dates to the costing objects, each as its option group says.</summary>
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        ProcessNameLabel.Text = PbRange(FromDateText, ToDateText, {Allocation621Option.SelectedIndex, Allocation622Option.SelectedIndex, Allocation627Option.SelectedIndex}, True, ProgressBar)
+        ProcessNameLabel.Text = PbRange(FromDateText, ToDateText, {Allocation621Option.SelectedIndex, Allocation622Option.SelectedIndex, Allocation627Option.SelectedIndex}, True, ProgressBar, If(MergeByAccountOption.Checked, PbAccounts, Nothing))
     End Sub
 End Class

@@ -55,6 +55,6 @@ Partial Public NotInheritable Class AllocationForm5
         Dim modes = {Allocation621Group.SelectedIndex, Allocation622Group.SelectedIndex, Allocation627Group.SelectedIndex}
         If intValue = 1 Then modes(1) = 2 : modes(2) = 2
         If intValue = 2 Then modes(0) = 2
-        TaskNameLabel.Text = PbRange(FromDateTextBox, ToDateTextBox, modes, True, ProgressBar)
+        TaskNameLabel.Text = PbRange(FromDateTextBox, ToDateTextBox, modes, True, ProgressBar, If(CostPoolByAccountCheck.Checked, PbAccounts, Nothing))
     End Sub
 End Class

@@ -81,15 +81,15 @@ Public NotInheritable Class CostAggregationForm
         My_Dt_Ps = AccQuery("SELECT so_ct, ngay_ct, tk_no, tk_co, ma_dtgt, so_tien FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND ngay_ct >= @p2 AND ngay_ct <= @p3", {PbCode, xTk_154, XDateTu_Ngay, XDateDen_Ngay})
     End Sub
 
-    ''' <summary>The period's 621, 622 and 627 to the costing account, per costing object or merged, in place of its earlier lines; refuses bad dates.</summary>
+    ''' <summary>The period's cost accounts (PbOrder) to the costing account, per costing object or merged, under the transfer's description or (a line per source voucher) the vouchers' own, in place of its earlier lines; refuses bad dates.</summary>
     Private Sub fc_Insert_Nhat_Ky_Chung_Tu()
         xTk_154 = AccValue(Txt_TK_154)
         If xTk_154 = "" OrElse Not Date.TryParseExact(txt_Tu_ngay.Text.Trim(), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, XDateTu_Ngay) OrElse Not Date.TryParseExact(txt_Den_ngay.Text.Trim(), "dd/MM/yyyy", Nothing, Globalization.DateTimeStyles.None, XDateDen_Ngay) Then
             MsgBox("Tài khoản hoặc ngày (dd/MM/yyyy) không hợp lệ.", MsgBoxStyle.Exclamation) : Return
         End If
-        AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND ngay_ct >= @p2 AND ngay_ct <= @p3", PbCode, xTk_154, XDateTu_Ngay, XDateDen_Ngay)
-        For Each a In PbAccounts
-            PbTransfer(XDateTu_Ngay, XDateDen_Ngay, xTk_154, a, Opt_Gop_MaThanhPham.SelectedIndex = 0)
+        PbClear(XDateTu_Ngay, XDateDen_Ngay, xTk_154)
+        For Each a In PbOrder()
+            PbTransfer(XDateTu_Ngay, XDateDen_Ngay, xTk_154, a, Opt_Gop_MaThanhPham.SelectedIndex = 0, Opt_Cot_Diengiai.SelectedIndex = 1)
         Next
         Create_dt_Grid2()
         MsgBox("Đã tập hợp: " & My_Dt_Ps.Rows.Count & " dòng.", MsgBoxStyle.Information)

@@ -53,7 +53,7 @@ Public NotInheritable Class CostAllocationForm
 
     ''' <summary>621, 622 and 627 of the dates as the option groups say (PbRange).</summary>
     Private Sub CmdOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdOK.Click
-        lblTenTienTrinh.Text = PbRange(txt_Tu_ngay, txt_Den_ngay, {Opt_phanbo_621.SelectedIndex, Opt_phanbo_622.SelectedIndex, Opt_phanbo_627.SelectedIndex}, True, Prg)
+        lblTenTienTrinh.Text = PbRange(txt_Tu_ngay, txt_Den_ngay, {Opt_phanbo_621.SelectedIndex, Opt_phanbo_622.SelectedIndex, Opt_phanbo_627.SelectedIndex}, True, Prg, If(Opt_GopCPNLTheoTK.Checked, {"621"}, Nothing))
     End Sub
 
     Private Sub CmdThoat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdThoat.Click

@@ -47,6 +47,15 @@ Public Class CostAllocationForm3
         CatGrid(lstChiPhi, dt_opbc_tontg, "Tk|Tài khoản", "So_tien|Số tiền")
     End Sub
 
+    ''' <summary>Each project's share (%) of the month's direct material cost (PbBasis) as its rate, kept by "Lưu".</summary>
+    Private Sub ProcessRateButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ProcessRateButton.Click
+        Dim d1 = PbMonth(MonthComboBox), b = PbBasis(d1, d1.AddMonths(1).AddDays(-1)).Rows.Cast(Of DataRow)().ToDictionary(Function(r) CStr(r(0)), Function(r) CDec(r(1)))
+        If b.Values.Sum() = 0 Then Return
+        For Each r As DataRow In dt_opbc.Rows
+            r("Ty_le") = If(b.ContainsKey(CStr(r("Ma_dtgt"))), Math.Round(b(CStr(r("Ma_dtgt"))) * 100 / b.Values.Sum(), 2), 0D)
+        Next
+    End Sub
+
     ''' <summary>Keeps the rates typed with the projects.</summary>
     Private Sub SaveToAssetsButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveToAssetsButton.Click
         For Each r As DataRow In dt_opbc.Rows

@@ -152,13 +152,15 @@ Public NotInheritable Class CostSummaryForm
 
 #End Region
 #Region "Control"
-    ''' <summary>The months' costs and work in progress left (PbWip) of the project or all; refused without a project or with months out of order.</summary>
+    ''' <summary>The months' costs and work in progress left (PbWip) of the project or all, of the cost account and the object with opening work in progress chosen unless "all"; refused without a project or with months out of order.</summary>
     Private Function Summary() As Boolean
         Mactct = If(opt_In_all_Congtrinh.Checked, "", AccValue(VoucherCodeLookup))
         If Mactct = "" AndAlso Not opt_In_all_Congtrinh.Checked Then MsgBox("Chưa chọn công trình.", MsgBoxStyle.Exclamation) : Return False
         Dim m1 = CInt(Val(FromMonthCombo.Text)), m2 = CInt(Val(ToMonthCombo.Text))
         If m1 < 1 OrElse m2 > 12 OrElse m1 > m2 Then MsgBox("Từ tháng, đến tháng không hợp lệ.", MsgBoxStyle.Exclamation) : Return False
-        dtTmp = PbWip(Mactct, m1, m2)
+        Dim wip = If(AllYtcpOption.Checked, "", AccValue(MaytcpnoLookup))
+        dtTmp = PbWip(Mactct, m1, m2, If(AllTkOption.Checked, "", AccValue(TknoLookup)))
+        For Each r In dtTmp.Rows.Cast(Of DataRow)().Where(Function(x) wip <> "" AndAlso CStr(x("CTCP_MACTCP")) <> wip).ToList() : dtTmp.Rows.Remove(r) : Next
         CatGrid(DetailGrid, dtTmp, "CTCP_MACTCP|Công trình", "CTCP_TENCT|Tên công trình", "Tong|Phát sinh", "Dd_Tong|Dở dang")
         PbWipShow(dtTmp, "", CumulativeNvlText, CumulativeNcText, CumulativeMtcText, CumulativeSxcText, CumulativeTotalText)
         PbWipShow(dtTmp, "Dd_", DodangNvlText, DodangNcText, DodangMtcText, DodangSxcText, DodangTotalText)

@@ -341,4 +341,72 @@ Public Class AllocationFormsTests
         Assert.Equal({"CT1", "CT2"}, t.Rows.Cast(Of DataRow)().Select(Function(x) CStr(x("CTCP_MACTCP"))))
         Assert.Equal({150000D, 400000D}, t.Rows.Cast(Of DataRow)().Select(Function(x) CDec(x("Dd_Tong"))))
     End Sub
+
+    <Fact>
+    Public Sub SettingsChooseTheCostAccountsAndTheirOrder()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PB', 'PB0326', @p0, '154', '622', 1)", #3/31/2026#)
+        Dim e As New AllocationEditForm()
+        Run(e, e.BtnSave, e.TxtExpenseAmount, "621;627", e.Txt_Stt_Pb621, "2", e.TxtAmount622, "3", e.TxtAmount627, "1")
+        Dim f As New AllocationProcessForm()
+        Assert.Equal({"154/621 CT1 600000", "154/621 CT2 400000", "154/622  1", "154/6271 CT1 180000", "154/6271 CT2 120000"}, Run(f, f.ProcessButton, f.MonthEdit, 2, f.AllocationMode622, 1, f.AllocationMode627, 1))
+        Assert.Equal("6271", CStr(TestDatabase.Scalar("SELECT tk_co FROM Ct WHERE ma_ct = 'PB' AND so_tien > 1 ORDER BY Id")))
+    End Sub
+
+    <Fact>
+    Public Sub MergedByAccountAndSplitByQuantitiesTimesRatios()
+        Seed()
+        TestDatabase.Exec("INSERT INTO Sl_thanh_pham (Thang, Giai_doan, Ma_dtgt, Ma_vt, So_luong) VALUES ('202603', 1, 'CT1', 'TP1', 10), ('202603', 1, 'CT2', 'TP2', 20)")
+        TestDatabase.Exec("INSERT INTO Ty_le_ytcp (Thang, Ma_dtpn, Ma_vt, Ty_le) VALUES ('202603', '', 'TP1', 2), ('202603', '', 'TP2', 0.5)")
+        Dim f As New AllocationProcessForm()
+        Assert.Equal({"154/621  1000000", "154/622 CT1 333333", "154/622 CT2 166667", "154/6271 CT1 200000", "154/6271 CT2 100000"},
+                     Run(f, f.ProcessButton, f.MonthEdit, 2, f.AllocationMode622, 1, f.AllocationMode627, 1, f.MergeByAccountCheck, True, f.QuantityRatioCheck, True))
+    End Sub
+
+    <Fact>
+    Public Sub PerAccountModesCarryOneLinePerAccount()
+        Seed()
+        Line(#3/7/2026#, "622", "334", 100000, "CT1")
+        Dim f As New AllocationForm5()
+        Assert.Equal({"154/621  1000000", "154/622  600000", "154/6271  300000"}, Run(f, f.OkButton, f.CostPoolByAccountCheck, True))
+        Dim c As New CostAllocationForm()
+        Assert.Equal({"154/621  1000000", "154/622 CT1 100000"}, Run(c, c.CmdOK, c.Opt_GopCPNLTheoTK, True))
+    End Sub
+
+    <Fact>
+    Public Sub DescriptionOptionsOfTheLinesWritten()
+        Seed()
+        TestDatabase.Exec("UPDATE Ct SET dien_giai = N'Xuất xi măng' WHERE tk_no = '621'")
+        TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, so_tien, ma_dtgt) VALUES ('PX', 'PX2', @p0, N'Xuất thép', '621', '152', 50000, 'CT1')", #3/8/2026#)
+        Dim f As New CostAggregationForm()
+        Run(f, f.Cmd_OK, f.Opt_Cot_Diengiai, 1)
+        Dim a As New AllocationForm()
+        Run(a, a.ProcessButton, a.PhanBoOption, 2, a.LayDienGiaiOption, 1)
+        Assert.Equal({"CT1 50000 Xuất thép", "CT1 600000 Xuất xi măng", "CT2 400000 Xuất xi măng", "CT1 150000 ", "CT2 150000 "},
+                     TestDatabase.Table("SELECT ma_dtgt, so_tien, dien_giai FROM Ct WHERE ma_ct = 'PB' ORDER BY tk_co, ma_dtgt, so_tien").Rows.Cast(Of DataRow)().Select(Function(r) String.Format("{0} {1:0} {2}", r(0), r(1), r(2))))
+    End Sub
+
+    <Fact>
+    Public Sub RateButtonTakesEachProjectsShareOf621()
+        Seed()
+        Dim f As New CostAllocationForm3()
+        Run(f, f.SaveToAssetsButton, f.ProcessRateButton, 0)
+        Assert.Equal({60D, 40D}, TestDatabase.Table("SELECT Ty_le FROM Dm_dtgt ORDER BY Ma_dtgt").Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(0))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub CostSummaryKeepsToTheAccountAndTheObjectChosen()
+        Seed()
+        Line(#3/7/2026#, "622", "334", 100000, "CT1")
+        Using boxes As New MessageBoxes(), f As New CostSummaryForm()
+            f.Show()
+            f.opt_In_all_Congtrinh.Checked = True : f.FromMonthCombo.SelectedIndex = 2 : f.ToMonthCombo.SelectedIndex = 2
+            f.TknoLookup.EditValue = "621" : f.ProcessSummaryButton.PerformClick()
+            Assert.Equal({"1,000,000", "0"}, {f.CumulativeNvlText.Text, f.CumulativeNcText.Text})
+            f.MaytcpnoLookup.EditValue = "CT2" : f.ProcessSummaryButton.PerformClick()
+            Assert.Equal("400,000", f.CumulativeTotalText.Text)
+            f.AllTkOption.Checked = True : f.AllYtcpOption.Checked = True : f.ProcessSummaryButton.PerformClick()
+            Assert.Equal("1,100,000", f.CumulativeTotalText.Text)
+        End Using
+    End Sub
 End Class
