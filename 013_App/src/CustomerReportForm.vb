@@ -59,12 +59,13 @@ Public NotInheritable Class CustomerReportForm
         AddHandler ExitButton.Click, AddressOf ExitButton_Click
         AddHandler LoadAllComboButton.Click, AddressOf LoadAllComboButton_Click
         AddHandler MonthCombo.SelectedIndexChanged, AddressOf MonthCombo_SelectedIndexChanged
+        AddHandler SelectAccountsButton.Click, AddressOf SelectAccountsButton_Click
     End Sub
 
     Private Sub CustomerReportForm_Load(ByVal sender As Object, ByVal e As EventArgs)
         LoadAllComboButton_Click(sender, e)
         CurrencyRadio.SelectedIndex = 0 : LanguageRadio.SelectedIndex = 0 : PrintTemplateRadio.SelectedIndex = 0
-        PrintSubAccountsCheck.Checked = True
+        PrintSubAccountsCheck.Checked = True : Opt_XuLyBuTruKH.Checked = True : Opt_GopTheoMadtpn.Checked = True
         InterestByAccountCheck_CheckedChanged(sender, e)
         AccInitPeriod(MonthCombo, FromDateText, ToDateText, PrintDateText)
     End Sub
@@ -89,6 +90,10 @@ Public NotInheritable Class CustomerReportForm
         AccountListText.Enabled = InterestByAccountCheck.Checked
     End Sub
 
+    Private Sub SelectAccountsButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        AccChoose(AccountListText)
+    End Sub
+
     Private Sub CustomerCodeLookup_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If e.KeyCode = Keys.Delete Then CustomerCodeLookup.EditValue = Nothing Else AccEnterTab(e)
     End Sub
@@ -105,7 +110,7 @@ Public NotInheritable Class CustomerReportForm
         Close()
     End Sub
 
-    ''' <summary>Print: the customers' debts on the account(s) chosen (every account with partners when asked): each customer's balances, or the customer's vouchers with the running balance.</summary>
+    ''' <summary>Print: the customers' debts on the account(s) chosen (every account with partners when asked): each customer's balances (netted over its accounts, or per account), or the customer's vouchers with the running balance.</summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         If Not BookPeriod(FromDateText, ToDateText, PrintDateText, vTu_ngay, vDen_ngay, vNgay_ct) Then Return
         vMadtpn = AccValue(CustomerCodeLookup) : vSo_hd = AccValue(InvoiceNumberLookup)
@@ -116,7 +121,7 @@ Public NotInheritable Class CustomerReportForm
         If vSo_hd <> "" Then w &= " AND s.so_hoadon = " & AccArg(a, vSo_hd)
         Dim title = If(LanguageRadio.SelectedIndex = 1, "DEBTS BY CUSTOMER", "CÔNG NỢ THEO KHÁCH HÀNG"), nt = CurrencyRadio.SelectedIndex = 1
         If PrintTemplateRadio.SelectedIndex = 0 Then
-            AccReport(title, AccPeriod(vTu_ngay, vDen_ngay, vNgay_ct), AccBalances(vTu_ngay, vDen_ngay, "s.Ma_dtpn", "d.Ten_dtpn", " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, nt, DeductReceivableCheck.Checked), BalanceColumns)
+            AccReport(title, AccPeriod(vTu_ngay, vDen_ngay, vNgay_ct), AccBalances(vTu_ngay, vDen_ngay, If(Opt_XuLyBuTruKH.Checked AndAlso Opt_GopTheoMadtpn.Checked, "s.Ma_dtpn", "s.Ma_dtpn + ' / ' + s.Tk"), "d.Ten_dtpn", " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, nt, DeductReceivableCheck.Checked), BalanceColumns)
         Else
             AccReport(title, AccPeriod(vTu_ngay, vDen_ngay, vNgay_ct), AccLedger(vTu_ngay, vDen_ngay, w, a, nt, True, "s.Ma_dtpn, s.ngay_ct, s.so_ct"),
                       "Ma_dtpn|Khách hàng|70", "ngay_ct|Ngày|70", "so_ct|Số CT|80", "so_hoadon|Hoá đơn|60", "dien_giai|Diễn giải|170", "Tk|TK|45", "Tk_du|TK ĐƯ|45", "Ps_no|Phát sinh nợ|85", "Ps_co|Phát sinh có|85", "Du|Số dư|85")

@@ -50,6 +50,7 @@ Public NotInheritable Class PrintReportForm2
         AddHandler OptLoaiTien.EditValueChanged, AddressOf OptLoaiTien_EditValueChanged
         AddHandler OptInNhieu.EditValueChanged, AddressOf OptInNhieu_EditValueChanged
         AddHandler OptInNhieu.KeyDown, AddressOf OptInNhieu_KeyDown
+        AddHandler SimpleButton1.Click, AddressOf SimpleButton1_Click
     End Sub
 
     ' No constructor line wires Load: the form's own event does, through Handles.
@@ -98,6 +99,12 @@ Public NotInheritable Class PrintReportForm2
     ''' <summary>Many partners: the list to print is open for input.</summary>
     Private Sub OptInNhieu_EditValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         TxtDsDtpnIn.Enabled = OptInNhieu.SelectedIndex = 1
+    End Sub
+
+    ''' <summary>"...": many partners, the list to print filled with every partner of the account (of every account when none).</summary>
+    Private Sub SimpleButton1_Click(ByVal sender As Object, ByVal e As EventArgs)
+        OptInNhieu.SelectedIndex = 1
+        TxtDsDtpnIn.Text = String.Join(",", DebtPartners(AccValue(TxtMatk), Date.MaxValue.Date))
     End Sub
 
     Private Sub Prg_Enter(ByVal sender As Object, ByVal e As EventArgs)

@@ -76,6 +76,11 @@ Public NotInheritable Class ReportPrintForm10
         AccSetMonth(TxtThang, TxtTuNgay, TxtDenNgay)
     End Sub
 
+    ''' <summary>The accounts that the ledger names, for the four account boxes.</summary>
+    Private Sub CmdListTk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdListTk.Click
+        MsgBox(AccAll(), MsgBoxStyle.Information, CmdListTk.Text)
+    End Sub
+
     Private Sub CmdThoat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdThoat.Click
         Close()
     End Sub

@@ -60,6 +60,8 @@ Public NotInheritable Class ReportPrintForm12
         AddHandler PrintButton.Click, AddressOf PrintButton_Click
         AddHandler MonthComboBox.SelectedIndexChanged, AddressOf MonthComboBox_SelectedIndexChanged
         AddHandler Prg.Enter, AddressOf Prg_Enter
+        AddHandler ChooseAccountsButton.Click, AddressOf ChooseAccountsButton_Click
+        AddHandler ListAccountsButton.Click, AddressOf ChooseAccountsButton_Click
     End Sub
 
     Private Sub ReportPrintForm12_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -78,6 +80,12 @@ Public NotInheritable Class ReportPrintForm12
         AccountListEdit.Enabled = PrintByListCheck.Checked
     End Sub
 
+    ''' <summary>"Chọn TK" adds the account chosen to the list, "Tất cả TK" puts every debt account in it; the list is then printed.</summary>
+    Private Sub ChooseAccountsButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If sender Is ListAccountsButton Then AccountListEdit.Text = AccAll(True) Else AccChoose(AccountListEdit)
+        PrintByListCheck.Checked = AccountListEdit.Text <> ""
+    End Sub
+
     Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Close()
     End Sub
@@ -90,15 +98,27 @@ Public NotInheritable Class ReportPrintForm12
         PrintButton.Focus()
     End Sub
 
-    ''' <summary>Print: each partner's (or group's) opening balance, movements and closing balance on the account(s) chosen, for the partner, group and code characters chosen.</summary>
+    ''' <summary>
+    ''' Print: each partner's (or group's) opening balance, movements and closing balance on the account(s) chosen, for the partner, group and code characters chosen;
+    ''' by account and/or partner group when asked, each band led by its total row when asked; partners with nothing left out unless asked; quantities when asked.
+    ''' </summary>
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         If Not BookPeriod(FromDateEdit, ToDateEdit, PrintDateEdit, mv_DauKy, mv_CuoiKy, mv_NgayLamViec) Then Return
         mv_MaDTPN = AccValue(MadmLookUp) : mv_Manhom = AccValue(txt_MaNhom) : mv_DsTaiKhoan_In = AccountListEdit.Text
         Dim a As New List(Of Object), w = AccCondition("s.Tk", AccValue(AccountCodeLookUp), mv_DsTaiKhoan_In, PrintByListCheck.Checked, True, a)
         If w = "" Then MsgBox("Chưa chọn tài khoản.", MsgBoxStyle.Exclamation) : Return
         w &= AccPartnerCondition(a, mv_Manhom, mv_MaDTPN, "", "", "") & AccCutCondition("s.Ma_dtpn", FromCharEdit.Text, ToCharEdit.Text, CodeGroupEdit.Text, SymbolEdit.Text, a)
-        Dim byGroup = PrintStyleRadio.SelectedIndex = 1
-        Dim t = AccBalances(mv_DauKy, mv_CuoiKy, If(byGroup, "d.Ma_nhom", "s.Ma_dtpn"), If(byGroup, "d.Ma_nhom", "d.Ten_dtpn"), " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", w, a, CurrencyComboBox.SelectedIndex = 1)
-        AccReport("TỔNG HỢP CÔNG NỢ", AccPeriod(mv_DauKy, mv_CuoiKy, mv_NgayLamViec), t, BalanceColumns)
+        Dim byGroup = PrintStyleRadio.SelectedIndex = 1, bands As New List(Of String), join = " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", nt = CurrencyComboBox.SelectedIndex = 1
+        If TotalByAccountCheck.Checked Then bands.Add("s.Tk")
+        If Not byGroup AndAlso (Opt_InTheoNhom.Checked OrElse TotalByGroupCheck.Checked) Then bands.Add("ISNULL(d.Ma_nhom, '')")
+        Dim t = AccBalances(mv_DauKy, mv_CuoiKy, String.Join(" + ' / ' + ", bands.Concat({If(byGroup, "ISNULL(d.Ma_nhom, '')", "s.Ma_dtpn")})), If(byGroup, "d.Ma_nhom", "d.Ten_dtpn"), join, w, a, nt), r = t.Clone()
+        For i = 1 To bands.Count
+            If bands(i - 1) = "s.Tk" OrElse TotalByGroupCheck.Checked Then t.Merge(AccBalances(mv_DauKy, mv_CuoiKy, String.Join(" + ' / ' + ", bands.Take(i)), AccArg(a, "Cộng"), join, w, a, nt))
+        Next
+        For Each x In t.Rows.Cast(Of DataRow)().Where(Function(y) Not IsDBNull(y("Ma")) AndAlso (Opt_Intatcatkcn.Checked OrElse Enumerable.Range(2, 4).Any(Function(k) CDec(y(k)) <> 0))).OrderBy(Function(y) CStr(y("Ma")), StringComparer.Ordinal)
+            r.Rows.Add(x.ItemArray)
+        Next
+        r.Rows.Add(t.Rows.Cast(Of DataRow)().First(Function(y) IsDBNull(y("Ma"))).ItemArray)
+        AccReport("TỔNG HỢP CÔNG NỢ", AccPeriod(mv_DauKy, mv_CuoiKy, mv_NgayLamViec), r, AccColumns(BalanceColumns.Concat({"Sl_no|SL nợ|50", "Sl_co|SL có|50"}).ToArray(), PrintQuantityCheck.Checked))
     End Sub
 End Class

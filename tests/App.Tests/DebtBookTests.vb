@@ -56,6 +56,49 @@ Public Class DebtBookTests
     End Sub
 
     <Fact>
+    Public Sub SummaryGoesByGroupOrAccountWithTheirTotalsLeavingOutPartnersWithNothing()
+        Dim byGroup As String() = Nothing, boxes As New MessageBoxes()
+        Dim t = Shown(New ReportPrintForm12(), Sub(f)
+                                                   TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, ma_dtpn_no, tk_co, ma_dtpn_co, so_tien) VALUES ('PK', 'PK0000', @p0, '331', 'KH01', '331', 'KH01', 500000)", #1/10/2026#)
+                                                   f.ListAccountsButton.PerformClick() : f.TotalByGroupCheck.Checked = True
+                                                   f.PrintButton.PerformClick()
+                                                   byGroup = Col(CType(AccountForms.AccLastReport.DataSource, DataTable), "Ma")
+                                                   f.TotalByGroupCheck.Checked = False : f.TotalByAccountCheck.Checked = True : f.PrintQuantityCheck.Checked = True
+                                                   f.PrintButton.PerformClick()
+                                               End Sub)
+        boxes.Dispose()
+        Assert.Equal({"N1", "N1 / KH01", "N2", "N2 / KH02", ""}, byGroup)
+        Assert.Equal({"131", "131 / KH01", "1311", "1311 / KH02", "331", "331 / KH02", ""}, Col(t, "Ma"))
+        Assert.Equal({0D, 0D, 0D, 0D, 4000000D, 4000000D, 4000000D}, Amounts(t, "Dc_cuoi"))
+        Assert.Contains(CType(AccountForms.AccLastReport.Bands(1), DevExpress.XtraReports.UI.Band).Controls, Function(c) c.Text = "SL có")
+    End Sub
+
+    <Fact>
+    Public Sub CustomerSummaryTakesTheAccountsChosenPerAccountUnlessNetted()
+        Dim t = Shown(New CustomerReportForm(), Sub(f)
+                                                    f.InterestByAccountCheck.Checked = True : f.AccountListText.Text = "131" : f.Opt_XuLyBuTruKH.Checked = False
+                                                    WhenShown(Of AccountLookupForm)(Sub(d)
+                                                                                        d.AccountCodeLookup.EditValue = "331"
+                                                                                        d.PrintButton.PerformClick()
+                                                                                    End Sub)
+                                                    f.SelectAccountsButton.PerformClick()
+                                                    f.PrintButton.PerformClick()
+                                                End Sub)
+        Assert.Equal({"KH01 / 131", "KH02 / 1311", "KH02 / 331", ""}, Col(t, "Ma"))
+        Assert.Equal({4000000D, 1000000D, 0D, 5000000D}, Amounts(t, "Dn_cuoi"))
+    End Sub
+
+    <Fact>
+    Public Sub ReconciliationListsTheLedgersAccounts()
+        AccountFormsTests.Seed()
+        Using f As New ReportPrintForm10(), boxes As New MessageBoxes()
+            f.Show()
+            f.CmdListTk.PerformClick()
+            Assert.Equal({"111,131,1311,152,331,511"}, boxes.Texts)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub OpeningBalancesOfTheNextMonthAreWrittenPerPartner()
         AccountFormsTests.Seed()
         Using f As New OpeningBalanceForm()

@@ -61,6 +61,17 @@ Public Class DebtFormsTests
     End Sub
 
     <Fact>
+    Public Sub PartnerListButtonTakesEveryPartnerOfTheAccount()
+        AccountFormsTests.Seed()
+        Using f As New PrintReportForm2()
+            f.Show()
+            f.TxtMatk.EditValue = "131"
+            f.SimpleButton1.PerformClick()
+            Assert.Equal({"Nhiều đối tượng", "KH01,KH02"}, {f.OptInNhieu.Text, f.TxtDsDtpnIn.Text})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DebtVoucherListKeepsThePartnersLinesInTheNumberRange()
         Dim f As New VoucherPrintForm2()
         TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PC', 'PC0004', @p0, '642', '111', 100000)", #3/11/2026#)
