@@ -57,16 +57,17 @@ Public Class DebtBookTests
 
     <Fact>
     Public Sub SummaryGoesByGroupOrAccountWithTheirTotalsLeavingOutPartnersWithNothing()
-        Dim byGroup As String() = Nothing, boxes As New MessageBoxes()
-        Dim t = Shown(New ReportPrintForm12(), Sub(f)
-                                                   TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, ma_dtpn_no, tk_co, ma_dtpn_co, so_tien) VALUES ('PK', 'PK0000', @p0, '331', 'KH01', '331', 'KH01', 500000)", #1/10/2026#)
-                                                   f.ListAccountsButton.PerformClick() : f.TotalByGroupCheck.Checked = True
-                                                   f.PrintButton.PerformClick()
-                                                   byGroup = Col(CType(AccountForms.AccLastReport.DataSource, DataTable), "Ma")
-                                                   f.TotalByGroupCheck.Checked = False : f.TotalByAccountCheck.Checked = True : f.PrintQuantityCheck.Checked = True
-                                                   f.PrintButton.PerformClick()
-                                               End Sub)
-        boxes.Dispose()
+        Dim byGroup As String() = Nothing, t As DataTable
+        Using New MessageBoxes()
+            t = Shown(New ReportPrintForm12(), Sub(f)
+                                                       TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, ma_dtpn_no, tk_co, ma_dtpn_co, so_tien) VALUES ('PK', 'PK0000', @p0, '331', 'KH01', '331', 'KH01', 500000)", #1/10/2026#)
+                                                       f.ListAccountsButton.PerformClick() : f.TotalByGroupCheck.Checked = True
+                                                       f.PrintButton.PerformClick()
+                                                       byGroup = Col(CType(AccountForms.AccLastReport.DataSource, DataTable), "Ma")
+                                                       f.TotalByGroupCheck.Checked = False : f.TotalByAccountCheck.Checked = True : f.PrintQuantityCheck.Checked = True
+                                                       f.PrintButton.PerformClick()
+                                                   End Sub)
+        End Using
         Assert.Equal({"N1", "N1 / KH01", "N2", "N2 / KH02", ""}, byGroup)
         Assert.Equal({"131", "131 / KH01", "1311", "1311 / KH02", "331", "331 / KH02", ""}, Col(t, "Ma"))
         Assert.Equal({0D, 0D, 0D, 0D, 4000000D, 4000000D, 4000000D}, Amounts(t, "Dc_cuoi"))
