@@ -239,11 +239,11 @@ Friend Module AccountForms
 
     ''' <summary>
     ''' The ledger's rows (v_so_cai s, partner d) from d1 to d2 under the condition where (values in args), ordered as
-    ''' asked; with opening, the balance before d1 first and the running balance Du; a total row last. more: further columns (", expr AS name").
+    ''' asked; with opening, the balance before d1 first and the running balance Du; a total row last (Du typed as the amounts, so that the books of several partners merge). more: further columns (", expr AS name").
     ''' </summary>
     Friend Function AccLedger(ByVal d1 As Date, ByVal d2 As Date, ByVal where As String, ByVal args As List(Of Object), ByVal nt As Boolean, ByVal opening As Boolean, Optional ByVal order As String = "s.ngay_ct, s.so_ct", Optional ByVal more As String = "") As DataTable
         Dim sfx = If(nt, "_nt", ""), a1 = AccArg(args, d1), a2 = AccArg(args, d2)
-        Dim t = AccQuery("SELECT s.ngay_ct, s.so_ct, s.ma_ct, s.dien_giai, s.Tk, s.Tk_du, s.Ma_dtpn, d.Ten_dtpn, s.ma_kh, s.so_hop_dong, s.so_hoadon, s.nguoigiao, s.nguoi_lap, s.ma_vt, s.ma_kho, s.Sl_no, s.Sl_co, s.Ps_no" & sfx & " AS Ps_no, s.Ps_co" & sfx & " AS Ps_co, 0.0 AS Du" & more &
+        Dim t = AccQuery("SELECT s.ngay_ct, s.so_ct, s.ma_ct, s.dien_giai, s.Tk, s.Tk_du, s.Ma_dtpn, d.Ten_dtpn, s.ma_kh, s.so_hop_dong, s.so_hoadon, s.nguoigiao, s.nguoi_lap, s.ma_vt, s.ma_kho, s.Sl_no, s.Sl_co, s.Ps_no" & sfx & " AS Ps_no, s.Ps_co" & sfx & " AS Ps_co, s.Ps_no" & sfx & " AS Du" & more &
             " FROM v_so_cai s LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn WHERE s.ngay_ct >= " & a1 & " AND s.ngay_ct <= " & a2 & where & " ORDER BY " & order, args)
         For Each c As DataColumn In t.Columns
             c.ReadOnly = False : c.AllowDBNull = True

@@ -69,6 +69,10 @@ Public Class DebtFormsTests
             f.SimpleButton1.PerformClick()
             Assert.Equal({"Nhiều đối tượng", "KH01,KH02"}, {f.OptInNhieu.Text, f.TxtDsDtpnIn.Text})
         End Using
+        ' A partner without lines on the account (KH01 on 331) is printed beside one with them.
+        Dim p As New PrintReportForm2()
+        Dim t = Print(p, p.Cmd_In, p.TxtMatk, "331", p.OptInNhieu, 1, p.TxtDsDtpnIn, "KH01,KH02")
+        Assert.Equal({"KH01", "KH01", "KH02", "KH02", "KH02"}, Col(t, "Ma_dtpn"))
     End Sub
 
     <Fact>

@@ -199,6 +199,10 @@ SELECT Id, ma_ct, so_ct, ngay_ct, dien_giai, tk_no AS Tk, tk_co AS Tk_du, ma_dtp
 UNION ALL
 SELECT Id, ma_ct, so_ct, ngay_ct, dien_giai, tk_co, tk_no, ma_dtpn_co, ma_kh, so_hop_dong, so_hoadon, nguoigiao, ma_vt,
   ma_kho, ma_vv, 0, so_luong, 0, so_tien, 0, tien_nt, 0, nguoi_lap FROM Ct
+UNION ALL
+-- No row: the quantities and amounts typed decimal on both sides (the SQL Server stand-in types a view's columns by its last arm).
+SELECT Id, ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, ma_dtpn_no, ma_kh, so_hop_dong, so_hoadon, nguoigiao, ma_vt,
+  ma_kho, ma_vv, so_luong, so_luong, so_tien, so_tien, tien_nt, tien_nt, chiet_khau, nguoi_lap FROM Ct WHERE 1 = 0
 GO
 -- WarehouseTransferForm's opening stock per warehouse and item: the stock lines before this month, the one the form processes.
 CREATE VIEW Tmp_tkTonKho AS
