@@ -240,25 +240,40 @@ Friend Module AccountForms
     ''' <summary>
     ''' The ledger's rows (v_so_cai s, partner d) from d1 to d2 under the condition where (values in args), ordered as
     ''' asked; with opening, the balance before d1 first and the running balance Du; a total row last (Du typed as the amounts, so that the books of several partners merge). more: further columns (", expr AS name").
+    ''' Ordered by an account, partner, item or contract before the date (not the voucher number), each of them runs its own balance, headed by its own opening balance.
     ''' </summary>
     Friend Function AccLedger(ByVal d1 As Date, ByVal d2 As Date, ByVal where As String, ByVal args As List(Of Object), ByVal nt As Boolean, ByVal opening As Boolean, Optional ByVal order As String = "s.ngay_ct, s.so_ct", Optional ByVal more As String = "") As DataTable
-        Dim sfx = If(nt, "_nt", ""), a1 = AccArg(args, d1), a2 = AccArg(args, d2)
-        Dim t = AccQuery("SELECT s.ngay_ct, s.so_ct, s.ma_ct, s.dien_giai, s.Tk, s.Tk_du, s.Ma_dtpn, d.Ten_dtpn, s.ma_kh, s.so_hop_dong, s.so_hoadon, s.nguoigiao, s.nguoi_lap, s.ma_vt, s.ma_kho, s.Sl_no, s.Sl_co, s.Ps_no" & sfx & " AS Ps_no, s.Ps_co" & sfx & " AS Ps_co, s.Ps_no" & sfx & " AS Du" & more &
+        Dim sfx = If(nt, "_nt", ""), a1 = AccArg(args, d1), a2 = AccArg(args, d2), g = order.IndexOf(", s.ngay_ct"), grp = If(g > 0 AndAlso Not order.StartsWith("s.so_ct"), order.Substring(0, g), "")
+        Dim t = AccQuery("SELECT s.ngay_ct, s.so_ct, s.ma_ct, s.dien_giai, s.Tk, s.Tk_du, s.Ma_dtpn, d.Ten_dtpn, s.ma_kh, s.so_hop_dong, s.so_hoadon, s.nguoigiao, s.nguoi_lap, s.ma_vt, s.ma_kho, s.Sl_no, s.Sl_co, s.Ps_no" & sfx & " AS Ps_no, s.Ps_co" & sfx & " AS Ps_co, s.Ps_no" & sfx & " AS Du" & more & ", " & If(grp = "", "''", grp) & " AS Grp" &
             " FROM v_so_cai s LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn WHERE s.ngay_ct >= " & a1 & " AND s.ngay_ct <= " & a2 & where & " ORDER BY " & order, args)
         For Each c As DataColumn In t.Columns
             c.ReadOnly = False : c.AllowDBNull = True
         Next
-        Dim du As Decimal = 0, no As Decimal = 0, co As Decimal = 0
+        Dim du As Decimal = 0, no As Decimal = 0, co As Decimal = 0, total As Decimal = 0, starts As New Dictionary(Of String, Decimal)
         If opening Then
-            du = CDec(AccQuery("SELECT ISNULL(SUM(s.Ps_no" & sfx & " - s.Ps_co" & sfx & "), 0) FROM v_so_cai s WHERE s.ngay_ct < " & a1 & where, args).Rows(0)(0))
-            Dim r = t.NewRow() : r("dien_giai") = "Số dư đầu kỳ" : r("Du") = du : t.Rows.InsertAt(r, 0)
+            For Each r As DataRow In AccQuery("SELECT " & If(grp = "", "''", grp) & ", ISNULL(SUM(s.Ps_no" & sfx & " - s.Ps_co" & sfx & "), 0) FROM v_so_cai s LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn WHERE s.ngay_ct < " & a1 & where & If(grp = "", "", " GROUP BY " & grp), args).Rows
+                starts(r(0).ToString()) = If(starts.ContainsKey(r(0).ToString()), starts(r(0).ToString()), 0D) + CDec(r(1))
+            Next
         End If
-        For Each r As DataRow In t.Rows
-            If IsDBNull(r("Ps_no")) Then Continue For
-            no += CDec(r("Ps_no")) : co += CDec(r("Ps_co")) : du += CDec(r("Ps_no")) - CDec(r("Ps_co"))
-            r("Du") = du
+        ' Each group's lines (one group when not grouped) after its opening row, the groups in the order of their codes.
+        Dim gi = t.Columns("Grp").Ordinal, lines = t.Rows.Cast(Of DataRow)().Select(Function(r) r.ItemArray).ToList(), col = Text.RegularExpressions.Regex.Match(grp, "s\.(\w+)").Groups(1).Value
+        t.Rows.Clear()
+        For Each k In lines.Select(Function(v) v(gi).ToString()).Union(starts.Keys).OrderBy(Function(x) x, StringComparer.Ordinal).ToList()
+            du = If(starts.ContainsKey(k), starts(k), 0D)
+            If opening Then
+                Dim r = t.Rows.Add() : r("dien_giai") = "Số dư đầu kỳ" : r("Du") = du
+                If col <> "" Then r(col) = k
+            End If
+            For Each v In lines.Where(Function(x) x(gi).ToString() = k)
+                Dim r = t.Rows.Add(v)
+                If IsDBNull(r("Ps_no")) Then Continue For
+                no += CDec(r("Ps_no")) : co += CDec(r("Ps_co")) : du += CDec(r("Ps_no")) - CDec(r("Ps_co"))
+                r("Du") = du
+            Next
+            total += du
         Next
-        Dim tr = t.NewRow() : tr("dien_giai") = "Cộng phát sinh" : tr("Ps_no") = no : tr("Ps_co") = co : tr("Du") = du : t.Rows.Add(tr)
+        t.Columns.Remove("Grp")
+        Dim tr = t.NewRow() : tr("dien_giai") = "Cộng phát sinh" : tr("Ps_no") = no : tr("Ps_co") = co : tr("Du") = total : t.Rows.Add(tr)
         Return t
     End Function
 

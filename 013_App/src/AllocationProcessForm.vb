@@ -140,10 +140,12 @@ Friend Module CostAllocation
         MsgBox("Chưa có tiêu thức (chi phí NVL trực tiếp 621 hay hệ số) theo đối tượng giá thành để phân bổ TK " & credit & ".", MsgBoxStyle.Exclamation) : Return True
     End Function
 
-    ''' <summary>The cost accounts (PbOrder) of the period to 154, each as its option group (modes of 621, 622, 627) says: 0 per object (per account for those merged), 1 by 621 (or the basis given), 2 left; first deletes the period's allocation when asked.</summary>
+    ''' <summary>The cost accounts (PbOrder) of the period to 154, each as its option group (modes of 621, 622, 627) says: 0 per object (per account for those merged), 1 by 621 (or the basis given), 2 left; refuses, before anything is deleted or written, an account to split (with lines in the period) without a basis; first deletes the period's allocation when asked.</summary>
     Friend Function PbRun(ByVal d1 As Date, ByVal d2 As Date, ByVal modes As Integer(), ByVal clear As Boolean, ByVal bar As DevExpress.XtraEditors.ProgressBarControl, Optional ByVal merged As String() = Nothing, Optional ByVal basis As DataTable = Nothing) As Integer
-        If clear Then PbClear(d1, d2)
         Dim order = PbOrder(), n = 0
+        Dim split = order.FirstOrDefault(Function(a) modes(Array.IndexOf(PbAccounts, a)) = 1 AndAlso CatHas("Ct", "ma_ct <> @p0 AND (tk_no LIKE @p1 OR tk_co LIKE @p1) AND ngay_ct >= @p2 AND ngay_ct <= @p3", PbCode, a & "%", d1, d2))
+        If split IsNot Nothing AndAlso PbNoBasis(If(basis, PbBasis(d1, d2)), split) Then Return 0
+        If clear Then PbClear(d1, d2)
         bar.Properties.Maximum = order.Length : bar.Position = 0
         For Each a In order
             Dim i = Array.IndexOf(PbAccounts, a)

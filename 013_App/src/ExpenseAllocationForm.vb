@@ -83,7 +83,7 @@ Partial Public NotInheritable Class ExpenseAllocationForm
         Next
         If PbNoBasis(basis, String.Join(", ", t_B.Select("Chon = true").Select(Function(r) r("Tk")))) Then Return
         ProgressBar.Properties.Maximum = t_B.Rows.Count : ProgressBar.Position = 0
-        For Each r As DataRow In t_B.Rows
+        For Each r In GridRows(t_B)
             If CBool(r("Chon")) Then
                 AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND tk_co = @p2 AND ngay_ct >= @p3 AND ngay_ct <= @p4", PbCode, debit, r("Tk"), d1, d2)
                 PbSplit(d2, debit, CStr(r("Tk")), CDec(r("Phan_bo")), basis)

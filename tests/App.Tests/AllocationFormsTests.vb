@@ -97,6 +97,9 @@ Public Class AllocationFormsTests
         End Using
         Assert.Equal(before, Lines())
         Assert.Equal(100D, CDec(TestDatabase.Scalar("SELECT SUM(Ty_le) FROM Dm_dtgt")))
+        Dim f As New AllocationForm2()
+        Assert.Equal(before, Run(f, f.BtnProcess, f.CboMonth, 2, f.OptAllocation622, 1, f.OptAllocation627, 1, f.ChkQuantityAndRate, True, f.Opt_Xoa_Madtgt, True))
+        Assert.Equal({"Chưa có tiêu thức (chi phí NVL trực tiếp 621 hay hệ số) theo đối tượng giá thành để phân bổ TK 622.", "Đã phân bổ: 0 dòng."}, Refusals)
     End Sub
 
     <Fact>

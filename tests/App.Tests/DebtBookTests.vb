@@ -18,12 +18,12 @@ Public Class DebtBookTests
     End Function
 
     <Fact>
-    Public Sub DetailBookGoesPartnerByPartnerAfterTheOpeningBalance()
+    Public Sub DetailBookGoesPartnerByPartnerEachAfterItsOwnOpeningBalance()
         Dim f As New ReportPrintForm11()
         Dim t = Print(f, f.PrintButton, f.AccountLookup, "131", f.PrintStyleRadio, 1)
-        Assert.Equal({"", "HD0002", "PT0003", "HD0004", ""}, Col(t, "so_ct"))
-        Assert.Equal({"", "KH01", "KH01", "KH02", ""}, Col(t, "Ma_dtpn"))
-        Assert.Equal({5000000D, 7000000D, 4000000D, 5000000D, 5000000D}, Amounts(t, "Du"))
+        Assert.Equal({"", "HD0002", "PT0003", "", "HD0004", ""}, Col(t, "so_ct"))
+        Assert.Equal({"KH01", "KH01", "KH01", "KH02", "KH02", ""}, Col(t, "Ma_dtpn"))
+        Assert.Equal({5000000D, 7000000D, 4000000D, 0D, 1000000D, 5000000D}, Amounts(t, "Du"))
     End Sub
 
     <Fact>
@@ -100,12 +100,14 @@ Public Class DebtBookTests
     End Sub
 
     <Fact>
-    Public Sub OpeningBalancesOfTheNextMonthAreWrittenPerPartner()
+    Public Sub OpeningBalancesOfTheNextMonthAreWrittenPerPartnerWithoutTheGridsTotalRow()
         AccountFormsTests.Seed()
-        Using f As New OpeningBalanceForm()
+        Using f As New OpeningBalanceForm(), g As New GridAppearanceForm()
             f.Show()
             f.AccountCodeLookup.EditValue = "131"
             f.ProcessBalanceButton.PerformClick()
+            g.Show() : g.TotalCheck.Checked = True : g.SaveButton.PerformClick()
+            Assert.Equal({"KH01", "KH02", "Cộng"}, Col(CType(f.Grid.DataSource, DataTable), "Ma_dtpn"))
             f.TabControl.SelectedTabPage = f.SecondTabPage : f.Cmd_LuuToTable.PerformClick()
         End Using
         Assert.Equal(2, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM So_du_dtpn WHERE Ngay = @p0 AND Tk = '131'", #4/1/2026#)))
