@@ -252,7 +252,7 @@ Friend Module AccountForms
         Dim du As Decimal = 0, no As Decimal = 0, co As Decimal = 0, total As Decimal = 0, starts As New Dictionary(Of String, Decimal)
         If opening Then
             For Each r As DataRow In AccQuery("SELECT " & If(grp = "", "''", grp) & ", ISNULL(SUM(s.Ps_no" & sfx & " - s.Ps_co" & sfx & "), 0) FROM v_so_cai s LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn WHERE s.ngay_ct < " & a1 & where & If(grp = "", "", " GROUP BY " & grp), args).Rows
-                starts(r(0).ToString()) = If(starts.ContainsKey(r(0).ToString()), starts(r(0).ToString()), 0D) + CDec(r(1))
+                Dim k = r(0).ToString() : starts(k) = If(starts.ContainsKey(k), starts(k), 0D) + CDec(r(1))
             Next
         End If
         ' Each group's lines (one group when not grouped) after its opening row, the groups in the order of their codes.
