@@ -77,7 +77,7 @@ Public NotInheritable Class AccountPrintForm
         If TypeOf e Is KeyEventArgs Then AccEnterTab(e) Else Close()
     End Sub
 
-    ''' <summary>Print: the account's ledger for one partner (with its balances), or for every partner.</summary>
+    ''' <summary>Print: the account's ledger for one partner or for every partner, each with its opening and running balance.</summary>
     Private Sub HandleTuNgayKeyDown(ByVal sender As Object, ByVal e As EventArgs)
         If TypeOf e Is KeyEventArgs Then AccEnterTab(e) : Return
         Para_1 = AccValue(TxtMatk) : Para_2 = AccValue(TxtMadtpn)
@@ -89,7 +89,7 @@ Public NotInheritable Class AccountPrintForm
         Dim a As New List(Of Object), w = " AND s.Tk LIKE " & AccArg(a, Para_1 & "%")
         If Para_15 = 0 Then w &= " AND s.Ma_dtpn = " & AccArg(a, Para_2)
         If OptChiInhdNo.Checked Then w &= " AND s.Ma_dtpn IN (SELECT Ma_dtpn FROM v_so_cai WHERE Tk LIKE " & AccArg(a, Para_1 & "%") & " AND ngay_ct <= " & AccArg(a, Para_7) & " GROUP BY Ma_dtpn HAVING SUM(Ps_no - Ps_co) > 0)"
-        Dim t = AccLedger(Para_6, Para_7, w, a, OptLoaiTien.SelectedIndex = 1, Para_15 = 0, If(Para_15 = 0, "s.ngay_ct, s.so_ct", "s.Ma_dtpn, s.ngay_ct, s.so_ct"))
+        Dim t = AccLedger(Para_6, Para_7, w, a, OptLoaiTien.SelectedIndex = 1, True, If(Para_15 = 0, "s.ngay_ct, s.so_ct", "s.Ma_dtpn, s.ngay_ct, s.so_ct"))
         AccReport(If(OptNgonNgu.SelectedIndex = 1, "PAYABLES/RECEIVABLES LEDGER", "SỔ CHI TIẾT CÔNG NỢ"), AccPeriod(Para_6, Para_7, Para_8, " - TK " & Para_1 & If(Para_15 = 0, " - " & Para_2, "")), t,
             "ngay_ct|Ngày|70", "so_ct|Số CT|80", "Ma_dtpn|Đối tượng|70", "dien_giai|Diễn giải|200", "Tk_du|TK ĐƯ|50", "Ps_no|Phát sinh nợ|90", "Ps_co|Phát sinh có|90", "Du|Số dư|90")
     End Sub

@@ -131,7 +131,7 @@ Public Class AccountReportForm3
         sql &= AccCutCondition("s.ma_vt", TxtTuSoKyTu.Text, TxtDenSoKyTu.Text, TxtNhomMa.Text, txt_KyHieu.Text, a)
         Dim nt = txt_loai_tien.SelectedIndex = 1, t As DataTable
         If Opt_Mau_In.SelectedIndex = 1 Then
-            t = AccLedger(TU_NGAY, DEN_NGAY, sql, a, nt, False, "s.ma_vt, s.ngay_ct, s.so_ct")
+            t = AccLedger(TU_NGAY, DEN_NGAY, sql, a, nt, True, "s.ma_vt, s.ngay_ct, s.so_ct")
         Else
             ' Totals per account, store group (the code's characters) or parent item: the key puts them first.
             Dim key = If(Opt_ToTal_Matk.Checked, "s.Tk + ' / ' + ", "") & If(Opt_ToTal_Nhom.Checked AndAlso Val(TxtDenSoKyTu.Text) > 0, "LEFT(s.ma_vt, " & CInt(Val(TxtDenSoKyTu.Text)) & ") + ' / ' + ", "") & If(Opt_ToTal_MadmMe.Checked, "LEFT(s.ma_vt, 2) + ' / ' + ", "") & "s.ma_vt"

@@ -229,8 +229,8 @@ Public NotInheritable Class LedgerForm
             Case item Is OtherItem07 : DanhMuc = "SELECT * FROM dmct ORDER BY ma_ct"
             Case item Is OtherItem08 : DanhMuc = "SELECT * FROM So_du_tk WHERE Ngay >= @p0 AND Ngay <= @p1 ORDER BY Tk"
             Case item Is DetailItem02, item Is DetailItem13 : dt = AccLedger(d1, d2, " AND s.Tk LIKE " & AccArg(a, If(item Is DetailItem02, "111%", "112%")), a, False, True)
-            Case item Is DetailItem14 : dt = AccLedger(d1, d2, " AND s.Ma_dtpn <> ''", a, False, False, "s.Ma_dtpn, s.ngay_ct, s.so_ct")
-            Case item Is SummaryItem02 : dt = AccLedger(d1, d2, "", a, False, False, "s.Tk, s.ngay_ct, s.so_ct")
+            Case item Is DetailItem14 : dt = AccLedger(d1, d2, " AND s.Ma_dtpn <> ''", a, False, True, "s.Ma_dtpn, s.ngay_ct, s.so_ct")
+            Case item Is SummaryItem02 : dt = AccLedger(d1, d2, "", a, False, True, "s.Tk, s.ngay_ct, s.so_ct")
             Case item Is SummaryItem03 : dt = AccBalances(d1, d2, "s.Tk", "t.Ten_tk", " LEFT JOIN dmtk t ON t.Tk = s.Tk", "", a, False)
             Case Else : dt = AccBalances(d1, d2, "s.Ma_dtpn", "d.Ten_dtpn", " LEFT JOIN dmdtpn d ON d.Ma_dtpn = s.Ma_dtpn", " AND s.Ma_dtpn <> ''", a, False)
         End Select

@@ -166,7 +166,7 @@ Public NotInheritable Class frmLapSoKeToan
     ''' <summary>
     ''' The book of the template chosen over the period's postings under the filters chosen (account with its sub-accounts, partner, costing
     ''' object, voucher code), its columns those listed to print (all when none): 1 voucher list, 2 debt vouchers, 3 ledger by level-1
-    ''' account, 4 account ledger with its opening balance, 5 account balances, 6 cost-account ledger of the typed list, 8 ledger by account.
+    ''' account, 4 account ledger, 5 account balances, 6 cost-account ledger of the typed list, 8 ledger by account; the ledgers (3, 4, 8) each with its opening balance.
     ''' </summary>
     Private Function Book() As DevExpress.XtraReports.UI.XtraReport
         Dim a As New List(Of Object), w = AccCondition("s.Tk", Matk, "", False, True, a), mact = If(CheckEdit_Ma_ct.Checked, "", AccValue(txt_Ma_ct))
@@ -185,7 +185,7 @@ Public NotInheritable Class frmLapSoKeToan
             Case "6" : Return CostBook(title, ngay_tu_so, ngay_den_so, ngay_in_so, "", dstk_chiphi.Replace(";", ",").Trim(","c), True, Maytcp, 0)
         End Select
         Dim order = If(lua_chon_kieu_BC = "3", "SUBSTRING(s.Tk, 1, 3), ", If(lua_chon_kieu_BC = "8", "s.Tk, ", "")) & "s.ngay_ct, s.so_ct"
-        Return BookShow(title, period, AccLedger(ngay_tu_so, ngay_den_so, w, a, False, lua_chon_kieu_BC = "4", order), BookColumns(LedgerColumns, 0, cols), False)
+        Return BookShow(title, period, AccLedger(ngay_tu_so, ngay_den_so, w, a, False, True, order), BookColumns(LedgerColumns, 0, cols), False)
     End Function
 
     Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs)

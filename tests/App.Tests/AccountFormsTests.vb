@@ -73,6 +73,10 @@ Public Class AccountFormsTests
         Dim t = Print(f, f.CmdIn, f.TxtMatk, "131", f.TxtMadtpn, "KH01")
         Assert.Equal({"", "HD0002", "PT0003", ""}, Col(t, "so_ct"))
         Assert.Equal({5000000D, 7000000D, 4000000D, 4000000D}, Amounts(t, "Du"))
+        f = New AccountPrintForm()
+        t = Print(f, f.CmdIn, f.TxtMatk, "131", f.OptInNhieu, 1)
+        Assert.Equal({"KH01", "KH01", "KH01", "KH02", "KH02", ""}, Col(t, "Ma_dtpn"))
+        Assert.Equal({5000000D, 7000000D, 4000000D, 0D, 1000000D, 5000000D}, Amounts(t, "Du"))
     End Sub
 
     <Fact>
@@ -273,6 +277,9 @@ Public Class AccountFormsTests
             f.Show()
             AddLine(f, #4/2/2026#, "111", "511", 500000)
             AddLine(f, #4/2/2026#, "131", "511", 700000)
+            Using g As New GridAppearanceForm()
+                g.Show() : g.TotalCheck.Checked = True : g.SaveButton.PerformClick()
+            End Using
             f.SaveButton.PerformClick()
             Assert.Empty(boxes.Texts)
             Assert.Equal("1,200,000", f.TotalVndText.Text)

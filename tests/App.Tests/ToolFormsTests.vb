@@ -170,7 +170,11 @@ Public Class ToolFormsTests
         Next
         AccountForms.AccLastReport = Nothing
         Using receipts As New ReceiptGridForm(), f As New FmThietLapIn(), boxes As New MessageBoxes()
-            receipts.Show() : f.Show()
+            receipts.Show()
+            Using g As New GridAppearanceForm()
+                g.Show() : g.TotalCheck.Checked = True : g.SaveButton.PerformClick()
+            End Using
+            f.Show()
             f.Cmd_In.PerformClick()
             Assert.Single(boxes.Texts)
             Dim cols = CType(f.Lst_Nguon.DataSource, DataTable)

@@ -149,6 +149,9 @@ Public Class VoucherFormsTests
             Assert.Equal("0000123", f.InvoiceNumberEdit.Text)
             f.DebitAccountEdit.Text = "5212" : f.CreditAccountEdit.Text = "131" : f.DiscountAccountEdit.Text = "5211"
             f.DetailGridView.SetRowCellValue(0, "sl_tra", 12D)
+            Using g As New GridAppearanceForm()
+                g.Show() : g.TotalCheck.Checked = True : g.SaveButton.PerformClick()
+            End Using
             f.AccountingButton.PerformClick()
             f.DetailGridView.SetRowCellValue(0, "sl_tra", 2D)
             f.AccountingButton.PerformClick()
@@ -195,6 +198,9 @@ Public Class VoucherFormsTests
             Assert.Equal("650000", f.VndDuNoEdit.Text)
             Assert.Equal(2, f.InvoiceGridView.RowCount)
             PressKey(f.InvoiceGrid, Keys.Enter)
+            Using g As New GridAppearanceForm()
+                g.Show() : g.TotalCheck.Checked = True : g.SaveButton.PerformClick()
+            End Using
             f.InvoiceGridView.SetRowCellValue(1, "thu", 400000D)
             f.SaveButton.PerformClick()
             f.InvoiceGridView.SetRowCellValue(1, "thu", 100000D)
