@@ -70,12 +70,9 @@ Friend Module GridTools
         Return Nothing
     End Function
 
-    ''' <summary>The key of a grid's table (ExtendedProperties) under which GridAppearanceForm keeps the total row it adds.</summary>
-    Friend Const GridTotal As String = "Dòng tổng"
-
-    ''' <summary>The rows of a grid's table (those of the filter, in the table's order) that a save writes: all but the total row of GridAppearanceForm.</summary>
+    ''' <summary>The rows of a grid's table (those of the filter, in the table's order) that a save writes.</summary>
     Friend Function GridRows(ByVal t As DataTable, Optional ByVal filter As String = "") As DataRow()
-        Return New DataView(t, filter, "", DataViewRowState.CurrentRows).Cast(Of DataRowView)().Select(Function(v) v.Row).Where(Function(r) r IsNot t.ExtendedProperties(GridTotal)).ToArray()
+        Return New DataView(t, filter, "", DataViewRowState.CurrentRows).Cast(Of DataRowView)().Select(Function(v) v.Row).ToArray()
     End Function
 
     Private Function GridsOf(ByVal c As Control) As IEnumerable(Of DevExpress.XtraGrid.GridControl)

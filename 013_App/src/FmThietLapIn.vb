@@ -71,7 +71,7 @@ Partial Public Class FmThietLapIn
         ShowSums()
     End Sub
 
-    ''' <summary>The grid's rows as it shows them (filtered; not the total row of GridAppearanceForm), in the chosen columns, under the title, with the total line when asked; no column chosen is refused.</summary>
+    ''' <summary>The grid's rows as it shows them (filtered), in the chosen columns, under the title, with the total line when asked; no column chosen is refused.</summary>
     Private Sub Cmd_In_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_In.Click
         Dim chosen = Lst02.Items.Cast(Of FixedColumn)().ToList()
         If View Is Nothing OrElse chosen.Count = 0 Then
@@ -82,7 +82,6 @@ Partial Public Class FmThietLapIn
         t.Columns.Cast(Of DataColumn)().Where(Function(c) Not chosen.Any(Function(x) x.Code = c.ColumnName)).ToList().ForEach(Sub(c) t.Columns.Remove(c))
         Prg.Properties.Maximum = Math.Max(View.RowCount, 1)
         For h = 0 To View.RowCount - 1
-            If View.GetDataRow(h) Is src.ExtendedProperties(GridTotal) Then Prg.Position = h + 1 : Continue For
             Dim r = t.NewRow()
             For Each c As DataColumn In t.Columns
                 r(c) = If(View.GetRowCellValue(h, c.ColumnName), DBNull.Value)

@@ -57,17 +57,17 @@ Public NotInheritable Class GridAppearanceForm
         PreviewRowLabel.BackColor = FocusRowBackColor1.Color : PreviewRowLabel.ForeColor = FocusRowTextColor.Color : PreviewRowLabel.Font = New Font(Font.FontFamily, Size(FocusRowFontSizeEdit))
     End Sub
 
-    ''' <summary>The colours and sizes to the grid; with the default box ticked, the grid's own defaults again; with the total box, a row "Cộng" of its number columns (kept out of what the form saves: GridRows).</summary>
+    ''' <summary>The colours and sizes to the grid; with the default box ticked, the grid's own defaults again; with the total box, the grid's footer with the sums of its number columns.</summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         If Target Is Nothing Then
             MsgBox("Không có lưới nào đang mở.", MsgBoxStyle.Exclamation)
             Return
         End If
-        Dim t = TryCast(Target.DataSource, DataTable), caption = t?.Columns.Cast(Of DataColumn)().FirstOrDefault(Function(c) c.DataType Is GetType(String))
-        If TotalCheck.Checked AndAlso caption IsNot Nothing AndAlso t.Select("[" & caption.ColumnName & "] = 'Cộng'").Length = 0 Then
-            Dim total = RevTotal(t, caption.ColumnName).Rows(t.Rows.Count - 1)
-            total.AcceptChanges() : t.ExtendedProperties(GridTotal) = total
-        End If
+        Dim t = TryCast(Target.DataSource, DataTable), view = CType(Target.MainView, GridView)
+        For Each c In view.Columns.Cast(Of GridColumn)().Where(Function(x) t IsNot Nothing AndAlso t.Columns.Contains(x.FieldName) AndAlso {GetType(Decimal), GetType(Double), GetType(Integer), GetType(Long)}.Contains(t.Columns(x.FieldName).DataType))
+            c.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Next
+        view.OptionsView.ShowFooter = TotalCheck.Checked
         If DefaultCheck.Checked Then
             Target.DefaultCellStyle = New DataGridViewCellStyle() : Target.ColumnHeadersDefaultCellStyle = New DataGridViewCellStyle()
             Return

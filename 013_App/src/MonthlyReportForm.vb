@@ -203,13 +203,12 @@ Friend Module RevenueReports
         Return RevTotal(t, "Ten")
     End Function
 
-    ''' <summary>Adds a row "Cộng" (in the column given) with the sums of the number columns (a computed column computes its own).</summary>
+    ''' <summary>Adds a row "Cộng" (in the column given) with the sums of the number columns.</summary>
     Friend Function RevTotal(ByVal t As DataTable, ByVal caption As String) As DataTable
-        For Each c As DataColumn In t.Columns : If c.Expression = "" Then c.ReadOnly = False : c.AllowDBNull = True
-        Next
+        For Each c As DataColumn In t.Columns : c.ReadOnly = False : c.AllowDBNull = True : Next
         Dim tot = t.NewRow() : tot(caption) = "Cộng"
         For Each c As DataColumn In t.Columns
-            If c.Expression = "" AndAlso {GetType(Decimal), GetType(Double), GetType(Integer), GetType(Long)}.Contains(c.DataType) Then tot(c) = t.Select().Sum(Function(r) If(IsDBNull(r(c)), 0D, Convert.ToDecimal(r(c))))
+            If {GetType(Decimal), GetType(Double), GetType(Integer), GetType(Long)}.Contains(c.DataType) Then tot(c) = t.Rows.Cast(Of DataRow)().Sum(Function(r) If(IsDBNull(r(c)), 0D, Convert.ToDecimal(r(c))))
         Next
         t.Rows.Add(tot)
         Return t

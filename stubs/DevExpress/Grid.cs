@@ -1,4 +1,4 @@
-// Stand-in for DevExpress.XtraGrid (GridControl, its GridView, columns, filters, row access and the
+// Stand-in for DevExpress.XtraGrid (GridControl, its GridView, columns, filters, row access, the footer's sums and the
 // cell custom-draw types that 010_clbordercellGrid names): a DataGridView bound through the view's
 // BindingSource, written from the callers.
 using System;
@@ -62,6 +62,23 @@ namespace DevExpress.XtraGrid
         GridView GV => _view as GridView;
         internal BaseView View => _view;
 
+        // The view's footer (OptionsView.ShowFooter): a strip under the grid, in the grid's parent, drawn again with the grid.
+        GridFooter _footer;
+        internal void ShowFooter(bool on)
+        {
+            if (on == (_footer != null) || Parent == null) return;
+            if (!on) { if (Dock == DockStyle.None) Height += _footer.Height; _footer.Dispose(); _footer = null; return; }
+            _footer = new GridFooter(this);
+            if (Dock == DockStyle.None)
+            {
+                Height -= _footer.Height; _footer.Bounds = new Rectangle(Left, Bottom, Width, _footer.Height);
+                _footer.Anchor = Anchor & (AnchorStyles.Left | AnchorStyles.Right) | ((Anchor & AnchorStyles.Bottom) != 0 ? AnchorStyles.Bottom : AnchorStyles.Top);
+            }
+            else _footer.Dock = DockStyle.Bottom;
+            Parent.Controls.Add(_footer); Parent.Controls.SetChildIndex(_footer, Parent.Controls.GetChildIndex(this) + 1);
+        }
+        protected override void OnPaint(PaintEventArgs e) { base.OnPaint(e); _footer?.Invalidate(); }
+
         protected override void OnCellPainting(DataGridViewCellPaintingEventArgs e)
         {
             base.OnCellPainting(e);
@@ -119,6 +136,35 @@ namespace DevExpress.XtraGrid
         protected override void OnClick(EventArgs e) { base.OnClick(e); _view?.RaiseClick(e); }
     }
 
+    /// <summary>Under each column of the grid whose SummaryItem sums, the sum of the rows that the view shows.</summary>
+    internal sealed class GridFooter : Control
+    {
+        readonly GridControl _grid;
+        public GridFooter(GridControl grid) { _grid = grid; DoubleBuffered = true; Height = grid.RowTemplate.Height + 4; Font = new Font(grid.Font, FontStyle.Bold); }
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            var view = _grid.View as ColumnView;
+            foreach (DataGridViewColumn d in _grid.Columns)
+            {
+                var c = view?.Columns[d.DataPropertyName];
+                if (c == null || c.SummaryItem.SummaryType != DevExpress.Data.SummaryItemType.Sum || !d.Displayed) continue;
+                var r = _grid.GetColumnDisplayRectangle(d.Index, false);
+                TextRenderer.DrawText(e.Graphics, string.Format("{0:#,##0.##}", c.SummaryItem.SummaryValue), Font, new Rectangle(r.X, 0, r.Width - 2, Height), ForeColor, TextFormatFlags.Right | TextFormatFlags.VerticalCenter);
+            }
+        }
+    }
+
+    /// <summary>A column's summary in the view's footer.</summary>
+    public partial class GridColumnSummaryItem
+    {
+        readonly GridColumn _column; DevExpress.Data.SummaryItemType _type;
+        internal GridColumnSummaryItem(GridColumn column) { _column = column; }
+        public DevExpress.Data.SummaryItemType SummaryType { get => _type; set { _type = value; _column.View?.GridControl?.Invalidate(); } }
+        /// <summary>The sum of the column over the rows that the view shows (its filter), computed columns by their values.</summary>
+        public object SummaryValue => _column.View == null ? 0m : Enumerable.Range(0, _column.View.RowCount).Select(h => _column.View.GetRowCellValue(h, _column.FieldName)).Where(v => v != null && !(v is DBNull)).Sum(v => Convert.ToDecimal(v));
+    }
+
     /// <summary>Draws a cell's text for the custom-draw code of 010_clbordercellGrid.</summary>
     public partial class GridEditorContainerHelper
     {
@@ -129,6 +175,11 @@ namespace DevExpress.XtraGrid
                 args.Cache.Graphics.DrawString(info.DisplayText, appearance.Font ?? Control.DefaultFont, b, r, new StringFormat { LineAlignment = StringAlignment.Center, Trimming = StringTrimming.EllipsisCharacter });
         }
     }
+}
+
+namespace DevExpress.Data
+{
+    public enum SummaryItemType { None, Sum }
 }
 
 namespace DevExpress.XtraGrid.Columns
@@ -154,6 +205,8 @@ namespace DevExpress.XtraGrid.Columns
         public int VisibleIndex { get => _visible ? _index : -1; set { _index = value; _visible = value >= 0; Changed(); } }
         public int Width { get => _width; set { _width = value; Changed(); } }
         public ColumnFilterInfo FilterInfo { get => _filter; set { _filter = value ?? new ColumnFilterInfo(); View?.ApplyFilter(); } }
+        public GridColumnSummaryItem SummaryItem => _summary ?? (_summary = new GridColumnSummaryItem(this));
+        GridColumnSummaryItem _summary;
     }
 
     public partial class GridColumnCollection : System.Collections.ObjectModel.Collection<GridColumn>
@@ -309,7 +362,12 @@ namespace DevExpress.XtraGrid.Views.Base
 
 namespace DevExpress.XtraGrid.Views.Grid
 {
-    public partial class GridOptionsView { internal GridView View; bool _auto = true; public bool ColumnAutoWidth { get => _auto; set { _auto = value; View.Layout(); } } }
+    public partial class GridOptionsView
+    {
+        internal GridView View; bool _auto = true, _footer;
+        public bool ColumnAutoWidth { get => _auto; set { _auto = value; View.Layout(); } }
+        public bool ShowFooter { get => _footer; set { _footer = value; View.GridControl?.ShowFooter(value); } }
+    }
     public partial class GridOptionsSelection { internal GridView View; bool _multi; public bool MultiSelect { get => _multi; set { _multi = value; View.Layout(); } } }
     public partial class GridOptionsBehavior { internal GridView View; bool _ed = true; public bool Editable { get => _ed; set { _ed = value; View.Layout(); } } }
 

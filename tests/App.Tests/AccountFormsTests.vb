@@ -277,9 +277,6 @@ Public Class AccountFormsTests
             f.Show()
             AddLine(f, #4/2/2026#, "111", "511", 500000)
             AddLine(f, #4/2/2026#, "131", "511", 700000)
-            Using g As New GridAppearanceForm()
-                g.Show() : g.TotalCheck.Checked = True : g.SaveButton.PerformClick()
-            End Using
             f.SaveButton.PerformClick()
             Assert.Empty(boxes.Texts)
             Assert.Equal("1,200,000", f.TotalVndText.Text)

@@ -100,14 +100,12 @@ Public Class DebtBookTests
     End Sub
 
     <Fact>
-    Public Sub OpeningBalancesOfTheNextMonthAreWrittenPerPartnerWithoutTheGridsTotalRow()
+    Public Sub OpeningBalancesOfTheNextMonthAreWrittenPerPartner()
         AccountFormsTests.Seed()
-        Using f As New OpeningBalanceForm(), g As New GridAppearanceForm()
+        Using f As New OpeningBalanceForm()
             f.Show()
             f.AccountCodeLookup.EditValue = "131"
             f.ProcessBalanceButton.PerformClick()
-            g.Show() : g.TotalCheck.Checked = True : g.SaveButton.PerformClick()
-            Assert.Equal({"KH01", "KH02", "Cộng"}, Col(CType(f.Grid.DataSource, DataTable), "Ma_dtpn"))
             f.TabControl.SelectedTabPage = f.SecondTabPage : f.Cmd_LuuToTable.PerformClick()
         End Using
         Assert.Equal(2, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM So_du_dtpn WHERE Ngay = @p0 AND Tk = '131'", #4/1/2026#)))

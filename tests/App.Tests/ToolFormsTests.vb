@@ -171,9 +171,6 @@ Public Class ToolFormsTests
         AccountForms.AccLastReport = Nothing
         Using receipts As New ReceiptGridForm(), f As New FmThietLapIn(), boxes As New MessageBoxes()
             receipts.Show()
-            Using g As New GridAppearanceForm()
-                g.Show() : g.TotalCheck.Checked = True : g.SaveButton.PerformClick()
-            End Using
             f.Show()
             f.Cmd_In.PerformClick()
             Assert.Single(boxes.Texts)
@@ -243,9 +240,8 @@ Public Class ToolFormsTests
         Using items As New ItemListForm(), f As New GridAppearanceForm()
             items.Show() : f.Show()
             Assert.Equal("dmvt", f.SourceTableNameEdit.Text)
-            f.GridBackColor.Color = Drawing.Color.LightYellow : f.FocusRowTextColor.Color = Drawing.Color.Red : f.HeaderFontSizeEdit.Text = "12" : f.TotalCheck.Checked = True
-            f.SaveButton.PerformClick() : f.SaveButton.PerformClick()
-            Assert.Equal({"VT01", "VT02", "Cộng"}, Enumerable.Range(0, items.MainGridView.RowCount).Select(Function(i) items.MainGridView.GetRowCellValue(i, "Ma_vt")))
+            f.GridBackColor.Color = Drawing.Color.LightYellow : f.FocusRowTextColor.Color = Drawing.Color.Red : f.HeaderFontSizeEdit.Text = "12"
+            f.SaveButton.PerformClick()
             Assert.Equal(Drawing.Color.LightYellow, items.MainGrid.DefaultCellStyle.BackColor)
             Assert.Equal(Drawing.Color.Red, items.MainGrid.DefaultCellStyle.SelectionForeColor)
             Assert.Equal(12.0F, items.MainGrid.ColumnHeadersDefaultCellStyle.Font.Size)

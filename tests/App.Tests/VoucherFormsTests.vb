@@ -152,8 +152,11 @@ Public Class VoucherFormsTests
             Using g As New GridAppearanceForm()
                 g.Show() : g.TotalCheck.Checked = True : g.SaveButton.PerformClick()
             End Using
+            Dim footer = Function() CDec(f.DetailGridView.Columns("tien_tra").SummaryItem.SummaryValue)
+            Assert.True(f.DetailGridView.OptionsView.ShowFooter) : Assert.Equal(600000D, footer())
             f.AccountingButton.PerformClick()
             f.DetailGridView.SetRowCellValue(0, "sl_tra", 2D)
+            Assert.Equal(100000D, footer()) : Assert.Equal(1, f.DetailGridView.RowCount)
             f.AccountingButton.PerformClick()
             f.UpdateQuantityCheck.Checked = False : f.ViewButton.PerformClick()
             f.DetailGridView.SetRowCellValue(0, "sl_tra", 1D)
@@ -198,9 +201,6 @@ Public Class VoucherFormsTests
             Assert.Equal("650000", f.VndDuNoEdit.Text)
             Assert.Equal(2, f.InvoiceGridView.RowCount)
             PressKey(f.InvoiceGrid, Keys.Enter)
-            Using g As New GridAppearanceForm()
-                g.Show() : g.TotalCheck.Checked = True : g.SaveButton.PerformClick()
-            End Using
             f.InvoiceGridView.SetRowCellValue(1, "thu", 400000D)
             f.SaveButton.PerformClick()
             f.InvoiceGridView.SetRowCellValue(1, "thu", 100000D)
