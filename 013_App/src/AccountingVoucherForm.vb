@@ -105,7 +105,7 @@ Public NotInheritable Partial Class AccountingVoucherForm
     End Sub
 
     Private Function Rows() As List(Of DataRow)
-        Return GridRows(dt).ToList()
+        Return dt.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
     End Function
 
     ''' <summary>The header of the line in focus and the voucher's totals (the payment is amount + tax - discount).</summary>

@@ -62,8 +62,8 @@ Public Class AllocationRateForm
 
     ''' <summary>Writes the rates to the works (Dm_dtgt); refuses rates that add up to more than 100%.</summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveButton.Click
-        If GridRows(frm_dt_ct).Sum(Function(r) If(IsDBNull(r("Ty_le")), 0D, CDec(r("Ty_le")))) > 100 Then MsgBox("Tổng tỷ lệ vượt 100%.", MsgBoxStyle.Exclamation) : Return
-        For Each r In GridRows(frm_dt_ct)
+        If frm_dt_ct.Rows.Cast(Of DataRow)().Sum(Function(r) If(IsDBNull(r("Ty_le")), 0D, CDec(r("Ty_le")))) > 100 Then MsgBox("Tổng tỷ lệ vượt 100%.", MsgBoxStyle.Exclamation) : Return
+        For Each r As DataRow In frm_dt_ct.Rows
             AccExec("UPDATE Dm_dtgt SET Ty_le = @p0 WHERE Ma_dtgt = @p1", r("Ty_le"), r("Ma_dtgt"))
         Next
     End Sub

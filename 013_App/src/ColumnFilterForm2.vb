@@ -70,11 +70,6 @@ Friend Module GridTools
         Return Nothing
     End Function
 
-    ''' <summary>The rows of a grid's table (those of the filter, in the table's order) that a save writes.</summary>
-    Friend Function GridRows(ByVal t As DataTable, Optional ByVal filter As String = "") As DataRow()
-        Return New DataView(t, filter, "", DataViewRowState.CurrentRows).Cast(Of DataRowView)().Select(Function(v) v.Row).ToArray()
-    End Function
-
     Private Function GridsOf(ByVal c As Control) As IEnumerable(Of DevExpress.XtraGrid.GridControl)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) If(TypeOf x Is DevExpress.XtraGrid.GridControl, {CType(x, DevExpress.XtraGrid.GridControl)}, GridsOf(x)))
     End Function

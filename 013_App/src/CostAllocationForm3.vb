@@ -58,7 +58,7 @@ Public Class CostAllocationForm3
 
     ''' <summary>Keeps the rates typed with the projects.</summary>
     Private Sub SaveToAssetsButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveToAssetsButton.Click
-        For Each r In GridRows(dt_opbc)
+        For Each r As DataRow In dt_opbc.Rows
             AccExec("UPDATE Dm_dtgt SET Ty_le = @p0 WHERE Ma_dtgt = @p1", r("Ty_le"), r("Ma_dtgt"))
         Next
     End Sub
@@ -66,9 +66,7 @@ Public Class CostAllocationForm3
     ''' <summary>The month's balance of the account chosen over the projects by their rates (kept first) or by 621, in place of its earlier allocation.</summary>
     Private Sub ProcessAllocationButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ProcessAllocationButton.Click
         Dim d1 = PbMonth(MonthComboBox), d2 = d1.AddMonths(1).AddDays(-1), acct = PbAccounts(Math.Max(AllocationOptions.SelectedIndex, 0))
-        Dim rated = dt_opbc.Clone()
-        For Each r In GridRows(dt_opbc, "Ty_le > 0") : rated.ImportRow(r) : Next
-        Dim basis = If(CostModeOptions.SelectedIndex = 1, PbBasis(d1, d2), rated.DefaultView.ToTable(False, "Ma_dtgt", "Ty_le"))
+        Dim basis = If(CostModeOptions.SelectedIndex = 1, PbBasis(d1, d2), New DataView(dt_opbc, "Ty_le > 0", "Ma_dtgt", DataViewRowState.CurrentRows).ToTable(False, "Ma_dtgt", "Ty_le"))
         If PbNoBasis(basis, acct) Then Return
         SaveToAssetsButton_Click(sender, e)
         AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND tk_co LIKE @p2 AND ngay_ct >= @p3 AND ngay_ct <= @p4", PbCode, PbDebit(), acct & "%", d1, d2)

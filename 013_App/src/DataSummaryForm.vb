@@ -64,7 +64,7 @@ Public NotInheritable Class DataSummaryForm
         For Each r As DataRow In Tb.Rows
             If {"nvl", "nc", "sxc"}.Any(Function(x) CDec(r("Ck_" & x)) > CDec(r("Dk_" & x)) + CDec(r("Cp_" & x))) Then VBMsg.Msg.Msg("Dở dang cuối kỳ lớn hơn chi phí của đối tượng " & r("Ma_dtgt").ToString(), "FF") : Return
         Next
-        For Each r In GridRows(Tb)
+        For Each r As DataRow In Tb.Rows
             AccExec("DELETE FROM Dd_dau_ky WHERE Giai_doan = @p0 AND Ma_dtgt = @p1", nextStage, r("Ma_dtgt"))
             AccExec("INSERT INTO Dd_dau_ky (Giai_doan, Ma_dtgt, Dd_nvl, Dd_nc, Dd_sxc, Dd_tong) VALUES (@p0, @p1, @p2, @p3, @p4, @p2 + @p3 + @p4)", nextStage, r("Ma_dtgt"), r("Ck_nvl"), r("Ck_nc"), r("Ck_sxc"))
             ProgressBar.Position = CInt(100 * (Tb.Rows.IndexOf(r) + 1) / Tb.Rows.Count)

@@ -110,7 +110,7 @@ Public NotInheritable Class DebtPaymentForm
     Private Sub SaveButton_Click(sender As Object, e As EventArgs)
         InvoiceGrid.EndEdit()
         Dim tk = AccValue(AccountCodeLookUp), usd = UsdAccountCheck.Checked
-        Dim lines = If(dtDm Is Nothing, New List(Of DataRow), GridRows(dtDm, "thu > 0").ToList())
+        Dim lines = If(dtDm Is Nothing, New List(Of DataRow), dtDm.Rows.Cast(Of DataRow)().Where(Function(r) CDec(r("thu")) > 0).ToList())
         Dim over = lines.FirstOrDefault(Function(r) CDec(r("thu")) > CDec(If(IsDBNull(r(If(usd, "con_no_nt", "con_no"))), 0D, r(If(usd, "con_no_nt", "con_no")))))
         If VcRefused(If(tk = "" OrElse DM = "", "Chọn tài khoản và đối tượng.", If(lines.Count = 0, "Chưa nhập số thu của hoá đơn nào.",
             If(over IsNot Nothing, "Số thu vượt số còn nợ của hoá đơn " & CStr(over("so_hoadon")) & ".", "")))) OrElse VcLinesRefused(ngaylam, TkTien, tk) Then Return

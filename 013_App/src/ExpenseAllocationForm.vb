@@ -75,7 +75,7 @@ Partial Public NotInheritable Class ExpenseAllocationForm
         If t_B Is Nothing Then ListCostsButton_Click(sender, e)
         WholeYearCheck_CheckedChanged(sender, e)
         Dim d2 = MonthEnd(), d1 = New Date(d2.Year, d2.Month, 1), debit = If(opt_Cach_Gop_Chi_Phi.SelectedIndex = 1, "642", "627")
-        Dim works = GridRows(t_MT).Where(Function(r) Not ProjectMarkCheck.Checked OrElse CBool(r("Chon"))).Select(Function(r) CStr(r("Ma_dtgt"))).ToList()
+        Dim works = t_MT.Rows.Cast(Of DataRow)().Where(Function(r) Not ProjectMarkCheck.Checked OrElse CBool(r("Chon"))).Select(Function(r) CStr(r("Ma_dtgt"))).ToList()
         Dim basis = PbBasis(d1, d2)
         If AllocationMarkOptions.SelectedIndex = 1 Then basis = AccQuery("SELECT Ma_dtgt, 1 AS v FROM Dm_dtgt ORDER BY Ma_dtgt", {})
         For Each r In basis.Select().Where(Function(x) Not works.Contains(CStr(x(0))))
@@ -83,7 +83,7 @@ Partial Public NotInheritable Class ExpenseAllocationForm
         Next
         If PbNoBasis(basis, String.Join(", ", t_B.Select("Chon = true").Select(Function(r) r("Tk")))) Then Return
         ProgressBar.Properties.Maximum = t_B.Rows.Count : ProgressBar.Position = 0
-        For Each r In GridRows(t_B)
+        For Each r As DataRow In t_B.Rows
             If CBool(r("Chon")) Then
                 AccExec("DELETE FROM Ct WHERE ma_ct = @p0 AND tk_no = @p1 AND tk_co = @p2 AND ngay_ct >= @p3 AND ngay_ct <= @p4", PbCode, debit, r("Tk"), d1, d2)
                 PbSplit(d2, debit, CStr(r("Tk")), CDec(r("Phan_bo")), basis)

@@ -118,7 +118,7 @@ Public NotInheritable Class ExportStockForm
     ''' </summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         ShowItem()
-        Dim rows = GridRows(dt1, "Sl_xuat > 0").ToList()
+        Dim rows = dt1.Rows.Cast(Of DataRow)().Where(Function(r) CDec(r("Sl_xuat")) > 0).ToList()
         If rows.Count = 0 Then MsgBox("Chưa chọn lô để xuất.", MsgBoxStyle.Exclamation) : Return
         Dim over = rows.FirstOrDefault(Function(r) CDec(r("Sl_xuat")) > CDec(r("Sl_ton")))
         If over IsNot Nothing Then MsgBox("Lô " & CStr(over("so_lo")) & " chỉ còn " & CDec(over("Sl_ton")).ToString() & ".", MsgBoxStyle.Exclamation) : Return

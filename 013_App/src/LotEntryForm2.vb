@@ -154,7 +154,7 @@ Partial Public NotInheritable Class LotEntryForm2
     ''' and its lots (ktdmlo). A lot number that the item already has is refused.
     ''' </summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Dim rows = GridRows(Dtb_Grid_ktbphieunhap).ToList()
+        Dim rows = Dtb_Grid_ktbphieunhap.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
         Matk = AccValue(AccountCodeLookup) : Madtpn = AccValue(ProductLookup)
         If rows.Count = 0 OrElse Matk = "" Then MsgBox("Chưa có dòng nhập hoặc tài khoản kho.", MsgBoxStyle.Exclamation) : Return
         For Each r In rows

@@ -77,7 +77,7 @@ Public NotInheritable Class MaterialQuantityForm
         Dim d = Date.ParseExact(strSql, "yyyyMM", Globalization.CultureInfo.InvariantCulture).AddMonths(1).AddDays(-1), so = "NL" & strSql & "-" & lngMa1
         If MonthLocked(d) Then MsgBox("Tháng " & Format(d, "MM/yyyy") & " đã khóa.", MsgBoxStyle.Exclamation) : Return
         AccExec("DELETE FROM Ct WHERE ma_ct = 'PX' AND so_ct = @p0", so)
-        For Each r In GridRows(dtb, "So_luong > 0")
+        For Each r In dtb.Select("So_luong > 0")
             AccExec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, dien_giai, tk_no, tk_co, ma_vt, so_luong) VALUES ('PX', @p0, @p1, @p2, @p3, '152', @p4, @p5)", so, d, "Xuất nguyên liệu theo định mức", code_Dg, r("ma_nl"), r("So_luong"))
         Next
         MsgBox("Đã ghi phiếu xuất " & so & ".", MsgBoxStyle.Information)

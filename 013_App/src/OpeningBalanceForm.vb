@@ -101,10 +101,10 @@ Public NotInheritable Class OpeningBalanceForm
     Private Sub ImportButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         If dt_Matk Is Nothing OrElse Not Choice() Then Return
         DeleteOldButton_Click(sender, e)
-        For Each r In GridRows(dt_Matk)
+        For Each r As DataRow In dt_Matk.Rows
             AccExec("INSERT INTO So_du_dtpn (Ngay, Tk, Ma_dtpn, Du_no, Du_co) VALUES (@p0, @p1, @p2, @p3, @p4)", BalanceDate, msql, r("Ma_dtpn"), r("Du_no"), r("Du_co"))
         Next
-        InfoLabel.Text = "Đã ghi " & GridRows(dt_Matk).Length & " số dư ngày " & AccDateText(BalanceDate)
+        InfoLabel.Text = "Đã ghi " & dt_Matk.Rows.Count & " số dư ngày " & AccDateText(BalanceDate)
     End Sub
 
     Private Sub DeleteOldButton_Click(ByVal sender As Object, ByVal e As EventArgs)

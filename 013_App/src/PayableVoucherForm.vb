@@ -107,7 +107,7 @@ Public NotInheritable Class PayableVoucherForm
     ''' <summary>Insert adds a line dated and described as the one before (or the working date); Delete removes the line in focus.</summary>
     Private Sub DetailGrid_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Insert Then
-            Dim prev = GridRows(dtLMoi).LastOrDefault()
+            Dim prev = dtLMoi.Rows.Cast(Of DataRow)().LastOrDefault(Function(r) r.RowState <> DataRowState.Deleted)
             dtLMoi.Rows.Add(Nothing, If(prev Is Nothing, G.Von_bang_ngay.Date, prev("ngay_ct")), If(prev Is Nothing, Nothing, prev("dien_giai")), Nothing, Nothing, 0D)
             DetailGridView.FocusedRowHandle = DetailGridView.RowCount - 1
         ElseIf e.KeyCode = Keys.Delete AndAlso Not DetailGrid.IsCurrentCellInEditMode AndAlso DetailGridView.GetFocusedDataRow() IsNot Nothing Then
@@ -123,7 +123,7 @@ Public NotInheritable Class PayableVoucherForm
     Private Sub SaveButton_Click(sender As Object, e As EventArgs)
         DetailGrid.EndEdit()
         sTKCoCTu = AccValue(CategoryLookup)
-        Dim lines = GridRows(dtLMoi).ToList()
+        Dim lines = dtLMoi.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
         If VcRefused(If(sTKCoCTu = "", "Chọn tài khoản có (tiền).", If(lines.Count = 0, "Phiếu chi chưa có dòng nào.",
             If(lines.Any(Function(r) IsDBNull(r("so_tien")) OrElse CDec(r("so_tien")) <= 0 OrElse IsDBNull(r("ngay_ct"))), "Mỗi dòng cần ngày và số tiền lớn hơn 0.", "")))) Then Return
         For Each d In lines.Select(Function(r) CDate(r("ngay_ct")).Date).Distinct()

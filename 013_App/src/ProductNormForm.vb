@@ -122,7 +122,7 @@ Friend Module ProductNorms
     Friend Sub SaveNorms(ByVal product As String, ByVal norms As DataTable)
         Dim giaidoan = Format(G.Von_bang_ngay, "yyyyMM")
         AccExec("DELETE FROM ktmuahangck WHERE ma_tp = @p0 AND giaidoan = @p1", product, giaidoan)
-        For Each r In GridRows(norms, "dinhmuc_1_sp > 0")
+        For Each r In norms.Select("dinhmuc_1_sp > 0")
             AccExec("INSERT INTO ktmuahangck (giaidoan, ngay, ma_tp, ma_nl, dinhmuc_1_sp) VALUES (@p0, @p1, @p2, @p3, @p4)", giaidoan, Format(G.Von_bang_ngay, "yyyyMMdd"), product, r("ma_nl"), r("dinhmuc_1_sp"))
         Next
     End Sub

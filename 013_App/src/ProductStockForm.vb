@@ -143,11 +143,12 @@ Public NotInheritable Class ProductStockForm
     ''' <summary>The quotation (BG, numbered on) for the customer at the working date, with its lines; no customer or no line is refused.</summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Macn = AccValue(TpnLookUp)
-        If Not CatHas("dmdtpn", "Ma_dtpn = @p0", Macn) OrElse GridRows(tbl_Grid_HH).Length = 0 Then CatRefuse("Chưa chọn khách hàng hoặc sản phẩm.") : Return
+        If Not CatHas("dmdtpn", "Ma_dtpn = @p0", Macn) OrElse tbl_Grid_HH.Rows.Count = 0 Then CatRefuse("Chưa chọn khách hàng hoặc sản phẩm.") : Return
         ViTri = CInt(AccQuery("SELECT COUNT(*) FROM BP_CHUNG_TU WHERE ma_ct = 'BG'", {}).Rows(0)(0)) + 1
         Dim so = "BG" & ViTri.ToString("00000")
         AccExec("INSERT INTO BP_CHUNG_TU (SC, ma_ct, so_ct, ngay_ct, ma_dt) VALUES (@p0, 'BG', @p0, @p1, @p2)", so, G.Von_bang_ngay, Macn)
-        For Each r In GridRows(tbl_Grid_HH)
+        For ViTri_Grid = 0 To tbl_Grid_HH.Rows.Count - 1
+            Dim r = tbl_Grid_HH.Rows(ViTri_Grid)
             AccExec("INSERT INTO BP_BH_CHI_TIET (SC, Ma_ct_lq, So_trang_lq, ma_vt, ten_vt, so_luong, don_gia, thanh_tien) VALUES (@p0, 'BG', @p0, @p1, @p2, @p3, @p4, @p5)", so, r("Ma_vt"), r("Ten_vt"), r("So_luong"), r("Don_gia"), r("Thanh_tien"))
         Next
         thoat_form = True

@@ -112,7 +112,7 @@ Public Class VoucherForm
     ''' </summary>
     Private Sub AccountingButton_Click(sender As Object, e As EventArgs)
         DetailGrid.EndEdit()
-        Dim lines = GridRows(Dt_Ct, "sl_tra > 0").ToList()
+        Dim lines = Dt_Ct.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted AndAlso CDec(r("sl_tra")) > 0).ToList()
         Dim over = lines.FirstOrDefault(Function(r) OptKhongTheoHD = 0 AndAlso CDec(r("sl_tra")) > CDec(r("so_luong")))
         Kiem_Tra_Loi = Not Date.TryParseExact(VoucherDateEdit.Text.Trim(), "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, DextNgayct)
         If VcRefused(If(Kiem_Tra_Loi, "Ngày phải theo dạng dd/MM/yyyy.", If(Ma_Kh_Hd_Pass = "", "Chọn khách hàng.", If(lines.Count = 0, "Chưa có số lượng trả lại.",
