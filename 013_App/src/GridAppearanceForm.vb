@@ -31,7 +31,7 @@ Public NotInheritable Class GridAppearanceForm
 
     Private Target As GridControl
 
-    ''' <summary>The grid on the form opened last (GridTools.TargetView): its names and present colours and sizes.</summary>
+    ''' <summary>The grid on the form opened last (GridTools.TargetView): its names, present colours and sizes and whether it shows its footer.</summary>
     Private Sub GridAppearanceForm_Load(ByVal sender As Object, ByVal e As EventArgs)
         Dim view = TargetView(Me)
         If view Is Nothing Then Return
@@ -41,12 +41,13 @@ Public NotInheritable Class GridAppearanceForm
         HeaderBackColor.Color = head.BackColor : HeaderTextColor.Color = head.ForeColor : HeaderFontSizeEdit.Text = CStr(If(head.Font, Target.Font).Size)
         GridBackColor.Color = cell.BackColor : GridTextColor.Color = cell.ForeColor : GridFontSizeEdit.Text = CStr(If(cell.Font, Target.Font).Size)
         FocusRowBackColor1.Color = cell.SelectionBackColor : FocusRowBackColor2.Color = cell.SelectionBackColor : FocusRowTextColor.Color = cell.SelectionForeColor
-        FocusRowFontSizeEdit.Text = GridFontSizeEdit.Text : RowHeightEdit.Text = CStr(Target.RowTemplate.Height)
+        FocusRowFontSizeEdit.Text = GridFontSizeEdit.Text : RowHeightEdit.Text = CStr(Target.RowTemplate.Height) : TotalCheck.Checked = view.OptionsView.ShowFooter
         Preview()
     End Sub
 
     Private Function Size(ByVal edit As DevExpress.XtraEditors.TextEdit) As Single
-        Return If(Val(edit.Text) > 0, CSng(Val(edit.Text)), Target.Font.Size)
+        Dim s As Single
+        Return If(Single.TryParse(edit.Text, s) AndAlso s > 0, s, Target.Font.Size)
     End Function
 
     ''' <summary>The preview lines in the chosen colours and sizes.</summary>

@@ -237,15 +237,25 @@ Public Class ToolFormsTests
             End Using
             Assert.Single(boxes.Texts)
         End Using
-        Using items As New ItemListForm(), f As New GridAppearanceForm()
-            items.Show() : f.Show()
-            Assert.Equal("dmvt", f.SourceTableNameEdit.Text)
-            f.GridBackColor.Color = Drawing.Color.LightYellow : f.FocusRowTextColor.Color = Drawing.Color.Red : f.HeaderFontSizeEdit.Text = "12"
-            f.SaveButton.PerformClick()
-            Assert.Equal(Drawing.Color.LightYellow, items.MainGrid.DefaultCellStyle.BackColor)
-            Assert.Equal(Drawing.Color.Red, items.MainGrid.DefaultCellStyle.SelectionForeColor)
-            Assert.Equal(12.0F, items.MainGrid.ColumnHeadersDefaultCellStyle.Font.Size)
-        End Using
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        App.My.MyApplication.UseCulture()
+        Try
+            Using items As New ItemListForm(), f As New GridAppearanceForm()
+                items.Show() : f.Show()
+                Assert.Equal("dmvt", f.SourceTableNameEdit.Text)
+                f.GridBackColor.Color = Drawing.Color.LightYellow : f.FocusRowTextColor.Color = Drawing.Color.Red : f.HeaderFontSizeEdit.Text = CStr(12.5F) : f.TotalCheck.Checked = True
+                f.SaveButton.PerformClick()
+                Assert.Equal(Drawing.Color.LightYellow, items.MainGrid.DefaultCellStyle.BackColor)
+                Assert.Equal(Drawing.Color.Red, items.MainGrid.DefaultCellStyle.SelectionForeColor)
+                Assert.Equal(12.5F, items.MainGrid.ColumnHeadersDefaultCellStyle.Font.Size)
+                Using again As New GridAppearanceForm()
+                    again.Show()
+                    Assert.True(again.TotalCheck.Checked)
+                End Using
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture : Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
+        End Try
     End Sub
 
     <Fact>
