@@ -170,8 +170,7 @@ Public Class ToolFormsTests
         Next
         AccountForms.AccLastReport = Nothing
         Using receipts As New ReceiptGridForm(), f As New FmThietLapIn(), boxes As New MessageBoxes()
-            receipts.Show()
-            f.Show()
+            receipts.Show() : f.Show()
             f.Cmd_In.PerformClick()
             Assert.Single(boxes.Texts)
             Dim cols = CType(f.Lst_Nguon.DataSource, DataTable)
