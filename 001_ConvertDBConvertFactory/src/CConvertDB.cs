@@ -769,8 +769,8 @@ namespace ConvertDB.ConvertFactory
                                     parm.Value = Data;
                                     parm.ParameterName = "p" + nRC.ToString();
                                     parm.SourceColumn = ColInfo[Cols].Name;
-                                    // Size += 10 on a fresh parameter leaves it at 10.
-                                    parm.Size += 10;
+                                    // The size follows the converted value, so it is written whole.
+                                    parm.Size = Data.Length;
                                     parm.DbType = GetDbType(reader.GetFieldType(Cols).Name);
                                     parm.SourceVersion = System.Data.DataRowVersion.Original;
                                     parm.SourceColumnNullMapping = true;
@@ -988,7 +988,7 @@ namespace ConvertDB.ConvertFactory
                                     parm.SourceVersion = System.Data.DataRowVersion.Original;
                                     parm.SourceColumnNullMapping = true;
                                     parm.DbType = GetDbType(reader.GetFieldType(Cols).Name);
-                                    parm.Size += 10;
+                                    parm.Size = Data.Length;
 
                                     SQL.Append("[");
                                     SQL.Append(EscapeName(ColInfo[Cols].Name));
