@@ -498,9 +498,17 @@ namespace DevExpress.XtraSpreadsheet.Model {
 				MergeBaseDateTimeResults(primaryResult, secondaryResult, 0, primaryResult.Length, 1);
 			else {
 				int minlen = Math.Min(primaryResult.Length, secondaryResult.Length);
-				int error = MergeBaseDateTimeResults(primaryResult, secondaryResult, 0, primaryResult.Length, 1);
-				if(error != minlen)
-					MergeBaseDateTimeResults(primaryResult, secondaryResult, primaryResult.Length - 1, error, -1);
+				int error = MergeBaseDateTimeResults(primaryResult, secondaryResult, 0, minlen, 1);
+				if(error != minlen) {
+					for(int i = primaryResult.Length - 1, j = secondaryResult.Length - 1; i > error && j > error; i--, j--) {
+						if(primaryResult[i] != secondaryResult[j]) {
+							if(primaryResult[i] == '1' && secondaryResult[j] == '2')
+								primaryResult[i] = '0';
+							else
+								break;
+						}
+					}
+				}
 			}
 			return primaryResult.ToString();
 		}
@@ -530,7 +538,7 @@ namespace DevExpress.XtraSpreadsheet.Model {
 		#endregion
 		/// <summary>
 		/// Copies only the cached flags listed here; decimalPointIndex,
-		/// hasOptionalDigitsAfterDecimalPoint, containsNumericSpecifiers and hasMilliseconds are
+		/// hasOptionalDigitsAfterDecimalPoint and hasMilliseconds are
 		/// not copied.
 		/// </summary>
 		protected void CopyFrom(NumberFormatBase value) {
@@ -541,6 +549,7 @@ namespace DevExpress.XtraSpreadsheet.Model {
 			isInsignificantZerosPlaceholder = value.isInsignificantZerosPlaceholder;
 			isTextFormat = value.isTextFormat;
 			is12HourFormat = value.Is12HourTime;
+			containsNumericSpecifiers = value.containsNumericSpecifiers;
 			isReady = value.isReady;
 		}
 		public bool SearchForSpecificProviderType(Type type) {

@@ -35,6 +35,8 @@ namespace DevExpressParts.Tests {
 			Assert.Equal("18:00", Format("mm:ss", 0.0125));
 			Assert.Equal("1900-01-00", Format("yyyy-mm-dd", 0.5));
 			Assert.Equal("#", Format("yyyy-mm-dd", -1));
+			// A time with the day's name, where the first of the two days merged has the longer name.
+			Assert.Equal("Thứ Hai 12:00", new NumberFormat(1, "dddd h:mm").Format(0.5, new WorkbookDataContext { Culture = new System.Globalization.CultureInfo("vi-VN") }).Text);
 		}
 
 		[Fact]
