@@ -66,8 +66,13 @@ namespace DevExpress.XtraSpellChecker.Native {
 					if(WaitHandle.WaitAny(new WaitHandle[] { startEvent, exitEvent }) == 1)
 						break;
 					completeEvent.Reset();
-					DoInternalBackgroundWork();
-					completeEvent.Set();
+					try {
+						DoInternalBackgroundWork();
+					}
+					finally {
+						this.isWorking = false;
+						completeEvent.Set();
+					}
 				}
 				catch { }
 			}

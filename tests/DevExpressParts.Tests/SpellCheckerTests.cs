@@ -31,6 +31,15 @@ namespace DevExpressParts.Tests {
 				Assert.Equal(new[] { "szt", "times" }, checker.ErrorList.Cast<SpellCheckErrorBase>().Select(e => e.WrongWord));
 				Assert.Same(error, checker.GetErrorByWord("SZT"));
 				checker.Dispose();
+
+				// A pass whose callback throws still ends, so the next check runs.
+				int passes = 0;
+				var again = new AsyncChecker((s, r) => { if(Interlocked.Increment(ref passes) == 1) throw new InvalidOperationException(); }, spellChecker, spellChecker.Manager) { Text = "szt" };
+				again.DoWork();
+				Assert.True(SpinWait.SpinUntil(() => passes == 1, 10000));
+				Assert.True(System.Threading.Tasks.Task.Run(() => again.DoWork()).Wait(10000));
+				Assert.True(SpinWait.SpinUntil(() => passes == 2, 10000));
+				again.Dispose();
 			}
 		}
 
