@@ -103,8 +103,12 @@ namespace Infragistics.Portable.Graphics.Media
 				return false;
 			}
 
-			// Throws InvalidCastException when obj is not a Brush rather than returning false.
-			Brush other = (Brush)obj;
+			// Returns false when obj is not a Brush.
+			Brush other = obj as Brush;
+			if (other == null)
+			{
+				return false;
+			}
 
 			// Color is compared too, which parses Fill and fills the cache as a side effect.
 			return string.Equals(this.Fill, other.Fill) &&
