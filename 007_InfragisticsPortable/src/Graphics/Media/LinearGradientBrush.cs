@@ -99,11 +99,11 @@ namespace Infragistics.Portable.Graphics.Media
 		/// <returns>true if the current object is equal to the other parameter; otherwise, false.</returns>
 		public override bool Equals(object obj)
 		{
-			if (obj == null)
+			if (!(obj is LinearGradientBrush))
 			{
 				return false;
 			}
-			// Throws for any non-null object that is not a LinearGradientBrush.
+			// Null and any object that is not a LinearGradientBrush were rejected above.
 			LinearGradientBrush other = (LinearGradientBrush)obj;
 			bool areEqual = base.Equals(obj) &&
 				this.StartX == other.StartX &&
