@@ -93,10 +93,23 @@ namespace Infragistics.Portable
 			{
 				return base.Equals(obj);
 			}
-			// Throws for any non-null object that is not a Point; GetHashCode is not overridden to
+			// Any non-null object that is not a Point is not equal; GetHashCode is overridden to
 			// match.
-			Point other = (Point)obj;
+			Point other = obj as Point;
+			if (other == null)
+			{
+				return false;
+			}
 			return other.X == this.X && other.Y == this.Y;
+		}
+
+		/// <summary>
+		/// Returns a hash code for this instance, consistent with <see cref="Equals(object)"/>.
+		/// </summary>
+		/// <returns>A hash code for this instance.</returns>
+		public override int GetHashCode()
+		{
+			return (_x == 0 ? 0.0 : _x).GetHashCode() ^ (_y == 0 ? 0.0 : _y).GetHashCode();
 		}
 	}
 }
