@@ -442,18 +442,18 @@ namespace Infragistics.Portable
 				_left = Double.PositiveInfinity;
 				_width = Double.NegativeInfinity;
 				_height = Double.NegativeInfinity;
+				_x = _left;
+				_y = _top;
+				return;
 			}
 
-			// The no-overlap branch above does not return, so its values are overwritten here by
-			// the clamped overlap.
+			// The no-overlap branch above returns, so only an overlap reaches the clamping below.
 			double x = Math.Max(this.X, other.X);
 			double y = Math.Max(this.Y, other.Y);
 
 			double width = Math.Min(this.X + this.Width, other.X + other.Width) - x;
 			double height = Math.Min(this.Y + this.Height, other.Y + other.Height) - y;
 
-			// A missing overlap is clamped to zero size at the max corner, e.g. (0,0,2,2) with
-			// (5,5,1,1) becomes (5,5,0,0).
 			if (width < 0)
 			{
 				width = 0;
@@ -587,9 +587,13 @@ namespace Infragistics.Portable
 			{
 				return base.Equals(obj);
 			}
-			// Throws for any non-null object that is not a Rect; GetHashCode is not overridden to
+			// Returns false for any non-null object that is not a Rect; GetHashCode is not overridden to
 			// match.
-			Rect other = (Rect)obj;
+			Rect other = obj as Rect;
+			if (other == null)
+			{
+				return false;
+			}
 			return other.Left == this.Left &&
 				other.Top == this.Top &&
 				other.Width == this.Width &&

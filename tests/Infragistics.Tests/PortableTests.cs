@@ -53,7 +53,7 @@ namespace Infragistics.Tests
 
             var apart = new Rect(0, 0, 2, 2);
             apart.Intersect(new Rect(5, 5, 1, 1));
-            Assert.Equal(new Rect(5, 5, 0, 0), apart);
+            Assert.Equal(Rect.Empty, apart);
         }
 
         [Fact]
