@@ -162,9 +162,8 @@ namespace Infragistics.Olap.FlatData
                     object _value = null;
                     hierarchy.GetPropertyValue(item, out _value);
 
-                    // ToDateTime returns null for values it cannot convert, and .Value then
-                    // throws; a null property value also fails inside ToDateTime when it calls
-                    // GetType.
+                    // ToDateTime returns null for a null value and for values it cannot convert,
+                    // and .Value then throws.
                     DateTime date = Utils.ToDateTime( _value).Value;
 
                     return date.Year.ToString();

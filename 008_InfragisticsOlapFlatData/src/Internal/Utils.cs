@@ -72,7 +72,10 @@ namespace Infragistics.Olap.FlatData.Internal
             if (null == dateTimeConverter)
                 dateTimeConverter = new DateTimeConverter();
 
-            // A null value throws here because GetType is called on it.
+            // A null value cannot be converted, so null is returned for it.
+            if (null == value)
+                return null;
+
             Type type = value.GetType();
             if (!CanConvertToDateTime(type))
                 return null;
