@@ -126,19 +126,21 @@ namespace Xceed.Synchronization {
 							continue;
 						}
 
+						FileSystemEventsUserDataParameter fseUsrDataParam;
+						if ( ( fseUsrDataParam = ( parameter as FileSystemEventsUserDataParameter ) ) != null ) {
+							fileSystemEventsUserData = fseUsrDataParam.UserData;
+							continue;
+						}
+
+						SynchronizationEventsUserDataParameter seUsrDataParam;
+						if ( ( seUsrDataParam = ( parameter as SynchronizationEventsUserDataParameter ) ) != null ) {
+							synchronizationEventsUserData = seUsrDataParam.UserData;
+							continue;
+						}
+
 						UserDataParameter usrDataParam;
 						if ( ( usrDataParam = ( parameter as UserDataParameter ) ) != null ) {
 							fileSystemEventsUserData = synchronizationEventsUserData = usrDataParam.UserData;
-							continue;
-						}
-
-						if ( parameter is FileSystemEventsUserDataParameter ) {
-							fileSystemEventsUserData = usrDataParam.UserData;
-							continue;
-						}
-
-						if ( parameter is SynchronizationEventsUserDataParameter ) {
-							synchronizationEventsUserData = usrDataParam.UserData;
 							continue;
 						}
 
@@ -462,6 +464,9 @@ namespace Xceed.Synchronization {
 					originalLastSynchrTime = session.LastSynchronizationDate;
 
 					isAllFolder = Stage3Analysis( session, session.Options, files, masterItemIndex, originalLastSynchrTime, actions, reasons, dataEqualsToMaster, out proceed, out retry );
+					if ( retry == true ) {
+						masterItemIndex = session.AnalysisArgs.MasterFileIndex;
+					}
 				} while ( ( isAllFolder == false ) && ( retry == true ) );
 
 				if ( isAllFolder == false ) {
@@ -973,6 +978,8 @@ namespace Xceed.Synchronization {
 					if ( itemCount == masterItemIndex ) {
 						masterItemIndex = -1;
 						masterItemIndexIsInvalid = true;
+					} else if ( itemCount < masterItemIndex ) {
+						masterItemIndex--;
 					}
 				}
 			} // End of :: iterate through items to find any items that do not pass the filter
@@ -1048,6 +1055,12 @@ namespace Xceed.Synchronization {
 								if ( itemCount == masterItemIndex ) {
 									masterItemIndex = -1;
 									masterItemIndexIsInvalid = true;
+								} else if ( itemCount < masterItemIndex ) {
+									masterItemIndex--;
+								}
+
+								if ( latestFileIndex > itemCount ) {
+									latestFileIndex--;
 								}
 
 								RemoveItemFromWorkList( itemCount, items, irrelevantItemIndexes );

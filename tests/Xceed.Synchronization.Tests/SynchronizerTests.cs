@@ -13,6 +13,12 @@ namespace Xceed.Synchronization.Tests
   {
     private readonly string m_dir = Path.Combine( "/tmp", "xsync-" + Guid.NewGuid().ToString( "N" ) );
     private readonly MemoryFolder m_metaData = new MemoryFolder( "tests-" + Guid.NewGuid().ToString( "N" ), "\\MetaData" );
+    private Filter[] m_filters = new Filter[ 0 ];
+
+    private class NoTmpFiles : Filter
+    {
+      public override bool IsItemMatching( FileSystemItem item ) => !item.Name.EndsWith( ".tmp" );
+    }
 
     public void Dispose() => Directory.Delete( m_dir, true );
 
@@ -35,7 +41,7 @@ namespace Xceed.Synchronization.Tests
       Type workList = typeof( Synchronizer ).GetNestedType( "WorkArrayList", BindingFlags.NonPublic );
       MethodInfo doSynchronize = typeof( Synchronizer ).GetMethod( "DoSynchronize", BindingFlags.NonPublic | BindingFlags.Static );
       var result = (SynchronizationResult)doSynchronize.Invoke( null, new object[] {
-        session, options, masterIndex, m_metaData, Activator.CreateInstance( workList, (ICollection)items ), Activator.CreateInstance( workList, 1 ), new Filter[ 0 ] } );
+        session, options, masterIndex, m_metaData, Activator.CreateInstance( workList, (ICollection)items ), Activator.CreateInstance( workList, 1 ), m_filters } );
       session.OnCompleted();
       return result;
     }
@@ -102,6 +108,13 @@ namespace Xceed.Synchronization.Tests
       result = Run( new SynchronizationOptions { AutoConflictResolution = true }, -1, a, b );
       Assert.True( result.HasFlag( SynchronizationResult.ConflictsDetected ) && result.HasFlag( SynchronizationResult.ItemsSynchronized ) );
       Assert.Equal( "four", File.ReadAllText( a.FullName ) );
+
+      // A filtered item before the chosen master leaves the master the same file.
+      m_filters = new Filter[] { new NoTmpFiles() };
+      var skipped = new DiskFile( Write( "a/x.tmp", "skipped", DateTime.Now ) );
+      Write( "a/x.txt", "five", DateTime.Now.AddHours( 4 ) );
+      Run( manual, 1, skipped, a, b );
+      Assert.Equal( "five", File.ReadAllText( b.FullName ) );
     }
 
     [Fact]
