@@ -554,14 +554,14 @@ public class frmMain : Form{
 
 			cvInfo.MaDich = GetIntCode(cbDest);
 
-            // When rdNormal is checked nothing is set here, so CharCase keeps the value cvInfo
-            // already has.
             if (this.rdLowerCase.Checked == true)
                 cvInfo.CharCase = FontCase.Lower;
             else if (this.rdUpperCase.Checked == true)
                 cvInfo.CharCase = FontCase.Upper;
             else if (this.rdUpperFirstChar.Checked == true)
                 cvInfo.CharCase = FontCase.UpperFirstChar;
+            else
+                cvInfo.CharCase = FontCase.Normal;
 		}
 		#endregion
 
@@ -1032,7 +1032,7 @@ public class frmMain : Form{
 			if(this.ActiveControl.Name == "trvDataSource")
 			{
 				if(trvDataSource.Nodes.Count == 0) return;
-				if(trvDataSource.SelectedNode.Level < 2) return;
+				if(trvDataSource.SelectedNode == null || trvDataSource.SelectedNode.Level < 2) return;
 				if(NodeSelected == "0123key")
 				{
 					if (Msg.show("Bạn có chắc muốn chuyển mã tất cả các Tables Từ mã '" +
@@ -1069,10 +1069,23 @@ public class frmMain : Form{
 			this.BeginConvertDatabase();
 		}
 
+		private string QuoteTableName(string name)
+		{
+			switch (dbInfo.DBType)
+			{
+				case "Access":
+				case "MSSQL":
+				case "Odbc":
+					return "[" + name.Replace("]", "]]") + "]";
+				default:
+					return "\"" + name.Replace("\"", "\"\"") + "\"";
+			}
+		}
+
 		private void toolStripMenuItem1_Click(object sender, System.EventArgs e)
 		{
 			if(trvDataSource.Nodes.Count == 0) return;
-			if(trvDataSource.SelectedNode.Level < 2) return;
+			if(trvDataSource.SelectedNode == null || trvDataSource.SelectedNode.Level < 2) return;
             
 			try
 			{
@@ -1085,13 +1098,13 @@ public class frmMain : Form{
 						Msg.show("Vui lòng chọn bảng cần xem");
 						return;
 					}
-					// Brackets quote the name as an identifier. Doubling ']' keeps a name that
-					// contains it inside the quotes.
-					sql = "Select * From [" + trvDataSource.SelectedNode.Name.Replace("]", "]]") + "]";
+					// QuoteTableName quotes the name as an identifier in the form the DB type
+					// expects, doubling the closing quote character inside the name.
+					sql = "Select * From " + QuoteTableName(trvDataSource.SelectedNode.Name);
 				}
 				else if(this.ActiveControl.Name == "lvSelTbl")
 				{
-					sql = "Select * From [" + lvSelTbl.FocusedItem.Text.Replace("]", "]]") + "]";
+					sql = "Select * From " + QuoteTableName(lvSelTbl.FocusedItem.Text);
 				}
 				frmShowData frm = new frmShowData();
 				switch (dbInfo.DBType)
@@ -1121,7 +1134,7 @@ public class frmMain : Form{
 		private void removeToolStripMenuItem_Click(object sender, System.EventArgs e)
 		{
 			if(trvDataSource.Nodes.Count == 0) return;
-			if(trvDataSource.SelectedNode.Level < 2) return;
+			if(trvDataSource.SelectedNode == null || trvDataSource.SelectedNode.Level < 2) return;
 			
 			try
 			{
