@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The account forms (issue 13), each on a database of its own: a chart of accounts, partners and vouchers of February and March 2026.</summary>
+''' <summary>The account forms, each on a database of its own: a chart of accounts, partners and vouchers of February and March 2026.</summary>
 Public Class AccountFormsTests
     Public Shared Sub Seed()
         TestDatabase.Create("acc")

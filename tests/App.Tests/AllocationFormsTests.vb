@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The cost allocation forms (issue 29), on March 2026: materials issued to costing objects CT1 (600,000) and CT2 (400,000), wages (622, 500,000) and overheads (6271, 300,000) without an object.</summary>
+''' <summary>The cost allocation forms, on March 2026: materials issued to costing objects CT1 (600,000) and CT2 (400,000), wages (622, 500,000) and overheads (6271, 300,000) without an object.</summary>
 Public Class AllocationFormsTests
     Private Shared Sub Seed(Optional ByVal material As Boolean = True)
         TestDatabase.Create("pb")

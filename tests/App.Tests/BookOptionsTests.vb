@@ -1,7 +1,7 @@
 Imports App
 Imports App.Tests.AccountFormsTests
 
-''' <summary>The book forms' options (issue 47), on the account forms' vouchers with a second line of HD0002, a transfer of 500,000 from KH01 to KH02 on 131 and KH02's prepayment.</summary>
+''' <summary>The book forms' options, on the account forms' vouchers with a second line of HD0002, a transfer of 500,000 from KH01 to KH02 on 131 and KH02's prepayment.</summary>
 Public Class BookOptionsTests
     Private Shared Sub Seed()
         AccountFormsTests.Seed()

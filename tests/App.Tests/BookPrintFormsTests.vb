@@ -1,7 +1,7 @@
 Imports App
 Imports App.Tests.AccountFormsTests
 
-''' <summary>The account-book print forms (issue 20), each on a database of its own: a chart of accounts and vouchers of February and March 2026.</summary>
+''' <summary>The account-book print forms, each on a database of its own: a chart of accounts and vouchers of February and March 2026.</summary>
 Public Class BookPrintFormsTests
     Private Shared Sub Seed()
         TestDatabase.Create("book")

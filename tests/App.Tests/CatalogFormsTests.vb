@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The catalog forms of issue 18 that list, add and change codes: groups, warehouses, cost items, descriptions, costing objects, orders, contracts.</summary>
+''' <summary>The catalog forms that list, add and change codes: groups, warehouses, cost items, descriptions, costing objects, orders, contracts.</summary>
 Public Class CatalogFormsTests
     Private Shared Sub Seed()
         TestDatabase.Create("cat")

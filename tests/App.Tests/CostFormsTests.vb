@@ -1,7 +1,7 @@
 Imports App
 Imports App.Tests.AccountFormsTests
 
-''' <summary>The cost books and costing forms (issue 26), on the costs of March 2026: materials (621), labour (622) and overheads (627) of two costing objects SP1 and SP2.</summary>
+''' <summary>The cost books and costing forms, on the costs of March 2026: materials (621), labour (622) and overheads (627) of two costing objects SP1 and SP2.</summary>
 Public Class CostFormsTests
     Private Shared Sub Seed()
         TestDatabase.Create("cost")

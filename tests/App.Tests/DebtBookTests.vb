@@ -1,7 +1,7 @@
 Imports App
 Imports App.Tests.AccountFormsTests
 
-''' <summary>The debt books (issue 22) on the account forms' data: vouchers of February and March 2026 on 131, 1311 and 331.</summary>
+''' <summary>The debt books on the account forms' data: vouchers of February and March 2026 on 131, 1311 and 331.</summary>
 Public Class DebtBookTests
     ''' <summary>Shows the form as the menu does, sets its fields and clicks as asked, and gives the rows of the report shown (its preview closed).</summary>
     Private Shared Function Shown(Of T As Form)(f As T, act As Action(Of T)) As DataTable

@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The debt catalogs of issue 18: partners and their banks, invoices and their lines, sales orders, opening balances, reconciliation, contracts.</summary>
+''' <summary>The debt catalogs: partners and their banks, invoices and their lines, sales orders, opening balances, reconciliation, contracts.</summary>
 Public Class DebtCatalogTests
     Private Shared Sub Seed()
         TestDatabase.Create("debt")

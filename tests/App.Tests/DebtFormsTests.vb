@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The debt books and voucher lists (issue 23), on the account forms' data: partners KH01 and KH02, vouchers of February and March 2026.</summary>
+''' <summary>The debt books and voucher lists, on the account forms' data: partners KH01 and KH02, vouchers of February and March 2026.</summary>
 Public Class DebtFormsTests
     ''' <summary>Shows the form as the menu does, sets its fields (field, value, ...), clicks the button and gives the rows of the report shown (Nothing for none).</summary>
     Private Shared Function Print(f As Form, button As Button, ParamArray sets() As Object) As DataTable

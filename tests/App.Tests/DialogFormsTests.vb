@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The shared dialogs (issue 17): what each hands back to the form that opens it.</summary>
+''' <summary>The shared dialogs: what each hands back to the form that opens it.</summary>
 Public Class DialogFormsTests
     <Fact>
     Public Sub MonthSelectFormRefusesNoMonthAndHandsBackTheChosenOne()

@@ -1,7 +1,7 @@
 Imports App
 Imports App.Tests.AccountFormsTests
 
-''' <summary>The financial statements' forms (issue 27), on the vouchers of February and March 2026: capital and a credit sale in February; in March a cash sale with its VAT, its cost, an expense paid in cash and a customer's payment to the bank.</summary>
+''' <summary>The financial statements' forms, on the vouchers of February and March 2026: capital and a credit sale in February; in March a cash sale with its VAT, its cost, an expense paid in cash and a customer's payment to the bank.</summary>
 Public Class FinancialStatementsTests
     Private Shared Sub Seed()
         TestDatabase.Create("fs")

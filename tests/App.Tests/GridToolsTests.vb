@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The filters, searches and lists of the tools menu (issue 34), on the list of items (the target grid) or of vouchers.</summary>
+''' <summary>The filters, searches and lists of the tools menu, on the list of items (the target grid) or of vouchers.</summary>
 Public Class GridToolsTests
     Private Shared Sub Seed()
         TestDatabase.Create("tool")

@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The payroll forms (issue 30) on a database of their own: two departments, three employees, March 2026 the working month.</summary>
+''' <summary>The payroll forms on a database of their own: two departments, three employees, March 2026 the working month.</summary>
 Public Class PayrollTests
     Private Shared Function Seed() As String
         Dim db = TestDatabase.Create("pay")

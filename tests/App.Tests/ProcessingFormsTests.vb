@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The voucher processing forms (issue 31) on vouchers of 2026, March the working month.</summary>
+''' <summary>The voucher processing forms on vouchers of 2026, March the working month.</summary>
 Public Class ProcessingFormsTests
     Private Shared Sub Seed()
         TestDatabase.Create("proc")

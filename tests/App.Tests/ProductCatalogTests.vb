@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The item catalogs of issue 18: materials and goods, unit conversions, material norms, cost factor ratios, price groups, warranties, deductions.</summary>
+''' <summary>The item catalogs: materials and goods, unit conversions, material norms, cost factor ratios, price groups, warranties, deductions.</summary>
 Public Class ProductCatalogTests
     Private Shared Sub Seed()
         TestDatabase.Create("prod")

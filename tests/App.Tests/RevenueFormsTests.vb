@@ -1,7 +1,7 @@
 Imports App
 Imports App.Tests.AccountFormsTests
 
-''' <summary>The revenue analysis forms (issue 25), on sales of February and March 2026: invoices to KH01 and KH02 (with their VAT lines) and an interest receipt.</summary>
+''' <summary>The revenue analysis forms, on sales of February and March 2026: invoices to KH01 and KH02 (with their VAT lines) and an interest receipt.</summary>
 Public Class RevenueFormsTests
     Private Shared Sub Seed()
         TestDatabase.Create("rev")

@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The invoice and sales books (issue 24) on a database of their own: three invoices saved as InvoiceEntryForm saves them (goods lines and VAT lines in Ct), two in March 2026.</summary>
+''' <summary>The invoice and sales books on a database of their own: three invoices saved as InvoiceEntryForm saves them (goods lines and VAT lines in Ct), two in March 2026.</summary>
 Public Class SalesBooksTests
     Friend Shared Sub Seed()
         TestDatabase.Create("sales")

@@ -1,7 +1,7 @@
 Imports App
 Imports App.Tests.AccountFormsTests
 
-''' <summary>The stock, warehouse and lot books (issue 21) on stock vouchers of February and March 2026: two warehouses, two items, a customer.</summary>
+''' <summary>The stock, warehouse and lot books on stock vouchers of February and March 2026: two warehouses, two items, a customer.</summary>
 Public Class StockFormsTests
     Public Shared Sub Seed()
         TestDatabase.Create("stock")

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports App
 Imports M = App.Singletons.MaintenanceData
 
-''' <summary>The system forms (issue 32): passwords, backup, database updates and setup, tables, cache, settings.</summary>
+''' <summary>The system forms: passwords, backup, database updates and setup, tables, cache, settings.</summary>
 Public Class SystemFormsTests
     Private Shared Function Scalar(db As String, sql As String) As Object
         Using c = NewConnection(db), cmd As New SqlCommand(sql, c)

@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The tax forms (issue 28), on March 2026's invoices: HD0001 (goods 1,000,000 with its VAT line on 3331) and HD0002 (goods without tax); a purchase PN0003 with its VAT on 1331.</summary>
+''' <summary>The tax forms, on March 2026's invoices: HD0001 (goods 1,000,000 with its VAT line on 3331) and HD0002 (goods without tax); a purchase PN0003 with its VAT on 1331.</summary>
 Public Class TaxFormsTests
     Private Shared Sub Seed()
         TestDatabase.Create("tax")

@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The tools menu's Excel import and export, data and column forms (issue 33), on the list of items or the items' table.</summary>
+''' <summary>The tools menu's Excel import and export, data and column forms, on the list of items or the items' table.</summary>
 Public Class ToolFormsTests
     Private Shared Sub Seed()
         TestDatabase.Create("tools")

@@ -1,6 +1,6 @@
 Imports App
 
-''' <summary>The voucher-entry forms (issue 19) on a database of their own: a chart of accounts, partners and items.</summary>
+''' <summary>The voucher-entry forms on a database of their own: a chart of accounts, partners and items.</summary>
 Public Class VoucherFormsTests
     Public Shared Sub Seed()
         TestDatabase.Create("vc")
@@ -168,7 +168,7 @@ Public Class VoucherFormsTests
                      t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) If(TypeOf x Is Decimal, CDec(x).ToString("0"), Convert.ToString(x))))))
     End Sub
 
-    ''' <summary>Issue 46 item 7: the VAT rate of a GT voucher (VAT on the goods after the discount) and of an invoice of the invoice form (on the goods before it).</summary>
+    ''' <summary>The VAT rate of a GT voucher (VAT on the goods after the discount) and of an invoice of the invoice form (on the goods before it).</summary>
     <Fact>
     Public Sub VoucherSummaryShowsTheVatRateOnTheGoodsTheVatWasReckonedOn()
         Seed()

@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinEditors
 
 ''' <summary>
-''' The fixed asset forms (issue 28): the catalog dmtaisan, an asset's depreciation by month (Kh_thang a month from the
+''' The fixed asset forms: the catalog dmtaisan, an asset's depreciation by month (Kh_thang a month from the
 ''' month of Ngay_trich on top of Lkkh_dau, up to its cost, none after the month it is sold), its disposal and the month's
 ''' depreciation voucher.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The invoice and sales books (issue 24) read the invoices that InvoiceEntryForm saves in Ct: goods lines of
+''' The invoice and sales books read the invoices that InvoiceEntryForm saves in Ct: goods lines of
 ''' code HD (amount, discount, VAT of the line), and a line per VAT amount (kieu_ct "Thuế GTGT") that they leave out.
 ''' </summary>
 Friend Module SalesBooks

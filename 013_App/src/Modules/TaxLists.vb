@@ -1,5 +1,5 @@
 ''' <summary>
-''' The VAT lists of the tax forms (issue 28): each invoice that InvoiceEntryForm saved in Ct with its VAT lines
+''' The VAT lists of the tax forms: each invoice that InvoiceEntryForm saved in Ct with its VAT lines
 ''' (kind VcTaxKind), sales when the VAT is credited to 333, purchases when it is debited to 133.
 ''' </summary>
 Friend Module TaxLists

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' The voucher-entry forms (issue 19) save their lines in Ct, which the account books and the
+''' The voucher-entry forms save their lines in Ct, which the account books and the
 ''' ledger view v_so_cai read; numbers run per code on the AutoNumber counter "Ct" &amp; code.
 ''' </summary>
 Friend Module VoucherLines

@@ -168,7 +168,7 @@ GO
 CREATE TABLE ktmuahangck (ID int IDENTITY(1,1) PRIMARY KEY, giaidoan nvarchar(10) NOT NULL, ngay nvarchar(10) NULL, ma_tp nvarchar(30) NOT NULL,
   ma_nl nvarchar(30) NOT NULL, dinhmuc_1_sp decimal(18, 6) NULL)
 GO
--- Account forms (issue 13): AccountEntryForm, AccountLookupForm, AccountListPrintForm, AccountPostingForm,
+-- Account forms: AccountEntryForm, AccountLookupForm, AccountListPrintForm, AccountPostingForm,
 -- AccountPrintForm..AccountPrintForm8, AccountReportForm..AccountReportForm3, AccountingClosingForm,
 -- AccountingVoucherForm. Chart of accounts, partners, materials, the voucher lines (Ct) and the ledger
 -- view over them (one row per account side), period closings and their balances, and the tables that
@@ -279,7 +279,7 @@ GO
 -- Payroll forms: salary lines per payroll type (TV seasonal, VP office), year, month and employee.
 CREATE TABLE Bang_luong (Loai_luong nvarchar(10) NOT NULL, Nam int NOT NULL, Thang int NOT NULL, Ma_nv nvarchar(20) NOT NULL,
   Luong_ctu decimal(18, 2) NULL, He_so decimal(18, 4) NULL, Luong decimal(18, 2) NULL, PRIMARY KEY (Loai_luong, Nam, Thang, Ma_nv))
--- Voucher entry (issue 19): InvoiceEntryForm, VoucherForm, JournalEntryForm, DiscountVoucherForm, DebtPaymentForm,
+-- Voucher entry: InvoiceEntryForm, VoucherForm, JournalEntryForm, DiscountVoucherForm, DebtPaymentForm,
 -- PayableVoucherForm, VoucherEntryForm, VoucherEntryForm2 save their lines in Ct. The entries by operation code
 -- (JournalEntryForm adds them, the invoice form offers them).
 CREATE TABLE Dm_nghiep_vu (Ma_nghiep_vu nvarchar(20) NOT NULL PRIMARY KEY, Dien_giai nvarchar(255) NULL, Tk_no nvarchar(20) NULL, Tk_co nvarchar(20) NULL)
@@ -288,13 +288,13 @@ GO
 ALTER TABLE Vc_hop_dong ADD Ten_hop_dong nvarchar(255) NULL, Gia_tri_usd decimal(18, 2) NULL, Noi_dung nvarchar(255) NULL,
   Chi_tiet_khac nvarchar(255) NULL, Tk_chi_phi nvarchar(20) NULL, Tk_do_dang nvarchar(20) NULL, Dddk_621 decimal(18, 2) NULL,
   Dddk_622 decimal(18, 2) NULL, Dddk_623 decimal(18, 2) NULL, Dddk_627 decimal(18, 2) NULL, Ngay_ket_chuyen_632 datetime NULL
--- Debt books and voucher lists (issue 23): the lookups of PrintReportForm (units, and the partners and accounts of the chart).
+-- Debt books and voucher lists: the lookups of PrintReportForm (units, and the partners and accounts of the chart).
 CREATE TABLE DON_VI (MA_DON_VI nvarchar(20) NOT NULL PRIMARY KEY, TEN_DON_VI nvarchar(255) NULL)
 GO
 CREATE VIEW DTPN AS SELECT Ma_dtpn AS MA_DTPN, Ten_dtpn AS TEN_DTPN FROM dmdtpn
 GO
 CREATE VIEW TK AS SELECT Tk AS MA_TK, Ten_tk AS TEN_TK FROM dmtk
--- Stock, warehouse and lot books (issue 21): the lot of a voucher line, the lots (item, number, lot date, expiry) and the stock count
+-- Stock, warehouse and lot books: the lot of a voucher line, the lots (item, number, lot date, expiry) and the stock count
 -- (book and counted quantity of each item in each warehouse).
 ALTER TABLE Ct ADD so_lo nvarchar(30) NULL
 GO
@@ -303,7 +303,7 @@ GO
 CREATE TABLE Kiem_ke (Ma_kho nvarchar(20) NOT NULL, Ma_vt nvarchar(30) NOT NULL, Sl_so_sach decimal(18, 3) NOT NULL DEFAULT 0, Sl_thuc_te decimal(18, 3) NULL,
   PRIMARY KEY (Ma_kho, Ma_vt))
 GO
--- Catalogs (issue 18): product groups (ProductGroupForm), cost items (CostCenterForm), descriptions (NoteEditForm),
+-- Catalogs: product groups (ProductGroupForm), cost items (CostCenterForm), descriptions (NoteEditForm),
 -- costing objects (ObjectUpdateForm), production orders (OrderForm), contracts' due date and account (ContractEntryForm).
 CREATE TABLE dmnhomvt (Ma_nhom nvarchar(20) NOT NULL PRIMARY KEY, Ten_nhom nvarchar(200) NULL)
 GO
@@ -317,7 +317,7 @@ CREATE TABLE Lenh_sx (Ma_lenh nvarchar(30) NOT NULL PRIMARY KEY, Ten_lenh nvarch
 GO
 ALTER TABLE Vc_hop_dong ADD Ngay_dao_han datetime NULL, Tk nvarchar(20) NULL
 GO
--- OpeningBalanceForm (issue 22): partners' balances on an account at the start of a day.
+-- OpeningBalanceForm: partners' balances on an account at the start of a day.
 CREATE TABLE So_du_dtpn (Ngay datetime NOT NULL, Tk nvarchar(20) NOT NULL, Ma_dtpn nvarchar(20) NOT NULL,
   Du_no decimal(18,2) NOT NULL DEFAULT 0, Du_co decimal(18,2) NOT NULL DEFAULT 0, PRIMARY KEY (Ngay, Tk, Ma_dtpn))
 GO
@@ -331,7 +331,7 @@ ALTER TABLE dmdtpn ADD Ten_viet_tat nvarchar(100) NULL
 GO
 CREATE VIEW dmkh AS SELECT Ma_dtpn AS Ma_kh, Ten_dtpn AS ten_kh, Ten_viet_tat AS ten_kh_viet_tat, Ma_nhom AS Nhom_Kh_char01, Ma_so_thue AS ma_so_thue, Dia_chi AS dia_chi FROM dmdtpn
 GO
--- Shared dialogs (issue 17): LedgerEntryForm's opening cost balances of a year by account, cost factor and
+-- Shared dialogs: LedgerEntryForm's opening cost balances of a year by account, cost factor and
 -- voucher code (ktcp), and the cost factors (dmytcp).
 CREATE TABLE dmytcp (Ma_ytcp nvarchar(20) NOT NULL PRIMARY KEY, Ten_ytcp nvarchar(255) NULL)
 GO
@@ -375,19 +375,19 @@ CREATE TABLE Bao_hanh (Imei nvarchar(50) NOT NULL PRIMARY KEY, Ma_vt nvarchar(30
   Tk nvarchar(20) NULL, So_hd nvarchar(20) NULL, Ma_kh nvarchar(20) NULL, Noi_dung nvarchar(500) NULL, Ghi_chu nvarchar(255) NULL, Ngay_nhap datetime NULL,
   Ngay_xuat datetime NULL, Ngay_ban datetime NULL, Han_bh datetime NULL)
 GO
--- Cost allocation (issue 29): each work's allocation rate in % (AllocationRateForm), the coefficients' default (AllocationForm).
+-- Cost allocation: each work's allocation rate in % (AllocationRateForm), the coefficients' default (AllocationForm).
 ALTER TABLE Dm_dtgt ADD Ty_le decimal(18, 6) NULL
 GO
 -- Finished products' quantities per costing object, month and phase, with price, customer and contract (ProductQuantityForm).
 CREATE TABLE Sl_thanh_pham (Thang nvarchar(6) NOT NULL, Giai_doan int NOT NULL, Ma_dtgt nvarchar(20) NOT NULL, Ma_vt nvarchar(30) NOT NULL, So_luong decimal(18, 3) NOT NULL,
   Don_gia decimal(18, 2) NULL, Thanh_tien decimal(18, 2) NULL, Ma_kh nvarchar(20) NULL, So_hop_dong nvarchar(30) NULL, Ngay_hop_dong datetime NULL, PRIMARY KEY (Thang, Giai_doan, Ma_dtgt, Ma_vt))
--- Cost books and product costing (issue 26): the opening work in progress of each costing object at a stage (yyyyMM), by cost element (DebtEntryForm).
+-- Cost books and product costing: the opening work in progress of each costing object at a stage (yyyyMM), by cost element (DebtEntryForm).
 CREATE TABLE Dd_dau_ky (Giai_doan nvarchar(10) NOT NULL, Ma_dtgt nvarchar(20) NOT NULL, Dd_nvl decimal(18, 2) NOT NULL DEFAULT 0,
   Dd_nc decimal(18, 2) NOT NULL DEFAULT 0, Dd_sxc decimal(18, 2) NOT NULL DEFAULT 0, Dd_tong decimal(18, 2) NOT NULL DEFAULT 0, PRIMARY KEY (Giai_doan, Ma_dtgt))
 GO
 -- The question categories of the survey tools, whose codes TextReplaceForm replaces with the text it replaces in a column.
 CREATE TABLE [_OTHER_CATEGORIES] (Ma_BN nvarchar(20) NULL, MA_CAUHOI nvarchar(50) NULL, Ma_LUAN nvarchar(100) NULL, Ma_KHAC nvarchar(100) NULL, Bang nvarchar(100) NULL, MA_BANG nvarchar(100) NULL)
--- Fixed assets (issue 28): the catalog (FixedAssetEditForm, AssetDetailForm), depreciation of Kh_thang a month from Ngay_trich,
+-- Fixed assets: the catalog (FixedAssetEditForm, AssetDetailForm), depreciation of Kh_thang a month from Ngay_trich,
 -- on top of Lkkh_dau, up to Nguyen_gia; Ngay_ban and Gia_ban once sold (SaleForm).
 CREATE TABLE dmtaisan (Ma_ts nvarchar(30) NOT NULL PRIMARY KEY, Ten_ts nvarchar(200) NOT NULL, Ma_ts_me nvarchar(30) NULL, Ma_nhom nvarchar(20) NULL,
   Ten_nhom nvarchar(100) NULL, Dvt nvarchar(20) NULL, So_luong decimal(18, 3) NOT NULL DEFAULT 1, Don_gia decimal(18, 2) NOT NULL DEFAULT 0,
