@@ -1,5 +1,5 @@
 // Stand-in for DevExpress.XtraGrid (GridControl, its GridView, columns, filters, row access, the footer's sums and the
-// cell custom-draw types that 010_clbordercellGrid names): a DataGridView bound through the view's
+// cell custom-draw types that cl_border_cell_Grid names): a DataGridView bound through the view's
 // BindingSource, written from the callers.
 using System;
 using System.Collections;
@@ -165,7 +165,7 @@ namespace DevExpress.XtraGrid
         public object SummaryValue => _column.View == null ? 0m : Enumerable.Range(0, _column.View.RowCount).Select(h => _column.View.GetRowCellValue(h, _column.FieldName)).Where(v => v != null && !(v is DBNull)).Sum(v => Convert.ToDecimal(v));
     }
 
-    /// <summary>Draws a cell's text for the custom-draw code of 010_clbordercellGrid.</summary>
+    /// <summary>Draws a cell's text for the custom-draw code of cl_border_cell_Grid.</summary>
     public partial class GridEditorContainerHelper
     {
         public void DrawCellEdit(GridViewDrawArgs args, RepositoryItem editor, BaseEditViewInfo info, AppearanceObject appearance, Point location)

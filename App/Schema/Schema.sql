@@ -1,4 +1,4 @@
--- App's schema (T-SQL). Batches end at GO lines; 013_App/src/Modules/DataSchema.vb runs them.
+-- App's schema (T-SQL). Batches end at GO lines; App/Modules/DataSchema.vb runs them.
 -- Shared modules: dbsys settings, auto-number counters, action log, settings, month list.
 CREATE SCHEMA dbsys
 GO
