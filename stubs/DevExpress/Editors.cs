@@ -14,7 +14,7 @@ using DevExpress.XtraGrid.Views.Grid;
 
 namespace DevExpress.XtraEditors
 {
-    internal static class Ed
+    internal static class EditValues
     {
         public static string Show(object v) =>
             v == null || v is DBNull ? "" : v is DateTime d && d.TimeOfDay == TimeSpan.Zero ? d.ToShortDateString() : Convert.ToString(v);
@@ -45,7 +45,7 @@ namespace DevExpress.XtraEditors
             set
             {
                 var old = _v; _v = value; _setting = true;
-                try { Text = Ed.Show(value); } finally { _setting = false; }
+                try { Text = EditValues.Show(value); } finally { _setting = false; }
                 if (!Equals(old, value)) EditValueChanged?.Invoke(this, EventArgs.Empty);
             }
         }
@@ -73,7 +73,7 @@ namespace DevExpress.XtraEditors
         /// <summary>A read-only editor takes no input; code still sets its value.</summary>
         public bool ReadOnly { get => _ro; set { _ro = value; Enabled = !value; } }
         protected virtual object ItemValue() => SelectedItem;
-        protected virtual int Find(object v) { for (int i = 0; i < Items.Count; i++) if (Ed.Same(Items[i], v)) return i; return -1; }
+        protected virtual int Find(object v) { for (int i = 0; i < Items.Count; i++) if (EditValues.Same(Items[i], v)) return i; return -1; }
         protected virtual void OnPicked() { }
         public object EditValue
         {
@@ -81,7 +81,7 @@ namespace DevExpress.XtraEditors
             set
             {
                 var old = Value; Value = value; Setting = true;
-                try { int i = value == null ? -1 : Find(value); SelectedIndex = i; if (i < 0) Text = Ed.Show(value); }
+                try { int i = value == null ? -1 : Find(value); SelectedIndex = i; if (i < 0) Text = EditValues.Show(value); }
                 finally { Setting = false; }
                 OnPicked();
                 if (!Equals(old, value)) EditValueChanged?.Invoke(this, EventArgs.Empty);
@@ -106,7 +106,7 @@ namespace DevExpress.XtraEditors
         protected override int Find(object v)
         {
             if (DataSource == null) return base.Find(v);
-            for (int i = 0; i < Items.Count; i++) if (Ed.Same(FilterItemOnProperty(Items[i], ValueMember), v)) return i;
+            for (int i = 0; i < Items.Count; i++) if (EditValues.Same(FilterItemOnProperty(Items[i], ValueMember), v)) return i;
             return -1;
         }
         internal virtual object List(object ds) => XtraGrid.DataHelper.List(ds, null);
@@ -162,7 +162,7 @@ namespace DevExpress.XtraEditors
         public object EditValue
         {
             get => _sel < 0 ? null : Properties.Items[_sel].Value;
-            set { int i = -1; for (int k = 0; k < Properties.Items.Count; k++) if (Ed.Same(Properties.Items[k].Value, value)) { i = k; break; } SelectedIndex = i; }
+            set { int i = -1; for (int k = 0; k < Properties.Items.Count; k++) if (EditValues.Same(Properties.Items[k].Value, value)) { i = k; break; } SelectedIndex = i; }
         }
         internal void Rebuild()
         {

@@ -338,7 +338,7 @@ namespace DevExpress.XtraGrid.Views.Base
         }
         public object GetRowCellValue(int rowHandle, string fieldName) { var i = Item(rowHandle); return i == null ? null : Prop(fieldName)?.GetValue(i); }
         public object GetRowCellValue(int rowHandle, GridColumn column) => GetRowCellValue(rowHandle, column?.FieldName);
-        public string GetRowCellDisplayText(int rowHandle, string fieldName) => Ed.Show(GetRowCellValue(rowHandle, fieldName));
+        public string GetRowCellDisplayText(int rowHandle, string fieldName) => EditValues.Show(GetRowCellValue(rowHandle, fieldName));
         public string GetRowCellDisplayText(int rowHandle, GridColumn column) => GetRowCellDisplayText(rowHandle, column?.FieldName);
         public object GetFocusedRowCellValue(string fieldName) => GetRowCellValue(FocusedRowHandle, fieldName);
         public object GetFocusedRowCellValue(GridColumn column) => GetRowCellValue(FocusedRowHandle, column);
@@ -421,7 +421,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             var st = e.CellStyle;
             bool sel = (e.State & DataGridViewElementStates.Selected) != 0;
             var app = new AppearanceObject { BackColor = sel ? st.SelectionBackColor : st.BackColor, ForeColor = sel ? st.SelectionForeColor : st.ForeColor, Font = st.Font };
-            var text = Ed.Show(e.Value);
+            var text = EditValues.Show(e.Value);
             var cell = new GridCellInfo { Editor = new RepositoryItemTextEdit(), CellValueRect = Rectangle.Inflate(e.CellBounds, -2, -1), ViewInfo = new BaseEditViewInfo { Bounds = e.CellBounds, DisplayText = text } };
             var a = new RowCellCustomDrawEventArgs(new GraphicsCache(e.Graphics), e.CellBounds, app, e.RowIndex, col, e.Value, text, cell);
             CustomDrawCell(this, a);

@@ -48,7 +48,7 @@ namespace DevExpress.XtraReports.UI
             var b = DataBindings.FirstOrDefault(x => x.PropertyName == "Text");
             if (b == null || r.Item == null) return Text;
             var f = b.DataMember; int dot = f.LastIndexOf('.'); if (dot >= 0) f = f.Substring(dot + 1);
-            return XtraEditors.Ed.Show(r.Props?.Find(f, true)?.GetValue(r.Item));
+            return XtraEditors.EditValues.Show(r.Props?.Find(f, true)?.GetValue(r.Item));
         }
         internal virtual void Draw(Graphics g, PointF at, Row r)
         {

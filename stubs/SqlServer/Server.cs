@@ -179,27 +179,27 @@ CREATE TEMP VIEW INFORMATION_SCHEMA_COLUMNS AS SELECT {dbl} AS TABLE_CATALOG, 'd
         var col = Values.FromDecl(d);
         int p = d.IndexOf('('); string n = (p < 0 ? d : d[..p]).Trim().ToLowerInvariant();
         if (col == null) return (n, null, null);
-        return (n, col.Ty == Ty.Decimal ? col.Prec : col.Len, col.Ty == Ty.Decimal ? col.Scale : null);
+        return (n, col.Type == SqlType.Decimal ? col.Prec : col.Len, col.Type == SqlType.Decimal ? col.Scale : null);
     }
 
     internal static object Conv(string type, object v, int style)
     {
         if (v == null) return null;
         var col = Values.FromDecl(type);
-        switch (col?.Ty)
+        switch (col?.Type)
         {
-            case Ty.DateTime: return Values.Date(v is string ? (Values.TryDate(v, out var d, style) ? d : throw new SqlErr(241, "Conversion failed when converting date and/or time from character string.")) : new DateTime(1900, 1, 1).AddDays(Values.Num(v) ?? 0));
-            case Ty.NVarChar:
+            case SqlType.DateTime: return Values.Date(v is string ? (Values.TryDate(v, out var d, style) ? d : throw new SqlErr(241, "Conversion failed when converting date and/or time from character string.")) : new DateTime(1900, 1, 1).AddDays(Values.Num(v) ?? 0));
+            case SqlType.NVarChar:
                 var s = S(v);
                 if (style != 0 && v is string && Values.TryDate(s, out var dt))
                     s = dt.ToString(style switch { 103 => "dd/MM/yyyy", 101 => "MM/dd/yyyy", 112 => "yyyyMMdd", 108 => "HH:mm:ss", 120 => "yyyy-MM-dd HH:mm:ss", 105 => "dd-MM-yyyy", 104 => "dd.MM.yyyy", 111 => "yyyy/MM/dd", 3 => "dd/MM/yy", 1 => "MM/dd/yy", _ => "yyyy-MM-dd HH:mm:ss.fff" }, Inv);
                 return col.Len > 0 && col.Len < s.Length && type.Contains('(') ? s[..col.Len] : s;
-            case Ty.Int: case Ty.BigInt: case Ty.SmallInt: case Ty.TinyInt: case Ty.Bit:
+            case SqlType.Int: case SqlType.BigInt: case SqlType.SmallInt: case SqlType.TinyInt: case SqlType.Bit:
                 var n = Values.Num(v) ?? throw new SqlErr(245, $"Conversion failed when converting the varchar value '{S(v)}' to data type {type}.");
-                return col.Ty == Ty.Bit ? (n != 0 ? 1L : 0L) : (long)Math.Truncate(n);
-            case Ty.Float: case Ty.Money: case Ty.Decimal:
+                return col.Type == SqlType.Bit ? (n != 0 ? 1L : 0L) : (long)Math.Truncate(n);
+            case SqlType.Float: case SqlType.Money: case SqlType.Decimal:
                 var x = Values.Num(v) ?? throw new SqlErr(8114, $"Error converting data type varchar to {type}.");
-                return col.Ty == Ty.Decimal ? Math.Round(x, col.Scale, MidpointRounding.AwayFromZero) : x;
+                return col.Type == SqlType.Decimal ? Math.Round(x, col.Scale, MidpointRounding.AwayFromZero) : x;
             default: return v;
         }
     }

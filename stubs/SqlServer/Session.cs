@@ -167,7 +167,7 @@ sealed class Session
         }
     }
 
-    string T(List<Tok> t, out HashSet<string> used, int a = 0, int b = -1) => Tr.Run(t, this, out used, a, b);
+    string T(List<Tok> t, out HashSet<string> used, int a = 0, int b = -1) => SqliteWriter.Run(t, this, out used, a, b);
 
     SqliteCommand Cmd(string sql, IEnumerable<string> used)
     {
@@ -210,11 +210,11 @@ sealed class Session
     void Select(List<Tok> t)
     {
         int from = At(t, 1, x => x.Is("FROM", "WHERE", "GROUP", "ORDER", "UNION"));
-        if (t.Count > 2 && t[1].K == K.V && t[2].Op("="))
+        if (t.Count > 2 && t[1].Kind == TokKind.V && t[2].Op("="))
         {
             var items = Parse.Split(t, 1, from < 0 ? t.Count : from); var names = new List<string>();
             var q = new List<Tok> { t[0] };
-            foreach (var (a, b) in items) { names.Add(VN(t[a].S)); if (q.Count > 1) q.Add(new Tok(K.O, ",")); q.AddRange(t.Skip(a + 2).Take(b - a - 2)); }
+            foreach (var (a, b) in items) { names.Add(VN(t[a].S)); if (q.Count > 1) q.Add(new Tok(TokKind.O, ",")); q.AddRange(t.Skip(a + 2).Take(b - a - 2)); }
             if (from > 0) q.AddRange(t.Skip(from));
             using var cmd = Cmd(T(q, out var u), u); using var r = cmd.ExecuteReader();
             while (r.Read()) for (int i = 0; i < names.Count; i++) vars[names[i]] = r.IsDBNull(i) ? null : r.GetValue(i);
@@ -224,9 +224,9 @@ sealed class Session
         if (into > 0)
         {
             var name = t[into + 1]; var q = t.Take(into).Concat(t.Skip(into + 2)).ToList();
-            var sql = $"CREATE {(name.S.StartsWith('#') ? "TEMP " : "")}TABLE {new Tok(K.Q, name.S)} AS {T(q, out var u)}";
+            var sql = $"CREATE {(name.S.StartsWith('#') ? "TEMP " : "")}TABLE {new Tok(TokKind.Q, name.S)} AS {T(q, out var u)}";
             using var cmd = Cmd(sql, u); cmd.ExecuteNonQuery();
-            RowCount = Convert.ToInt64(Server.Scalar(c, $"SELECT count(*) FROM {new Tok(K.Q, name.S)}")); Done(0xC1, RowCount);
+            RowCount = Convert.ToInt64(Server.Scalar(c, $"SELECT count(*) FROM {new Tok(TokKind.Q, name.S)}")); Done(0xC1, RowCount);
             return;
         }
         var s = T(Names(t), out var used);
@@ -243,15 +243,15 @@ sealed class Session
         var r = t.Take(s).ToList();
         foreach (var (a, b) in Parse.Split(t, s, e))
         {
-            if (r.Count > s) r.Add(new Tok(K.O, ","));
+            if (r.Count > s) r.Add(new Tok(TokKind.O, ","));
             var it = t.Skip(a).Take(b - a).ToList();
-            if (it.Count > 2 && it[0].Name && it[1].Op("=")) { r.AddRange(it.Skip(2)); r.Add(new Tok(K.W, "AS")); r.Add(it[0]); continue; }
+            if (it.Count > 2 && it[0].Name && it[1].Op("=")) { r.AddRange(it.Skip(2)); r.Add(new Tok(TokKind.W, "AS")); r.Add(it[0]); continue; }
             r.AddRange(it);
             if (it.Count > 2 && it[0].Op("(") && Parse.Match(it, 0) == it.Count - 1 && it.Skip(1).SkipLast(1).All(x => x.Name || x.Op(".")))
-            { r.Add(new Tok(K.W, "AS")); r.Add(it[^2]); continue; } // (col) keeps the column's name
+            { r.Add(new Tok(TokKind.W, "AS")); r.Add(it[^2]); continue; } // (col) keeps the column's name
             bool simple = it.All(x => x.Name || x.Op(".") || x.Op("*"));
-            bool alias = it.Count > 1 && (it[^2].Is("AS") || (it[^1].Name && !it[^1].Is("END") && !it[^2].Op(".") && !(it[^2].K == K.O && !it[^2].Op(")"))));
-            if (!simple && !alias) { r.Add(new Tok(K.W, "AS")); r.Add(new Tok(K.Q, "")); }
+            bool alias = it.Count > 1 && (it[^2].Is("AS") || (it[^1].Name && !it[^1].Is("END") && !it[^2].Op(".") && !(it[^2].Kind == TokKind.O && !it[^2].Op(")"))));
+            if (!simple && !alias) { r.Add(new Tok(TokKind.W, "AS")); r.Add(new Tok(TokKind.Q, "")); }
         }
         r.AddRange(t.Skip(e)); return r;
     }
@@ -266,22 +266,22 @@ sealed class Session
             using var r = cmd.ExecuteReader();
             while (r.Read())
             {
-                var q = new Tok(K.Q, r.GetString(0));
-                if (Values.FromDecl(r.GetString(1)) is { Ty: Ty.Decimal or Ty.Money } col)
-                    set.Add($"{q} = CASE typeof({q}) WHEN 'real' THEN round({q}, {(col.Ty == Ty.Money ? 4 : col.Scale)}) ELSE {q} END");
-                else if (Values.FromDecl(r.GetString(1))?.Ty == Ty.DateTime) set.Add($"{q} = _dt({q})");
+                var q = new Tok(TokKind.Q, r.GetString(0));
+                if (Values.FromDecl(r.GetString(1)) is { Type: SqlType.Decimal or SqlType.Money } col)
+                    set.Add($"{q} = CASE typeof({q}) WHEN 'real' THEN round({q}, {(col.Type == SqlType.Money ? 4 : col.Scale)}) ELSE {q} END");
+                else if (Values.FromDecl(r.GetString(1))?.Type == SqlType.DateTime) set.Add($"{q} = _dt({q})");
             }
         }
-        var tb = new Tok(K.Q, table);
-        Server.Exec(c, $"DROP TRIGGER IF EXISTS {new Tok(K.Q, table + "_round_i")}; DROP TRIGGER IF EXISTS {new Tok(K.Q, table + "_round_u")}");
+        var tb = new Tok(TokKind.Q, table);
+        Server.Exec(c, $"DROP TRIGGER IF EXISTS {new Tok(TokKind.Q, table + "_round_i")}; DROP TRIGGER IF EXISTS {new Tok(TokKind.Q, table + "_round_u")}");
         if (set.Count == 0) return; var body = $"BEGIN UPDATE {tb} SET {string.Join(", ", set)} WHERE rowid = NEW.rowid; END";
-        Server.Exec(c, $"CREATE TRIGGER {new Tok(K.Q, table + "_round_i")} AFTER INSERT ON {tb} {body}; CREATE TRIGGER {new Tok(K.Q, table + "_round_u")} AFTER UPDATE ON {tb} {body}");
+        Server.Exec(c, $"CREATE TRIGGER {new Tok(TokKind.Q, table + "_round_i")} AFTER INSERT ON {tb} {body}; CREATE TRIGGER {new Tok(TokKind.Q, table + "_round_u")} AFTER UPDATE ON {tb} {body}");
     }
 
     /// <summary>SQL Server inserts through a view whose columns are each a column of one table; SQLite through the INSTEAD OF trigger made here.</summary>
     void ViewInsert(string view)
     {
-        var v = new Tok(K.Q, view); List<(string n, string t, string b)> cols;
+        var v = new Tok(TokKind.Q, view); List<(string n, string t, string b)> cols;
         using (var cmd = c.CreateCommand())
         {
             cmd.CommandText = $"SELECT * FROM {v} LIMIT 0";
@@ -289,8 +289,8 @@ sealed class Session
             cols = r.GetSchemaTable().Rows.Cast<System.Data.DataRow>().Select(x => ((string)x["ColumnName"], x["BaseTableName"] as string, x["BaseColumnName"] as string)).ToList();
         }
         if (cols.Any(x => string.IsNullOrEmpty(x.t) || x.t != cols[0].t) || cols.Select(x => x.b).Distinct(IC).Count() < cols.Count) return;
-        Server.Exec(c, $"CREATE TRIGGER {new Tok(K.Q, view + "_insert")} INSTEAD OF INSERT ON {v} BEGIN INSERT INTO {new Tok(K.Q, cols[0].t)} ({string.Join(", ", cols.Select(x => new Tok(K.Q, x.b)))})" +
-            $" VALUES ({string.Join(", ", cols.Select(x => "NEW." + new Tok(K.Q, x.n)))}); END");
+        Server.Exec(c, $"CREATE TRIGGER {new Tok(TokKind.Q, view + "_insert")} INSTEAD OF INSERT ON {v} BEGIN INSERT INTO {new Tok(TokKind.Q, cols[0].t)} ({string.Join(", ", cols.Select(x => new Tok(TokKind.Q, x.b)))})" +
+            $" VALUES ({string.Join(", ", cols.Select(x => "NEW." + new Tok(TokKind.Q, x.n)))}); END");
     }
 
     void Query(string sql, IEnumerable<string> used)
@@ -340,8 +340,8 @@ sealed class Session
     void Dml(List<Tok> t)
     {
         t = new List<Tok>(t);
-        if (t[0].Is("INSERT") && !t[1].Is("INTO")) t.Insert(1, new Tok(K.W, "INTO"));
-        if (t[0].Is("DELETE") && !t[1].Is("FROM")) t.Insert(1, new Tok(K.W, "FROM"));
+        if (t[0].Is("INSERT") && !t[1].Is("INTO")) t.Insert(1, new Tok(TokKind.W, "INTO"));
+        if (t[0].Is("DELETE") && !t[1].Is("FROM")) t.Insert(1, new Tok(TokKind.W, "FROM"));
         if (fmtOnly) return;
         RowCount = NonQuery(t);
         Done(t[0].Is("INSERT") ? 0xC3 : t[0].Is("DELETE") ? 0xC4 : 0xC5, RowCount);
@@ -349,12 +349,12 @@ sealed class Session
 
     void Set(List<Tok> t)
     {
-        if (t[1].K == K.V)
+        if (t[1].Kind == TokKind.V)
         {
             var n = VN(t[1].S);
             if (!vars.ContainsKey(n)) throw new SqlErr(137, $"Must declare the scalar variable \"{t[1].S}\".", 15);
             var e = t.Skip(3).ToList();
-            if (t[2].S.Length == 2) e = new List<Tok> { t[1], new(K.O, t[2].S[..1]), new(K.O, "(") }.Concat(e).Append(new Tok(K.O, ")")).ToList();
+            if (t[2].S.Length == 2) e = new List<Tok> { t[1], new(TokKind.O, t[2].S[..1]), new(TokKind.O, "(") }.Concat(e).Append(new Tok(TokKind.O, ")")).ToList();
             vars[n] = Eval(e, 0, e.Count); return;
         }
         bool on = t[^1].Is("ON");
@@ -379,7 +379,7 @@ sealed class Session
     void ExecStmt(List<Tok> t)
     {
         int i = 1; string retVar = null;
-        if (t[i].K == K.V && t[i + 1].Op("=")) { retVar = VN(t[i].S); i += 2; }
+        if (t[i].Kind == TokKind.V && t[i + 1].Op("=")) { retVar = VN(t[i].S); i += 2; }
         if (t[i].Op("("))
         {
             var sql = Values.Text(Eval(t, i + 1, Parse.Match(t, i)));
@@ -394,10 +394,10 @@ sealed class Session
         foreach (var (a, b) in Parse.Split(t, i, t.Count))
         {
             string pn = null; int s = a, e = b;
-            if (t[a].K == K.V && a + 1 < b && t[a + 1].Op("=")) { pn = t[a].S; s = a + 2; }
+            if (t[a].Kind == TokKind.V && a + 1 < b && t[a + 1].Op("=")) { pn = t[a].S; s = a + 2; }
             bool output = t[e - 1].Is("OUTPUT", "OUT"); if (output) e--;
             if (t[s].Is("DEFAULT")) continue;
-            outVars.Add(output && t[s].K == K.V ? VN(t[s].S) : null);
+            outVars.Add(output && t[s].Kind == TokKind.V ? VN(t[s].S) : null);
             args.Add((pn, Eval(t, s, e), output));
         }
         if (name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase))
@@ -442,7 +442,7 @@ sealed class Session
         bool paren = t[i].Op("("); if (paren) i++;
         var ps = new List<(string, string, List<Tok>, bool)>();
         bool End(Tok x) => x.Op(",") || x.Op("=") || x.Is("OUTPUT", "OUT", "READONLY", "AS") || (paren && x.Op(")"));
-        while (i < t.Count && t[i].K == K.V)
+        while (i < t.Count && t[i].Kind == TokKind.V)
         {
             var n = VN(t[i++].S); if (t[i].Is("AS")) i++;
             int s = i; while (i < t.Count && !End(t[i])) i = t[i].Op("(") ? Parse.Match(t, i) + 1 : i + 1;
@@ -469,7 +469,7 @@ sealed class Session
             if (!ps.Any(p => p.name == pn)) throw new SqlErr(8145, $"{pn} is not a parameter for procedure {name}.");
             // Text given for a datetime parameter is converted to it, as SQL Server converts an argument to its parameter's type.
             var ty = ps.First(p => p.name == pn).type;
-            nv[pn] = args[k].v is string && Values.FromDecl(ty)?.Ty == Ty.DateTime ? Server.Conv(ty, args[k].v, 0) : args[k].v;
+            nv[pn] = args[k].v is string && Values.FromDecl(ty)?.Type == SqlType.DateTime ? Server.Conv(ty, args[k].v, 0) : args[k].v;
         }
         var (sv, st, snc) = (vars, types, noCount);
         vars = nv; types = nt; procDepth++; retStatus = 0;
@@ -574,7 +574,7 @@ sealed class Session
     {
         if (attached.Contains(db)) return;
         var file = srv.DbFile(db) ?? throw new SqlErr(911, $"Database '{db}' does not exist. Make sure that the name is entered correctly.");
-        Server.Exec(c, $"ATTACH DATABASE @0 AS {new Tok(K.Q, db)}", file); attached.Add(db);
+        Server.Exec(c, $"ATTACH DATABASE @0 AS {new Tok(TokKind.Q, db)}", file); attached.Add(db);
     }
 
     public bool IsDateColumn(string name) => !IsTextColumn(name) && dateCols.Contains(name);
@@ -603,7 +603,7 @@ sealed class Session
                 using var r = cmd.ExecuteReader();
                 while (r.Read())
                     if (Regex.IsMatch(r.GetString(1), "char|text|sysname", RegexOptions.IgnoreCase)) textCols.Add(r.GetString(0));
-                    else if (Values.FromDecl(r.GetString(1))?.Ty == Ty.DateTime) dateCols.Add(r.GetString(0));
+                    else if (Values.FromDecl(r.GetString(1))?.Type == SqlType.DateTime) dateCols.Add(r.GetString(0));
             }
             catch (SqliteException) { }
         }
@@ -696,11 +696,11 @@ sealed class Session
                 break;
             case "TABLE":
                 int n = 2; while (t[n + 1].Op(".")) n += 2;
-                var tb = new Tok(K.Q, t[n].S); int ad = n + 1;
+                var tb = new Tok(TokKind.Q, t[n].S); int ad = n + 1;
                 if (t[ad].Is("ADD") && !t[ad + 1].Is("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK"))
                 {
                     foreach (var (a, b) in Parse.Split(t, ad + 1, t.Count))
-                        NonQuery(new List<Tok> { t[0], t[1], tb, t[ad], new(K.W, "COLUMN") }.Concat(Schema.Column(t.Skip(a).Take(b - a).ToList(), out _)).ToList());
+                        NonQuery(new List<Tok> { t[0], t[1], tb, t[ad], new(TokKind.W, "COLUMN") }.Concat(Schema.Column(t.Skip(a).Take(b - a).ToList(), out _)).ToList());
                     Rounding(tb.S);
                 }
                 else if (t[ad].Is("DROP") && t[ad + 1].Is("COLUMN")) NonQuery(t);
@@ -709,8 +709,8 @@ sealed class Session
             case "PROC": case "PROCEDURE": SaveProc(t, 1, true); break;
             case "VIEW":
                 int k = 2; while (t[k + 1].Op(".")) k += 2;
-                Server.Exec(c, $"DROP VIEW IF EXISTS {new Tok(K.Q, t[k].S)}");
-                var nt = new List<Tok>(t); nt[0] = new Tok(K.W, "CREATE"); Create(nt); break;
+                Server.Exec(c, $"DROP VIEW IF EXISTS {new Tok(TokKind.Q, t[k].S)}");
+                var nt = new List<Tok>(t); nt[0] = new Tok(TokKind.W, "CREATE"); Create(nt); break;
             default: throw new SqlErr(343, $"Unknown object type '{t[1].S}' used in a CREATE, DROP, or ALTER statement.");
         }
     }
@@ -727,7 +727,7 @@ sealed class Session
                 case "LOGIN": DropLogin(name); break;
                 case "TABLE": case "VIEW":
                     if (i == 4 || Server.Scalar(c, "SELECT 1 FROM sqlite_master WHERE type = @0 AND name = @1", kind.ToLowerInvariant(), name) != null || name.StartsWith('#'))
-                        NonQuery(t.Take(2).Append(new Tok(K.W, "IF")).Append(new Tok(K.W, "EXISTS")).Concat(t.Skip(a).Take(b - a)).ToList());
+                        NonQuery(t.Take(2).Append(new Tok(TokKind.W, "IF")).Append(new Tok(TokKind.W, "EXISTS")).Concat(t.Skip(a).Take(b - a)).ToList());
                     else throw new SqlErr(3701, $"Cannot drop the {kind.ToLowerInvariant()} '{name}', because it does not exist or you do not have permission.", 11);
                     break;
                 case "PROC": case "PROCEDURE": case "FUNCTION":
@@ -737,7 +737,7 @@ sealed class Session
                 case "INDEX":
                     var on = t.FindIndex(a, x => x.Is("ON"));
                     var ix = on > 0 ? t[^1].S + "." + t[on - 1].S : string.Join(".", t.Skip(a).Take(b - a).Where(x => x.Name).Select(x => x.S).TakeLast(2));
-                    Server.Exec(c, $"DROP INDEX {(i == 4 ? "IF EXISTS " : "")}{new Tok(K.Q, ix)}");
+                    Server.Exec(c, $"DROP INDEX {(i == 4 ? "IF EXISTS " : "")}{new Tok(TokKind.Q, ix)}");
                     return;
                 default: throw new SqlErr(343, $"Unknown object type '{t[1].S}' used in a CREATE, DROP, or ALTER statement.");
             }
@@ -773,7 +773,7 @@ sealed class Session
         var file = srv.DbFile(name) ?? throw new SqlErr(3701, $"Cannot drop the database '{name}', because it does not exist or you do not have permission.", 11);
         if (IC.Equals(name, "master")) throw new SqlErr(3708, "Cannot drop the database 'master' because it is a system database.");
         if (IsCurrent(name)) throw new SqlErr(3702, $"Cannot drop database \"{name}\" because it is currently in use.");
-        if (attached.Remove(name)) Server.Exec(c, $"DETACH DATABASE {new Tok(K.Q, name)}");
+        if (attached.Remove(name)) Server.Exec(c, $"DETACH DATABASE {new Tok(TokKind.Q, name)}");
         srv.MExec("DELETE FROM sysdbs WHERE name = @0", name);
         foreach (var f in new[] { file, file + "-wal", file + "-shm" }) File.Delete(f);
     }
@@ -793,7 +793,7 @@ sealed class Session
         var file = srv.DbFile(name ?? "") ?? throw new SqlErr(15010, $"The database '{name}' does not exist. Supply a valid database name. To see available databases, use sys.databases.");
         if (IC.Equals(name, "master")) throw new SqlErr(7940, "System databases master, model, msdb, and tempdb cannot be detached.");
         if (IsCurrent(name)) throw new SqlErr(3703, $"Cannot detach the database '{name}' because it is currently in use.");
-        if (attached.Remove(name)) Server.Exec(c, $"DETACH DATABASE {new Tok(K.Q, name)}");
+        if (attached.Remove(name)) Server.Exec(c, $"DETACH DATABASE {new Tok(TokKind.Q, name)}");
         using (var n = Server.Raw(file)) Server.Exec(n, "PRAGMA wal_checkpoint(TRUNCATE)");
         srv.MExec("DELETE FROM sysdbs WHERE name = @0", name);
     }
@@ -843,7 +843,7 @@ sealed class Session
 static class Schema
 {
     static readonly string[] TextTypes = { "char", "varchar", "nchar", "nvarchar", "text", "ntext", "sysname" };
-    static Tok W(string s) => new(K.W, s);
+    static Tok W(string s) => new(TokKind.W, s);
 
     /// <summary>Drops what SQLite has no use for: CLUSTERED, WITH (...) options, ON [PRIMARY] and the like.</summary>
     static List<Tok> Clean(List<Tok> d)
@@ -872,7 +872,7 @@ static class Schema
         var rest = Clean(d.Skip(k).ToList());
         int df = rest.FindIndex(x => x.Is("DEFAULT")); // DEFAULT f(...) without parentheses, as SQL Server takes it
         if (df >= 0 && df + 2 < rest.Count && rest[df + 1].Name && rest[df + 2].Op("("))
-        { rest.Insert(Parse.Match(rest, df + 2) + 1, new Tok(K.O, ")")); rest.Insert(df + 1, new Tok(K.O, "(")); }
+        { rest.Insert(Parse.Match(rest, df + 2) + 1, new Tok(TokKind.O, ")")); rest.Insert(df + 1, new Tok(TokKind.O, "(")); }
         ident = rest.Any(x => x.Is("IDENTITY"));
         if (ident)
         {
@@ -919,9 +919,9 @@ static class Schema
         var r = new List<Tok> { W("CREATE") };
         if (tmp) r.Add(W("TEMP"));
         r.AddRange(t.Skip(i).Take(open - i));
-        r.Add(new Tok(K.O, "("));
-        for (int k = 0; k < defs.Count; k++) { if (k > 0) r.Add(new Tok(K.O, ",")); r.AddRange(defs[k]); }
-        r.Add(new Tok(K.O, ")"));
+        r.Add(new Tok(TokKind.O, "("));
+        for (int k = 0; k < defs.Count; k++) { if (k > 0) r.Add(new Tok(TokKind.O, ",")); r.AddRange(defs[k]); }
+        r.Add(new Tok(TokKind.O, ")"));
         return r;
     }
 
@@ -931,7 +931,7 @@ static class Schema
         var table = t[open - 1].S;
         var r = new List<Tok> { W("CREATE") };
         if (unique) r.Add(W("UNIQUE"));
-        r.Add(W("INDEX")); r.Add(new Tok(K.Q, table + "." + t[i + 1].S));
+        r.Add(W("INDEX")); r.Add(new Tok(TokKind.Q, table + "." + t[i + 1].S));
         r.AddRange(t.Skip(on).Take(close - on + 1));
         return r;
     }

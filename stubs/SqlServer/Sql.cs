@@ -3,19 +3,19 @@ using System.Text;
 
 namespace SqlServerStub;
 
-enum K { W, Q, S, N, V, O } // word, [quoted] name, 'string', number, @variable, operator
+enum TokKind { W, Q, S, N, V, O } // word, [quoted] name, 'string', number, @variable, operator
 
-sealed record Tok(K K, string S)
+sealed record Tok(TokKind Kind, string S)
 {
-    public bool Is(params string[] w) => K == K.W && w.Any(x => S.Equals(x, StringComparison.OrdinalIgnoreCase));
-    public bool Op(string o) => K == K.O && S == o;
-    public bool Name => K is K.W or K.Q;
+    public bool Is(params string[] w) => Kind == TokKind.W && w.Any(x => S.Equals(x, StringComparison.OrdinalIgnoreCase));
+    public bool Op(string o) => Kind == TokKind.O && S == o;
+    public bool Name => Kind is TokKind.W or TokKind.Q;
     public string Up => S.ToUpperInvariant();
-    public override string ToString() => K switch
+    public override string ToString() => Kind switch
     {
-        K.Q => "\"" + S.Replace("\"", "\"\"") + "\"",
-        K.W when S.Contains('#') => "\"" + S + "\"",
-        K.S => "'" + S.Replace("'", "''") + "'",
+        TokKind.Q => "\"" + S.Replace("\"", "\"\"") + "\"",
+        TokKind.W when S.Contains('#') => "\"" + S + "\"",
+        TokKind.S => "'" + S.Replace("'", "''") + "'",
         _ => S
     };
 }
@@ -44,24 +44,24 @@ static class Lex
                     if (s[i] == close) { if (i + 1 < n && s[i + 1] == close) { sb.Append(close); i += 2; continue; } i++; break; }
                     sb.Append(s[i++]);
                 }
-                r.Add(new Tok(c == '\'' ? K.S : K.Q, sb.ToString())); continue;
+                r.Add(new Tok(c == '\'' ? TokKind.S : TokKind.Q, sb.ToString())); continue;
             }
             int j = i + 1;
             if (c == '0' && j < n && s[j] is 'x' or 'X')
             {
                 j++; while (j < n && Uri.IsHexDigit(s[j])) j++;
-                var hex = s.Substring(i + 2, j - i - 2); r.Add(new Tok(K.N, "X'" + (hex.Length % 2 == 1 ? "0" : "") + hex + "'")); i = j; continue;
+                var hex = s.Substring(i + 2, j - i - 2); r.Add(new Tok(TokKind.N, "X'" + (hex.Length % 2 == 1 ? "0" : "") + hex + "'")); i = j; continue;
             }
             if (char.IsDigit(c) || (c == '.' && j < n && char.IsDigit(s[j])))
             {
                 while (j < n && (char.IsDigit(s[j]) || s[j] == '.' || ((s[j] is 'e' or 'E') && j + 1 < n && (char.IsDigit(s[j + 1]) || s[j + 1] is '-' or '+')) || (s[j] is '-' or '+' && s[j - 1] is 'e' or 'E'))) j++;
-                r.Add(new Tok(K.N, s[i..j])); i = j; continue;
+                r.Add(new Tok(TokKind.N, s[i..j])); i = j; continue;
             }
-            if (c == '@') { while (j < n && (IdChar(s[j]) || s[j] == '@')) j++; r.Add(new Tok(K.V, s[i..j])); i = j; continue; }
-            if (IdChar(c)) { while (j < n && IdChar(s[j])) j++; r.Add(new Tok(K.W, s[i..j])); i = j; continue; }
+            if (c == '@') { while (j < n && (IdChar(s[j]) || s[j] == '@')) j++; r.Add(new Tok(TokKind.V, s[i..j])); i = j; continue; }
+            if (IdChar(c)) { while (j < n && IdChar(s[j])) j++; r.Add(new Tok(TokKind.W, s[i..j])); i = j; continue; }
             var two = i + 1 < n ? s.Substring(i, 2) : "";
-            if (two is "<=" or ">=" or "<>" or "!=" or "!<" or "!>" or "+=" or "-=" or "*=" or "/=" or "||") { r.Add(new Tok(K.O, two)); i += 2; continue; }
-            r.Add(new Tok(K.O, c.ToString())); i++;
+            if (two is "<=" or ">=" or "<>" or "!=" or "!<" or "!>" or "+=" or "-=" or "*=" or "/=" or "||") { r.Add(new Tok(TokKind.O, two)); i += 2; continue; }
+            r.Add(new Tok(TokKind.O, c.ToString())); i++;
         }
         return r;
     }
@@ -153,7 +153,7 @@ static class Parse
                 if (x.Is("CASE")) cases++;
                 else if (x.Is("END") && cases > 0) cases--;
                 else if (x.Is("ELSE") && cases > 0) { }
-                else if (x.K == K.W && Starts.Contains(x.S) && !Continues(first, t, i, start, rows)) return i;
+                else if (x.Kind == TokKind.W && Starts.Contains(x.S) && !Continues(first, t, i, start, rows)) return i;
                 rows |= x.Is("VALUES", "SELECT", "EXEC", "EXECUTE");
             }
         }
@@ -177,7 +177,7 @@ static class Parse
 }
 
 /// <summary>Renders T-SQL tokens as SQLite SQL.</summary>
-sealed class Tr
+sealed class SqliteWriter
 {
     static readonly Dictionary<string, string> Ren = new(StringComparer.OrdinalIgnoreCase)
     {
@@ -199,11 +199,11 @@ sealed class Tr
     Dictionary<string, string> bind; // an inline function's parameters: the SQL of their arguments
     public readonly HashSet<string> Vars = new(StringComparer.OrdinalIgnoreCase);
 
-    Tr(List<Tok> t, Session s) { this.t = t; this.s = s; }
+    SqliteWriter(List<Tok> t, Session s) { this.t = t; this.s = s; }
 
     public static string Run(List<Tok> t, Session s, out HashSet<string> vars, int a = 0, int b = -1)
     {
-        var tr = new Tr(t, s); tr.R(a, b < 0 ? t.Count : b); vars = tr.Vars; return tr.o.ToString();
+        var tr = new SqliteWriter(t, s); tr.R(a, b < 0 ? t.Count : b); vars = tr.Vars; return tr.o.ToString();
     }
 
     void E(string x) { if (o.Length > 0 && x != "," && x != ")" && o[^1] != '(') o.Append(' '); o.Append(x); }
@@ -236,9 +236,9 @@ sealed class Tr
             if (x.Is("CURRENT_TIMESTAMP")) { E("_getdate()"); continue; }
             if (x.Is("SYSTEM_USER", "CURRENT_USER", "SESSION_USER")) { E(Lit(s.LoginName)); continue; }
             if (x.Name) { i = Name(i, b); continue; }
-            if (x.K == K.V) { Var(x.S); continue; }
+            if (x.Kind == TokKind.V) { Var(x.S); continue; }
             if (x.Op("+") && StrAt(i - 1, true) || x.Op("+") && StrAt(i + 1, false)) { concat.Add(i); E("||"); continue; }
-            if (x.K == K.S && DateLit(i)) { E("_dt(" + x + ")"); continue; }
+            if (x.Kind == TokKind.S && DateLit(i)) { E("_dt(" + x + ")"); continue; }
             E(x.ToString());
         }
         while (limits.Count > 0) E("LIMIT " + limits.Pop().n);
@@ -270,11 +270,11 @@ sealed class Tr
         while (j + 1 < b && t[j].Op("."))
         {
             if (t[j + 1].Name) { parts.Add(t[j + 1]); j += 2; }
-            else if (t[j + 1].Op(".") && j + 2 < b && t[j + 2].Name) { parts.Add(new Tok(K.W, "dbo")); j++; }
+            else if (t[j + 1].Op(".") && j + 2 < b && t[j + 2].Name) { parts.Add(new Tok(TokKind.W, "dbo")); j++; }
             else break;
         }
         if (i > 0 && t[i - 1].Is("FROM", "JOIN", "APPLY") && j < b && t[j].Op("(") && s.Function(parts[^1].S) is { } f) return Inline(parts[^1].S, f, j);
-        if (parts.Count == 1 && j < b && t[j].Op("(") && parts[0].K == K.W) return Func(parts[0].S, j);
+        if (parts.Count == 1 && j < b && t[j].Op("(") && parts[0].Kind == TokKind.W) return Func(parts[0].S, j);
         if (parts.Count > 3) parts.RemoveRange(0, parts.Count - 3);
         string Q(Tok x) => x.ToString();
         var last = parts[^1];
@@ -282,15 +282,15 @@ sealed class Tr
         {
             var (db, sch) = (parts[0].S, parts[1].S);
             if (parts[0].Is("dbo")) E(Q(parts[1]) + "." + Q(last));
-            else if (parts[1].Is("sys") && parts[0].Is("master")) E(Q(new Tok(K.Q, "sys_" + last.S)));
+            else if (parts[1].Is("sys") && parts[0].Is("master")) E(Q(new Tok(TokKind.Q, "sys_" + last.S)));
             else if (s.IsCurrent(db) || parts[0].Is("tempdb") || (parts[0].Is("master") && SysViews.Contains(last.S))) E(Q(last));
-            else { s.Attach(db); E(Q(new Tok(K.Q, db)) + "." + Q(last)); }
+            else { s.Attach(db); E(Q(new Tok(TokKind.Q, db)) + "." + Q(last)); }
         }
         else if (parts.Count == 2)
         {
             if (parts[0].Is("dbo")) E(Q(last));
-            else if (parts[0].Is("sys")) E(Q(new Tok(K.Q, "sys_" + last.S)));
-            else if (parts[0].Is("INFORMATION_SCHEMA")) E(Q(new Tok(K.Q, "INFORMATION_SCHEMA_" + last.S)));
+            else if (parts[0].Is("sys")) E(Q(new Tok(TokKind.Q, "sys_" + last.S)));
+            else if (parts[0].Is("INFORMATION_SCHEMA")) E(Q(new Tok(TokKind.Q, "INFORMATION_SCHEMA_" + last.S)));
             else if (TablePos(i) && !s.IsAttached(parts[0].S)) E(Q(last));
             else E(Q(parts[0]) + "." + Q(last));
         }
@@ -334,7 +334,7 @@ sealed class Tr
             case "SUSER_SNAME": case "SUSER_NAME": case "USER_NAME": case "ORIGINAL_LOGIN": E(Lit(s.LoginName)); break;
             default:
                 if (Ren.TryGetValue(name, out var fn)) Args(fn);
-                else { E(new Tok(K.W, name).ToString() + "("); for (int k = 0; k < args.Count; k++) { if (k > 0) E(","); Arg(k); } E(")"); }
+                else { E(new Tok(TokKind.W, name).ToString() + "("); for (int k = 0; k < args.Count; k++) { if (k > 0) E(","); Arg(k); } E(")"); }
                 break;
         }
         return close;
@@ -346,7 +346,7 @@ sealed class Tr
         int close = Parse.Match(t, open);
         var args = Parse.Split(t, open + 1, close).Where(r => r.b > r.a).ToList();
         if (args.Count != f.ps.Count) throw new SqlErr(args.Count < f.ps.Count ? 313 : 8144, $"An {(args.Count < f.ps.Count ? "insufficient" : "excessive")} number of arguments were supplied for the procedure or function {name}.");
-        var tr = new Tr(f.body, s) { bind = new(StringComparer.OrdinalIgnoreCase) };
+        var tr = new SqliteWriter(f.body, s) { bind = new(StringComparer.OrdinalIgnoreCase) };
         for (int k = 0; k < args.Count; k++) { tr.bind[f.ps[k]] = "(" + Run(t, s, out var v, args[k].a, args[k].b) + ")"; Vars.UnionWith(v); }
         tr.R(0, f.body.Count); Vars.UnionWith(tr.Vars);
         E("(" + tr.o + ")"); return close;
@@ -355,7 +355,7 @@ sealed class Tr
     /// <summary>Whether the string literal at i is compared with a datetime column, so SQL Server reads it as a datetime.</summary>
     bool DateLit(int i)
     {
-        bool Cmp(int k) => k >= 0 && k < t.Count && t[k].K == K.O && t[k].S is "=" or "<" or ">" or "<=" or ">=" or "<>" or "!=";
+        bool Cmp(int k) => k >= 0 && k < t.Count && t[k].Kind == TokKind.O && t[k].S is "=" or "<" or ">" or "<=" or ">=" or "<>" or "!=";
         int n = -1;
         if (i >= 2 && (Cmp(i - 1) || t[i - 1].Is("BETWEEN"))) n = i - 2;
         else if (i >= 4 && t[i - 1].Is("AND") && t[i - 3].Is("BETWEEN")) n = i - 4;
@@ -368,8 +368,8 @@ sealed class Tr
     {
         if (k < 0 || k >= t.Count) return false;
         var x = t[k];
-        if (x.K == K.S) return true;
-        if (x.K == K.V) return s.VarIsString(x.S);
+        if (x.Kind == TokKind.S) return true;
+        if (x.Kind == TokKind.V) return s.VarIsString(x.S);
         int fn = -1, open = -1;
         if (left && x.Op(")")) { open = Open(k); fn = open - 1; }
         else if (!left && x.Name && k + 1 < t.Count && t[k + 1].Op("(")) { fn = k; open = k + 1; }

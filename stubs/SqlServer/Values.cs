@@ -5,11 +5,11 @@ using System.Text.RegularExpressions;
 
 namespace SqlServerStub;
 
-enum Ty { Int, BigInt, SmallInt, TinyInt, Bit, Float, Money, Decimal, DateTime, Guid, NVarChar, Binary }
+enum SqlType { Int, BigInt, SmallInt, TinyInt, Bit, Float, Money, Decimal, DateTime, Guid, NVarChar, Binary }
 
 sealed class Col
 {
-    public string Name; public Ty Ty; public int Len; public int Prec = 18, Scale;
+    public string Name; public SqlType Type; public int Len; public int Prec = 18, Scale;
     public bool Nullable = true, Ident, Key, Expr = true; public int Table; public string Base;
 }
 
@@ -58,20 +58,20 @@ static class Values
         var c = new Col();
         switch (n)
         {
-            case "int": case "integer": c.Ty = Ty.Int; break;
-            case "bigint": c.Ty = Ty.BigInt; break;
-            case "smallint": c.Ty = Ty.SmallInt; break;
-            case "tinyint": c.Ty = Ty.TinyInt; break;
-            case "bit": c.Ty = Ty.Bit; break;
-            case "float": case "real": case "double": c.Ty = Ty.Float; break;
-            case "money": case "smallmoney": c.Ty = Ty.Money; break;
-            case "decimal": case "numeric": c.Ty = Ty.Decimal; c.Prec = a > 0 ? Math.Min(a, 38) : 18; c.Scale = b; break;
-            case "datetime": case "smalldatetime": case "date": case "datetime2": case "time": c.Ty = Ty.DateTime; break;
-            case "uniqueidentifier": c.Ty = Ty.Guid; break;
-            case "char": case "varchar": case "nchar": case "nvarchar": case "sysname": c.Ty = Ty.NVarChar; c.Len = a > 0 ? a : n == "sysname" ? 128 : 1; break;
-            case "text": case "ntext": case "xml": c.Ty = Ty.NVarChar; c.Len = int.MaxValue; break;
-            case "binary": case "varbinary": c.Ty = Ty.Binary; c.Len = a > 0 ? a : 1; break;
-            case "image": case "timestamp": case "rowversion": c.Ty = Ty.Binary; c.Len = int.MaxValue; break;
+            case "int": case "integer": c.Type = SqlType.Int; break;
+            case "bigint": c.Type = SqlType.BigInt; break;
+            case "smallint": c.Type = SqlType.SmallInt; break;
+            case "tinyint": c.Type = SqlType.TinyInt; break;
+            case "bit": c.Type = SqlType.Bit; break;
+            case "float": case "real": case "double": c.Type = SqlType.Float; break;
+            case "money": case "smallmoney": c.Type = SqlType.Money; break;
+            case "decimal": case "numeric": c.Type = SqlType.Decimal; c.Prec = a > 0 ? Math.Min(a, 38) : 18; c.Scale = b; break;
+            case "datetime": case "smalldatetime": case "date": case "datetime2": case "time": c.Type = SqlType.DateTime; break;
+            case "uniqueidentifier": c.Type = SqlType.Guid; break;
+            case "char": case "varchar": case "nchar": case "nvarchar": case "sysname": c.Type = SqlType.NVarChar; c.Len = a > 0 ? a : n == "sysname" ? 128 : 1; break;
+            case "text": case "ntext": case "xml": c.Type = SqlType.NVarChar; c.Len = int.MaxValue; break;
+            case "binary": case "varbinary": c.Type = SqlType.Binary; c.Len = a > 0 ? a : 1; break;
+            case "image": case "timestamp": case "rowversion": c.Type = SqlType.Binary; c.Len = int.MaxValue; break;
             default: return null;
         }
         return c;
@@ -84,19 +84,19 @@ static class Values
         if (c != null && rows.All(r => Fits(c, r[i]))) { c.Name = name; FitLen(c, rows, i); return c; }
         var vals = rows.Select(r => r[i]).Where(v => v != null).ToList();
         c = new Col { Name = name };
-        if (vals.Count == 0) c.Ty = decl is "INTEGER" ? Ty.Int : decl is "REAL" ? Ty.Float : Ty.NVarChar;
-        else if (vals.All(v => v is long)) c.Ty = vals.All(v => (long)v is >= int.MinValue and <= int.MaxValue) ? Ty.Int : Ty.BigInt;
-        else if (vals.All(v => v is long or double)) c.Ty = Ty.Float;
-        else if (vals.All(v => v is byte[])) c.Ty = Ty.Binary;
-        else if (vals.All(v => v is string s && DateText.IsMatch(s))) c.Ty = Ty.DateTime;
-        else c.Ty = Ty.NVarChar;
+        if (vals.Count == 0) c.Type = decl is "INTEGER" ? SqlType.Int : decl is "REAL" ? SqlType.Float : SqlType.NVarChar;
+        else if (vals.All(v => v is long)) c.Type = vals.All(v => (long)v is >= int.MinValue and <= int.MaxValue) ? SqlType.Int : SqlType.BigInt;
+        else if (vals.All(v => v is long or double)) c.Type = SqlType.Float;
+        else if (vals.All(v => v is byte[])) c.Type = SqlType.Binary;
+        else if (vals.All(v => v is string s && DateText.IsMatch(s))) c.Type = SqlType.DateTime;
+        else c.Type = SqlType.NVarChar;
         FitLen(c, rows, i);
         return c;
     }
 
     static void FitLen(Col c, List<object[]> rows, int i)
     {
-        if (c.Ty is not (Ty.NVarChar or Ty.Binary)) return;
+        if (c.Type is not (SqlType.NVarChar or SqlType.Binary)) return;
         foreach (var r in rows)
             if (r[i] != null) c.Len = Math.Max(c.Len, r[i] is byte[] b ? b.Length : Text(r[i]).Length);
         if (c.Len == 0) c.Len = 1;
@@ -105,12 +105,12 @@ static class Values
     static bool Fits(Col c, object v)
     {
         if (v == null) return true;
-        return c.Ty switch
+        return c.Type switch
         {
-            Ty.NVarChar => v is not byte[],
-            Ty.Binary => v is byte[],
-            Ty.DateTime => TryDate(v, out _),
-            Ty.Guid => v is string s && Guid.TryParse(s, out _),
+            SqlType.NVarChar => v is not byte[],
+            SqlType.Binary => v is byte[],
+            SqlType.DateTime => TryDate(v, out _),
+            SqlType.Guid => v is string s && Guid.TryParse(s, out _),
             _ => Num(v) != null
         };
     }
@@ -132,24 +132,24 @@ static class Values
     };
 
     static int DecLen(int p) => p <= 9 ? 5 : p <= 19 ? 9 : p <= 28 ? 13 : 17;
-    static bool Big(Col c) => c.Len > (c.Ty == Ty.Binary ? 8000 : 4000);
+    static bool Big(Col c) => c.Len > (c.Type == SqlType.Binary ? 8000 : 4000);
 
     public static void WriteTypeInfo(TokenWriter w, Col c)
     {
-        switch (c.Ty)
+        switch (c.Type)
         {
-            case Ty.Int: w.U8(0x26); w.U8(4); break;
-            case Ty.BigInt: w.U8(0x26); w.U8(8); break;
-            case Ty.SmallInt: w.U8(0x26); w.U8(2); break;
-            case Ty.TinyInt: w.U8(0x26); w.U8(1); break;
-            case Ty.Bit: w.U8(0x68); w.U8(1); break;
-            case Ty.Float: w.U8(0x6D); w.U8(8); break;
-            case Ty.Money: w.U8(0x6E); w.U8(8); break;
-            case Ty.Decimal: w.U8(0x6A); w.U8(DecLen(c.Prec)); w.U8(c.Prec); w.U8(c.Scale); break;
-            case Ty.DateTime: w.U8(0x6F); w.U8(8); break;
-            case Ty.Guid: w.U8(0x24); w.U8(16); break;
-            case Ty.NVarChar: w.U8(0xE7); w.U16(Big(c) ? 0xFFFF : c.Len * 2); w.Raw(new byte[] { 0x09, 0x04, 0xD0, 0x00, 0x34 }); break;
-            case Ty.Binary: w.U8(0xA5); w.U16(Big(c) ? 0xFFFF : c.Len); break;
+            case SqlType.Int: w.U8(0x26); w.U8(4); break;
+            case SqlType.BigInt: w.U8(0x26); w.U8(8); break;
+            case SqlType.SmallInt: w.U8(0x26); w.U8(2); break;
+            case SqlType.TinyInt: w.U8(0x26); w.U8(1); break;
+            case SqlType.Bit: w.U8(0x68); w.U8(1); break;
+            case SqlType.Float: w.U8(0x6D); w.U8(8); break;
+            case SqlType.Money: w.U8(0x6E); w.U8(8); break;
+            case SqlType.Decimal: w.U8(0x6A); w.U8(DecLen(c.Prec)); w.U8(c.Prec); w.U8(c.Scale); break;
+            case SqlType.DateTime: w.U8(0x6F); w.U8(8); break;
+            case SqlType.Guid: w.U8(0x24); w.U8(16); break;
+            case SqlType.NVarChar: w.U8(0xE7); w.U16(Big(c) ? 0xFFFF : c.Len * 2); w.Raw(new byte[] { 0x09, 0x04, 0xD0, 0x00, 0x34 }); break;
+            case SqlType.Binary: w.U8(0xA5); w.U16(Big(c) ? 0xFFFF : c.Len); break;
         }
     }
 
@@ -179,9 +179,9 @@ static class Values
 
     public static void WriteValue(TokenWriter w, Col c, object v)
     {
-        if (c.Ty is Ty.NVarChar or Ty.Binary)
+        if (c.Type is SqlType.NVarChar or SqlType.Binary)
         {
-            byte[] b = v == null ? null : c.Ty == Ty.Binary ? (byte[])v : Encoding.Unicode.GetBytes(Text(v));
+            byte[] b = v == null ? null : c.Type == SqlType.Binary ? (byte[])v : Encoding.Unicode.GetBytes(Text(v));
             if (Big(c))
             {
                 if (b == null) { w.U64(-1); return; }
@@ -192,20 +192,20 @@ static class Values
             return;
         }
         if (v == null) { w.U8(0); return; }
-        double d = c.Ty is Ty.DateTime or Ty.Guid ? 0 : Num(v).Value;
-        switch (c.Ty)
+        double d = c.Type is SqlType.DateTime or SqlType.Guid ? 0 : Num(v).Value;
+        switch (c.Type)
         {
-            case Ty.Int: w.U8(4); w.U32((long)d); break;
-            case Ty.BigInt: w.U8(8); w.U64(v is long l ? l : (long)d); break;
-            case Ty.SmallInt: w.U8(2); w.U16((int)d); break;
-            case Ty.TinyInt: w.U8(1); w.U8((int)d); break;
-            case Ty.Bit: w.U8(1); w.U8(d != 0 ? 1 : 0); break;
-            case Ty.Float: w.U8(8); w.Raw(BitConverter.GetBytes(d)); break;
-            case Ty.Money:
+            case SqlType.Int: w.U8(4); w.U32((long)d); break;
+            case SqlType.BigInt: w.U8(8); w.U64(v is long l ? l : (long)d); break;
+            case SqlType.SmallInt: w.U8(2); w.U16((int)d); break;
+            case SqlType.TinyInt: w.U8(1); w.U8((int)d); break;
+            case SqlType.Bit: w.U8(1); w.U8(d != 0 ? 1 : 0); break;
+            case SqlType.Float: w.U8(8); w.Raw(BitConverter.GetBytes(d)); break;
+            case SqlType.Money:
                 {
                     long m = (long)Math.Round((decimal)d * 10000m); w.U8(8); w.U32(m >> 32); w.U32(m & 0xFFFFFFFF); break;
                 }
-            case Ty.Decimal:
+            case SqlType.Decimal:
                 {
                     decimal x = (decimal)d; for (int i = 0; i < c.Scale; i++) x *= 10m;
                     x = decimal.Truncate(Math.Round(x, 0, MidpointRounding.AwayFromZero));
@@ -214,13 +214,13 @@ static class Values
                     for (int i = 0; i < Math.Min(12, mag.Length); i++) mag[i] = (byte)(bits[i / 4] >> (8 * (i % 4)));
                     w.U8(mag.Length + 1); w.U8(x < 0 ? 0 : 1); w.Raw(mag); break;
                 }
-            case Ty.DateTime:
+            case SqlType.DateTime:
                 {
                     TryDate(v, out var t); var span = t - new DateTime(1900, 1, 1);
                     int days = (int)Math.Floor(span.TotalDays);
                     w.U8(8); w.U32(days); w.U32((long)Math.Round((span - TimeSpan.FromDays(days)).TotalMilliseconds * 0.3)); break;
                 }
-            case Ty.Guid: w.U8(16); w.Raw(Guid.Parse(Text(v)).ToByteArray()); break;
+            case SqlType.Guid: w.U8(16); w.Raw(Guid.Parse(Text(v)).ToByteArray()); break;
         }
     }
 }
