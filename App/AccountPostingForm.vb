@@ -58,11 +58,11 @@ Public Class AccountPostingForm
 
         G.NameDtbHienHanh = Tim_gia_tri(Cnn, sql)
         Dim tungay As String
-        ' tungay holds the first day of that month as text in the current short-date format, so
-        ' Mid picks characters by position in that text.
+        ' tungay holds the first day of that month as text in the current short-date format; the
+        ' period (yyyyMM) and the month are read from G.Von_bang_ngay itself.
         tungay = DateSerial(Year(G.Von_bang_ngay), Month(G.Von_bang_ngay), "01")
-        Me.StageTextBox.Text = "Tháng " & Mid(tungay, 5, 2)
-        Me.MonthComboBox.SelectedIndex = TMID(tungay, 5, 2) - 1
+        Me.StageTextBox.Text = Format(G.Von_bang_ngay, "yyyyMM")
+        Me.MonthComboBox.SelectedIndex = Month(G.Von_bang_ngay) - 1
 
     End Sub
 #Region "Cac ham nut bam"
@@ -101,7 +101,7 @@ Public Class AccountPostingForm
         Dim obj As New mayxuat
         Dim cmd As SqlCommand
         Dim msgloi As Long
-        Dim kq As Integer
+        Dim kq As Object
         ' The period is the stage number times 100 plus 1, so text 12 gives 1201. CInt throws on
         ' non-numeric text.
         Dim giaidoan = CInt(Me.StageTextBox.Text) * 100 + 1
@@ -111,7 +111,7 @@ Public Class AccountPostingForm
         cmd = New SqlCommand(sql_caytrong, Cnn)
         cmd.Parameters.AddWithValue("@giaidoan", Me.StageTextBox.Text)
         kq = cmd.ExecuteScalar()
-        Dim phieu_nhap As String = "Select * from nx where left(str(sophat),4)+RIGHT(str(sophat),2)=@giaidoan and ma_kh='0001' group by ma_kh,sophat order by sophat "
+        Dim phieu_nhap As String = "Select ma_kh,sophat from nx where left(str(sophat),4)+RIGHT(str(sophat),2)=@giaidoan and ma_kh='0001' group by ma_kh,sophat order by sophat "
         Dim table_nx As DataTable
         Dim ADAP_nx As SqlDataAdapter
 

@@ -233,7 +233,8 @@ Public Class AccountFormsTests
         Seed()
         Using f As New AccountPostingForm(), boxes As New MessageBoxes()
             f.Show()
-            f.StageTextBox.Text = "202603" : f.txt_tkno.EditValue = "511" : f.CreditLookUp.EditValue = "911"
+            Assert.Equal({"202603", "03"}, {f.StageTextBox.Text, CStr(f.MonthComboBox.SelectedItem)})
+            f.txt_tkno.EditValue = "511" : f.CreditLookUp.EditValue = "911"
             f.OkButton.PerformClick()
             f.OkButton.Enabled = True
             f.OkButton.PerformClick()
