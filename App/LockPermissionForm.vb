@@ -474,9 +474,9 @@ Public NotInheritable Class LockPermissionForm
     Private Sub PendingListFirst_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles PendingListFirst.KeyDown
         Select Case e.KeyCode
             Case Keys.Up
-                SendKeys.Send("{TAB}")
-            Case Keys.Down
                 SendKeys.Send("+{TAB}")
+            Case Keys.Down
+                SendKeys.Send("{TAB}")
             Case Keys.Left
                 SendKeys.Send("+{TAB}")
             Case Keys.Right
