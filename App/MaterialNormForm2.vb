@@ -72,6 +72,7 @@ Public Class MaterialNormForm2
 
     Private Sub Cbo_Ma_thanhpham_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProductCodeLookUp.EditValueChanged
         Dim drv_cbo As DataRowView = Me.ProductCodeLookUpView.GetFocusedRow()
+        If drv_cbo Is Nothing Then Return
         ' The name is read from the row focused in the popup grid, so the lookup's data source
         ' must expose a "Ten_hang_hoa" column.
         ProductNameEdit.Text = drv_cbo("Ten_hang_hoa")
@@ -79,6 +80,7 @@ Public Class MaterialNormForm2
 
     Private Sub Cbo_Ma_nguyenlieu_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaterialCodeLookUp.EditValueChanged
         Dim drv_bd As DataRowView = Me.MaterialCodeLookUpView.GetFocusedRow()
+        If drv_bd Is Nothing Then Return
         ' This needs a "Ten_nguyen_lieu" column in the material lookup's data source.
         MaterialNameEdit.Text = drv_bd("Ten_nguyen_lieu")
     End Sub
@@ -93,21 +95,26 @@ Public Class MaterialNormForm2
     End Sub
 
     Private Sub load_cbo_thangnam()
-        ' This builds 19 entries: month 6 and then months 1 to 6 of last year, followed by months
-        ' 1 to 6 of this year and of next year.
+        ' This builds 36 entries: months 1 to 12 of last year, followed by months
+        ' 1 to 12 of this year and of next year.
         Dim months As New List(Of Month)
 
         Dim current_year As Integer = DateTime.Now.Year
         Dim Previus_year As Integer = current_year - 1
         Dim Next_year As Integer = current_year + 1
 
-        months.Add(New Month(Previus_year, 6))
         months.Add(New Month(Previus_year, 1))
         months.Add(New Month(Previus_year, 2))
         months.Add(New Month(Previus_year, 3))
         months.Add(New Month(Previus_year, 4))
         months.Add(New Month(Previus_year, 5))
         months.Add(New Month(Previus_year, 6))
+        months.Add(New Month(Previus_year, 7))
+        months.Add(New Month(Previus_year, 8))
+        months.Add(New Month(Previus_year, 9))
+        months.Add(New Month(Previus_year, 10))
+        months.Add(New Month(Previus_year, 11))
+        months.Add(New Month(Previus_year, 12))
 
         months.Add(New Month(current_year, 1))
         months.Add(New Month(current_year, 2))
@@ -115,6 +122,12 @@ Public Class MaterialNormForm2
         months.Add(New Month(current_year, 4))
         months.Add(New Month(current_year, 5))
         months.Add(New Month(current_year, 6))
+        months.Add(New Month(current_year, 7))
+        months.Add(New Month(current_year, 8))
+        months.Add(New Month(current_year, 9))
+        months.Add(New Month(current_year, 10))
+        months.Add(New Month(current_year, 11))
+        months.Add(New Month(current_year, 12))
 
         months.Add(New Month(Next_year, 1))
         months.Add(New Month(Next_year, 2))
@@ -122,11 +135,17 @@ Public Class MaterialNormForm2
         months.Add(New Month(Next_year, 4))
         months.Add(New Month(Next_year, 5))
         months.Add(New Month(Next_year, 6))
+        months.Add(New Month(Next_year, 7))
+        months.Add(New Month(Next_year, 8))
+        months.Add(New Month(Next_year, 9))
+        months.Add(New Month(Next_year, 10))
+        months.Add(New Month(Next_year, 11))
+        months.Add(New Month(Next_year, 12))
 
 
         MonthComboBox.Properties.Items.AddRange(months)
-        ' Index 0 is month 6 of the previous year, so that is the month shown when the form opens.
-        MonthComboBox.SelectedIndex = 0
+        ' The current month of this year is the month shown when the form opens.
+        MonthComboBox.SelectedIndex = 11 + DateTime.Now.Month
 
     End Sub
 

@@ -1,10 +1,10 @@
 Imports App
 
 Public Class MaterialNormForm2Tests
-    ''' <summary>Product TP1 received in June of last year (the month the list opens on) and material NL1; one norm line entered.</summary>
+    ''' <summary>Product TP1 received this month (the month the list opens on) and material NL1; one norm line entered.</summary>
     Private Shared Function EnterOneNorm() As MaterialNormForm2
         TestDatabase.Create()
-        TestDatabase.Exec("INSERT INTO dsthanhpham (sophat, mahang, tenhang, ngayNK) VALUES ('P1', 'TP1', N'Bánh', @p0)", New Date(Today.Year - 1, 6, 5))
+        TestDatabase.Exec("INSERT INTO dsthanhpham (sophat, mahang, tenhang, ngayNK) VALUES ('P1', 'TP1', N'Bánh', @p0)", New Date(Today.Year, Today.Month, 5))
         TestDatabase.Exec("INSERT INTO timnguyenlieu (Ma_vt, ten_nguyenlieu, dvt) VALUES ('NL1', N'Bột', 'kg')")
         Dim f As New MaterialNormForm2()
         f.Show()
