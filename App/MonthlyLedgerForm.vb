@@ -113,12 +113,13 @@ Public NotInheritable Class MonthlyLedgerForm
 
         ' J51: NHAP MUON - NHAP TRA
         Sql = "UPDATE CT7180" &
-              " SET Dk7180_154=0, Du7180_154=0, Cps_NhapNgoai=0, Cps_vat_NhapNgoai=0, CuoiK7180_154=0"
-        ' These two resets have no WHERE clause, so they touch every row of CT7180, not only the
-        ' current branch.
+              " SET Dk7180_154=0, Du7180_154=0, Cps_NhapNgoai=0, Cps_vat_NhapNgoai=0, CuoiK7180_154=0" &
+              " WHERE Ma_Nx=" & gbDBQuote(gbChiNhanh)
+        ' These two resets touch only the rows of CT7180 that belong to the current branch.
         gbSqlExec(Sql, False)
         Sql = "UPDATE CT7180" &
-              " SET Dn7180_154=NULL, Dx7180_154=NULL, Ns7180_154=0, Xs7180_154=0"
+              " SET Dn7180_154=NULL, Dx7180_154=NULL, Ns7180_154=0, Xs7180_154=0" &
+              " WHERE Ma_Nx=" & gbDBQuote(gbChiNhanh)
         gbSqlExec(Sql, False)
 
         ' Xoa TK co chi tiet

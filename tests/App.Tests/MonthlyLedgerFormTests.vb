@@ -30,9 +30,9 @@ Public Class MonthlyLedgerFormTests
         Finally
             gbChiNhanh = ""
         End Try
-        Dim t = TestDatabase.Table("SELECT Ma_Nx, Ns7180_154, Xs7180_154, CuoiK7180_154 FROM CT7180 ORDER BY Ma_Nx")
+        Dim t = TestDatabase.Table("SELECT Ma_Nx, Ns7180_154, Xs7180_154, CuoiK7180_154, Dk7180_154 FROM CT7180 ORDER BY Ma_Nx")
         Assert.Equal({"CN1", "40", "15", "25"}, {CStr(t.Rows(0)(0)), CDec(t.Rows(0)(1)).ToString("0"), CDec(t.Rows(0)(2)).ToString("0"), CDec(t.Rows(0)(3)).ToString("0")})
-        Assert.Equal(0D, CDec(t.Rows(1)("Ns7180_154")))
+        Assert.Equal({100D, 5D}, {CDec(t.Rows(1)("Dk7180_154")), CDec(t.Rows(1)("Ns7180_154"))})
     End Sub
 
     <Fact>
