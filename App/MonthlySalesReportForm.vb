@@ -123,6 +123,8 @@ Public NotInheritable Class MonthlySalesReportForm
         Pra_print_all_nhomhh = PrintAllProductGroupsCheck.Checked
         Pra_print_all_makh = PrintAllCustomersCheck.Checked
         Pra_print_all_madmco = PrintAllDistributorsCheck.Checked
+        Pra_print_all_matiepthi = PrintAllOutletsCheck.Checked
+        Pra_print_all_mavung = PrintAllRegionsCheck.Checked
         Pra_sapxep = SortEditor.Text
         ' 2. Xu li du lieu
         Pr_Dong_form_truoc = True
@@ -150,8 +152,8 @@ Public NotInheritable Class MonthlySalesReportForm
         xr_Du_lieu_chung = New SqlDataAdapter(Sql, My.Forms.SMenu.sqlCon)
         With xr_Du_lieu_chung.SelectCommand.Parameters
             ' Appending "" turns Nothing into an empty string, so every parameter is sent as text.
-            ' Pra_print_all_matiepthi and Pra_print_all_mavung are not assigned in this form, so
-            ' they go out as "".
+            ' Pra_print_all_matiepthi and Pra_print_all_mavung are set in CmdOK_Click like the
+            ' other "print all" flags.
             .AddWithValue("@p0", Pra_table & "")
             ' The reader must already be positioned on a row that has a tk_doanhthu column.
             .AddWithValue("@p1", RdKhai_bao.Item("tk_doanhthu") & "")
@@ -189,13 +191,10 @@ Public NotInheritable Class MonthlySalesReportForm
         ToDateEditor.MinDate = FromDateEditor.Value
     End Sub
     Private Sub cboThang_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthEditor.ValueChanged
-        ' The strings are built in day/month/year order, so they parse to the intended dates only
-        ' under a culture that reads the day first. For example, month 2 of 2024 gives
-        ' "01/02/2024" and "29/2/2024". The month is not zero-padded in the end date.
-        FromDateEditor.Value = "01/" & Format(MonthEditor.Value, "00") & "/" & Year(FromDateEditor.DateTime)
-        ' DaysInMonth takes leap years into account, so February ends on 29 or 28 depending on the
-        ' year of the from-date.
-        ToDateEditor.Value = Date.DaysInMonth(Year(FromDateEditor.DateTime), CInt(MonthEditor.Value)) & "/" & MonthEditor.Value & "/" & Year(FromDateEditor.DateTime)
+        ' The month's first and last day in the from-date's year, as dates whatever the culture's
+        ' date format: month 2 of 2024 gives 1 and 29 February 2024.
+        FromDateEditor.Value = New Date(Year(FromDateEditor.DateTime), CInt(MonthEditor.Value), 1)
+        ToDateEditor.Value = FromDateEditor.DateTime.AddMonths(1).AddDays(-1)
     End Sub
     ''' <summary>
     ''' Although this handles only the contracts check box, it resyncs all eight check box and
