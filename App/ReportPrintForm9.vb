@@ -255,14 +255,14 @@ Public NotInheritable Class ReportPrintForm9
         cls.tu_ngay = 1
         cls.den_ngay = Date.Now.Day
         a = (DateTime.Now).ToString("dd/MM/yyyy")
-        cls.tu_thang = Month(CDate(a))
-        cls.den_thang = Month(CDate(a))
-        cls.tu_nam = Year(CDate(a))
-        cls.den_nam = Year(CDate(a))
+        cls.tu_thang = Month(DateTime.Now)
+        cls.den_thang = Month(DateTime.Now)
+        cls.tu_nam = Year(DateTime.Now)
+        cls.den_nam = Year(DateTime.Now)
         cnnew = cnn
 
-        ' Sets the first day of the current month, built as text.
-        FromDateEditor.Value = (DateTime.Now).ToString("01/MM/yyyy")
+        ' Sets the first day of the current month.
+        FromDateEditor.Value = New DateTime(DateTime.Now.Year, DateTime.Now.Month, 1)
         TxtDenNgay.Value = DateTime.Now
         Load_Months()
         cboThang.Value = cls.tu_thang

@@ -36,6 +36,17 @@ Public Class ReportPrintForm9Tests
     End Sub
 
     <Fact>
+    Public Sub AMonthFirstDateFormatOpensOnTheCurrentMonth()
+        TestDatabase.Create()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Using src As New Form(), f As New ReportPrintForm9()
+            f.loadform("so_cai_chi_tiet_doanh_thu", src, New SourceGrid())
+            Assert.Equal(New Date(Today.Year, Today.Month, 1), CDate(f.FromDateEditor.Value))
+            Assert.Equal(Today.Month, CInt(f.cboThang.Value))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ListAllWritesTheRevenueLedgersWorkbook()
         TestDatabase.Create()
         Dim folder = NewExcelFolder()
