@@ -57,7 +57,7 @@ Public NotInheritable Class ReportSelectionForm2
 
             ' Disabled after one run so this form cannot insert the same vouchers again.
             Me.UpdateButton.Enabled = False
-            Me.CloseButton.Enabled = False
+            Me.CloseButton.Enabled = True
             Me.ProgressBar.Visible = False
             gf_Msg("Đã xong dữ liệu lương của năm nay")
         End If

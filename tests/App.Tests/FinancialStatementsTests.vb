@@ -162,7 +162,7 @@ Public Class FinancialStatementsTests
         Using boxes As New MessageBoxes() With {.Answer = DialogResult.Yes}, shown = f
             f.Show()
             f.UpdateButton.PerformClick()
-            Assert.Equal({"Công ty A", "False"}, {f.AccountingRegimeLabel.Text, f.UpdateButton.Enabled.ToString()})
+            Assert.Equal({"Công ty A", "False", "True"}, {f.AccountingRegimeLabel.Text, f.UpdateButton.Enabled.ToString(), f.CloseButton.Enabled.ToString()})
         End Using
         Dim t = TestDatabase.Table("SELECT MaTK, Thanhtien FROM [" & yearDb & "].dbo.Chungtu ORDER BY Thanhtien")
         Assert.Equal({"334", "334", ""}, Col(t, "MaTK"))
