@@ -42,11 +42,11 @@ Public NotInheritable Class VoucherPrintForm3
         Catch
             Msg("Bạn phải định dạng lại phân ngày tháng hoặc ngày tháng chưa đúng chuẩn", "FF")
 
-            If FromDateEdit Is Nothing Then
+            If Not IsDate(FromDateEdit.Text) Then
                 If IsAction Then FromDateEdit.Focus()
                 Exit Sub
             End If
-            If ToDateEdit Is Nothing Then
+            If Not IsDate(ToDateEdit.Text) Then
                 If IsAction Then ToDateEdit.Focus()
                 Exit Sub
             End If
@@ -74,7 +74,7 @@ Public NotInheritable Class VoucherPrintForm3
                       "", "II")
 
 
-            If AccessFileEdit Is Nothing Then
+            If AccessFileEdit IsNot Nothing Then
                 If IsAction Then AccessFileEdit.Focus()
                 Exit Sub
             End If
@@ -82,6 +82,7 @@ Public NotInheritable Class VoucherPrintForm3
         End If
 
         Try
+            If cnn_access IsNot Nothing Then cnn_access.Dispose()
             cnn_access = New SqlConnection(Get_Connection_Status_Access())
             cnn_access.Open()
             csm_access = New SqlCommand(Get_Connection_Status_Access(), cnn_access)

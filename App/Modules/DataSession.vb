@@ -121,7 +121,7 @@ Module DataSession
     End Sub
 
     ''' <summary>The export file chosen in VoucherPrintForm3 (AccessFileEdit); IsAction: focus may move on a refusal.</summary>
-    Public AccessFile As String = "", IsAction As Boolean
+    Public AccessFile As String = "", IsAction As Boolean = True
 
     ''' <summary>The connection to the export file: SqlClient opens it as the server's database file (AttachDbFilename), named as the file; none chosen: the session's database.</summary>
     Public Function Get_Connection_Status_Access() As String
