@@ -186,11 +186,11 @@ Public NotInheritable Class VoucherReversalForm
     End Sub
 
     Private Sub txt_ngay_ct_moi_EditValueChanged(sender As Object, e As System.EventArgs) Handles MonthComboBox.SelectedIndexChanged
-        Me.txt_tu_ngay.EditValue = Date.Now.AddDays(Date.Now.Day * -1 + 1)
+        Me.txt_tu_ngay.EditValue = New Date(Date.Now.Year, CInt(Me.MonthComboBox.Text), 1)
         ' chay cuoi thang
-        Dim vnow As DateTime = Date.Now
-        ' Example: on 17 March, Day is 17, so AddDays(-16) gives 1 March, AddMonths(1) gives 1
-        ' April, and AddDays(-1) gives 31 March. Both dates come from today's date.
+        Dim vnow As DateTime = New Date(Date.Now.Year, CInt(Me.MonthComboBox.Text), 1)
+        ' Example: for March, vnow is 1 March, AddMonths(1) gives 1 April, and AddDays(-1) gives
+        ' 31 March. Both dates come from the selected month.
         Me.ToDateEdit.EditValue = vnow.AddDays(vnow.Day * -1 + 1).AddMonths(1).AddDays(-1)
 
     End Sub
@@ -284,10 +284,10 @@ Public NotInheritable Class VoucherReversalForm
         command.Parameters.AddWithValue("@d_ngay", CDate(Me.ToDateEdit.EditValue).Date)
         command.CommandTimeout = 0
         ' ExecuteNonQuery returns the affected row count, or -1 when the procedure sets NOCOUNT
-        ' ON. Only a count of exactly 0 shows the completion message.
+        ' ON. Any such count shows the completion message; errors raise exceptions.
         Dim login_rs As Integer = command.ExecuteNonQuery
 
-        If login_rs = 0 Then
+        If login_rs >= -1 Then
             MsgBox("Mo nguoc hoan tat")
         Else
             MsgBox(" Mo nguoc bi loi . Xin vui long kiem tra lai ")
@@ -431,7 +431,7 @@ Public NotInheritable Class VoucherReversalForm
             So_trang_lq = DetailGridView.GetFocusedRowCellValue("So_trang_lq")
             Ma_ct_lq = DetailGridView.GetFocusedRowCellValue("Ma_ct_lq")
             MD_lq = DetailGridView.GetFocusedRowCellValue("Md_lq")
-
+            If Ma_ct_lq Is Nothing Then Exit Sub
 
             If Ma_ct_lq.ToString.Trim.ToUpper = "PN" Then
 
@@ -482,6 +482,7 @@ Public NotInheritable Class VoucherReversalForm
         So_trang_lq = VoucherGridView.GetFocusedRowCellValue("So_trang")
         Ma_ct_lq = VoucherGridView.GetFocusedRowCellValue("Ma_ct_lq")
         Md_lq = VoucherGridView.GetFocusedRowCellValue("Md_lq")
+        If Ma_ct_lq Is Nothing Then Exit Sub
         If Ma_ct_lq.ToString.Trim.ToUpper = "PN" Then
 
             Frm_nhap_mat_hang_HH.Chuyen_tu_phieu_bravalia(So_trang_lq, MD_lq)

@@ -13,8 +13,12 @@ Public Class VoucherReversalFormTests
         Seed()
         Using f As New VoucherReversalForm(), boxes As New MessageBoxes()
             f.Show()
+            f.MonthComboBox.SelectedIndex = 0
+            Assert.Equal({New Date(Today.Year, 1, 1), New Date(Today.Year, 1, 31)}, {CDate(f.txt_tu_ngay.EditValue), CDate(f.ToDateEdit.EditValue)})
+            f.MonthComboBox.Text = CStr(Today.Month)
             f.Lst_DanhMuc_XuLy.SelectedIndex = 3
             f.ProcessButton.PerformClick()
+            Assert.Equal({"Mo nguoc hoan tat"}, boxes.Texts.ToArray())
             Assert.Equal(1, CInt(TestDatabase.Scalar("SELECT COUNT(*) FROM BP_CHUNG_TU_LQ WHERE SC = 'S1' AND ma_ct_lq = 'PN' AND So_trang = 'P7'")))
             f.OpenFixedAssetButton.PerformClick()
             Assert.Equal(1, f.DmGridView.RowCount)
