@@ -57,10 +57,7 @@ Public Class AccountPostingForm
 
 
         G.NameDtbHienHanh = Tim_gia_tri(Cnn, sql)
-        Dim tungay As String
-        ' tungay holds the first day of that month as text in the current short-date format; the
-        ' period (yyyyMM) and the month are read from G.Von_bang_ngay itself.
-        tungay = DateSerial(Year(G.Von_bang_ngay), Month(G.Von_bang_ngay), "01")
+        ' The period (yyyyMM) and the month are read from G.Von_bang_ngay.
         Me.StageTextBox.Text = Format(G.Von_bang_ngay, "yyyyMM")
         Me.MonthComboBox.SelectedIndex = Month(G.Von_bang_ngay) - 1
 

@@ -254,7 +254,6 @@ Public NotInheritable Class ReportPrintForm9
         ' The default period runs from day 1 to today, in the current month and year.
         cls.tu_ngay = 1
         cls.den_ngay = Date.Now.Day
-        a = (DateTime.Now).ToString("dd/MM/yyyy")
         cls.tu_thang = Month(DateTime.Now)
         cls.den_thang = Month(DateTime.Now)
         cls.tu_nam = Year(DateTime.Now)
@@ -292,7 +291,7 @@ Public NotInheritable Class ReportPrintForm9
     End Sub
 
 #Region "Bộ lọc"
-    Dim a As String, buffer As ADODB.Recordset
+    Dim buffer As ADODB.Recordset
     ''' <summary>The source grid's column types, as gom_nhom_script reads them; none are known here.</summary>
     Dim us_column_data_type As String = ""
 
