@@ -56,15 +56,14 @@ Public NotInheritable Class VoucherPrintForm3
         '........................................
         ' Mo luon truc tiep file access
         '.................................
-        Open_Connection_Access()
-        ' Open_Connection_Access shows its own messages and returns no result, so this message
-        ' follows every call to it.
+        ' Open_Connection_Access shows its own messages; the success message follows only an opened file.
+        If Not Open_Connection_Access() Then Exit Sub
         Msg("Sao du lieu mau sang access2010 thanh cong rui Tuan oi !", "II")
         Exit Sub
 
     End Sub
     '--------------------------------------
-    Private Sub Open_Connection_Access()
+    Private Function Open_Connection_Access() As Boolean
         ' A blank or whitespace-only path stops here, before any connection is made, and the
         ' earlier cnn_access is kept.
         If AccessFileEdit.Text.Trim.Length = 0 Then
@@ -76,9 +75,9 @@ Public NotInheritable Class VoucherPrintForm3
 
             If AccessFileEdit IsNot Nothing Then
                 If IsAction Then AccessFileEdit.Focus()
-                Exit Sub
+                Return False
             End If
-            Exit Sub
+            Return False
         End If
 
         Try
@@ -91,9 +90,10 @@ Public NotInheritable Class VoucherPrintForm3
                       "" & vbCr & _
                       "Vậy bạn nên đóng lại và chọn đường dẫn file kết xuất.", "FF")
 
-            Exit Sub
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
     Private Sub Cmd_Thoat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitButton.Click
         Me.Close()

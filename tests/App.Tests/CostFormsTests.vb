@@ -176,8 +176,7 @@ Public Class CostFormsTests
                 f.Show()
                 f.AccessFileEdit.Text = name
                 f.PrintButton.PerformClick()
-                Assert.Equal(If(name = file, 1, 2), boxes.Texts.Count)
-                Assert.StartsWith("Sao du lieu mau", boxes.Texts.Last())
+                Assert.StartsWith(If(name = file, "Sao du lieu mau", "Bạn không kết nối"), boxes.Texts.Single())
             End Using
         Next
     End Sub
