@@ -261,12 +261,11 @@ Public NotInheritable Class ImportForm
                     lenh = lenh & ", b" & i & "." & QuoteSqlName(ListBox1.Items.Item(i).Value) & " as " & QuoteSqlName(ListBox1.Items.Item(i).Value)
                 End If
             Next
-            ' The inner join keeps only the Ma_BN values that also appear in [_OTHER_CATEGORIES].
-            lenh = lenh & " into [_MAHOA_LIST] FROM " & Strxoa & " as x1 inner join [_OTHER_CATEGORIES]" & " as x2 on x1.Ma_BN = x2.Ma_BN"
+            ' The inner join keeps only the Ma_BN values that also appear in [_OTHER_CATEGORIES], each once;
+            ' each question's join takes that question's row, so each patient stays one row.
+            lenh = lenh & " into [_MAHOA_LIST] FROM " & Strxoa & " as x1 inner join (SELECT DISTINCT Ma_BN FROM [_OTHER_CATEGORIES])" & " as x2 on x1.Ma_BN = x2.Ma_BN"
             For i = 0 To ListBox1.Items.Count - 1
                 lenh = lenh & " left join [_OTHER_CATEGORIES]" & " as b" & i & " on [x1].[Ma_BN] = b" & i & ".[Ma_BN]"
-            Next
-            For i = 0 To ListBox1.Items.Count - 1
                 lenh = lenh & " and b" & i & ".[MA_CAUHOI] =" & QuoteSqlText(ListBox1.Items.Item(i).Value)
             Next
             AccessSQLReport(lenh, "", 0, Me.Name)

@@ -302,7 +302,7 @@ Public Class ToolFormsTests
     Public Sub ImportTakesTheAnswersFileAndCodesEachPatientWithAColumnPerQuestionAndRefusesAFileWithoutPatients()
         TestDatabase.Create("answers")
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "answers_" & Guid.NewGuid().ToString("N") & ".csv"), folder = NewExcelFolder()
-        IO.File.WriteAllLines(file, {"Ma_BN,MA_CAUHOI,C1", "BN02,C1,Có", "BN01,C1,""Không, chưa"""})
+        IO.File.WriteAllLines(file, {"Ma_BN,MA_CAUHOI,C1,C2", "BN02,C1,Có,", "BN01,C1,""Không, chưa"",", "BN01,C2,,Hai"})
         IO.File.WriteAllLines(file & ".txt", {"So_BN", "BN09"})
         Using f As New ImportForm(), boxes As New MessageBoxes()
             f.Show()
@@ -314,8 +314,8 @@ Public Class ToolFormsTests
             f.OkButton.PerformClick()
             Assert.Equal("C1", f.ListBox1.Items(0).ToString())
         End Using
-        Dim t = TestDatabase.Table("SELECT MaBN, Ma_BN, C1 FROM [_MAHOA_LIST] ORDER BY MaBN")
-        Assert.Equal({"000001|BN01|Không, chưa", "000002|BN02|Có"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+        Dim t = TestDatabase.Table("SELECT MaBN, Ma_BN, C1, C2 FROM [_MAHOA_LIST] ORDER BY MaBN")
+        Assert.Equal({"000001|BN01|Không, chưa|Hai", "000002|BN02|Có|"}, t.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
         Assert.Contains("BN02|000002|Có", WorkbookText(IO.Path.Combine(folder, "_MAHOA_LIST.xls")))
     End Sub
 
