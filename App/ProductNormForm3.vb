@@ -200,6 +200,8 @@ where  sophat>'200706' order by sophat desc "
     ''' with HCH.
     ''' </summary>
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+        If Not IsNumeric(Me.ProductNormTextBox.Text) Then MsgBox("Định mức không hợp lệ.", MsgBoxStyle.Exclamation) : Return
+        If Ky() = "" Then MsgBox("Chưa có kỳ để lưu định mức.", MsgBoxStyle.Exclamation) : Return
         Call Save_ktmuahangck()
         Call clear_du_lieu()
         If Mid(G.bophan, 1, 3) <> "HCH" Then
@@ -261,7 +263,7 @@ where  sophat>'200706' order by sophat desc "
         msgloi = taoketnoi(CONNECT)
         AccExec("DELETE FROM ktmuahangck WHERE giaidoan = @p0 AND ma_tp = @p1 AND ma_nl = @p2", giaidoan, ma_tp, id_nguyenlieu)
 
-        ' CDbl throws on empty or non-numeric text. Under a comma-decimal culture, 1,5
+        ' Save has refused empty or non-numeric text. Under a comma-decimal culture, 1,5
         ' concatenates as "1,5" and is written as 1.5. Single quotes in id_nguyenlieu are doubled.
         Van_ghi = "insert into ktmuahangck (" & _
                        "giaidoan, ngay, ma_tp,ma_nl,dinhmuc_1_sp)" & _
