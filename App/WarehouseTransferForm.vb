@@ -155,8 +155,8 @@ Public Class WarehouseTransferForm
         s1 = thu_vien_anh_VS16 & vbCrLf
         s1 = s1 & "Declare @SoTk as Nvarchar(30)" & vbCrLf
         ' Quotes in the account code are doubled so it stays one SQL literal; the function's
-        ' result picks the suffix '156', otherwise '154'.
-        s1 = s1 & "Set @SoTk= Case when dbo.fTK_124_156('" & Replace(s_Matk, "'", "''") & "') Then '156' else '154' End" & vbCrLf
+        ' result 1 picks the suffix '156', otherwise '154'.
+        s1 = s1 & "Set @SoTk= Case when dbo.fTK_124_156('" & Replace(s_Matk, "'", "''") & "') = 1 Then '156' else '154' End" & vbCrLf
         s1 = s1 & "Select Matkhoan as TK From bDanhMucTaiKhoanKhoan" & vbCrLf
         s1 = s1 & "Where Right(Matkhoan,3)= @SoTk"
         Goi_SQL_Orders(s1)
@@ -257,7 +257,7 @@ Public Class WarehouseTransferForm
         s1 = s1 & "From bDanhMucMaKhoHang  "
         ' Comma-separated codes become a quoted list, e.g. "K1,K2" gives 'K1','K2'; an empty box
         ' gives Not In (''), which drops only blank codes.
-        s1 = s1 & "Where Rtrim(ltrim(MK_Kho)) Not In ( Case When Isnull(('" & Replace(Replace(WarehouseCodeEdit.EditValue, "'", "''"), ",", "','") & "'),'')='' Then ''  Else ('" & Replace(Replace(WarehouseCodeEdit.EditValue, "'", "''"), ",", "','") & "')  end) "
+        s1 = s1 & "Where Rtrim(ltrim(MK_Kho)) Not In ('" & Replace(Replace(WarehouseCodeEdit.EditValue, "'", "''"), ",", "','") & "') "
         s1 = s1 & " Order by MK_Kho"
         ' A blank warehouse list shows a prompt in the excluded-warehouse box instead of leaving
         ' it empty.

@@ -32,13 +32,15 @@ Public Class WarehouseTransferFormTests
     <Fact>
     Public Sub OpeningShowsTheBookTheMonthAndTheWarehousesLeftOut()
         TestDatabase.Create()
-        TestDatabase.Exec("INSERT INTO bDanhMucMaKhoHang (MK_Kho, Ten_Kho, Ren_Dong) VALUES ('K1', N'Kho 1', 'K1'), ('K2', N'Kho 2', 'K2')")
+        TestDatabase.Exec("INSERT INTO bDanhMucMaKhoHang (MK_Kho, Ten_Kho, Ren_Dong) VALUES ('K1', N'Kho 1', 'K1'), ('K2', N'Kho 2', 'K2'), ('K3', N'Kho 3', 'K3')")
         Using f As New WarehouseTransferForm()
             f.Show()
             Assert.StartsWith("Sổ tổng hợp: " & tenDB, f.DatabaseListLabel.Text)
             Assert.Equal(Format(Now, "MM"), f.MonthComboBox.Text)
             Assert.False(f.MonthComboBox.Enabled)
-            Assert.Equal("K1,K2", f.UnprocessedWarehouseEdit.Text)
+            Assert.Equal("K1,K2,K3", f.UnprocessedWarehouseEdit.Text)
+            f.WarehouseCodeEdit.EditValue = "K1,K2" : f.TransferCheck.Checked = True
+            Assert.Equal("K3", f.UnprocessedWarehouseEdit.Text)
         End Using
     End Sub
     <Fact>
