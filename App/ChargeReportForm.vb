@@ -199,8 +199,8 @@ Public NotInheritable Class ChargeReportForm
         thueba_view.ExpandAllGroups()
 
         ' The branch code picks the heading, address and template file. "818" and "861" share
-        ' 8612.xls, and "820" uses 861.xls and leaves card unchanged. Any other code keeps the
-        ' form-level values from an earlier click, or Nothing on the first one.
+        ' 8612.xls, and "820" uses 861.xls and leaves card unchanged. Any other code (or none) prints
+        ' with no heading to the default workbook, as on a first click, not an earlier branch's.
         Select Case Madmcp_Jn
             Case "818"
                 EnCodeString = Convert_font_Unicode("Cty CPTM WeldaLix")
@@ -222,6 +222,8 @@ Public NotInheritable Class ChargeReportForm
                 diachi = Convert_font_Unicode("Khu Mẫu - Tỉnh Mẫu")
                 cExcel = "861.xls"
                 cTinhThanh = Convert_font_Unicode("Khu Mẫu, ngày """ + _txt_ngay_in_so.Text + """ Tháng " + thang + " Năm " + nam)
+            Case Else
+                EnCodeString = Nothing : cExcel = Nothing : cTinhThanh = Nothing
         End Select
 
         ' The connection is closed before printing, and no connection is passed to the print call.

@@ -5,7 +5,7 @@ Public Class ChargeReportFormTests
     Public Sub OkWritesTheMonthsCostLedgerForTheUnitToItsWorkbook()
         TestDatabase.Create()
         Dim folder = NewExcelFolder()
-        TestDatabase.Exec("INSERT INTO tb_nh_thuong_mai (ma_nh_thuong_mai, ten_nh_thuong_mai, hang_muc) VALUES ('818', N'Cơ quan 818', 'CO_QUAN'), ('M1', N'Máy 1', 'MAY_NH')")
+        TestDatabase.Exec("INSERT INTO tb_nh_thuong_mai (ma_nh_thuong_mai, ten_nh_thuong_mai, hang_muc) VALUES ('818', N'Cơ quan 818', 'CO_QUAN'), ('900', N'Cơ quan 900', 'CO_QUAN'), ('M1', N'Máy 1', 'MAY_NH')")
         TestDatabase.Exec("INSERT INTO dmtk (Tk, Ten_tk) VALUES ('6271', N'Chi phí'), ('6272', N'Vật liệu')")
         TestDatabase.Exec("INSERT INTO Ct (ma_ct, so_ct, ngay_ct, tk_no, tk_co, so_tien) VALUES ('PC', '1', @p0, '6271', '111', 300)", Today)
         Using f As New ChargeReportForm()
@@ -15,7 +15,9 @@ Public Class ChargeReportFormTests
             Assert.True(f._txt_Madmco.Enabled)
             f.CmdOK.PerformClick()
             Assert.Equal(1000, f.Prg.Position)
+            f._txt_Madmco.EditValue = "900" : f.CmdOK.PerformClick()
         End Using
+        Assert.Equal(2, IO.Directory.GetFiles(folder).Length) ' 900's ledger goes to the default workbook
         Dim text = WorkbookText(IO.Path.Combine(folder, "8612.xls"))
         Assert.StartsWith("Cty CPTM WeldaLix|", text)
         Assert.Contains("|6271|111|300|", text)
