@@ -12,11 +12,12 @@ Public NotInheritable Class ServerSelectDialog
         Dim myConnection As SqlConnection
         Dim row As DataRow, myTable As DataTable
         myConnection = New SqlConnection("Data Source = " & Txt_Ten_Server.Text & ";" & Amkn(10))
+        Lst_database.Items.Clear()
 
         Try
             myConnection.Open()
             ' The "databases" schema table has one row per database, named in its database_name
-            ' column; no rows leaves the list unchanged.
+            ' column; no rows leaves the list empty.
             myTable = myConnection.GetSchema("databases")
             j = myTable.Rows.Count
             For I = 0 To j - 1

@@ -19,8 +19,9 @@ Public Class ServerSelectDialogTests
             f.Show()
             f.Txt_Ten_Server.Text = "localhost"
             f.CmdList.PerformClick()
+            f.CmdList.PerformClick() ' listed again: the list is made anew
             Dim names = f.Lst_database.Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToList()
-            Assert.Contains(a, names)
+            Assert.Single(names.Where(Function(x) x = a))
             Assert.Contains(b, names)
         End Using
     End Sub
