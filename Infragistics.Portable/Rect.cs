@@ -587,8 +587,7 @@ namespace Infragistics.Portable
 			{
 				return base.Equals(obj);
 			}
-			// Returns false for any non-null object that is not a Rect; GetHashCode is not overridden to
-			// match.
+			// Returns false for any non-null object that is not a Rect.
 			Rect other = obj as Rect;
 			if (other == null)
 			{
@@ -598,6 +597,15 @@ namespace Infragistics.Portable
 				other.Top == this.Top &&
 				other.Width == this.Width &&
 				other.Height == this.Height;
+		}
+
+		/// <summary>
+		/// Returns a hash code for this instance, consistent with <see cref="Equals(object)"/>.
+		/// </summary>
+		/// <returns>A hash code for this instance.</returns>
+		public override int GetHashCode()
+		{
+			return (Left == 0 ? 0.0 : Left).GetHashCode() ^ (Top == 0 ? 0.0 : Top).GetHashCode() ^ (Width == 0 ? 0.0 : Width).GetHashCode() ^ (Height == 0 ? 0.0 : Height).GetHashCode();
 		}
 	}
 }

@@ -41,6 +41,7 @@ namespace Infragistics.Tests
             union.Union(new Rect(5, 5, 1, 1));
             Assert.Equal(new Rect(0, 0, 6, 6), union);
             Assert.Equal(6, union.Right);
+            Assert.True(new HashSet<Rect> { union }.Contains(new Rect(0, 0, 6, 6)));
 
             var empty = Rect.Empty;
             empty.Union(new Rect(1, 2, 3, 4));
