@@ -154,11 +154,12 @@ Public NotInheritable Class ReportPrintForm9
                 Dim where As String = ""
                 where &= " and 1=1"
                 ' The form's own filter replaces the default only after FormLoad has finished and
-                ' only when the login row's page_id is not 17. Earlier calls keep " and 1=1".
+                ' only when the login row's page_id is not 17. Earlier calls keep " and 1=1". The
+                ' filter script (index 0) follows it.
                 If get_data_dang_nhap.table.Rows(0).Item("page_id") <> 17 AndAlso _formload Then
                     where = get_dieu_kien_loc_dữ_liệu_form(Me)
                 End If
-                our_grid.RowFilter = where
+                our_grid.RowFilter = where & SS
 
                 buffer.MoveFirst()
                 SS = arrSS(1)
